@@ -1,0 +1,54 @@
+Partial Public Class MonthlySummaryReport
+    Inherits dbAutoTrack.DataReports.Design.dbATReport
+
+    Friend WithEvents SummaryLabel2 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel1 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents ghDays As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents ghDailyAverage As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents ghTotalHours As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents ghEmployee As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents DbATLabel33 As dbAutoTrack.DataReports.dbATLabel
+    Private WithEvents lblPageNo As dbAutoTrack.DataReports.dbATLabel
+    Private WithEvents DbATShape4 As dbAutoTrack.DataReports.dbATShape
+    Private WithEvents DbATLabel34 As dbAutoTrack.DataReports.dbATLabel
+    Private WithEvents dNameAndDate As dbAutoTrack.DataReports.dbATTextBox
+    Private WithEvents dAvHours As dbAutoTrack.DataReports.dbATTextBox
+    Private WithEvents dDays As dbAutoTrack.DataReports.dbATTextBox
+    Private WithEvents ValueBox1 As dbAutoTrack.DataReports.dbATTextBox
+    Private WithEvents ValueBox2 As dbAutoTrack.DataReports.dbATTextBox
+    Private WithEvents ValueBox3 As dbAutoTrack.DataReports.dbATTextBox
+    Private WithEvents ValueBox4 As dbAutoTrack.DataReports.dbATTextBox
+    Friend WithEvents DbATLabel10 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents DbATLabel11 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel8 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel9 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel26 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel25 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel24 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel23 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel22 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel21 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel20 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel19 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel18 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel17 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel16 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel15 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel14 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel13 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel12 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel11 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel10 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel27 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel30 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel29 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents SummaryLabel28 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents lblAdditionalInfo8b As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents lblAdditionalInfo8 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents lblAdditionalInfo9 As dbAutoTrack.DataReports.dbATLabel
+    Friend WithEvents lblAdditionalInfo9b As dbAutoTrack.DataReports.dbATLabel
+    Private WithEvents LableReportHeader3 As dbAutoTrack.DataReports.dbATLabel
+    Private WithEvents LableReportHeader3b As dbAutoTrack.DataReports.dbATLabel
+    Private WithEvents ValueBox8 As dbAutoTrack.DataReports.dbATTextBox
+    Private WithEvents ValueBox7 As dbAutoTrack.DataReports.dbATTextBox
+End Class

@@ -1,0 +1,131 @@
+Partial Public Class frmApplicationSettings
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents EmployeesListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmployeesRatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmployeesTasksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AssignEmployeesToProjectsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+#Region "Form control events"
+
+    Private _dataCleared As Boolean
+    Private _savedPathValue As Object
+    Private _databaseFound As Boolean
+
+    Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
+        Dim dbFilePath As String = CStr(ConcatStrings(ReadTextBoxText(GetDataBasePathTextBox(Me)), StringDecoder.s("XABUAGkAbQBlAEcAdQBhAHIAZABEAGIAMgAuAG0AZABiAA==")))
+        _databaseFound = FileExists(dbFilePath)
+        If Not _databaseFound Then
+            CType(ReadProviderItem(GetSharedToken()), frmMain).CachedCode = _savedPathValue
+            WriteTextBoxText(GetDataBasePathTextBox(Me), _savedPathValue)
+            ShowVbMessage(StringDecoder.s("VABoAGUAIABkAGEAdABhAGIAYQBzAGUAIABkAGkAcgBlAGMAdABvAHIAeQAgAHAAYQB0AGgAIAB5AG8AdQAgAHMAZQB0ACAAaQBuACAAdABoAGUAIAAnAEQAYQB0AGEAYgBhAHMAZQAnACAAdABhAGIALAAgAGkAcwAgAG4AbwB0ACAAcABvAGkAbgB0AGkAbgBnACAAdABvACAAYQAgAGQAYQB0AGEAYgBhAHMAZQAgAGYAaQBsAGUALgANAAoAUABsAGUAYQBzAGUAIABzAGUAdAAgAHQAaABlACAAZABhAHQAYQBiAGEAcwBlACAAZABpAHIAZQBjAHQAbwByAHkAIABwAGEAdABoACAAYQBnAGEAaQBuAC4A"), MsgBoxStyle.Exclamation, StringDecoder.s("RABhAHQAYQBiAGEAcwBlACAATgBvAHQAIABGAG8AdQBuAGQA"))
+            Return
+        End If
+
+        If _dataCleared Then
+            InvokeSettingsRefresh(Me)
+        End If
+
+        Dim ioFunctions As New WeldaLio.IOfunctions()
+        SendFunctionText(ioFunctions, ReadTextBoxText(GetBackupsDirectoryTextBox(Me)))
+        CType(ReadProviderItem(GetSharedToken()), frmMain).ConfigData = ReadTextBoxText(GetBackupsDirectoryTextBox(Me))
+        CType(ReadProviderItem(GetSharedToken()), frmMain).FlagValue7 = False
+        CType(ReadProviderItem(GetSharedToken()), frmMain).CachedCode = ReadTextBoxText(GetDataBasePathTextBox(Me))
+        RefreshSettingsView(Me)
+
+        Dim ioReset As New WeldaLio.IOfunctions()
+        InvokeFunctionReset(ioReset)
+        UpdateMainData(ReadProviderRecord(GetSharedToken()))
+        RefreshMainView(ReadProviderRecord(GetSharedToken()))
+        ApplyMainLayout(ReadProviderRecord(GetSharedToken()))
+
+        If GetControlVisible(ReadProviderEntry(GetSharedToken())) Then
+            Dim mainLeft As Integer = GetControlLeft(ReadProviderEntry(GetSharedToken()))
+            Dim mainTop As Integer = GetControlTop(ReadProviderEntry(GetSharedToken()))
+            Dim mainWidth As Integer = GetControlWidth(ReadProviderEntry(GetSharedToken()))
+            Dim mainHeight As Integer = GetControlHeight(ReadProviderEntry(GetSharedToken()))
+            CloseForm(ReadProviderEntry(GetSharedToken()))
+            DisposeComponent(ReadProviderEntry(GetSharedToken()))
+            ReloadMainData(ReadProviderRecord(GetSharedToken()))
+            SetControlLeft(ReadProviderEntry(GetSharedToken()), mainLeft)
+            SetControlTop(ReadProviderEntry(GetSharedToken()), mainTop)
+            SetControlWidth(ReadProviderEntry(GetSharedToken()), mainWidth)
+            SetControlHeight(ReadProviderEntry(GetSharedToken()), mainHeight)
+            SetControlVisible(ReadProviderEntry(GetSharedToken()), True)
+        End If
+
+        If CompareStrings(_savedPathValue, ReadTextBoxText(GetDataBasePathTextBox(Me)), False) <> 0 And _databaseFound Then
+            ShowVbMessage(StringDecoder.s("VABvACAAdQBzAGUAIAB0AGgAZQAgAG4AZQB3ACAAZABhAHQAYQBiAGEAcwBlACAAeQBvAHUAIABzAGgAbwB1AGwAZAAgAHIAdQBuACAAVABpAG0AZQBHAHUAYQByAGQAIABhAGcAYQBpAG4ALgANAAoARABvAG4AJwB0ACAAZgBvAHIAZwBlAHQAIAB0AG8AIAB1AHAAZABhAHQAZQAgAG8AdABoAGUAcgAgAHIAZQBsAGUAdgBhAG4AdAAgAHMAdABhAHQAaQBvAG4AcwAuAA0ACgANAAoAVABpAG0AZQBHAHUAYQByAGQAIAB3AGkAbABsACAAbgBvAHcAIABjAGwAbwBzAGUALgA="), MsgBoxStyle.Information, StringDecoder.s("VABpAG0AZQBHAHUAYQByAGQAIABXAGkAbABsACAAQwBsAG8AcwBlAA=="))
+            ShowVbMessage(StringDecoder.s("TgBvAHQAZQA6ACAAVABoAGUAIABiAGEAYwBrAHUAcABzACAAZABpAHIAZQBjAHQAbwByAHkAIAB3AGEAcwAgAHAAbABhAGMAZQBkACAAaQBuAHMAaQBkAGUAIAB0AGgAZQAgAGQAYQB0AGEAYgBhAHMAZQAgAGQAaQByAGUAYwB0AG8AcgB5AC4A"), MsgBoxStyle.Information, StringDecoder.s("QgBhAGMAawB1AHAAIABEAGkAcgBlAGMAdABvAHIAeQAgAFAAYQB0AGgAIABDAGgAYQBuAGcAZQBkAA=="))
+            SetTrayIconVisible(GetTrayIcon(ReadProviderItem(GetSharedToken())), False)
+            Dim ioStop As New WeldaLio.IOfunctions()
+            InvokeFunctionStop(ioStop)
+            EndApplication()
+        End If
+    End Sub
+
+    Private Sub HandleFormLoad(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            SetControlVisible(GetClearDatabaseButton(Me), False)
+
+            If CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).ObjectValue3, StringDecoder.s("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="), False) = 0 Then
+                SetControlVisible(GetMessageDatabaseAccessLabel(Me), False)
+            End If
+
+            If CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).ObjectValue3, StringDecoder.s("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
+                SetControlVisible(GetDbPathGroupBox(Me), False)
+                SetControlVisible(GetDbBackupPathGroupBox(Me), False)
+                SetControlVisible(GetCurrencyDefaultsGroupBox(Me), False)
+                SetControlVisible(GetMessageDatabaseAccessLabel(Me), True)
+                SetControlVisible(GetClearDatabaseButton(Me), False)
+                SetToolStripItemVisible(GetEmployeesToolStripMenuItem(Me), False)
+            End If
+
+            If CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).ObjectValue3, StringDecoder.s(""), False) = 0 Then
+                SetControlVisible(GetDbPathGroupBox(Me), False)
+                SetControlVisible(GetDbBackupPathGroupBox(Me), False)
+                SetControlVisible(GetMessageDatabaseAccessLabel(Me), True)
+                SetControlVisible(GetClearDatabaseButton(Me), False)
+                SetControlVisible(GetAccessProjectReportSettingsLabel(Me), True)
+                SetControlVisible(GetProjectNormalReportLabel(Me), False)
+                SetControlVisible(GetProjectsCheckedList(Me), False)
+                SetControlVisible(GetProjectMinimizedReportLabel(Me), False)
+                SetControlVisible(GetProjectReportOptionsControl(Me), False)
+                SetControlVisible(GetProjectOtherSettingsGroupBox(Me), False)
+                SetControlVisible(GetCurrencyDefaultsGroupBox(Me), False)
+                SetToolStripItemVisible(GetProjectsListToolStripMenuItem(Me), False)
+                SetToolStripItemVisible(GetToolStripSeparator2(Me), False)
+                SetToolStripItemVisible(GetNewProjectToolStripMenuItem(Me), False)
+                SetToolStripItemVisible(GetToolStripSeparator3(Me), False)
+                SetToolStripItemVisible(GetPrivateTasksToolStripMenuItem(Me), False)
+                SetToolStripItemVisible(GetPublicTasksToolStripMenuItem(Me), False)
+                SetToolStripItemVisible(GetCurrenciesToolStripMenuItem(Me), False)
+                SetToolStripItemVisible(GetClientsToolStripMenuItem(Me), False)
+                SetToolStripItemVisible(GetEmployeesToolStripMenuItem(Me), False)
+                SetToolStripItemVisible(GetExpensesTypesToolStripMenuItem(Me), False)
+            End If
+
+            ApplyUserPermissions(Me)
+            _savedPathValue = ReadTextBoxText(GetDataBasePathTextBox(Me))
+
+            If CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).Edition, StringDecoder.s(""), False) = 0 Then
+                SetControlVisible(GetShowSwitchTaskCheckBox(Me), False)
+                SetControlVisible(GetDbPathGroupBox(Me), False)
+                SetControlEnabled(GetDbPathGroupBox(Me), False)
+                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), GetAssemblyDirectory(ResolveAssemblyPath(GetSecondarySharedToken())))
+            End If
+
+            If CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).Edition, StringDecoder.s("UAByAG8A"), False) = 0 Then
+                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), GetAssemblyDirectory(ResolveAssemblyPath(GetSecondarySharedToken())))
+                SetControlVisible(GetDbPathGroupBox(Me), False)
+                SetControlEnabled(GetDbPathGroupBox(Me), False)
+            End If
+
+            RestoreSettingsDefaults(Me)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+#End Region
+
+End Class 'End of class frmApplicationSettings

@@ -1,0 +1,6 @@
+Partial Class frmBigPopUp
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CurrencyTableAdapter As MilaTra.WeldaLioDbDataSetTableAdapters.CurrencyTableAdapter
+
+End Class

@@ -1,0 +1,92 @@
+Partial Public Class frmProject
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LinkLabelSetProjectIdAndOrder As System.Windows.Forms.LinkLabel
+    Friend WithEvents EmployeesListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmployeesRatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmployeesTasksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AssignEmployeesToProjectsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LabelNoTotalToShow As System.Windows.Forms.Label
+    Friend WithEvents LabelProjectManagerNotExist As System.Windows.Forms.Label
+    Friend WithEvents LabelBilling As System.Windows.Forms.Label
+    Friend WithEvents TextBoxTotaBilling As System.Windows.Forms.TextBox
+    Friend WithEvents lblBillingCurrency As System.Windows.Forms.Label
+    Friend WithEvents LabelBalance As System.Windows.Forms.Label
+    Friend WithEvents lblBalanceCurrency As System.Windows.Forms.Label
+    Friend WithEvents TextBoxBalance As System.Windows.Forms.TextBox
+
+    Friend IsActive As Boolean
+
+    Private Sub OnFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+        CloseForm(GetServiceValue(GetServiceInstance()))
+        DisposeComponent(Me)
+    End Sub
+
+    Private Sub OnFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+        If IsControlEnabled(GetServiceState(GetServiceInstance())) Then
+            CType(GetServiceState(GetServiceInstance()), frmWeldaLioMain).IsDirty = False
+            InvokeMainFormStepOne(GetServiceState(GetServiceInstance()))
+            InvokeMainFormStepTwo(GetServiceState(GetServiceInstance()))
+        End If
+    End Sub
+
+    Private Sub OnFormLoad2(ByVal sender As Object, ByVal e As System.EventArgs)
+        FillAssignEmployeesToProjects(GetAssignEmployeesTableAdapter(Me), GetAssignEmployeesToProjectsTable(GetWeldaLioDbDataSet(Me)))
+        FillEmployees(GetEmployeesTableAdapter(Me), GetEmployeesTable(GetWeldaLioDbDataSet(Me)))
+        FillProjects(GetProjectsTableAdapter(Me), GetProjectsTable(GetWeldaLioDbDataSet(Me)))
+        If Not IsActive Then
+            RunStartupStepOne(Me)
+        End If
+        RunStartupStepTwo(Me)
+        RunStartupStepThree(Me)
+        RunStartupStepFour(Me)
+        If IsActive Then
+            RunStartupStepFive(Me)
+        Else
+            RunStartupStepSix(Me)
+        End If
+        If CompareTextValues(CType(GetServiceOption(GetServiceInstance()), frmMain).ObjectValue3, StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
+            SetToolStripItemVisible(GetEmployeesToolStripMenuItem(Me), False)
+        End If
+    End Sub
+
+    Private Sub RefreshBillingDisplay()
+        SetComboBoxText(GetCBoxProjectManager(Me), CType(GetServiceIdentifier(GetServiceInstance()), frmBigPopUp).IntervalText)
+        If CompareTextValues(CType(GetServiceOption(GetServiceInstance()), frmMain).ObjectValue3, StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
+            SetControlEnabled(GetCBoxProjectManager(Me), False)
+        End If
+        SetControlEnabled(GetEditControl(Me), True)
+        ClearComboBoxItems(GetComboBoxItems(GetProjectsSelectionComboBox(Me)))
+        SetDateTimePickerValue(GetStartDateTimePicker(Me), GetCurrentDateTime())
+        SetComboBoxSelectedItem(GetClientNameComboBox(Me), Nothing)
+        SetComboBoxText(GetClientNameComboBox(Me), "")
+        SetComboBoxSelectedItem(GetCurrencyComboBox(Me), CType(GetServiceOption(GetServiceInstance()), frmMain).ObjectValue5)
+        ClearComboBoxItems(GetComboBoxItems(GetBillingTypeComboBox(Me)))
+        SetComboBoxText(GetBillingTypeComboBox(Me), "")
+        AddComboBoxItem(GetComboBoxItems(GetBillingTypeComboBox(Me)), StringDecoder.DecodeText("UABlAHIAIABoAG8AdQByAA=="))
+        AddComboBoxItem(GetComboBoxItems(GetBillingTypeComboBox(Me)), StringDecoder.DecodeText(""))
+        AddComboBoxItem(GetComboBoxItems(GetBillingTypeComboBox(Me)), StringDecoder.DecodeText("UgBlAHQAYQBpAG4AZQByAA=="))
+        SetControlEnabled(GetBillingTypeComboBox(Me), True)
+        SetControlVisible(GetPanelPerHour(Me), False)
+        SetControlVisible(GetPanelRetainer(Me), False)
+        SetControlVisible(GetPanelFixedPrice(Me), False)
+        SetTextBoxText(GetPricePerHourTextBox(Me), ConvertFloatToString(CType(GetServiceOption(GetServiceInstance()), frmMain).FloatValue1))
+        SetTextBoxText(GetFixedPriceTextBox(Me), StringDecoder.DecodeText("MAA="))
+        SetTextBoxText(GetRetainerPriceTextBox(Me), StringDecoder.DecodeText("MAA="))
+        SetComboBoxText(GetIntervalComboBox(Me), "")
+        ClearComboBoxItems(GetComboBoxItems(GetProjectStatusComboBox(Me)))
+        AddComboBoxItem(GetComboBoxItems(GetProjectStatusComboBox(Me)), StringDecoder.DecodeText("TgBvAHQAIABzAHQAYQByAHQAZQBkAA=="))
+        AddComboBoxItem(GetComboBoxItems(GetProjectStatusComboBox(Me)), StringDecoder.DecodeText("TwBwAGUAbgA="))
+        AddComboBoxItem(GetComboBoxItems(GetProjectStatusComboBox(Me)), StringDecoder.DecodeText(""))
+        SetComboBoxText(GetProjectStatusComboBox(Me), StringDecoder.DecodeText("TwBwAGUAbgA="))
+        SetDateTimePickerValue(GetStatusDateTimePicker(Me), GetCurrentDateTime())
+        SetTextBoxText(GetEstimationTimeTextBox(Me), StringDecoder.DecodeText("MAA="))
+        SetTextBoxText(GetTotalTimeUntilNowTextBox(Me), StringDecoder.DecodeText("MAA="))
+        SetTextBoxText(GetTimeLeftToEstimationTextBox(Me), StringDecoder.DecodeText("MAA="))
+        SetTextBoxText(GetEstimationDeviationTextBox(Me), StringDecoder.DecodeText("MAA="))
+        SetCheckBoxCheckState(GetAlertExceedsCheckBox(Me), System.Windows.Forms.CheckState.Unchecked)
+        SetTextBoxText(GetTotalExpensesTextBox(Me), StringDecoder.DecodeText("MAA="))
+        SetRichTextBoxText(GetRemarksRichTextBox(Me), "")
+    End Sub
+
+End Class

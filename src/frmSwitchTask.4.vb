@@ -1,0 +1,259 @@
+Partial Public Class frmSwitchTask
+    Inherits Form
+
+    Private _tickCounter As Integer
+
+    Private Sub PopulateSelectedTask(ByVal sender As Object, ByVal e As EventArgs)
+        Dim currencyText As String
+        Dim projectIndex As Integer
+        Dim projectRow As DataRow
+
+        UpdateStatusDisplay(Me)
+        projectIndex = GetComboBoxSelectedIndex(GetCBoxProjectList(Me))
+        _selectedTaskKey = ConvertToString(GetArrayListItem(_selectedProject, projectIndex))
+        projectRow = CType(FindDataRow(GetTableRows(GetProjectsTable(GetWeldaLioDbDataSet1(Me))), _selectedTaskKey), DataRow)
+        currencyText = CStr(ConvertToString(GetDataRowField(projectRow, StringDecoder.DecodeText(""))))
+        _pricingMode = ConvertToString(GetDataRowField(projectRow, StringDecoder.DecodeText("")))
+        _elapsedTime = ConvertToSingle(GetDataRowField(projectRow, StringDecoder.DecodeText("")))
+        SetTextBoxText(GetTxtBoxPrice(Me), ConvertFloatToString(_elapsedTime))
+        SetControlEnabled(GetTxtBoxPrice(Me), False)
+        SetLabelText(GetLblCurrency(Me), ConcatFourStrings(currencyText, StringDecoder.DecodeText("IAAgACgA"), _pricingMode, StringDecoder.DecodeText("KQA=")))
+
+        If IsCheckBoxChecked(GetChkShowPrice(Me)) Then
+            SetControlVisible(GetLblCurrency(Me), True)
+        End If
+
+        If CompareStrings(_pricingMode, StringDecoder.DecodeText("UABlAHIAIABoAG8AdQByAA=="), False) = 0 Then
+            SetControlEnabled(GetTxtBoxPrice(Me), True)
+        Else
+            SetControlEnabled(GetTxtBoxPrice(Me), False)
+        End If
+
+        SetComboBoxSelectedItem(GetCBoxTasksTypes(Me), Nothing)
+        SetComboBoxText(GetCBoxTasksTypes(Me), "")
+        SetControlEnabled(GetBtnStart(Me), False)
+    End Sub
+
+    Private Sub OnCancelClicked(ByVal sender As Object, ByVal e As EventArgs)
+        SetControlVisible(GetBtnStart(Me), True)
+        SetControlEnabled(GetBtnStart(Me), False)
+        SetControlVisible(GetBtnStop(Me), False)
+        SetControlVisible(GetProviderSetting(GetForms()), False)
+        StopTimer(GetMainTimer(GetProviderItem(GetForms())))
+        StartTimer(GetMainTimer(GetProviderItem(GetForms())))
+        CType(GetProviderItem(GetForms()), frmMain).AttemptCount = 0
+        SetFileWatcherEnabled(GetPopUpFileWatcher(GetProviderData(GetForms())), False)
+        InvokeUpdateTimer(Me, GetNow())
+    End Sub
+
+    Private Sub AddTask()
+        Dim pricingMode As String
+        Dim taskNote As String
+        Dim nowTime As Date
+        Dim taskDate As Date
+        Dim expectedKey As String
+        Dim stepIndex As Integer
+        Dim errorCount As Integer
+        Dim currentDay As Integer
+        Dim currentMonth As Integer
+        Dim currentYear As Integer
+        Dim openStatus As String
+        Dim taskName As String
+        Dim projectName As String
+        Dim status As String
+        Dim minutesReduced As Integer
+        Dim userRemark As String
+        Dim projectRow As DataRow
+        Dim taskType As String
+        Dim price As Single
+        Dim lastTime As Date
+        Dim entryTime As Date
+        Dim priceCheck As Single
+        Dim taskTypeRow As DataRow
+
+        Try
+            stepIndex = 0
+            errorCount = 0
+            nowTime = GetNow()
+            _startTime = GetNow()
+            CType(GetProviderData(GetForms()), frmBigPopUp).ProgressValue = 0
+            taskName = CStr(_currentTask)
+            RandomizeSeed()
+            CurrentTaskId = ConvertLongToString(CLng(TruncateToInteger(1.0E+13F * GetRandomValue()) + 1.0F))
+            projectRow = CType(FindDataRow(GetTableRows(GetProjectsTable(GetWeldaLioDbDataSet1(Me))), _currentTask), DataRow)
+            taskNote = ""
+            expectedKey = CStr(CType(GetProviderData(GetForms()), frmBigPopUp).ExpectedKey)
+            status = CStr(ConvertToString(GetDataRowField(projectRow, StringDecoder.DecodeText("UwB0AGEAdAB1AHMA"))))
+            projectName = CStr(ConvertToString(GetDataRowField(projectRow, StringDecoder.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA=="))))
+            pricingMode = CStr(ConvertToString(GetDataRowField(projectRow, StringDecoder.DecodeText(""))))
+            openStatus = ""
+            If CompareStrings(status, StringDecoder.DecodeText(""), False) = 0 Then
+                openStatus = StringDecoder.DecodeText("UgBlAC0AbwBwAGUAbgBlAGQA")
+            Else
+                openStatus = StringDecoder.DecodeText("TwBwAGUAbgA=")
+            End If
+
+            Try
+                priceCheck = ConvertStringToSingle(GetTextBoxText(GetTxtBoxPrice(Me)))
+            Catch ex As Exception
+                ShowMessageBox(StringDecoder.DecodeText("VABoAGUAIAB0AGEAcwBrACAAcAByAGkAYwBlACAAaQBzACAAbgBvAHQAIABhACAAbABlAGcAaQB0AGkAbQBhAHQAZQAgAG4AdQBtAGIAZQByAC4ADQAKAFAAbABlAGEAcwBlACAAZQBuAHQAZQByACAAdABoAGUAIABwAHIAaQBjAGUAIABhAGcAYQBpAG4ALgANAAoA"), MsgBoxStyle.Exclamation, StringDecoder.DecodeText("UAByAGkAYwBlACAARQByAHIAbwByAA=="))
+                Exit Sub
+            End Try
+
+            If CompareStrings(status, StringDecoder.DecodeText("TgBvAHQAIABzAHQAYQByAHQAZQBkAA=="), False) = 0 Or CompareStrings(status, StringDecoder.DecodeText(""), False) = 0 Or CompareStrings(status, StringDecoder.DecodeText(""), False) = 0 Then
+                Dim messageParts As String() = New String(6) {}
+                messageParts(0) = StringDecoder.DecodeText("VABoAGUAIABzAHQAYQB0AHUAcwAgAG8AZgAgACcA")
+                messageParts(1) = projectName
+                messageParts(2) = StringDecoder.DecodeText("JwAgAHAAcgBvAGoAZQBjAHQAIABpAHMAIAAnAA==")
+                messageParts(3) = status
+                messageParts(4) = StringDecoder.DecodeText("JwAgAGEAbgBkACAAaQB0ACAAdwBpAGwAbAAgAG4AbwB0ACAAYQBjAGMAZQBwAHQAIABuAGUAdwAgAHQAYQBzAGsAcwAuAA0ACgBZAG8AdQAgAGMAYQBuACAAYwBoAGEAbgBnAGUAIABpAHQAcwAgAHMAdABhAHQAdQBzACAAdABvACAAJwA=")
+                messageParts(5) = openStatus
+                messageParts(6) = StringDecoder.DecodeText("JwAgAGkAbgAgAHQAaABlACAAcAByAG8AagBlAGMAdABzACAAbABpAHMAdAAgAGEAbgBkACAAdABoAGUAbgAgAHQAcgB5ACAAYQBnAGEAaQBuAC4ADQAKAA==")
+                ShowMessageBox(CStr(ConcatStringArray(messageParts)), MsgBoxStyle.Exclamation, StringDecoder.DecodeText("QwBhAG4AbgBvAHQAIABBAGQAZAAgAFQAYQBzAGsAcwAgAFQAbwAgAFAAcgBvAGoAZQBjAHQA"))
+                Exit Sub
+            End If
+
+            SetLabelText(GetLblHours(Me), StringDecoder.DecodeText("MAAwAA=="))
+            SetLabelText(GetLblMinutes(Me), StringDecoder.DecodeText("MAAwAA=="))
+            SetControlVisible(GetBtnStop(Me), True)
+            SetControlEnabled(GetBtnStop(Me), True)
+            SetControlVisible(GetBtnStart(Me), False)
+            SetControlEnabled(GetBtnStart(Me), False)
+            SetControlVisible(GetLblMinutes(Me), True)
+            SetControlVisible(GetPictureBoxRotateStar(Me), True)
+            SetControlVisible(GetLblHours(Me), True)
+            SetControlVisible(GetLblMinutes(Me), True)
+            SetControlVisible(GetLblColon(Me), True)
+            StartTimer(GetTimerTaskAndNotifyIcon(Me))
+            _lastUpdateTime = GetNow()
+            If CompareStrings(pricingMode, StringDecoder.DecodeText("UABlAHIAIABoAG8AdQByAA=="), False) = 0 Then
+                SetControlEnabled(GetTxtBoxPrice(Me), True)
+            End If
+            SetComboBoxDropDownStyle(GetCBoxProjectList(Me), ComboBoxStyle.DropDown)
+            SetControlEnabled(GetCBoxProjectList(Me), False)
+            SetControlEnabled(GetCBoxTasksTypes(Me), False)
+            currentYear = GetLocalClockTime(GetServerClock(GetSharedConfigValue())).Year
+            currentMonth = GetLocalClockTime(GetServerClock(GetSharedConfigValue())).Month
+            currentDay = GetLocalClockTime(GetServerClock(GetSharedConfigValue())).Day
+            taskType = CStr(GetComboBoxText(GetCBoxTasksTypes(Me)))
+            price = 0.0F
+            If CompareStrings(GetTextBoxText(GetTxtBoxPrice(Me)), "", False) <> 0 Then
+                price = ConvertStringToSingle(GetTextBoxText(GetTxtBoxPrice(Me)))
+            ElseIf GetComboBoxSelectedIndex(GetCBoxTasksTypes(Me)) <> 0 Then
+                Try
+                    taskTypeRow = CType(FindDataRow(GetTableRows(GetTasksTypesTable(GetWeldaLioDbDataSet1(Me))), _taskRowKey), DataRow)
+                    price = ConvertToSingle(GetDataRowField(taskTypeRow, StringDecoder.DecodeText("VABhAHMAawBSAGEAdABlAA==")))
+                Catch ex As Exception
+                    price = 0.0F
+                End Try
+            End If
+            SetTextBoxText(GetTxtBoxPrice(Me), ConvertFloatToString(price))
+            taskDate = GetNow().Date
+            entryTime = GetNow()
+            lastTime = GetNow()
+            minutesReduced = 0
+            userRemark = CStr(GetRichTextBoxText(GetRichTextBoxUserRemark(Me)))
+            SetFileWatcherEnabled(GetPopUpFileWatcher(GetProviderData(GetForms())), False)
+            SaveTaskEntry(Me, CurrentTaskId, taskType, price, taskName, expectedKey, taskDate, entryTime, lastTime, userRemark, minutesReduced, _currentStatus)
+            SetControlVisible(GetProviderSetting(GetForms()), False)
+            StopTimer(GetMainTimer(GetProviderItem(GetForms())))
+            StartTimer(GetMainTimer(GetProviderItem(GetForms())))
+            CType(GetProviderItem(GetForms()), frmMain).AttemptCount = 0
+            SetFileWatcherEnabled(GetPopUpFileWatcher(GetProviderData(GetForms())), True)
+            SetTimerEnabled(GetTimerUpdatingActivityReport(Me), True)
+            StartTimer(GetTimerUpdatingActivityReport(Me))
+            StopTimer(GetUserAwayTimer(GetProviderData(GetForms())))
+            CType(GetProviderData(GetForms()), frmBigPopUp).IsAlarmActive = True
+            StartTimer(GetHibernationCheckTimer(GetProviderData(GetForms())))
+            SetControlVisible(GetBtnStart(Me), False)
+            SetControlVisible(GetBtnStop(Me), True)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Friend Sub RefreshSwitchState()
+        RunStartupChecks(Me)
+        InvokeUpdateTimer(Me, GetNow())
+        StartTimer(GetTimerClosing(Me))
+    End Sub
+
+    Private Sub CenterPopUp()
+        SetControlVisible(GetProviderRecord(GetForms()), True)
+        SetControlLeft(GetProviderRecord(GetForms()), CInt(GetControlLeft(Me) + GetControlWidth(Me) / 2 - GetControlWidth(GetProviderRecord(GetForms())) / 2))
+        SetControlTop(GetProviderRecord(GetForms()), CInt(GetControlTop(Me) + GetControlHeight(Me) / 2 - GetControlHeight(GetProviderRecord(GetForms())) / 2))
+        _isRunning = True
+    End Sub
+
+    Friend Sub StopTaskAndSave(ByVal endDate As Date)
+        Try
+            StopTimer(GetHibernationCheckTimer(GetProviderData(GetForms())))
+            CType(GetProviderData(GetForms()), frmBigPopUp).CurrentTime = GetNow()
+            CType(GetProviderData(GetForms()), frmBigPopUp).LastPromptTime = CType(GetProviderData(GetForms()), frmBigPopUp).CurrentTime
+            _notifyInterval = CType(GetProviderData(GetForms()), frmBigPopUp).ProgressValue
+            If Not _isRunning Then
+                RunStartupChecks(Me)
+            End If
+            Dim endTime As Date
+            Dim iconText As WeldaLio.clsChangeNotifyIconText
+            Dim interval As Integer
+            Dim projectIndex As Integer = GetComboBoxSelectedIndex(GetCBoxProjectList(Me))
+            CType(GetProviderItem(GetForms()), frmMain).AttemptCount = 0
+            TaskRow = FindDataRow(GetTableRows(GetTasksListTable(GetWeldaLioDbDataSet1(Me))), CurrentTaskId)
+            SetDataRowField(TaskRow, StringDecoder.DecodeText("RQBuAGQAVABpAG0AZQA="), endDate)
+            SetDataRowField(TaskRow, StringDecoder.DecodeText(""), GetRichTextBoxText(GetRichTextBoxUserRemark(Me)))
+            SetDataRowField(TaskRow, StringDecoder.DecodeText(""), CType(GetProviderItem(GetForms()), frmMain).CurrentUser)
+            SetDataRowField(TaskRow, StringDecoder.DecodeText(""), 0)
+            Dim startTime As Date = ConvertToDate(GetDataRowField(TaskRow, StringDecoder.DecodeText("UwB0AGEAcgB0AFQAaQBtAGUA")))
+            endTime = ConvertToDate(GetDataRowField(TaskRow, StringDecoder.DecodeText("RQBuAGQAVABpAG0AZQA=")))
+            Dim durationMinutes As Long = CLng((endTime.Ticks - startTime.Ticks) / 600000000)
+            interval = _notifyInterval
+            Try
+                SetDataRowField(TaskRow, StringDecoder.DecodeText("VABhAHMAawBSAGEAdABlAA=="), ConvertStringToSingle(GetTextBoxText(GetTxtBoxPrice(Me))))
+            Catch ex As Exception
+                SetDataRowField(TaskRow, StringDecoder.DecodeText("VABhAHMAawBSAGEAdABlAA=="), 0)
+                ShowMessageBox(StringDecoder.DecodeText("VABhAHMAawAgAHIAYQB0AGUAIAB2AGEAbAB1AGUAIABoAGEAZAAgAGkAbABsAGUAZwBhAGwAIAB2AGEAbAB1AGUAIABhAG4AZAAgAHMAZQB0ACAAdABvACAAMAAuAA0ACgAoAE4AbwB0AGUAOgAgAHkAbwB1ACAAYwBhAG4AIABlAGQAaQB0ACAAdABoAGkAcwAgAGMAbwBtAHAAbABlAHQAZQBkACAAdABhAHMAawAgAHIAYQB0AGUAIABpAG4AIAB0AGgAZQAgAGEAYwB0AGkAdgBpAHQAeQAgAHIAZQBwAG8AcgB0ACkALgA="), MsgBoxStyle.Exclamation, StringDecoder.DecodeText("VABhAHMAawAgAFQAYQB0AGUA"))
+            End Try
+            SetFileWatcherEnabled(GetPopUpFileWatcher(GetProviderData(GetForms())), False)
+            UpdateTasksList(GetTasksListTableAdapter1(Me), GetTasksListTable(GetWeldaLioDbDataSet1(Me)))
+            SetFileWatcherEnabled(GetPopUpFileWatcher(GetProviderData(GetForms())), True)
+            SetComboBoxSelectedIndex(GetCBoxProjectList(Me), projectIndex)
+            SetControlEnabled(GetCBoxProjectList(Me), True)
+            SetComboBoxSelectedItem(GetCBoxTasksTypes(Me), Nothing)
+            SetComboBoxDropDownStyle(GetCBoxTasksTypes(Me), ComboBoxStyle.DropDown)
+            SetControlEnabled(GetCBoxTasksTypes(Me), True)
+            SetControlVisible(GetBtnStart(Me), True)
+            SetControlEnabled(GetBtnStart(Me), False)
+            SetControlVisible(GetBtnStop(Me), False)
+            SetControlEnabled(GetBtnStop(Me), False)
+            SetTextBoxText(GetTxtBoxPrice(Me), "")
+            SetControlEnabled(GetTxtBoxPrice(Me), False)
+            SetRichTextBoxText(GetRichTextBoxUserRemark(Me), "")
+            SetLabelText(GetLblMinReducedFromTask(Me), StringDecoder.DecodeText("MAA="))
+            StopTimer(GetTimerTaskAndNotifyIcon(Me))
+            _elapsedHours = 0
+            SetNotifyIconIcon(GetMainNotifyIcon(GetProviderItem(GetForms())), CType(GetProviderItem(GetForms()), frmMain).ObjectValue21)
+            _currentStatus = StringDecoder.DecodeText("TgBvAG4AZQA=")
+            SetControlVisible(GetPictureBoxRotateStar(Me), False)
+            SetControlVisible(GetLblHours(Me), False)
+            SetControlVisible(GetLblMinutes(Me), False)
+            SetControlVisible(GetLblColon(Me), False)
+            _tickCounter = 0
+            _minuteCounter = 0
+            _attemptCount = 0
+            CurrentTaskId = ""
+            SetControlVisible(GetProviderSetting(GetForms()), False)
+            CType(GetProviderItem(GetForms()), frmMain).AttemptCount = 0
+            SetTimerEnabled(GetTimerUpdatingActivityReport(Me), True)
+            StartTimer(GetTimerUpdatingActivityReport(Me))
+            iconText = New WeldaLio.clsChangeNotifyIconText()
+            RefreshNotifyIconText(iconText)
+            _isRunning = False
+            StartTimer(GetUserAwayTimer(GetProviderData(GetForms())))
+            CType(GetProviderData(GetForms()), frmBigPopUp).ProgressValue = 0
+            _notifyInterval = 0
+            SetLabelText(GetLblMinReducedFromTask(Me), ConvertIntToString(_notifyInterval))
+        Catch ex As Exception
+            ShowMessageBox(StringDecoder.DecodeText("QQBuACAAZQByAHIAbwByACAAbwBjAGMAdQByAHIAZQBkACAAdwBoAGUAbgAgAHQAcgB5AGkAbgBnACAAdABvACAAcwBhAHYAZQAgAHQAaABlACAAdABhAHMAawAgACgAOAAzADkAOAAyADAAMAAxACkALgA="), MsgBoxStyle.Exclamation, StringDecoder.DecodeText("RQByAHIAbwByACAAUwBhAHYAaQBuAGcAIABUAGEAcwBrAA=="))
+        End Try
+    End Sub
+End Class

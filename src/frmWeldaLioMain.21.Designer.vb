@@ -1,0 +1,50 @@
+Partial Class frmWeldaLioMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PanelProjectsList As System.Windows.Forms.Panel
+    Friend WithEvents ButtonChangeHeightProjectsPanel As System.Windows.Forms.Button
+    Friend WithEvents PanelPeriodActivity As System.Windows.Forms.Panel
+    Friend WithEvents PanelPeriodExpenses As System.Windows.Forms.Panel
+    Friend WithEvents ProjectNameActivity As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents StartTimeActivity As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EndTimeActivity As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ReducedMinutesActivity As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TaskRateActivity As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EmployeeNameActivity As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TaskIDActivity As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents StartDateProjects As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ProjectNameProjects2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ClientNameProjects2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Project_manager As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents StatusProjects As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BillingProjects As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PriceProjects As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CurrencyProjects As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EstimationProjects As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AlertIfExceedsTimeProjects2 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents RemarksProjects As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ProjectIDProjects2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AssignEmployeesToProjectsBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents AssignEmployeesToProjectsTableAdapter As MilaTra.WeldaLioDbDataSetTableAdapters.AssignEmployeesToProjectsTableAdapter
+    Friend WithEvents LabelNoProjectsProjectsListGrid As System.Windows.Forms.Label
+    Friend WithEvents DateExpenses As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DescriptionExpenses As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents QuantityExpenses As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EmployeeNameExpenses2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ProjectNameExpenses2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SupplierExpenses As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TotalPriceExpenses2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CurrencyExpenses As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents RemarksExpenses As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpenseIDExpenses2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ProjectsDisplayBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents ProjectsDisplayTableAdapter As MilaTra.WeldaLioDbDataSetTableAdapters.ProjectsDisplayTableAdapter
+    Friend WithEvents StartDateActivity As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TaskActivity As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ProjectNameActivity2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TaskBillingTimeActivity As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents StartTimeActivity2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EndTimeActivity2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ReducedMinutesActivity2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents totalTaskBillingActivity As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmWeldaLioMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridViewTextBoxColumn63 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn64 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn65 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn66 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn67 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn68 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn69 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents LastColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProjectNameOrDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProjectTotal As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AverageProjectsExpenses As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProjectCount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject01 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject02 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject03 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject04 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject05 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject06 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject07 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject08 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject09 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject18 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject19 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject22 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject23 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject24 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject25 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject26 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject27 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject28 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject29 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject30 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProject31 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesProjectEmpty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesEmployeesNameOrDate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesEmployeesTotal As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AverageEmployeesExpenses As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesEmployeesCount As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ExpensesEmployees01 As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

@@ -1,0 +1,5 @@
+Partial Public Class frmWeldaLioMain
+    Inherits System.Windows.Forms.Form
+
+
+End Class
