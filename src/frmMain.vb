@@ -11,46 +11,6 @@ Partial Public Class frmMain
     Private _components As System.ComponentModel.IContainer
 
     ''' <summary>
-    ''' WithEvents lets Handles clauses bind to this field. Assigning a new instance moves those
-    ''' handlers to the new object and detaches them from the old one.
-    ''' </summary>
-    Friend WithEvents _notifyIcon As NotifyIcon
-    Friend WithEvents _contextMenuNotifyIcon As ContextMenuStrip
-    Friend WithEvents _exitMenuItem As ToolStripMenuItem
-    Friend WithEvents _hideMainWindowTimer As Timer
-    Friend WithEvents _separatorOne As ToolStripSeparator
-    Friend WithEvents _opacityTimer As Timer
-    Friend WithEvents _timerCountForVerifyPopup As Timer
-    Friend WithEvents _activityReportMenuItem As ToolStripMenuItem
-    Friend WithEvents _realTimeMenuItem As ToolStripMenuItem
-    Friend WithEvents _employeesMenuItem As ToolStripMenuItem
-    Friend WithEvents _privateTasksMenuItem As ToolStripMenuItem
-    Friend WithEvents _publicTasksMenuItem As ToolStripMenuItem
-    Friend WithEvents _expenseTypesMenuItem As ToolStripMenuItem
-    Friend WithEvents _clientsMenuItem As ToolStripMenuItem
-    Friend WithEvents _separatorTwo As ToolStripSeparator
-    Friend WithEvents _currenciesMenuItem As ToolStripMenuItem
-    Friend WithEvents _settingsMenuItem As ToolStripMenuItem
-    Friend WithEvents _separatorThree As ToolStripSeparator
-    Friend WithEvents _newProjectMenuItem As ToolStripMenuItem
-    Friend WithEvents _separatorFour As ToolStripSeparator
-    Friend WithEvents _separatorFive As ToolStripSeparator
-    Friend WithEvents _expensesReportMenuItem As ToolStripMenuItem
-    Friend WithEvents _projectsListMenuItem As ToolStripMenuItem
-    Friend WithEvents _endProgramTimer As Timer
-    Friend WithEvents _helpMenuItem As ToolStripMenuItem
-    Friend WithEvents _separatorSix As ToolStripSeparator
-    Friend WithEvents _footerLabel As Label
-    Friend WithEvents _lblSlogenSplashField As Label
-    Friend WithEvents _headTitleLabel As Label
-    Friend WithEvents _pictureBoxStar As PictureBox
-    Friend WithEvents _autoRemarksMenuItem As ToolStripMenuItem
-    Friend WithEvents _employeesListMenuItem As ToolStripMenuItem
-    Friend WithEvents _employeesRatesMenuItem As ToolStripMenuItem
-    Friend WithEvents _employeesTasksMenuItem As ToolStripMenuItem
-    Friend WithEvents _assignEmployeesMenuItem As ToolStripMenuItem
-
-    ''' <summary>
     ''' Fields declared Friend can be read and written from anywhere in the assembly, not just
     ''' this form. Until assigned, Integers hold 0, Booleans False and Object fields Nothing.
     ''' </summary>
