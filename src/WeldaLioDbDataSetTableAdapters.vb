@@ -1,112 +1,109 @@
 Option Strict Off
 Option Explicit On
 
+Imports Mono.Data.Sqlite
+
+' The TableAdapters of WeldaLioDbDataSet (the project's missing generated code), over SQLite in place of the
+' original Access file. Each adapter has the generated members the code calls: Connection, ClearBeforeFill, Fill,
+' Update and its own FillBy.../Delete... queries. The database columns are listed in the order of the DataSet
+' table's columns; the table's own column names (tokens) stay as they are and are mapped by position.
 Namespace WeldaLioDbDataSetTableAdapters
 
-    Partial Public Class ClientsTableAdapter
-        Inherits System.ComponentModel.Component
+    ' The database file and its connections.
+    Public NotInheritable Class WeldaLioDb
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
+        Private Sub New()
+        End Sub
 
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ClientsDataTable) As Integer
-            Throw New NotImplementedException()
+        ' The data folder frmMain stores in AppDomain data, joined with the database-file token (as
+        ' frmApplicationSettings.3 joins them to look for the file).
+        Public Shared Function DatabasePath() As String
+            Return CStr(AppDomain.CurrentDomain.GetData(StringDecoder.DecodeText("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="))) & StringDecoder.s("XABUAGkAbQBlAEcAdQBhAHIAZABEAGIAMgAuAG0AZABiAA==")
         End Function
 
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.ClientsDataTable
-            Throw New NotImplementedException()
+        ' A new, closed connection to the database file; opening it creates the tables the file lacks.
+        Public Shared Function CreateConnection() As SqliteConnection
+            Dim builder As New SqliteConnectionStringBuilder()
+            builder.DataSource = DatabasePath()
+            Dim connection As New SqliteConnection(builder.ConnectionString)
+            AddHandler connection.StateChange, AddressOf OnStateChange
+            Return connection
         End Function
 
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ClientsDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
+        Private Shared Sub OnStateChange(ByVal sender As Object, ByVal e As StateChangeEventArgs)
+            If e.CurrentState = ConnectionState.Open Then
+                EnsureSchema(DirectCast(sender, SqliteConnection))
+            End If
+        End Sub
 
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
-        End Function
+        ' Runs the schema file (WeldaLioDb.sql, embedded) when the database lacks any of its tables.
+        Private Shared Sub EnsureSchema(ByVal connection As SqliteConnection)
+            Dim schema As String
+            Using reader As New IO.StreamReader(GetType(WeldaLioDb).Assembly.GetManifestResourceStream("WeldaLioDb.sql"))
+                schema = reader.ReadToEnd()
+            End Using
+            Using command As New SqliteCommand("SELECT count(*) FROM sqlite_master WHERE type = 'table'", connection)
+                If CInt(command.ExecuteScalar()) >= (schema.Split(New String() {"CREATE TABLE"}, StringSplitOptions.None).Length - 1) Then
+                    Return
+                End If
+                command.CommandText = schema
+                command.ExecuteNonQuery()
+            End Using
+        End Sub
 
-    End Class
-
-    Partial Public Class CurrencyTableAdapter
-        Inherits System.ComponentModel.Component
-
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
-
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.CurrencyDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.CurrencyDataTable
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.CurrencyDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function FillByCurrencyName(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.CurrencyDataTable, currencyName As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function FillBySymbol(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.CurrencyDataTable, symbol As String) As Integer
-            Throw New NotImplementedException()
+        ' The convention of the multi-condition queries' callers: the token JQA= alone means "any value", text
+        ' wrapped in it on both ends means "contains", other text must match. Returns the condition on column.
+        Friend Shared Function FilterCondition(ByVal command As SqliteCommand, ByVal column As String, ByVal value As String) As String
+            Dim anyValue As String = StringDecoder.DecodeText("JQA=")
+            Dim name As String = "@f" & command.Parameters.Count
+            If value = anyValue Then
+                Return "1 = 1"
+            End If
+            If value.Length >= 2 * anyValue.Length AndAlso value.StartsWith(anyValue) AndAlso value.EndsWith(anyValue) Then
+                command.Parameters.AddWithValue(name, value.Substring(anyValue.Length, value.Length - 2 * anyValue.Length))
+                Return "instr(" & column & ", " & name & ") > 0"
+            End If
+            command.Parameters.AddWithValue(name, value)
+            Return column & " = " & name
         End Function
 
     End Class
 
-    Partial Public Class ProjectsTableAdapter
+    ' The members every adapter below has in the generated shape.
+    Public MustInherit Class WeldaLioDbTableAdapter
         Inherits System.ComponentModel.Component
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
+        Private _adapter As SqliteDataAdapter
+
+        Private _connection As SqliteConnection
+
         Private _clearBeforeFill As Boolean = True
 
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
+        Private ReadOnly _selectSql As String
+
+        Private ReadOnly _tableName As String
+
+        Private ReadOnly _keyColumn As String
+
+        ' selectSql lists the columns in the DataSet table's order; tableName and keyColumn name the base table
+        ' that Update writes (none for a display table).
+        Protected Sub New(ByVal selectSql As String, Optional ByVal tableName As String = Nothing, Optional ByVal keyColumn As String = Nothing)
+            MyBase.New()
+            Me._selectSql = selectSql
+            Me._tableName = tableName
+            Me._keyColumn = keyColumn
+        End Sub
+
+        Friend Property Connection() As SqliteConnection
             Get
+                If (Me._connection Is Nothing) Then
+                    Me._connection = WeldaLioDb.CreateConnection()
+                End If
                 Return Me._connection
             End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
+            Set(ByVal value As SqliteConnection)
                 Me._connection = value
+                Me._adapter = Nothing
             End Set
         End Property
 
@@ -119,744 +116,402 @@ Namespace WeldaLioDbDataSetTableAdapters
             End Set
         End Property
 
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsDataTable) As Integer
-            Throw New NotImplementedException()
+        Private ReadOnly Property Adapter() As SqliteDataAdapter
+            Get
+                If (Me._adapter Is Nothing) Then
+                    Me.InitAdapter()
+                End If
+                Return Me._adapter
+            End Get
+        End Property
+
+        Private Sub InitAdapter()
+            Me._adapter = New SqliteDataAdapter()
+            If (Me._tableName Is Nothing) Then
+                Return
+            End If
+            Dim key As String = Me._keyColumn
+            Dim columns As String() = Me.ColumnNames()
+            Me._adapter.InsertCommand = Me.NewCommand("INSERT INTO " & Me._tableName & " (" & String.Join(", ", columns) & ") VALUES (@" & String.Join(", @", columns) & ")")
+            Me._adapter.UpdateCommand = Me.NewCommand("UPDATE " & Me._tableName & " SET " & String.Join(", ", Array.ConvertAll(columns, Function(c) c & " = @" & c)) & " WHERE " & key & " = @Original_" & key)
+            Me._adapter.DeleteCommand = Me.NewCommand("DELETE FROM " & Me._tableName & " WHERE " & key & " = @Original_" & key)
+            For Each column As String In columns
+                Me._adapter.InsertCommand.Parameters.Add(New SqliteParameter("@" & column, DbType.Object, column))
+                Me._adapter.UpdateCommand.Parameters.Add(New SqliteParameter("@" & column, DbType.Object, column))
+            Next
+            Dim original As New SqliteParameter("@Original_" & key, DbType.Object, key)
+            original.SourceVersion = DataRowVersion.Original
+            Me._adapter.UpdateCommand.Parameters.Add(original)
+            original = New SqliteParameter("@Original_" & key, DbType.Object, key)
+            original.SourceVersion = DataRowVersion.Original
+            Me._adapter.DeleteCommand.Parameters.Add(original)
+        End Sub
+
+        Protected Function NewCommand(ByVal sql As String) As SqliteCommand
+            Return New SqliteCommand(sql, Me.Connection)
         End Function
 
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.ProjectsDataTable
-            Throw New NotImplementedException()
+        ' Maps the database columns, by position, onto the columns of the DataSet table.
+        Private Sub MapColumns(ByVal dataTable As DataTable)
+            Me.Adapter.TableMappings.Clear()
+            Dim mapping As Common.DataTableMapping = Me.Adapter.TableMappings.Add("Table", dataTable.TableName)
+            Dim i As Integer
+            For i = 0 To dataTable.Columns.Count - 1
+                mapping.ColumnMappings.Add(Me.ColumnNames(i), dataTable.Columns(i).ColumnName)
+            Next
+        End Sub
+
+        ' The column names of the SELECT, in order (a display table's aliases).
+        Private Function ColumnNames() As String()
+            Dim names As String() = Me._selectSql.Substring(7, Me._selectSql.IndexOf(" FROM ") - 7).Split(","c)
+            Dim i As Integer
+            For i = 0 To names.Length - 1
+                names(i) = names(i).Substring(names(i).LastIndexOfAny(New Char() {"."c, " "c}) + 1)
+            Next
+            Return names
         End Function
 
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsDataTable) As Integer
-            Throw New NotImplementedException()
+        Public Overridable Function Fill(ByVal dataTable As DataTable) As Integer
+            Return Me.FillWith(dataTable, Me.NewCommand(Me._selectSql))
         End Function
 
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
+        ' Fills dataTable from this adapter's SELECT with condition (parameters @p0, @p1 ... = values).
+        Protected Function FillWhere(ByVal dataTable As DataTable, ByVal condition As String, ByVal ParamArray values As Object()) As Integer
+            Dim command As SqliteCommand = Me.NewCommand("")
+            Dim i As Integer
+            For i = 0 To values.Length - 1
+                command.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Return Me.FillWhere(dataTable, condition, command)
         End Function
 
-        Public Overridable Function FillByCurrencyName(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsDataTable, currencyName As String) As Integer
-            Throw New NotImplementedException()
+        ' The same with a command that already holds the condition's parameters.
+        Protected Function FillWhere(ByVal dataTable As DataTable, ByVal condition As String, ByVal command As SqliteCommand) As Integer
+            command.CommandText = Me._selectSql & " WHERE " & condition
+            Return Me.FillWith(dataTable, command)
         End Function
 
-        Public Overridable Function DeleteProject(projectID As String) As Integer
-            Throw New NotImplementedException()
+        Private Function FillWith(ByVal dataTable As DataTable, ByVal command As SqliteCommand) As Integer
+            Me.Adapter.SelectCommand = command
+            Me.MapColumns(dataTable)
+            If (Me.ClearBeforeFill = True) Then
+                dataTable.Clear()
+            End If
+            Return Me.Adapter.Fill(dataTable)
+        End Function
+
+        Public Overridable Function Update(ByVal dataTable As DataTable) As Integer
+            Me.MapColumns(dataTable)
+            Return Me.Adapter.Update(dataTable)
+        End Function
+
+        ' Runs a DELETE query with parameters @p0, @p1 ... = values; opens the connection only for the call.
+        Protected Function ExecuteQuery(ByVal sql As String, ByVal ParamArray values As Object()) As Integer
+            Dim command As SqliteCommand = Me.NewCommand(sql)
+            Dim i As Integer
+            For i = 0 To values.Length - 1
+                command.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Dim previousState As ConnectionState = command.Connection.State
+            If ((command.Connection.State And ConnectionState.Open) <> ConnectionState.Open) Then
+                command.Connection.Open()
+            End If
+            Try
+                Return command.ExecuteNonQuery()
+            Finally
+                If (previousState = ConnectionState.Closed) Then
+                    command.Connection.Close()
+                End If
+            End Try
         End Function
 
     End Class
 
-    Partial Public Class TasksTypesTableAdapter
-        Inherits System.ComponentModel.Component
+    Public Class ClientsTableAdapter
+        Inherits WeldaLioDbTableAdapter
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
+        Public Sub New()
+            MyBase.New("SELECT Mobile, Tel, Email, ClientName, Address, Fax, Remark, ContactPerson, ClientID FROM Clients", "Clients", "ClientID")
+        End Sub
+    End Class
 
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
+    Public Class CurrencyTableAdapter
+        Inherits WeldaLioDbTableAdapter
 
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
+        Public Sub New()
+            MyBase.New("SELECT Currency, Symbol FROM Currency", "Currency", "Currency")
+        End Sub
 
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksTypesDataTable) As Integer
-            Throw New NotImplementedException()
+        Public Overridable Function FillByCurrencyName(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.CurrencyDataTable, ByVal Currency As String) As Integer
+            Return Me.FillWhere(dataTable, "Currency = @p0", Currency)
         End Function
 
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.TasksTypesDataTable
-            Throw New NotImplementedException()
+        Public Overridable Function FillBySymbol(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.CurrencyDataTable, ByVal Symbol As String) As Integer
+            Return Me.FillWhere(dataTable, "Symbol = @p0", Symbol)
+        End Function
+    End Class
+
+    Public Class ProjectsTableAdapter
+        Inherits WeldaLioDbTableAdapter
+
+        Public Sub New()
+            MyBase.New("SELECT Status, Estimation, Billing, Price, Currency, Remarks, ProjectID, ProjectName, StartDate, StatusDate, TotalHours, AlertIfExceedsTime, RetainerInterval, TotalExpenses, ProjectManager, ProjectGroup, OrderNumber, ClientID FROM Projects", "Projects", "ProjectID")
+        End Sub
+
+        Public Overridable Function FillByCurrencyName(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsDataTable, ByVal Currency As String) As Integer
+            Return Me.FillWhere(dataTable, "Currency = @p0", Currency)
         End Function
 
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksTypesDataTable) As Integer
-            Throw New NotImplementedException()
+        Public Overridable Function DeleteProject(ByVal ProjectID As String) As Integer
+            Return Me.ExecuteQuery("DELETE FROM Projects WHERE ProjectID = @p0", ProjectID)
+        End Function
+    End Class
+
+    Public Class TasksTypesTableAdapter
+        Inherits WeldaLioDbTableAdapter
+
+        Public Sub New()
+            MyBase.New("SELECT TaskTypeID, ProjectID, Task, TaskRate, TaskTypeCode, TaskDescription FROM TasksTypes", "TasksTypes", "TaskTypeID")
+        End Sub
+
+        Public Overridable Function FillByTaskTypeDescriptionAndGeneralTaskTypeIndication(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksTypesDataTable, ByVal Task As String, ByVal ProjectID As String) As Integer
+            Return Me.FillWhere(dataTable, "Task = @p0 AND ProjectID = @p1", Task, ProjectID)
         End Function
 
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function FillByTaskTypeDescriptionAndGeneralTaskTypeIndication(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksTypesDataTable, task As String, projectID As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
+        ' The task types for every project: their ProjectID is the general mark -1 (LQAxAA==) that frmData.7 stores.
         Public Overridable Function FillByGeneralTaskTypeIndication(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksTypesDataTable) As Integer
-            Throw New NotImplementedException()
+            Return Me.FillWhere(dataTable, "ProjectID = @p0", StringDecoder.DecodeText("LQAxAA=="))
         End Function
 
-        Public Overridable Function DeleteProjectTasksTypes(projectID As String) As Integer
-            Throw New NotImplementedException()
+        Public Overridable Function DeleteProjectTasksTypes(ByVal ProjectID As String) As Integer
+            Return Me.ExecuteQuery("DELETE FROM TasksTypes WHERE ProjectID = @p0", ProjectID)
         End Function
-
     End Class
 
-    Partial Public Class TasksListTableAdapter
-        Inherits System.ComponentModel.Component
+    Public Class TasksListTableAdapter
+        Inherits WeldaLioDbTableAdapter
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
+        Public Sub New()
+            MyBase.New("SELECT TaskID, Task, TaskRate, ProjectID, EmployeeID, StartDate, StartTime, EndTime, Remarks, ReducedTime, Status FROM TasksList", "TasksList", "TaskID")
+        End Sub
 
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksListDataTable) As Integer
-            Throw New NotImplementedException()
+        Public Overridable Function FillByEmployeeID(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksListDataTable, ByVal EmployeeID As String) As Integer
+            Return Me.FillWhere(dataTable, "EmployeeID = @p0", EmployeeID)
         End Function
 
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.TasksListDataTable
-            Throw New NotImplementedException()
+        Public Overridable Function FillByTask(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksListDataTable, ByVal Task As String) As Integer
+            Return Me.FillWhere(dataTable, "Task = @p0", Task)
         End Function
 
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksListDataTable) As Integer
-            Throw New NotImplementedException()
+        Public Overridable Function DeleteProjectTasks(ByVal ProjectID As String) As Integer
+            Return Me.ExecuteQuery("DELETE FROM TasksList WHERE ProjectID = @p0", ProjectID)
         End Function
 
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
+        Public Overridable Overloads Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
+            Return Me.Update(dataSet.TasksList)
         End Function
-
-        Public Overridable Function FillByEmployeeID(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksListDataTable, employeeID As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function FillByTask(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksListDataTable, task As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function DeleteProjectTasks(projectID As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
     End Class
 
-    Partial Public Class EmployeesTableAdapter
-        Inherits System.ComponentModel.Component
+    Public Class EmployeesTableAdapter
+        Inherits WeldaLioDbTableAdapter
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
+        Public Sub New()
+            MyBase.New("SELECT Password, EmployeeID, EmployeeName, JobDescription FROM Employees", "Employees", "EmployeeID")
+        End Sub
 
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.EmployeesDataTable) As Integer
-            Throw New NotImplementedException()
+        Public Overridable Function FillByEmployeeID(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.EmployeesDataTable, ByVal EmployeeID As Integer) As Integer
+            Return Me.FillWhere(dataTable, "EmployeeID = @p0", EmployeeID)
         End Function
 
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.EmployeesDataTable
-            Throw New NotImplementedException()
+        Public Overridable Function FillByEmployeeName(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.EmployeesDataTable, ByVal EmployeeName As String) As Integer
+            Return Me.FillWhere(dataTable, "EmployeeName = @p0", EmployeeName)
         End Function
 
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.EmployeesDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function FillByEmployeeID(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.EmployeesDataTable, employeeID As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function FillByEmployeeName(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.EmployeesDataTable, employeeName As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
+        ' The employees who may manage a project: the roles frmProject.6 accepts for the project manager list.
         Public Overridable Function FillByManagerStatus(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.EmployeesDataTable) As Integer
-            Throw New NotImplementedException()
+            Return Me.FillWhere(dataTable, "JobDescription = @p0 OR JobDescription = @p1", NativeLoader.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), NativeLoader.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="))
         End Function
-
-        Public Overridable Function FillByStatus(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.EmployeesDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
     End Class
 
-    Partial Public Class ExpensesTypesTableAdapter
-        Inherits System.ComponentModel.Component
+    Public Class ExpensesTypesTableAdapter
+        Inherits WeldaLioDbTableAdapter
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
+        Public Sub New()
+            MyBase.New("SELECT ExpenseTypeID, Description, Strategy, ExpensesTypeCode FROM ExpensesTypes", "ExpensesTypes", "ExpenseTypeID")
+        End Sub
 
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ExpensesTypesDataTable) As Integer
-            Throw New NotImplementedException()
+        Public Overridable Function FillByExpenseTypeDescription(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ExpensesTypesDataTable, ByVal Description As String) As Integer
+            Return Me.FillWhere(dataTable, "Description = @p0", Description)
         End Function
-
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.ExpensesTypesDataTable
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ExpensesTypesDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function FillByExpenseTypeDescription(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ExpensesTypesDataTable, description As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
     End Class
 
-    Partial Public Class ProjectsExpensesTableAdapter
-        Inherits System.ComponentModel.Component
+    Public Class ProjectsExpensesTableAdapter
+        Inherits WeldaLioDbTableAdapter
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
+        Public Sub New()
+            MyBase.New("SELECT Description, Date, Supplier, Remarks, Quantity, ProjectID, ExpenseID, EmployeeID, ExpenseTypeID, TotalPrice, Currency FROM ProjectsExpenses", "ProjectsExpenses", "ExpenseID")
+        End Sub
 
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsExpensesDataTable) As Integer
-            Throw New NotImplementedException()
+        Public Overridable Function FillByEmployeeID(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsExpensesDataTable, ByVal EmployeeID As String) As Integer
+            Return Me.FillWhere(dataTable, "EmployeeID = @p0", EmployeeID)
         End Function
 
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.ProjectsExpensesDataTable
-            Throw New NotImplementedException()
+        Public Overridable Function FillByExpenseTypeDescription(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsExpensesDataTable, ByVal Description As String) As Integer
+            Return Me.FillWhere(dataTable, "Description = @p0", Description)
         End Function
 
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsExpensesDataTable) As Integer
-            Throw New NotImplementedException()
+        Public Overridable Function FillByExpenseTypeID(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsExpensesDataTable, ByVal ExpenseTypeID As String) As Integer
+            Return Me.FillWhere(dataTable, "ExpenseTypeID = @p0", ExpenseTypeID)
         End Function
 
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
+        Public Overridable Function DeleteExpenseById(ByVal ExpenseID As String) As Integer
+            Return Me.ExecuteQuery("DELETE FROM ProjectsExpenses WHERE ExpenseID = @p0", ExpenseID)
         End Function
 
-        Public Overridable Function FillByEmployeeID(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsExpensesDataTable, employeeID As String) As Integer
-            Throw New NotImplementedException()
+        Public Overridable Function DeleteProjectExpenses(ByVal ProjectID As String) As Integer
+            Return Me.ExecuteQuery("DELETE FROM ProjectsExpenses WHERE ProjectID = @p0", ProjectID)
         End Function
-
-        Public Overridable Function FillByExpenseTypeDescription(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsExpensesDataTable, description As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function FillByExpenseTypeID(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsExpensesDataTable, expenseTypeID As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function DeleteExpenseById(expenseID As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function DeleteProjectExpenses(projectID As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
     End Class
 
-    Partial Public Class EmployeesRatesTableAdapter
-        Inherits System.ComponentModel.Component
+    Public Class EmployeesRatesTableAdapter
+        Inherits WeldaLioDbTableAdapter
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
+        Public Sub New()
+            MyBase.New("SELECT RateID, EmployeeID, ProjectID, TaskTypeID, Currency, Notes, DefinitionDate, HourPrice, HourCost FROM EmployeesRates", "EmployeesRates", "RateID")
+        End Sub
 
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.EmployeesRatesDataTable) As Integer
-            Throw New NotImplementedException()
+        Public Overridable Function FillByEmployeeIDProjectIDTaskTypeIDCurrency(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.EmployeesRatesDataTable, ByVal EmployeeID As String, ByVal ProjectID As String, ByVal TaskTypeID As String, ByVal Currency As String) As Integer
+            Return Me.FillWhere(dataTable, "EmployeeID = @p0 AND ProjectID = @p1 AND TaskTypeID = @p2 AND Currency = @p3", EmployeeID, ProjectID, TaskTypeID, Currency)
         End Function
-
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.EmployeesRatesDataTable
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.EmployeesRatesDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function FillByEmployeeIDProjectIDTaskTypeIDCurrency(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.EmployeesRatesDataTable, employeeID As String, projectID As String, taskTypeID As String, currency As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
     End Class
 
-    Partial Public Class AssignEmployeesToProjectsTableAdapter
-        Inherits System.ComponentModel.Component
+    Public Class AssignEmployeesToProjectsTableAdapter
+        Inherits WeldaLioDbTableAdapter
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
+        Public Sub New()
+            MyBase.New("SELECT AssignID, EmployeeID, ProjectID FROM AssignEmployeesToProjects", "AssignEmployeesToProjects", "AssignID")
+        End Sub
 
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.AssignEmployeesToProjectsDataTable) As Integer
-            Throw New NotImplementedException()
+        Public Overridable Function FillByEmployeeIDAndProjectID(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.AssignEmployeesToProjectsDataTable, ByVal EmployeeID As String, ByVal ProjectID As String) As Integer
+            Return Me.FillWhere(dataTable, "EmployeeID = @p0 AND ProjectID = @p1", EmployeeID, ProjectID)
         End Function
-
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.AssignEmployeesToProjectsDataTable
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.AssignEmployeesToProjectsDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function FillByEmployeeIDAndProjectID(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.AssignEmployeesToProjectsDataTable, employeeID As String, projectID As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
     End Class
 
-    Partial Public Class AutoNoteTableAdapter
-        Inherits System.ComponentModel.Component
+    Public Class AutoNoteTableAdapter
+        Inherits WeldaLioDbTableAdapter
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
-
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.AutoNoteDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.AutoNoteDataTable
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.AutoNoteDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
-        End Function
-
+        Public Sub New()
+            MyBase.New("SELECT NoteID, NoteText, ProjectID FROM AutoNote", "AutoNote", "NoteID")
+        End Sub
     End Class
 
-    Partial Public Class TodayTasksDisplayTableAdapter
-        Inherits System.ComponentModel.Component
+    ' Today's tasks and the activity report: TasksList with its project, employee and client.
+    Public Class TodayTasksDisplayTableAdapter
+        Inherits WeldaLioDbTableAdapter
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
+        Public Sub New()
+            MyBase.New("SELECT p.Billing, p.Currency, t.Task, t.Remarks, p.ProjectName, t.TaskRate, t.TaskID, t.StartDate, t.StartTime, t.EndTime, t.ReducedTime, e.EmployeeName, t.EmployeeID, c.ClientName FROM TasksList t LEFT JOIN Projects p ON p.ProjectID = t.ProjectID LEFT JOIN Employees e ON e.EmployeeID = t.EmployeeID LEFT JOIN Clients c ON c.ClientID = p.ClientID")
+        End Sub
 
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TodayTasksDisplayDataTable) As Integer
-            Throw New NotImplementedException()
+        ' The tasks started between the two dates that match every filter (see WeldaLioDb.FilterCondition); the
+        ' project passes either of the two statuses.
+        Public Overridable Function FillByMultipleConditionsProNetwork(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TodayTasksDisplayDataTable, ByVal fromDate As Date, ByVal toDate As Date, ByVal projectName As String, ByVal task As String, ByVal employeeName As String, ByVal projectStatus As String, ByVal reopenedStatus As String, ByVal projectManager As String, ByVal remarks As String, ByVal currency As String, ByVal billing As String, ByVal clientID As String) As Integer
+            Dim command As SqliteCommand = Me.NewCommand("")
+            command.Parameters.AddWithValue("@from", fromDate)
+            command.Parameters.AddWithValue("@to", toDate.AddDays(1))
+            Return Me.FillWhere(dataTable, "t.StartDate >= @from AND t.StartDate < @to" & _
+                " AND " & WeldaLioDb.FilterCondition(command, "p.ProjectName", projectName) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "t.Task", task) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "e.EmployeeName", employeeName) & _
+                " AND (" & WeldaLioDb.FilterCondition(command, "p.Status", projectStatus) & " OR " & WeldaLioDb.FilterCondition(command, "p.Status", reopenedStatus) & ")" & _
+                " AND " & WeldaLioDb.FilterCondition(command, "p.ProjectManager", projectManager) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "t.Remarks", remarks) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "p.Currency", currency) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "p.Billing", billing) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "p.ClientID", clientID), command)
         End Function
-
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.TodayTasksDisplayDataTable
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TodayTasksDisplayDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function FillByMultipleConditionsProNetwork(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TodayTasksDisplayDataTable, fromDate As Date, toDate As Date, projectName As String, task As String, employeeName As String, projectStatus As String, reopenedStatus As String, projectManager As String, remarks As String, currency As String, billing As String, clientName As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
     End Class
 
-    Partial Public Class ProjectsDisplayTableAdapter
-        Inherits System.ComponentModel.Component
+    ' The projects with their client.
+    Public Class ProjectsDisplayTableAdapter
+        Inherits WeldaLioDbTableAdapter
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
+        Public Sub New()
+            MyBase.New("SELECT p.ProjectID, p.ProjectName, p.StartDate, p.Status, p.StatusDate, p.TotalHours, p.Estimation, p.AlertIfExceedsTime, p.Billing, p.Price, p.Currency, p.RetainerInterval, p.TotalExpenses, p.Remarks, p.ProjectManager, c.ClientName, p.ClientID FROM Projects p LEFT JOIN Clients c ON c.ClientID = p.ClientID")
+        End Sub
 
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsDisplayDataTable) As Integer
-            Throw New NotImplementedException()
+        ' The projects started between the two dates that match every filter (see WeldaLioDb.FilterCondition).
+        Public Overridable Function FillByMultipleConditions(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsDisplayDataTable, ByVal fromDate As Date, ByVal toDate As Date, ByVal status As String, ByVal billing As String, ByVal projectManager As String, ByVal projectName As String, ByVal clientID As String) As Integer
+            Dim command As SqliteCommand = Me.NewCommand("")
+            command.Parameters.AddWithValue("@from", fromDate)
+            command.Parameters.AddWithValue("@to", toDate.AddDays(1))
+            Return Me.FillWhere(dataTable, "p.StartDate >= @from AND p.StartDate < @to" & _
+                " AND " & WeldaLioDb.FilterCondition(command, "p.Status", status) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "p.Billing", billing) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "p.ProjectManager", projectManager) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "p.ProjectName", projectName) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "p.ClientID", clientID), command)
         End Function
-
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.ProjectsDisplayDataTable
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsDisplayDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function FillByMultipleConditions(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsDisplayDataTable, fromDate As Date, toDate As Date, status As String, billing As String, projectManager As String, extra As String, clientID As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
     End Class
 
-    Partial Public Class ProjectExpensesDisplayTableAdapter
-        Inherits System.ComponentModel.Component
+    ' The expenses with their employee, project and client.
+    Public Class ProjectExpensesDisplayTableAdapter
+        Inherits WeldaLioDbTableAdapter
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
+        Public Sub New()
+            MyBase.New("SELECT x.Description, x.Date, x.Supplier, x.Remarks, x.Quantity, x.ProjectID, x.ExpenseID, x.EmployeeID, x.ExpenseTypeID, x.TotalPrice, x.Currency, e.EmployeeName, p.ProjectName, p.StartDate, p.ProjectManager, p.ClientID FROM ProjectsExpenses x LEFT JOIN Employees e ON e.EmployeeID = x.EmployeeID LEFT JOIN Projects p ON p.ProjectID = x.ProjectID LEFT JOIN ExpensesTypes et ON et.ExpenseTypeID = x.ExpenseTypeID")
+        End Sub
 
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectExpensesDisplayDataTable) As Integer
-            Throw New NotImplementedException()
+        ' The expenses dated between the two dates that match every filter (see WeldaLioDb.FilterCondition).
+        Public Overridable Function FillByExpensesByMultipleConditionsProNetwork(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectExpensesDisplayDataTable, ByVal fromDate As Date, ByVal toDate As Date, ByVal expenseType As String, ByVal supplier As String, ByVal remarks As String, ByVal projectName As String, ByVal employeeName As String, ByVal projectManager As String, ByVal currency As String, ByVal clientID As String) As Integer
+            Dim command As SqliteCommand = Me.NewCommand("")
+            command.Parameters.AddWithValue("@from", fromDate)
+            command.Parameters.AddWithValue("@to", toDate.AddDays(1))
+            Return Me.FillWhere(dataTable, "x.Date >= @from AND x.Date < @to" & _
+                " AND " & WeldaLioDb.FilterCondition(command, "et.Description", expenseType) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "x.Supplier", supplier) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "x.Remarks", remarks) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "p.ProjectName", projectName) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "e.EmployeeName", employeeName) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "p.ProjectManager", projectManager) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "x.Currency", currency) & _
+                " AND " & WeldaLioDb.FilterCondition(command, "p.ClientID", clientID), command)
         End Function
-
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.ProjectExpensesDisplayDataTable
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectExpensesDisplayDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function FillByExpensesByMultipleConditionsProNetwork(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectExpensesDisplayDataTable, fromDate As Date, toDate As Date, expenseType As String, supplier As String, remarks As String, projectName As String, employeeName As String, projectManager As String, currency As String, clientID As String) As Integer
-            Throw New NotImplementedException()
-        End Function
-
     End Class
 
-    Partial Public Class ProjectsListTableAdapter
-        Inherits System.ComponentModel.Component
+    Public Class ProjectsListTableAdapter
+        Inherits WeldaLioDbTableAdapter
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
-
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsListDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.ProjectsListDataTable
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.ProjectsListDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
-        End Function
-
+        Public Sub New()
+            MyBase.New("SELECT ProjectID, ProjectName FROM Projects")
+        End Sub
     End Class
 
-    Partial Public Class TasksTypesDisplayTableAdapter
-        Inherits System.ComponentModel.Component
+    ' The task types with their project.
+    Public Class TasksTypesDisplayTableAdapter
+        Inherits WeldaLioDbTableAdapter
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
-
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksTypesDisplayDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.TasksTypesDisplayDataTable
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksTypesDisplayDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
-        End Function
-
+        Public Sub New()
+            MyBase.New("SELECT tt.Task, tt.TaskDescription, tt.TaskTypeCode, tt.TaskTypeID, tt.ProjectID, tt.TaskRate, p.ProjectName, p.Status FROM TasksTypes tt LEFT JOIN Projects p ON p.ProjectID = tt.ProjectID")
+        End Sub
     End Class
 
-    Partial Public Class TasksListBetweenDatesTableAdapter
-        Inherits System.ComponentModel.Component
+    ' The tasks with their employee, task type, project and client.
+    Public Class TasksListDisplayTableAdapter
+        Inherits WeldaLioDbTableAdapter
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
-
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksListBetweenDatesDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.TasksListBetweenDatesDataTable
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksListBetweenDatesDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
-        End Function
-
+        Public Sub New()
+            MyBase.New("SELECT t.Task, t.Remarks, e.EmployeeName, t.TaskID, t.TaskRate, t.StartDate, t.StartTime, t.EndTime, t.ReducedTime, tt.TaskTypeID, p.ProjectName, c.ClientName FROM TasksList t LEFT JOIN Projects p ON p.ProjectID = t.ProjectID LEFT JOIN Employees e ON e.EmployeeID = t.EmployeeID LEFT JOIN Clients c ON c.ClientID = p.ClientID LEFT JOIN TasksTypes tt ON tt.Task = t.Task AND tt.ProjectID = t.ProjectID")
+        End Sub
     End Class
 
-    Partial Public Class TasksListDisplayTableAdapter
-        Inherits System.ComponentModel.Component
+    ' No query of it is called; frmWeldaLioMain.5 only closes its connection.
+    Public Class TasksListBetweenDatesTableAdapter
+        Inherits WeldaLioDbTableAdapter
 
-        Private _connection As Global.Mono.Data.Sqlite.SqliteConnection
-        Private _clearBeforeFill As Boolean = True
-
-        Friend Property Connection() As Global.Mono.Data.Sqlite.SqliteConnection
-            Get
-                Return Me._connection
-            End Get
-            Set(ByVal value As Global.Mono.Data.Sqlite.SqliteConnection)
-                Me._connection = value
-            End Set
-        End Property
-
-        Public Property ClearBeforeFill() As Boolean
-            Get
-                Return Me._clearBeforeFill
-            End Get
-            Set(ByVal value As Boolean)
-                Me._clearBeforeFill = value
-            End Set
-        End Property
-
-        Public Overridable Function Fill(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksListDisplayDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function GetData() As Global.MilaTra.WeldaLioDbDataSet.TasksListDisplayDataTable
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksListDisplayDataTable) As Integer
-            Throw New NotImplementedException()
-        End Function
-
-        Public Overridable Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
-            Throw New NotImplementedException()
-        End Function
-
+        Public Sub New()
+            MyBase.New(Nothing)
+        End Sub
     End Class
 
 End Namespace
