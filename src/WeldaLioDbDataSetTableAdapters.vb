@@ -30,19 +30,22 @@ Namespace WeldaLioDbDataSetTableAdapters
             Return connection
         End Function
 
+        ' Mono.Data.Sqlite aborts commands run on the connection inside its own Open, so the schema goes through a
+        ' second connection to the same file.
         Private Shared Sub OnStateChange(ByVal sender As Object, ByVal e As StateChangeEventArgs)
             If e.CurrentState = ConnectionState.Open Then
-                EnsureSchema(DirectCast(sender, SqliteConnection))
+                EnsureSchema(DirectCast(sender, SqliteConnection).ConnectionString)
             End If
         End Sub
 
         ' Runs the schema file (WeldaLioDb.sql, embedded) when the database lacks any of its tables.
-        Private Shared Sub EnsureSchema(ByVal connection As SqliteConnection)
+        Private Shared Sub EnsureSchema(ByVal connectionString As String)
             Dim schema As String
             Using reader As New IO.StreamReader(GetType(WeldaLioDb).Assembly.GetManifestResourceStream("WeldaLioDb.sql"))
                 schema = reader.ReadToEnd()
             End Using
-            Using command As New SqliteCommand("SELECT count(*) FROM sqlite_master WHERE type = 'table'", connection)
+            Using connection As New SqliteConnection(connectionString), command As New SqliteCommand("SELECT count(*) FROM sqlite_master WHERE type = 'table'", connection)
+                connection.Open()
                 If CInt(command.ExecuteScalar()) >= (schema.Split(New String() {"CREATE TABLE"}, StringSplitOptions.None).Length - 1) Then
                     Return
                 End If
