@@ -32,6 +32,26 @@ Public Class DataTests
         Assert.Equal(#1/5/2024#, row(again.Projects.StartDateColumn))
         Assert.Equal(1, adapter.FillByCurrencyName(again.Projects, "EUR"))
         Assert.Equal(0, adapter.FillByCurrencyName(again.Projects, "USD"))
+        Dim display As New ProjectsDisplayTableAdapter()
+        Assert.Equal(1, display.FillByMultipleConditions(again.ProjectsDisplay, #1/1/2024#, #1/31/2024#, "Open", AnyValue, AnyValue, AnyValue & "rid" & AnyValue, "C1"))
+        Assert.Equal(0, display.FillByMultipleConditions(again.ProjectsDisplay, #1/6/2024#, #1/31/2024#, AnyValue, AnyValue, AnyValue, AnyValue, AnyValue))
+    End Sub
+
+    <Fact>
+    Public Sub EveryAdapterFillsItsTable()
+        Dim ds As New WeldaLioDbDataSet()
+        Dim adapters As WeldaLioDbTableAdapter() = {New ClientsTableAdapter(), New CurrencyTableAdapter(), New ProjectsTableAdapter(), New TasksTypesTableAdapter(),
+            New TasksListTableAdapter(), New EmployeesTableAdapter(), New ExpensesTypesTableAdapter(), New ProjectsExpensesTableAdapter(), New EmployeesRatesTableAdapter(),
+            New AssignEmployeesToProjectsTableAdapter(), New AutoNoteTableAdapter(), New TodayTasksDisplayTableAdapter(), New ProjectsDisplayTableAdapter(),
+            New ProjectExpensesDisplayTableAdapter(), New ProjectsListTableAdapter(), New TasksTypesDisplayTableAdapter(), New TasksListDisplayTableAdapter()}
+        Dim tables As DataTable() = {ds.Clients, ds.Currency, ds.Projects, ds.TasksTypes, ds.TasksList, ds.Employees, ds.ExpensesTypes, ds.ProjectsExpenses,
+            ds.EmployeesRates, ds.AssignEmployeesToProjects, ds.AutoNote, ds.TodayTasksDisplay, ds.ProjectsDisplay, ds.ProjectExpensesDisplay, ds.ProjectsList,
+            ds.TasksTypesDisplay, ds.TasksListDisplay}
+        For i As Integer = 0 To adapters.Length - 1
+            Dim columns As Integer = tables(i).Columns.Count
+            Assert.Equal(0, adapters(i).Fill(tables(i)))
+            Assert.Equal(columns, tables(i).Columns.Count)
+        Next
     End Sub
 
     <Fact>
