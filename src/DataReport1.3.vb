@@ -34,7 +34,7 @@ Partial Public Class DataReport1
                 lblReportHeader1.Text = strPeriod
                 ' The exact text "All dates" replaces the from/to range in both the report header
                 ' and the page header.
-                If frmWeldaLioMain.cBoxPeriodActivity.Text = "All dates" Then
+                If frmWeldaLioMain.ComboBoxPeriodActivity.Text = "All dates" Then
                     strPeriod = "All dates"
                     lblReportHeader1.Text = strPeriod
                 End If
@@ -45,7 +45,7 @@ Partial Public Class DataReport1
                 strDateTo = frmWeldaLioMain.DateTimePickerExpensesTo.Value.Date
                 strPeriod = strDateFrom & "  to:  " & strDateTo
                 lblReportHeader1.Text = strPeriod
-                If frmWeldaLioMain.cBoxPeriodExpenses.Text = "All dates" Then
+                If frmWeldaLioMain.ComboBoxPeriodExpenses.Text = "All dates" Then
                     strPeriod = "All dates"
                     lblReportHeader1.Text = strPeriod
                 End If
@@ -64,7 +64,7 @@ Partial Public Class DataReport1
 
             ' With the option off, only the title label is hidden; the header label itself is not
             ' changed here.
-            If frmMain.p_PrintReportToday = True Then
+            If frmMain.FlagValue10 = True Then
                 lblReportHeader2.Text = Now.Date
             Else : Me.DbATLabelPrintingDateTitle.Visible = False
             End If
@@ -73,9 +73,9 @@ Partial Public Class DataReport1
                 ' A logo failure is caught here, so the rest of the report still builds after the
                 ' message. Each FromFile call makes its own Image and keeps the file open while
                 ' that Image is alive.
-                If frmMain.p_BusinessLogoImageFile <> "" And frmMain.p_PrintReportLogo = True Then
-                    Me.DbATPictureLogo.Image = Image.FromFile(frmMain.p_BusinessLogoImageFile)
-                    Me.DbATPicture1.Image = Image.FromFile(frmMain.p_BusinessLogoImageFile)
+                If frmMain.ObjectValue16 <> "" And frmMain.FlagValue20 = True Then
+                    Me.DbATPictureLogo.Image = Image.FromFile(frmMain.ObjectValue16)
+                    Me.DbATPicture1.Image = Image.FromFile(frmMain.ObjectValue16)
                 End If
             Catch ex As Exception
                 Dim messageText As String = "Problem with the Logo file. It might be missing or corrupted."
@@ -86,15 +86,15 @@ Partial Public Class DataReport1
 
             ' The border shape and line are hidden only when every business print option is off;
             ' any single option shows them.
-            If frmMain.p_PrintReportBusinessInfo = False _
-            And frmMain.p_PrintReportLogo = False _
-            And frmMain.p_PrintReportAddress = False _
-            And frmMain.p_PrintReportWebSite = False _
-            And frmMain.p_PrintReportContactName = False _
-            And frmMain.p_PrintReportEmail = False _
-            And frmMain.p_PrintReportCellular = False _
-            And frmMain.p_PrintReportTelePhone = False _
-            And frmMain.p_PrintReportFax = False Then
+            If frmMain.FlagValue13 = False _
+            And frmMain.FlagValue20 = False _
+            And frmMain.FlagValue15 = False _
+            And frmMain.FlagValue21 = False _
+            And frmMain.FlagValue14 = False _
+            And frmMain.FlagValue18 = False _
+            And frmMain.FlagValue19 = False _
+            And frmMain.FlagValue16 = False _
+            And frmMain.FlagValue17 = False Then
 
                 Me.DbATShape5.Visible = False
                 Me.DbATLine1.Visible = False
@@ -112,32 +112,32 @@ Partial Public Class DataReport1
 
             If frmWeldaLioMain.PanelActivity.Visible = True Then
                 intSearchCriteria = 0
-                If frmWeldaLioMain.cBoxClientNameActivity.Text <> "" Then
+                If frmWeldaLioMain.ComboBoxClientNameActivity.Text <> "" Then
                     arrstrSearchedCriteris.SetValue("Client name: ", intSearchCriteria)
                     intSearchCriteria = intSearchCriteria + 1
-                    arrstrSearchedCriteris.SetValue(frmWeldaLioMain.cBoxClientNameActivity.Text, intSearchCriteria)
+                    arrstrSearchedCriteris.SetValue(frmWeldaLioMain.ComboBoxClientNameActivity.Text, intSearchCriteria)
                     intSearchCriteria = intSearchCriteria + 1
                 End If
-                If frmWeldaLioMain.cBoxProjectsActivity.Text <> "" Then
+                If frmWeldaLioMain.ComboBoxProjectsActivity.Text <> "" Then
                     arrstrSearchedCriteris.SetValue("Project name: ", intSearchCriteria)
                     intSearchCriteria = intSearchCriteria + 1
                     Dim strBillingType As String = ""
                     strBillingType = frmWeldaLioMain.lblBillingType.Text
                     ' The project name is followed by four spaces and the billing type shown on
                     ' the main form.
-                    arrstrSearchedCriteris.SetValue(frmWeldaLioMain.cBoxProjectsActivity.Text & "    " & strBillingType, intSearchCriteria)
+                    arrstrSearchedCriteris.SetValue(frmWeldaLioMain.ComboBoxProjectsActivity.Text & "    " & strBillingType, intSearchCriteria)
                     intSearchCriteria = intSearchCriteria + 1
                 End If
-                If frmWeldaLioMain.cBoxTaskActivity.Text <> "" Then
+                If frmWeldaLioMain.ComboBoxTaskActivity.Text <> "" Then
                     arrstrSearchedCriteris.SetValue("Task description: ", intSearchCriteria)
                     intSearchCriteria = intSearchCriteria + 1
-                    arrstrSearchedCriteris.SetValue(frmWeldaLioMain.cBoxTaskActivity.Text, intSearchCriteria)
+                    arrstrSearchedCriteris.SetValue(frmWeldaLioMain.ComboBoxTaskActivity.Text, intSearchCriteria)
                     intSearchCriteria = intSearchCriteria + 1
                 End If
-                If frmWeldaLioMain.cBoxEmployeeActivity.Text <> "" Then
+                If frmWeldaLioMain.ComboBoxEmployeeActivity.Text <> "" Then
                     arrstrSearchedCriteris.SetValue("Tasks made by: ", intSearchCriteria)
                     intSearchCriteria = intSearchCriteria + 1
-                    arrstrSearchedCriteris.SetValue(frmWeldaLioMain.cBoxEmployeeActivity.Text, intSearchCriteria)
+                    arrstrSearchedCriteris.SetValue(frmWeldaLioMain.ComboBoxEmployeeActivity.Text, intSearchCriteria)
                     intSearchCriteria = intSearchCriteria + 1
                 End If
                 arrstrSearchedCriteris.SetValue("Number of tasks: ", intSearchCriteria)
@@ -175,10 +175,10 @@ Partial Public Class DataReport1
                     intSearchCriteria = intSearchCriteria + 1
                 End If
 
-                If frmWeldaLioMain.cBoxExpenseExpenses.Text <> "" Then
+                If frmWeldaLioMain.ComboBoxExpensesTypes.Text <> "" Then
                     arrstrSearchedCriteris.SetValue("Expenses description: ", intSearchCriteria)
                     intSearchCriteria = intSearchCriteria + 1
-                    arrstrSearchedCriteris.SetValue(frmWeldaLioMain.cBoxExpenseExpenses.Text, intSearchCriteria)
+                    arrstrSearchedCriteris.SetValue(frmWeldaLioMain.ComboBoxExpensesTypes.Text, intSearchCriteria)
                     intSearchCriteria = intSearchCriteria + 1
                 End If
                 If frmWeldaLioMain.cBoxEmployeeExpenses.Text <> "" Then
@@ -193,10 +193,10 @@ Partial Public Class DataReport1
                 intSearchCriteria = intSearchCriteria + 1
                 ' The expense total follows the same visibility rule as the activity billing
                 ' total.
-                If frmWeldaLioMain.txtBoxTotalPriceExpenses.Visible = True Then
+                If frmWeldaLioMain.txtBoxTotalExpenses.Visible = True Then
                     arrstrSearchedCriteris.SetValue("Total expenses: ", intSearchCriteria)
                     intSearchCriteria = intSearchCriteria + 1
-                    arrstrSearchedCriteris.SetValue(frmWeldaLioMain.txtBoxTotalPriceExpenses.Text & "  " & frmWeldaLioMain.lblCurrencyExpenses.Text, intSearchCriteria)
+                    arrstrSearchedCriteris.SetValue(frmWeldaLioMain.txtBoxTotalExpenses.Text & "  " & frmWeldaLioMain.lblCurrencyExpenses.Text, intSearchCriteria)
                     intSearchCriteria = intSearchCriteria + 1
                 End If
             ElseIf frmWeldaLioMain.PanelProjects.Visible = True Then
@@ -246,55 +246,55 @@ Partial Public Class DataReport1
             ' Business lines are packed as caption and value pairs in the same way as the
             ' criteria. Eight pairs at most fill indexes 0 to 15, which are the ones read below.
             Dim arrstrBusinessInfo(16) As String
-            If frmMain.p_BusinessInfoFromSettings(0) <> "" And frmMain.p_PrintReportBusinessInfo = True Then
+            If frmMain.ObjectValue11 <> "" And frmMain.FlagValue13 = True Then
 
                 ' The first entry gets a blank caption, so its value appears in the second label
                 ' with nothing beside it.
                 arrstrBusinessInfo.SetValue("", arrIntBusinessInfo)
                 arrIntBusinessInfo = arrIntBusinessInfo + 1
-                arrstrBusinessInfo.SetValue(frmMain.p_BusinessInfoFromSettings(0), arrIntBusinessInfo)
+                arrstrBusinessInfo.SetValue(frmMain.ObjectValue11, arrIntBusinessInfo)
                 arrIntBusinessInfo = arrIntBusinessInfo + 1
             End If
-            If frmMain.p_BusinessInfoFromSettings(1) <> "" And frmMain.p_PrintReportAddress = True Then
+            If frmMain.ObjectValue12 <> "" And frmMain.FlagValue15 = True Then
                 arrstrBusinessInfo.SetValue("Address:", arrIntBusinessInfo)
                 arrIntBusinessInfo = arrIntBusinessInfo + 1
-                arrstrBusinessInfo.SetValue(frmMain.p_BusinessInfoFromSettings(1), arrIntBusinessInfo)
+                arrstrBusinessInfo.SetValue(frmMain.ObjectValue12, arrIntBusinessInfo)
                 arrIntBusinessInfo = arrIntBusinessInfo + 1
             End If
-            If frmMain.p_BusinessInfoFromSettings(2) <> "" And frmMain.p_PrintReportWebSite = True Then
+            If frmMain.ObjectValue18 <> "" And frmMain.FlagValue21 = True Then
                 arrstrBusinessInfo.SetValue("Web site:", arrIntBusinessInfo)
                 arrIntBusinessInfo = arrIntBusinessInfo + 1
-                arrstrBusinessInfo.SetValue(frmMain.p_BusinessInfoFromSettings(2), arrIntBusinessInfo)
+                arrstrBusinessInfo.SetValue(frmMain.ObjectValue18, arrIntBusinessInfo)
                 arrIntBusinessInfo = arrIntBusinessInfo + 1
             End If
-            If frmMain.p_BusinessInfoFromSettings(3) <> "" And frmMain.p_PrintReportContactName = True Then
+            If frmMain.ObjectValue8 <> "" And frmMain.FlagValue14 = True Then
                 arrstrBusinessInfo.SetValue("Contact Person", arrIntBusinessInfo)
                 arrIntBusinessInfo = arrIntBusinessInfo + 1
-                arrstrBusinessInfo.SetValue(frmMain.p_BusinessInfoFromSettings(3), arrIntBusinessInfo)
+                arrstrBusinessInfo.SetValue(frmMain.ObjectValue8, arrIntBusinessInfo)
                 arrIntBusinessInfo = arrIntBusinessInfo + 1
             End If
-            If frmMain.p_BusinessInfoFromSettings(4) <> "" And frmMain.p_PrintReportEmail = True Then
+            If frmMain.ObjectValue15 <> "" And frmMain.FlagValue18 = True Then
                 arrstrBusinessInfo.SetValue("Email:", arrIntBusinessInfo)
                 arrIntBusinessInfo = arrIntBusinessInfo + 1
-                arrstrBusinessInfo.SetValue(frmMain.p_BusinessInfoFromSettings(4), arrIntBusinessInfo)
+                arrstrBusinessInfo.SetValue(frmMain.ObjectValue15, arrIntBusinessInfo)
                 arrIntBusinessInfo = arrIntBusinessInfo + 1
             End If
-            If frmMain.p_BusinessInfoFromSettings(5) <> "" And frmMain.p_PrintReportCellular = True Then
+            If frmMain.ObjectValue17 <> "" And frmMain.FlagValue19 = True Then
                 arrstrBusinessInfo.SetValue("Cellular:", arrIntBusinessInfo)
                 arrIntBusinessInfo = arrIntBusinessInfo + 1
-                arrstrBusinessInfo.SetValue(frmMain.p_BusinessInfoFromSettings(5), arrIntBusinessInfo)
+                arrstrBusinessInfo.SetValue(frmMain.ObjectValue17, arrIntBusinessInfo)
                 arrIntBusinessInfo = arrIntBusinessInfo + 1
             End If
-            If frmMain.p_BusinessInfoFromSettings(6) <> "" And frmMain.p_PrintReportTelePhone = True Then
+            If frmMain.ObjectValue13 <> "" And frmMain.FlagValue16 = True Then
                 arrstrBusinessInfo.SetValue("Tel.:", arrIntBusinessInfo)
                 arrIntBusinessInfo = arrIntBusinessInfo + 1
-                arrstrBusinessInfo.SetValue(frmMain.p_BusinessInfoFromSettings(6), arrIntBusinessInfo)
+                arrstrBusinessInfo.SetValue(frmMain.ObjectValue13, arrIntBusinessInfo)
                 arrIntBusinessInfo = arrIntBusinessInfo + 1
             End If
-            If frmMain.p_BusinessInfoFromSettings(7) <> "" And frmMain.p_PrintReportFax = True Then
+            If frmMain.ObjectValue14 <> "" And frmMain.FlagValue17 = True Then
                 arrstrBusinessInfo.SetValue("Fax:", arrIntBusinessInfo)
                 arrIntBusinessInfo = arrIntBusinessInfo + 1
-                arrstrBusinessInfo.SetValue(frmMain.p_BusinessInfoFromSettings(7), arrIntBusinessInfo)
+                arrstrBusinessInfo.SetValue(frmMain.ObjectValue14, arrIntBusinessInfo)
                 arrIntBusinessInfo = arrIntBusinessInfo + 1
             End If
             lblBusinessTitle1.Text = arrstrBusinessInfo.GetValue(0)
@@ -326,11 +326,11 @@ Partial Public Class DataReport1
             End If
             ' This is empty when no panel was visible.
             lblDatesPageHeader.Text = strPeriod
-            If frmMain.p_PrintReportToday = True Then
+            If frmMain.FlagValue10 = True Then
                 lblPrintDatePageHeader.Text = "Printed:  " & Now.Date
             Else : lblPrintDatePageHeader.Text = ""
             End If
-            If frmMain.p_PrintReportUser = True Then
+            If frmMain.FlagValue12 = True Then
                 ' The name is read from a label on another form, so it shows whatever that label
                 ' holds when the report starts.
                 lblContactPersonPageHeader.Text = "Printed By:  " & frmBigPopUp.lblEmployeeNameProjects.Text

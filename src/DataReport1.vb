@@ -11,11 +11,11 @@ Partial Public Class DataReport1
 
 	''' <summary>
 	''' The counters and flags below start fresh only when a new report instance is made; running
-	''' the same instance again keeps whatever values they reached. recordCounter starts at 1 while
+	''' the same instance again keeps whatever values they reached. intPageNumber starts at 1 while
 	''' rowIndex starts at 0.
 	''' </summary>
-	Private recordCounter As Integer = 1
-	Private firstPass As Boolean = True
+	Private intPageNumber As Integer = 1
+	Private boolDoNotPrintPage As Boolean = True
 	''' <summary>
 	''' ArrayList stores every item as Object, so values read back need a cast, and value types are
 	''' boxed when added.
@@ -105,24 +105,6 @@ Partial Public Class DataReport1
 	Private WithEvents lblBusinessTitle6 As dbAutoTrack.DataReports.dbATLabel
 	Private WithEvents lblBusinessTitle7 As dbAutoTrack.DataReports.dbATLabel
 	Private WithEvents lblBusinessTitle8 As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblBusinessTitle10 As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblBusinessTitle11 As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblBusinessTitle12 As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblReportTypePageHeader As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblDatesPageHeader As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblPrintDatePageHeader As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblReportHeader2 As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblReportHeader3 As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblReportHeader5 As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblReportHeader7 As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblReportHeader9 As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblReportHeader11 As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblReportHeader13 As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblReportHeader6 As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblReportHeader8 As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblReportHeader10 As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblReportHeader12 As dbAutoTrack.DataReports.dbATLabel
-	Friend WithEvents lblReportHeader14 As dbAutoTrack.DataReports.dbATLabel
 	Friend WithEvents DbATLabel2 As dbAutoTrack.DataReports.dbATLabel
 	Friend WithEvents DbATLabel3 As dbAutoTrack.DataReports.dbATLabel
 	Friend WithEvents DbATLabel4 As dbAutoTrack.DataReports.dbATLabel
