@@ -402,7 +402,7 @@ Partial Class frmBigPopUp
     ''' Closing a connection that is already closed does nothing, so it can sit in a Finally block.
     ''' </summary>
     Friend Shared Sub CloseConnection(connection As Object)
-        DirectCast(connection, System.Data.OleDb.OleDbConnection).Close()
+        DirectCast(connection, Global.Mono.Data.Sqlite.SqliteConnection).Close()
     End Sub
 
     Friend Shared Function GetSystemWatcherTimer(popUp As Object) As Object
@@ -488,7 +488,7 @@ Partial Class frmBigPopUp
     ''' call with CloseConnection.
     ''' </summary>
     Friend Shared Sub OpenConnection(connection As Object)
-        DirectCast(connection, System.Data.OleDb.OleDbConnection).Open()
+        DirectCast(connection, Global.Mono.Data.Sqlite.SqliteConnection).Open()
     End Sub
 
     Friend Shared Function GetNotifyIcon(mainForm As Object) As Object

@@ -1,0 +1,46 @@
+Option Strict Off
+Option Explicit On
+
+Namespace WeldaLio
+    ''' <summary>
+    ''' Recomputes a project's total hours from its tasks and stores them in the Projects table.
+    ''' </summary>
+    Public Class clsProjectComputations
+
+        ''' <summary>
+        ''' Returns False when the project is missing, or when it asks for an alert and its hours now
+        ''' exceed the estimation.
+        ''' </summary>
+        Public Function ValidateProject(ByVal projectId As String) As Boolean
+            Dim dataSet As New WeldaLioDbDataSet
+            Dim projectsAdapter As New WeldaLioDbDataSetTableAdapters.ProjectsTableAdapter
+            Dim tasksListAdapter As New WeldaLioDbDataSetTableAdapters.TasksListTableAdapter
+            projectsAdapter.Fill(dataSet.Projects)
+            tasksListAdapter.Fill(dataSet.TasksList)
+
+            Dim project As DataRow = dataSet.Projects.Rows.Find(projectId)
+            If project Is Nothing Then
+                Return False
+            End If
+
+            Dim minutes As Double = 0
+            For Each task As DataRow In dataSet.TasksList.Rows
+                If CStr(task(dataSet.TasksList.ProjectIDColumn)) = projectId And Not IsDBNull(task(dataSet.TasksList.EndTimeColumn)) Then
+                    minutes += (CDate(task(dataSet.TasksList.EndTimeColumn)) - CDate(task(dataSet.TasksList.StartTimeColumn))).TotalMinutes
+                    If Not IsDBNull(task(dataSet.TasksList.ReducedTimeColumn)) Then
+                        minutes -= CInt(task(dataSet.TasksList.ReducedTimeColumn))
+                    End If
+                End If
+            Next
+            project(dataSet.Projects.TotalHoursColumn) = CSng(minutes / 60)
+            projectsAdapter.Update(dataSet.Projects)
+
+            If Not IsDBNull(project(dataSet.Projects.AlertIfExceedsTimeColumn)) AndAlso CBool(project(dataSet.Projects.AlertIfExceedsTimeColumn)) _
+                AndAlso Not IsDBNull(project(dataSet.Projects.EstimationColumn)) AndAlso minutes / 60 > CSng(project(dataSet.Projects.EstimationColumn)) Then
+                Return False
+            End If
+            Return True
+        End Function
+
+    End Class
+End Namespace
