@@ -73,12 +73,12 @@ Partial Public Class frmBigPopUp
                 SetControlEnabled(GetExpensesDateTimePicker(Me), True)
                 _selectedStatus = CStr(GetListItem(_expenseTypeKeys, GetComboSelectedIndex(GetExpensesListExpensesTabComboBox(Me))))
                 expenseTypeRow = CType(FindDataRow(GetRows(GetExpensesTypes(GetWeldaLioDbDataSet1(Me))), _selectedStatus), DataRow)
-                managerRemark = CStr(GetRowValue(expenseTypeRow, StringDecoder.DecodeText("")))
+                managerRemark = CStr(GetRowValue(expenseTypeRow, "Strategy"))
                 If managerRemark <> "" Then
                     SetControlEnabled(GetRemarkExpensesRichTextBox(Me), True)
                     SetControlVisible(GetRemarkExpensesRichTextBox(Me), True)
                     SetTextBoxBaseBorderStyle(GetRemarkExpensesRichTextBox(Me), BorderStyle.FixedSingle)
-                    SetRichTextBoxText(GetRemarkExpensesRichTextBox(Me), StringDecoder.DecodeText("TQBhAG4AYQBnAGUAcgAgAHIAZQBtAGEAcgBrADoAIAAgACAA") & CStr(GetRowValue(expenseTypeRow, StringDecoder.DecodeText(""))))
+                    SetRichTextBoxText(GetRemarkExpensesRichTextBox(Me), StringDecoder.DecodeText("TQBhAG4AYQBnAGUAcgAgAHIAZQBtAGEAcgBrADoAIAAgACAA") & CStr(GetRowValue(expenseTypeRow, "Strategy")))
                 Else
                     SetRichTextBoxText(GetRemarkExpensesRichTextBox(Me), "")
                     SetTextBoxBaseBorderStyle(GetRemarkExpensesRichTextBox(Me), BorderStyle.None)

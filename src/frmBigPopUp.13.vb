@@ -33,7 +33,7 @@ Partial Public Class frmBigPopUp
 
             SetRowValue(Me.ReportDocument, NativeLoader.DecodeText("RQBuAGQAVABpAG0AZQA="), endTime)
             e += 1
-            SetRowValue(Me.ReportDocument, NativeLoader.DecodeText(""), GetRichText(GetUserRemarkProjectRichTextBox(Me)))
+            SetRowValue(Me.ReportDocument, GetTaskRemarksColumn(GetTasksList(GetWeldaLioDbDataSet1(Me))), GetRichText(GetUserRemarkProjectRichTextBox(Me)))
             e += 1
             SetRowValue(Me.ReportDocument, NativeLoader.DecodeText("TenantID"), Me.ExpectedKey)
             e += 1

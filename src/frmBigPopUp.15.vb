@@ -61,11 +61,11 @@ Partial Public Class frmBigPopUp
         Try
             row = CType(FindTaskById(GetTasksList(GetWeldaLioDbDataSet1(Me)), _inputValue), DataRow)
             If BackupPending Then
-                RowIndex2 = ToIntValue(GetRowValue(row, StringDecoder.DecodeText("")))
+                RowIndex2 = ToIntValue(GetRowValue(row, NativeLoader.DecodeText("TaskDuration")))
                 BackupPending = False
             End If
             RowIndex2 = RowIndex2 + 1
-            SetRowValue(row, StringDecoder.DecodeText(""), RowIndex2)
+            SetRowValue(row, NativeLoader.DecodeText("TaskDuration"), RowIndex2)
             SetRowValue(row, StringDecoder.DecodeText("RQBuAGQAVABpAG0AZQA="), GetVbNow())
             UpdateTasksList(GetTasksListTableAdapter(Me), GetTasksList(GetWeldaLioDbDataSet1(Me)))
             SetLabelText(GetMinReducedProjectLabel(Me), IntegerToString(RowIndex2))

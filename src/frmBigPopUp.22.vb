@@ -781,7 +781,7 @@ Partial Class frmBigPopUp
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetAwayPanel(mainForm As Object) As Object
-        Return DirectCast(mainForm, frmWeldaLioMain).PanelAway
+        Return DirectCast(mainForm, frmWeldaLioMain).PanelManagement
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -976,7 +976,7 @@ Partial Class frmBigPopUp
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub ReloadMonitoredTask(mainForm As Object, taskId As Object)
-        DirectCast(mainForm, frmWeldaLioMain).RemoveTaskRow(DirectCast(taskId, String))
+        DirectCast(mainForm, frmWeldaLioMain).UpdateViewState()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -1518,4 +1518,11 @@ Partial Class frmBigPopUp
     Friend Shared Function ShowMessageDialog(text As Object, caption As Object, buttons As MessageBoxButtons) As DialogResult
         Return MessageBox.Show(DirectCast(text, String), DirectCast(caption, String), buttons)
     End Function
+    ' The TasksList remarks column: its name was lost (DecodeText("")), so it is reached by its place
+    ' (AddTasksListRow's order).
+    <MethodImpl(MethodImplOptions.NoInlining)>
+    Friend Shared Function GetTaskRemarksColumn(table As Object) As Object
+        Return DirectCast(table, WeldaLioDbDataSet.TasksListDataTable).Columns(8).ColumnName
+    End Function
+
 End Class

@@ -69,7 +69,7 @@ Partial Public Class frmBigPopUp
             AddComboItem(GetComboBoxItems(GetTaskStartAgoComboBox(Me)), NativeLoader.DecodeText("VQBzAGUAcgAgAGQAZQBmAGkAbgBlAGQA"))
 
             ' Watch the database file for changes made by other users of a shared database.
-            Dim dbPath As String = GetDatabaseFilePath()
+            Dim dbPath As String = WeldaLioDbDataSetTableAdapters.WeldaLioDb.DatabasePath()
             GetMdbFileSystemWatcher(Me).Path = System.IO.Path.GetDirectoryName(dbPath)
             GetMdbFileSystemWatcher(Me).Filter = System.IO.Path.GetFileName(dbPath)
 
@@ -80,11 +80,6 @@ Partial Public Class frmBigPopUp
             ShowMessageBox(NativeLoader.DecodeText("RQByAHIAbwByAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
     End Sub
-
-    ' The database file the adapters open.
-    Friend Shared Function GetDatabaseFilePath() As String
-        Return New WeldaLioDbDataSetTableAdapters.TasksListTableAdapter().Connection.FileName
-    End Function
 
     ' Fills the three employee lists and the parallel lists of ids (StatusText), roles (DetailText)
     ' and password checks (NoteText); the log-out entry ends the project-tab list.
@@ -197,23 +192,24 @@ Partial Public Class frmBigPopUp
         FillProjectList(GetProjectListExpensesTabComboBox(Me), _checkControl)
     End Sub
 
-    ' Task types of a project, then the "general tasks" divider and the general task types.
+    ' Task types of a project, then the "general tasks" divider and the general task types (as the
+    ' switch-task form lists them).
     Private Sub FillTaskTypeList(ByVal comboBox As Object, ByVal keys As Object, ByVal projectId As Object)
-        Dim taskTypes As WeldaLioDbDataSet.TasksTypesDataTable = CType(GetTasksTypes(GetWeldaLioDbDataSet1(Me)), WeldaLioDbDataSet.TasksTypesDataTable)
+        Dim taskTypes As Object = GetTasksTypes(GetWeldaLioDbDataSet1(Me))
         ClearComboItems(GetComboBoxItems(comboBox))
         ClearList(keys)
         For i As Integer = 0 To GetTaskTypeCount(taskTypes) - 1
-            If ConvertToString(GetRowValueAt(GetRowAt(GetRows(taskTypes), i), taskTypes.ProjectIDColumn.Ordinal)) = CStr(projectId) Then
-                AddComboItem(GetComboBoxItems(comboBox), GetRowValueAt(GetRowAt(GetRows(taskTypes), i), taskTypes.TaskColumn.Ordinal))
-                AddToList(keys, GetRowValueAt(GetRowAt(GetRows(taskTypes), i), taskTypes.TaskTypeIDColumn.Ordinal))
+            If ConvertToString(GetRowValue(GetRowAt(GetRows(taskTypes), i), StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA"))) = CStr(projectId) Then
+                AddComboItem(GetComboBoxItems(comboBox), GetRowValue(GetRowAt(GetRows(taskTypes), i), StringDecoder.DecodeText("VABhAHMAawA=")))
+                AddToList(keys, GetRowValue(GetRowAt(GetRows(taskTypes), i), StringDecoder.DecodeText("VABhAHMAawBUAHkAcABlAEkARAA=")))
             End If
         Next
-        AddComboItem(GetComboBoxItems(comboBox), NativeLoader.DecodeText("LQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQBnAGUAbgBlAHIAYQBsACAAdABhAHMAawBzAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQA="))
+        AddComboItem(GetComboBoxItems(comboBox), StringDecoder.DecodeText("LQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQBnAGUAbgBlAHIAYQBsACAAdABhAHMAawBzAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQA="))
         AddToList(keys, "")
         For i As Integer = 0 To GetTaskTypeCount(taskTypes) - 1
-            If ConvertToString(GetRowValueAt(GetRowAt(GetRows(taskTypes), i), taskTypes.ProjectIDColumn.Ordinal)) = NativeLoader.DecodeText("LQAxAA==") Then
-                AddComboItem(GetComboBoxItems(comboBox), GetRowValueAt(GetRowAt(GetRows(taskTypes), i), taskTypes.TaskColumn.Ordinal))
-                AddToList(keys, GetRowValueAt(GetRowAt(GetRows(taskTypes), i), taskTypes.TaskTypeIDColumn.Ordinal))
+            If ConvertToString(GetRowValue(GetRowAt(GetRows(taskTypes), i), StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA"))) = StringDecoder.DecodeText("LQAxAA==") Then
+                AddComboItem(GetComboBoxItems(comboBox), GetRowValue(GetRowAt(GetRows(taskTypes), i), StringDecoder.DecodeText("VABhAHMAawA=")))
+                AddToList(keys, GetRowValue(GetRowAt(GetRows(taskTypes), i), StringDecoder.DecodeText("VABhAHMAawBUAHkAcABlAEkARAA=")))
             End If
         Next
     End Sub
@@ -230,12 +226,12 @@ Partial Public Class frmBigPopUp
 
     ' Expense types into the expenses-tab list.
     Friend Sub LoadProjectList()
-        Dim expensesTypes As WeldaLioDbDataSet.ExpensesTypesDataTable = CType(GetExpensesTypes(GetWeldaLioDbDataSet1(Me)), WeldaLioDbDataSet.ExpensesTypesDataTable)
+        Dim expensesTypes As Object = GetExpensesTypes(GetWeldaLioDbDataSet1(Me))
         ClearComboItems(GetComboBoxItems(GetExpensesListExpensesTabComboBox(Me)))
         ClearList(_expenseTypeKeys)
         For i As Integer = 0 To GetExpenseTypeCount(expensesTypes) - 1
-            AddComboItem(GetComboBoxItems(GetExpensesListExpensesTabComboBox(Me)), GetRowValueAt(GetRowAt(GetRows(expensesTypes), i), expensesTypes.DescriptionColumn.Ordinal))
-            AddToList(_expenseTypeKeys, GetRowValueAt(GetRowAt(GetRows(expensesTypes), i), expensesTypes.ExpenseTypeIDColumn.Ordinal))
+            AddComboItem(GetComboBoxItems(GetExpensesListExpensesTabComboBox(Me)), GetRowValue(GetRowAt(GetRows(expensesTypes), i), StringDecoder.DecodeText("RABlAHMAYwByAGkAcAB0AGkAbwBuAA==")))
+            AddToList(_expenseTypeKeys, GetRowValue(GetRowAt(GetRows(expensesTypes), i), StringDecoder.DecodeText("RQB4AHAAZQBuAHMAZQBUAHkAcABlAEkARAA=")))
         Next
     End Sub
 
@@ -351,21 +347,9 @@ Partial Public Class frmBigPopUp
     End Function
 
     ' A new TasksList row, written at once.
-    Friend Sub AddTaskRow(ByVal taskId As String, ByVal task As String, ByVal taskRate As Single, ByVal projectId As String, ByVal employeeId As String, ByVal startDate As Date, ByVal startTime As Date, ByVal endTime As Date, ByVal remarks As String, ByVal reducedTime As Integer, ByVal note As String)
+    Friend Sub AddTaskRow(ByVal taskId As String, ByVal task As String, ByVal taskRate As Single, ByVal projectId As String, ByVal employeeId As String, ByVal startDate As Date, ByVal startTime As Date, ByVal endTime As Date, ByVal remarks As String, ByVal reducedTime As Integer, ByVal status As String)
         Dim tasksList As WeldaLioDbDataSet.TasksListDataTable = CType(GetTasksList(GetWeldaLioDbDataSet1(Me)), WeldaLioDbDataSet.TasksListDataTable)
-        Dim row As DataRow = CType(CreateNewRow(tasksList), DataRow)
-        row(tasksList.TaskIDColumn) = taskId
-        row(tasksList.TaskColumn) = task
-        row(tasksList.TaskRateColumn) = taskRate
-        row(tasksList.ProjectIDColumn) = projectId
-        row(tasksList.EmployeeIDColumn) = employeeId
-        row(tasksList.StartDateColumn) = startDate
-        row(tasksList.StartTimeColumn) = startTime
-        row(tasksList.EndTimeColumn) = endTime
-        row(tasksList.RemarksColumn) = remarks
-        row(tasksList.ReducedTimeColumn) = reducedTime
-        row(tasksList.BillingColumn) = note
-        AddRow(GetRows(tasksList), row)
+        tasksList.AddTasksListRow(taskId, task, taskRate, projectId, employeeId, startDate, startTime, endTime, remarks, reducedTime, status)
         UpdateTasksList(GetTasksListTableAdapter(Me), tasksList)
     End Sub
 
@@ -395,8 +379,8 @@ Partial Public Class frmBigPopUp
         Dim row As DataRow = CType(FindTaskById(tasksList, _inputValue), DataRow)
         If row Is Nothing Then Exit Sub
         SetWatcherEnableRaisingEvents(GetMdbFileSystemWatcher(Me), False)
-        row(tasksList.EndTimeColumn) = GetVbNow()
-        row(tasksList.RemarksColumn) = GetRichText(GetUserRemarkProjectRichTextBox(Me))
+        SetRowValue(row, StringDecoder.DecodeText("RQBuAGQAVABpAG0AZQA="), GetVbNow())
+        SetRowValue(row, GetTaskRemarksColumn(tasksList), GetRichText(GetUserRemarkProjectRichTextBox(Me)))
         UpdateTasksList(GetTasksListTableAdapter(Me), tasksList)
         SetWatcherEnableRaisingEvents(GetMdbFileSystemWatcher(Me), True)
     End Sub
@@ -464,7 +448,7 @@ Partial Public Class frmBigPopUp
 
     ' Copies the database file into the backups folder.
     Friend Sub BackupDatabase()
-        Dim dbPath As String = GetDatabaseFilePath()
+        Dim dbPath As String = WeldaLioDbDataSetTableAdapters.WeldaLioDb.DatabasePath()
         Dim backupsFolder As String = CStr(CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).ConfigData)
         If FileExists(dbPath) And backupsFolder <> "" Then
             System.IO.Directory.CreateDirectory(backupsFolder)

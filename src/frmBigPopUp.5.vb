@@ -15,7 +15,7 @@ Partial Public Class frmBigPopUp
             Dim sFlag As String
             SetControlEnabled(GetPriceProjectTextBox(Me), True)
             dsR = CType(FindDataRow(GetRows(GetProjects(GetWeldaLioDbDataSet1(Me))), ComputationSource), DataRow)
-            sValue = CStr(ConvertToString(GetRowValue(dsR, "")))
+            sValue = CStr(ConvertToString(GetRowValue(dsR, WeldaLioDbDataSet1.Projects.CurrencyColumn.ColumnName)))
             If CStr(UnitKind) = NativeLoader.DecodeText("UABlAHIAIABoAG8AdQByAA==") Then
                 sFlag = NativeLoader.DecodeText("LQAxAA==")
                 nPrice = CalculateProjectPrice(Me, ExpectedKey, ComputationSource, sFlag, sValue)

@@ -25,10 +25,10 @@ Namespace WeldaLio
 
             Dim minutes As Double = 0
             For Each task As DataRow In dataSet.TasksList.Rows
-                If CStr(task(dataSet.TasksList.ProjectIDColumn)) = projectId And Not IsDBNull(task(dataSet.TasksList.EndTimeColumn)) Then
-                    minutes += (CDate(task(dataSet.TasksList.EndTimeColumn)) - CDate(task(dataSet.TasksList.StartTimeColumn))).TotalMinutes
-                    If Not IsDBNull(task(dataSet.TasksList.ReducedTimeColumn)) Then
-                        minutes -= CInt(task(dataSet.TasksList.ReducedTimeColumn))
+                If CStr(task(StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA"))) = projectId And Not IsDBNull(task(StringDecoder.DecodeText("RQBuAGQAVABpAG0AZQA="))) Then
+                    minutes += (CDate(task(StringDecoder.DecodeText("RQBuAGQAVABpAG0AZQA="))) - CDate(task(StringDecoder.DecodeText("UwB0AGEAcgB0AFQAaQBtAGUA")))).TotalMinutes
+                    If Not IsDBNull(task(NativeLoader.DecodeText("TaskDuration"))) Then
+                        minutes -= CInt(task(NativeLoader.DecodeText("TaskDuration")))
                     End If
                 End If
             Next
