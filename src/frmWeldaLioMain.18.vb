@@ -78,9 +78,9 @@ Partial Public Class frmWeldaLioMain
         Me.DataGridViewExpenses.Focus()
     End Sub
 
-    Private Sub OnRestoreWindowClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        With My.Forms.frmWeldaLioMain
-            .TabControl.SelectedIndex = 2
+    Private Sub OnNewExpenseLinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        With My.Forms.frmBigPopUp
+            .TabControl1.SelectedIndex = 2
             .Visible = True
             .WindowState = FormWindowState.Normal
             'Brings the window to the front

@@ -99,7 +99,7 @@ Partial Public Class frmWeldaLioMain
 
         currency = StringDecoder.DecodeText("JQA=")
         If CurrencyActivityComboBox.Text <> "" Then
-            currency = CStr(_selectedCurrency)
+            currency = CStr(_selectedCurrencyActivity)
         Else
             currency = StringDecoder.DecodeText("JQA=")
         End If

@@ -150,7 +150,7 @@ Partial Public Class frmWeldaLioMain
 	'
 	' Returns:      None.
 	'******************************************************************************
-	Private Sub OnFormClosed(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+	Private Sub OnMainFormClosed(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
 		Try
 			CloseForm(GetResourceEntryD(GetSharedStateValue()))
 			DisposeComponent(GetResourceEntryD(GetSharedStateValue()))

@@ -30,7 +30,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub OnPaintBackground(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub OnProjectsHoursGridPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         ' Returning to the default cursor here ends the wait cursor set by the change handlers
         ' once the grid repaints.
         SetControlCursor(Me, DefaultCursor())

@@ -1,0 +1,80 @@
+Option Strict Off
+Option Explicit On
+
+Namespace WeldaLio
+    ''' <summary>
+    ''' The report periods offered by the period combos of the main window (activity, expenses,
+    ''' projects), in the order the index-based period code expects: 0 today, 1 current week,
+    ''' 2 previous week, 3 current month, 4 previous month, 5 all dates, 6 user defined period.
+    ''' The names are the program's own period captions (hidden strings, passed through the
+    ''' decoder as the captions of the projects period do); index 6 is the text the date handlers
+    ''' write into the combos.
+    ''' </summary>
+    Public Class clsReportPeriod
+
+        Private ReadOnly _periods As ArrayList
+
+        Public Sub New()
+            _periods = New ArrayList()
+            _periods.Add(StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAHQAbwBkAGEAeQA="))
+            _periods.Add(StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAGMAdQByAHIAZQBuAHQAIAB3AGUAZQBrAA=="))
+            _periods.Add(StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAHAAcgBlAHYAaQBvAHUAcwAgAHcAZQBlAGsA"))
+            _periods.Add(StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAGMAdQByAHIAZQBuAHQAIABtAG8AbgB0AGgA"))
+            _periods.Add(StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAHAAcgBlAHYAaQBvAHUAcwAgAG0AbwBuAHQAaAA="))
+            _periods.Add(StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAGEAbABsACAAZABhAHQAZQBzAA=="))
+            _periods.Add(StringDecoder.DecodeText("VQBzAGUAcgAgAGQAZQBmAGkAbgBlAGQAIABwAGUAcgBpAG8AZAA="))
+        End Sub
+
+        ''' <summary>The period names, for the period combos.</summary>
+        Public Function GetReportPeriods() As ArrayList
+            Return New ArrayList(_periods)
+        End Function
+
+        ''' <summary>The period that a combo text names (the text itself when it is one of the periods, else "").</summary>
+        Public Function GetReportPeriod(ByVal periodText As String) As String
+            If _periods.Contains(periodText) Then
+                Return periodText
+            End If
+            Return ""
+        End Function
+
+        ''' <summary>
+        ''' From and to dates of a period, counted from today (weeks start on Sunday). The user
+        ''' defined period and an unknown text give today to today.
+        ''' </summary>
+        Public Function FindReportPeriod(ByVal period As String) As ArrayList
+            Return FindReportPeriod(period, Now.Date)
+        End Function
+
+        Public Function FindReportPeriod(ByVal period As String, ByVal today As Date) As ArrayList
+            Dim dates As New ArrayList()
+            Dim weekStart As Date = today.AddDays(1 - Weekday(today, FirstDayOfWeek.Sunday))
+            Dim monthStart As New Date(today.Year, today.Month, 1)
+            Select Case _periods.IndexOf(period)
+                Case 0
+                    dates.Add(today)
+                    dates.Add(today)
+                Case 1
+                    dates.Add(weekStart)
+                    dates.Add(today)
+                Case 2
+                    dates.Add(weekStart.AddDays(-7))
+                    dates.Add(weekStart.AddDays(-1))
+                Case 3
+                    dates.Add(monthStart)
+                    dates.Add(today)
+                Case 4
+                    dates.Add(monthStart.AddMonths(-1))
+                    dates.Add(monthStart.AddDays(-1))
+                Case 5
+                    dates.Add(New Date(2000, 1, 1))
+                    dates.Add(New Date(2100, 1, 1))
+                Case Else
+                    dates.Add(today)
+                    dates.Add(today)
+            End Select
+            Return dates
+        End Function
+
+    End Class
+End Namespace

@@ -1,0 +1,93 @@
+Option Strict Off
+Option Explicit On
+Imports System.Runtime.CompilerServices
+
+Partial Public Class frmWeldaLioMain
+    Inherits System.Windows.Forms.Form
+
+    ' Currency shared by all rows of the last activity report (set in UpdateViewState).
+    Friend CurrentCurrency As Object
+    ' When set, the monthly expenses grids start at the first and end at the last expense date
+    ' instead of the picker dates (GenerateWeldaLioReport / GenerateTimesheetReport).
+    Friend UseExpenseDates As Boolean
+    Friend UseDataDateRange As Boolean
+
+    ' Tasks list: run the query, then bind the grid and compute the totals.
+    <MethodImpl(MethodImplOptions.NoInlining)>
+    Friend Shared Sub RunStepB(form As Object)
+        DirectCast(form, frmWeldaLioMain).FillTodayTasks()
+        DirectCast(form, frmWeldaLioMain).RefreshWeldaLio()
+    End Sub
+
+    ' The builders of the monthly activity grids (employees/projects hours, billing, summaries)
+    ' and of the expenses summary grid are in no fragment; these steps leave those grids as
+    ' they are (README: report types without a builder).
+    <MethodImpl(MethodImplOptions.NoInlining)>
+    Friend Shared Sub RunStepC(form As Object)
+    End Sub
+
+    <MethodImpl(MethodImplOptions.NoInlining)>
+    Friend Shared Sub RunStepD(form As Object)
+    End Sub
+
+    <MethodImpl(MethodImplOptions.NoInlining)>
+    Friend Shared Sub RunStepE(form As Object)
+    End Sub
+
+    <MethodImpl(MethodImplOptions.NoInlining)>
+    Friend Shared Sub RunStepF(form As Object)
+    End Sub
+
+    <MethodImpl(MethodImplOptions.NoInlining)>
+    Friend Shared Sub RunStepG(form As Object)
+    End Sub
+
+    <MethodImpl(MethodImplOptions.NoInlining)>
+    Friend Shared Sub RunStepH(form As Object)
+    End Sub
+
+    <MethodImpl(MethodImplOptions.NoInlining)>
+    Friend Shared Sub RunStepM(form As Object)
+    End Sub
+
+    ' Deleting a task from the activity list: no fragment holds it (README).
+    Friend Sub DeleteTask()
+    End Sub
+
+    ' The same steps called from this form's own code without the form argument.
+    Friend Sub RunStepAE()
+        DeleteAllEntries()
+    End Sub
+
+    Friend Sub RunStepAF()
+        EditExpense()
+    End Sub
+
+    Friend Sub RunStepN()
+        LoadExpenseRates()
+    End Sub
+
+    Friend Sub ReloadSettings()
+        RunStartupSequence()
+    End Sub
+
+    Friend Sub InvokeMainFormStepA()
+        SyncTextValues()
+    End Sub
+
+    Friend Sub RefreshAfterProjectDelete()
+        UpdateGuardStatus()
+    End Sub
+
+    ' Called by the settings form after the database or the options changed: reload the lookup
+    ' tables and the combos that show them.
+    Friend Sub LoadReports()
+        SyncTextValues()
+    End Sub
+
+    ' Called by the pop-up (ApplyMainFormText): the window caption.
+    Friend Sub ApplyText(ByVal text As String)
+        Me.Text = text
+    End Sub
+
+End Class
