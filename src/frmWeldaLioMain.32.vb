@@ -197,7 +197,7 @@ Partial Public Class frmWeldaLioMain
         If IsControlVisible(GetPanelActivity(Me)) And IsControlVisible(GetPanelTasksList(Me)) Then
             RecalculateTotals(Me)
         ElseIf IsControlVisible(GetPanelActivity(Me)) And IsControlVisible(GetPanelEmployeesMonthlyActivity(Me)) Then
-        ElseIf IsControlVisible(GetPanelExpenses(Me)) And IsControlVisible(GetPanelTasksList(Me)) Then
+        ElseIf IsControlVisible(GetPanelExpenses(Me)) And IsControlVisible(GetPanelExpensesList(Me)) Then
             RunStepAE(Me)
         ElseIf IsControlVisible(GetPanelProjects(Me)) Then
             RunStepAB(Me)

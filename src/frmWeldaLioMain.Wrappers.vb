@@ -978,7 +978,7 @@ Partial Public Class frmWeldaLioMain
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetPanelReports(form As Object) As Object
-        Return DirectCast(form, frmWeldaLioMain).PanelManagement
+        Return DirectCast(form, frmWeldaLioMain).PanelProjects
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -2769,7 +2769,7 @@ Partial Public Class frmWeldaLioMain
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub RunMainTaskOne(form As Object)
-        DirectCast(form, frmWeldaLioMain).ExportTimeReport()
+        DirectCast(form, frmWeldaLioMain).ApplyPeriodSchedule()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
