@@ -12,6 +12,13 @@ Partial Public Class frmWeldaLioMain
     Friend UseExpenseDates As Boolean
     Friend UseDataDateRange As Boolean
 
+    ' Read by the report DataReport1 (reports area, outside the build): the visible grid's
+    ' column count, widths, column names and formats. No fragment fills them.
+    Friend GlobalNumberOfColumnsInDataGrid As Integer
+    Friend GlobalDataGridColumnsWidthInPixels As New List(Of Integer)
+    Friend GlobalListOfTermsForDatabase As New List(Of String)
+    Friend GlobalListOfSqlDbColumnDataFormats As New List(Of String)
+
     ' Tasks list: run the query, then bind the grid and compute the totals.
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub RunStepB(form As Object)

@@ -5,7 +5,8 @@ Namespace WeldaLio
     ''' <summary>
     ''' The report periods offered by the period combos of the main window (activity, expenses,
     ''' projects), in the order the index-based period code expects: 0 today, 1 current week,
-    ''' 2 previous week, 3 current month, 4 previous month, 5 all dates, 6 user defined period.
+    ''' 2 previous week, 3 current month, 4 previous month, 5 all dates, 6 user defined period;
+    ''' then a separator line and the twelve months (the period steps go up to index 19).
     ''' The names are the program's own period captions (hidden strings, passed through the
     ''' decoder as the captions of the projects period do); index 6 is the text the date handlers
     ''' write into the combos.
@@ -23,6 +24,10 @@ Namespace WeldaLio
             _periods.Add(StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAHAAcgBlAHYAaQBvAHUAcwAgAG0AbwBuAHQAaAA="))
             _periods.Add(StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAGEAbABsACAAZABhAHQAZQBzAA=="))
             _periods.Add(StringDecoder.DecodeText("VQBzAGUAcgAgAGQAZQBmAGkAbgBlAGQAIABwAGUAcgBpAG8AZAA="))
+            _periods.Add(StringDecoder.DecodeText("LQAtAC0ALQA="))
+            For month As Integer = 1 To 12
+                _periods.Add(MonthName(month))
+            Next
         End Sub
 
         ''' <summary>The period names, for the period combos.</summary>
@@ -39,8 +44,9 @@ Namespace WeldaLio
         End Function
 
         ''' <summary>
-        ''' From and to dates of a period, counted from today (weeks start on Sunday). The user
-        ''' defined period and an unknown text give today to today.
+        ''' From and to dates of a period, counted from today (weeks start on Sunday); a month is
+        ''' its latest occurrence up to today. The user defined period, the separator and an
+        ''' unknown text give today to today.
         ''' </summary>
         Public Function FindReportPeriod(ByVal period As String) As ArrayList
             Return FindReportPeriod(period, Now.Date)
@@ -69,6 +75,11 @@ Namespace WeldaLio
                 Case 5
                     dates.Add(New Date(2000, 1, 1))
                     dates.Add(New Date(2100, 1, 1))
+                Case 8 To 19
+                    Dim month As Integer = _periods.IndexOf(period) - 7
+                    Dim first As New Date(If(month > today.Month, today.Year - 1, today.Year), month, 1)
+                    dates.Add(first)
+                    dates.Add(first.AddMonths(1).AddDays(-1))
                 Case Else
                     dates.Add(today)
                     dates.Add(today)
