@@ -229,7 +229,7 @@ Partial Public Class frmData
                     End Try
 
                     Dim intRowIndex As Integer = GetBandIndex(GetCurrentGridRow(GetDataGridViewExpenses(Me)))
-                    Dim strTypeId As String = ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), NativeLoader.DecodeText("RQB4AHAAZQBuAHMAZQAgAHQAeQBwAGUAIABJAEQA"), intRowIndex)))
+                    Dim strTypeId As String = ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), NativeLoader.DecodeText("RQB4AHAAZQBuAHMAZQBUAHkAcABlAEkARABFAHgAcABlAG4AcwBlAHMAMgA="), intRowIndex)))
                     Dim drExpense As DataRow = FindRow(GetTableRows(GetProjectsExpensesTable(GetWeldaLioDbDataSet(Me))), strTypeId)
                     Dim strSearchDescription As String = GetTextBoxText(GetExpensesDescriptionTextBox(Me))
 
@@ -271,9 +271,9 @@ Partial Public Class frmData
                     SetTextBoxText(GetExpensesRemarkTextBox(Me), "")
 
                 ElseIf Not IsSaved Then
-                    Dim strTypeKey As String = ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), NativeLoader.DecodeText("RQB4AHAAZQBuAHMAZQAgAHQAeQBwAGUAIABJAEQA"), _selectedIndex)))
+                    Dim strTypeKey As String = ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), NativeLoader.DecodeText("RQB4AHAAZQBuAHMAZQBUAHkAcABlAEkARABFAHgAcABlAG4AcwBlAHMAMgA="), _selectedIndex)))
                     Dim drType As DataRow = FindRow(GetTableRows(GetExpensesTypes(GetWeldaLioDbDataSet(Me))), strTypeKey)
-                    Dim strTypeId As String = ConvertToText(GetRowValue(drType, NativeLoader.DecodeText("RQB4AHAAZQBuAHMAZQAgAFQAeQBwAGUAIABJAEQA")))
+                    Dim strTypeId As String = ConvertToText(GetRowValue(drType, NativeLoader.DecodeText("RQB4AHAAZQBuAHMAZQBUAHkAcABlAEkARAA=")))
 
                     Dim strDescription As String = ""
                     Try

@@ -171,7 +171,7 @@ Partial Public Class frmData
 		Dim count As Integer
 		Dim index As Integer
 		Dim typeName As String
-		count = GetTasksTypesCount(GetTasksTypesTable(GetWeldaLioDbDataSet(Me)))
+		count = GetTasksTypesDisplayCount(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me)))
 		index = 0
 		ClearArrayList(_errorWriter)
 		ClearArrayList(_errorWriter)

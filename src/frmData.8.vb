@@ -37,7 +37,7 @@ Partial Public Class frmData
 
         ExpensesText = DirectCast(GetComboText(GetExpensesListTabBox(GetProviderCurrent(GetAppResources()))), String)
         ClearBigPopUpSelections(GetProviderCurrent(GetAppResources()))
-        SetComboSelectedItem(GetTasksTypesAwayTabBox(GetProviderCurrent(GetAppResources())), ExpensesText)
+        SetComboSelectedItem(GetExpensesListTabBox(GetProviderCurrent(GetAppResources())), ExpensesText)
 
     End Sub
 
