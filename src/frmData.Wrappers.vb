@@ -932,17 +932,17 @@ Partial Public Class frmData
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetEmployeeName(row As Object) As Object
-        Return DirectCast(row, DataRow).Item(DirectCast(row, DataRow).Table.Columns.Item(1).ColumnName)
+        Return DirectCast(row, DataRow).Item(DirectCast(DirectCast(row, DataRow).Table, MilaTra.WeldaLioDbDataSet.EmployeesDataTable).EmployeeNameColumn)
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetClientName(row As Object) As Object
-        Return DirectCast(row, DataRow).Item(DirectCast(row, DataRow).Table.Columns.Item(1).ColumnName)
+        Return DirectCast(row, DataRow).Item(DirectCast(DirectCast(row, DataRow).Table, MilaTra.WeldaLioDbDataSet.ClientsDataTable).ClientNameColumn)
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetProjectName(row As Object) As Object
-        Return DirectCast(row, DataRow).Item(StringDecoder.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA=="))
+        Return DirectCast(row, DataRow).Item(DirectCast(DirectCast(row, DataRow).Table, MilaTra.WeldaLioDbDataSet.ProjectsDataTable).ProjectNameColumn)
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -1592,7 +1592,7 @@ Partial Public Class frmData
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub ShowHelpTopic(form As Object)
-        Help.ShowHelp(DirectCast(form, Control), Application.StartupPath)
+        Help.ShowHelp(DirectCast(form, Control), My.Application.Info.DirectoryPath & StringDecoder.DecodeText("XABIAGUAbABwAFwAVABpAG0AZQBHAHUAYQByAGQAMgBIAGUAbABwAC4AYwBoAG0A"))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
