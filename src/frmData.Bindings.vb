@@ -20,7 +20,8 @@ Partial Public Class frmData
         Me.AutoNoteTableAdapter1.ClearBeforeFill = True
 
         Me.TasksTypesBindingSource.DataSource = ds.TasksTypes
-        Me.TasksTypesBindingSource.Filter = StringDecoder.DecodeText("WwBQAHIAbwBqAGUAYwB0AEkARABdACAAPQAgACcA") & StringDecoder.DecodeText("LQAxAA==") & StringDecoder.DecodeText("JwA=")
+        ' The general task types are those whose project id is the "no project" token.
+        Me.TasksTypesBindingSource.Filter = "[" & ds.TasksTypes.Columns(1).ColumnName & "] = '" & StringDecoder.DecodeText("LQAxAA==") & "'"
         Me.TasksTypesDispalyBindingSource.DataSource = ds.TasksTypesDisplay
         Me.TasksTypesDispalyBindingSource1.DataSource = ds.TasksTypesDisplay
         Me.CurrencyBindingSource.DataSource = ds.Currency
@@ -99,6 +100,7 @@ Partial Public Class frmData
         Me.EmployeeNameAssign.DataPropertyName = ds.AssignEmployeesToProjects.EmployeeIDColumn.ColumnName
         Me.ProjectAssign.DataPropertyName = ds.AssignEmployeesToProjects.ProjectIDColumn.ColumnName
         Me.assignID.Visible = False
+        Me.EmployeeNameAssign.Name = "user"
 
         ' Clients (the code reads the client id under a lost column name)
         Me.DataGridViewClients.DataSource = Me.ClientsBindingSource
@@ -111,8 +113,9 @@ Partial Public Class frmData
         Me.AddressClients.DataPropertyName = ds.Clients.Columns(4).ColumnName
         Me.ClientID.Visible = False
 
-        ' Rates: LoadRateGrid adds the rows itself.
+        ' Rates: LoadRateGrid adds the rows itself; the load sorts them by a column whose name is a lost string.
         Me.rateID.Visible = False
+        Me.RuleDate.Name = StringDecoder.DecodeText("")
 
         ' Sub-reports: the report-type combo's items were the designer's (lost); one blank item stands in.
         Me.ComboBoxReportTypeManagementDefinitions.Items.Add("")

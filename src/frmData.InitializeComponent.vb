@@ -672,6 +672,7 @@ Partial Public Class frmData
         Me.PanelTopBackground.Name = "PanelTopBackground"
         ' PanelTasksTypes
         Me.PanelTasksTypes.Name = "PanelTasksTypes"
+        Me.PanelTasksTypes.Size = New System.Drawing.Size(1000, 610)
         Me.PanelTasksTypes.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelTasksTypes.Visible = False
         Me.Controls.Add(Me.PanelTasksTypes)
@@ -701,17 +702,17 @@ Partial Public Class frmData
         Me.LinkNewPrivateTaskType.AutoSize = True
         Me.PanelTasksTypes.Controls.Add(Me.LinkNewPrivateTaskType)
         Me.LinkLabelEditPrivateTask.Name = "LinkLabelEditPrivateTask"
-        Me.LinkLabelEditPrivateTask.Location = New System.Drawing.Point(120, 79)
+        Me.LinkLabelEditPrivateTask.Location = New System.Drawing.Point(200, 79)
         Me.LinkLabelEditPrivateTask.Text = "LinkLabelEditPrivateTask"
         Me.LinkLabelEditPrivateTask.AutoSize = True
         Me.PanelTasksTypes.Controls.Add(Me.LinkLabelEditPrivateTask)
         Me.LinkLabelDeletePrivateTask.Name = "LinkLabelDeletePrivateTask"
-        Me.LinkLabelDeletePrivateTask.Location = New System.Drawing.Point(230, 79)
+        Me.LinkLabelDeletePrivateTask.Location = New System.Drawing.Point(390, 79)
         Me.LinkLabelDeletePrivateTask.Text = "LinkLabelDeletePrivateTask"
         Me.LinkLabelDeletePrivateTask.AutoSize = True
         Me.PanelTasksTypes.Controls.Add(Me.LinkLabelDeletePrivateTask)
         Me.LinkLabelImportTasks.Name = "LinkLabelImportTasks"
-        Me.LinkLabelImportTasks.Location = New System.Drawing.Point(340, 79)
+        Me.LinkLabelImportTasks.Location = New System.Drawing.Point(580, 79)
         Me.LinkLabelImportTasks.Text = "LinkLabelImportTasks"
         Me.LinkLabelImportTasks.AutoSize = True
         Me.PanelTasksTypes.Controls.Add(Me.LinkLabelImportTasks)
@@ -780,7 +781,7 @@ Partial Public Class frmData
         Me.CheckBoxItsSubTask.AutoSize = True
         Me.GroupBoxPrivateTaskType.Controls.Add(Me.CheckBoxItsSubTask)
         Me.btnSavePrivateTaskType.Name = "btnSavePrivateTaskType"
-        Me.btnSavePrivateTaskType.Location = New System.Drawing.Point(130, 160)
+        Me.btnSavePrivateTaskType.Location = New System.Drawing.Point(130, 188)
         Me.btnSavePrivateTaskType.Size = New System.Drawing.Size(100, 26)
         Me.btnSavePrivateTaskType.Text = "btnSavePrivateTaskType"
         Me.GroupBoxPrivateTaskType.Controls.Add(Me.btnSavePrivateTaskType)
@@ -821,6 +822,7 @@ Partial Public Class frmData
         Me.SubTaskIndication.ReadOnly = True
         ' PanelDefaultTasks
         Me.PanelDefaultTasks.Name = "PanelDefaultTasks"
+        Me.PanelDefaultTasks.Size = New System.Drawing.Size(1000, 610)
         Me.PanelDefaultTasks.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelDefaultTasks.Visible = False
         Me.Controls.Add(Me.PanelDefaultTasks)
@@ -841,12 +843,12 @@ Partial Public Class frmData
         Me.LinkNewPublicTask.AutoSize = True
         Me.PanelDefaultTasks.Controls.Add(Me.LinkNewPublicTask)
         Me.LinkLabelEditPublicTask.Name = "LinkLabelEditPublicTask"
-        Me.LinkLabelEditPublicTask.Location = New System.Drawing.Point(120, 51)
+        Me.LinkLabelEditPublicTask.Location = New System.Drawing.Point(200, 51)
         Me.LinkLabelEditPublicTask.Text = "LinkLabelEditPublicTask"
         Me.LinkLabelEditPublicTask.AutoSize = True
         Me.PanelDefaultTasks.Controls.Add(Me.LinkLabelEditPublicTask)
         Me.LinkLabelDeletePublicTask.Name = "LinkLabelDeletePublicTask"
-        Me.LinkLabelDeletePublicTask.Location = New System.Drawing.Point(230, 51)
+        Me.LinkLabelDeletePublicTask.Location = New System.Drawing.Point(390, 51)
         Me.LinkLabelDeletePublicTask.Text = "LinkLabelDeletePublicTask"
         Me.LinkLabelDeletePublicTask.AutoSize = True
         Me.PanelDefaultTasks.Controls.Add(Me.LinkLabelDeletePublicTask)
@@ -905,6 +907,7 @@ Partial Public Class frmData
         Me.TaskTypeIDPublicTasks.ReadOnly = True
         ' PanelAutoRemarks
         Me.PanelAutoRemarks.Name = "PanelAutoRemarks"
+        Me.PanelAutoRemarks.Size = New System.Drawing.Size(1000, 610)
         Me.PanelAutoRemarks.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelAutoRemarks.Visible = False
         Me.Controls.Add(Me.PanelAutoRemarks)
@@ -925,12 +928,12 @@ Partial Public Class frmData
         Me.lblNewAutoRemark.AutoSize = True
         Me.PanelAutoRemarks.Controls.Add(Me.lblNewAutoRemark)
         Me.lnkEditAutoRemark.Name = "lnkEditAutoRemark"
-        Me.lnkEditAutoRemark.Location = New System.Drawing.Point(120, 51)
+        Me.lnkEditAutoRemark.Location = New System.Drawing.Point(200, 51)
         Me.lnkEditAutoRemark.Text = "lnkEditAutoRemark"
         Me.lnkEditAutoRemark.AutoSize = True
         Me.PanelAutoRemarks.Controls.Add(Me.lnkEditAutoRemark)
         Me.lnkDeleteAutoRemark.Name = "lnkDeleteAutoRemark"
-        Me.lnkDeleteAutoRemark.Location = New System.Drawing.Point(230, 51)
+        Me.lnkDeleteAutoRemark.Location = New System.Drawing.Point(390, 51)
         Me.lnkDeleteAutoRemark.Text = "lnkDeleteAutoRemark"
         Me.lnkDeleteAutoRemark.AutoSize = True
         Me.PanelAutoRemarks.Controls.Add(Me.lnkDeleteAutoRemark)
@@ -977,6 +980,7 @@ Partial Public Class frmData
         Me.RelatedProjectIDDataGridViewTextBoxColumn.ReadOnly = True
         ' PanelCurrency
         Me.PanelCurrency.Name = "PanelCurrency"
+        Me.PanelCurrency.Size = New System.Drawing.Size(1000, 610)
         Me.PanelCurrency.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelCurrency.Visible = False
         Me.Controls.Add(Me.PanelCurrency)
@@ -997,12 +1001,12 @@ Partial Public Class frmData
         Me.LinkNewCurrency.AutoSize = True
         Me.PanelCurrency.Controls.Add(Me.LinkNewCurrency)
         Me.LinkLabelEditCurrency.Name = "LinkLabelEditCurrency"
-        Me.LinkLabelEditCurrency.Location = New System.Drawing.Point(120, 51)
+        Me.LinkLabelEditCurrency.Location = New System.Drawing.Point(200, 51)
         Me.LinkLabelEditCurrency.Text = "LinkLabelEditCurrency"
         Me.LinkLabelEditCurrency.AutoSize = True
         Me.PanelCurrency.Controls.Add(Me.LinkLabelEditCurrency)
         Me.LinkLabelDeleteCurrency.Name = "LinkLabelDeleteCurrency"
-        Me.LinkLabelDeleteCurrency.Location = New System.Drawing.Point(230, 51)
+        Me.LinkLabelDeleteCurrency.Location = New System.Drawing.Point(390, 51)
         Me.LinkLabelDeleteCurrency.Text = "LinkLabelDeleteCurrency"
         Me.LinkLabelDeleteCurrency.AutoSize = True
         Me.PanelCurrency.Controls.Add(Me.LinkLabelDeleteCurrency)
@@ -1055,6 +1059,7 @@ Partial Public Class frmData
         Me.SymbolCurrencies.ReadOnly = True
         ' PanelExpenses
         Me.PanelExpenses.Name = "PanelExpenses"
+        Me.PanelExpenses.Size = New System.Drawing.Size(1000, 610)
         Me.PanelExpenses.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelExpenses.Visible = False
         Me.Controls.Add(Me.PanelExpenses)
@@ -1075,12 +1080,12 @@ Partial Public Class frmData
         Me.LinkNewExpenseType.AutoSize = True
         Me.PanelExpenses.Controls.Add(Me.LinkNewExpenseType)
         Me.LinkLabelEditExpense.Name = "LinkLabelEditExpense"
-        Me.LinkLabelEditExpense.Location = New System.Drawing.Point(120, 51)
+        Me.LinkLabelEditExpense.Location = New System.Drawing.Point(200, 51)
         Me.LinkLabelEditExpense.Text = "LinkLabelEditExpense"
         Me.LinkLabelEditExpense.AutoSize = True
         Me.PanelExpenses.Controls.Add(Me.LinkLabelEditExpense)
         Me.LinkLabelDeleteExpense.Name = "LinkLabelDeleteExpense"
-        Me.LinkLabelDeleteExpense.Location = New System.Drawing.Point(230, 51)
+        Me.LinkLabelDeleteExpense.Location = New System.Drawing.Point(390, 51)
         Me.LinkLabelDeleteExpense.Text = "LinkLabelDeleteExpense"
         Me.LinkLabelDeleteExpense.AutoSize = True
         Me.PanelExpenses.Controls.Add(Me.LinkLabelDeleteExpense)
@@ -1148,6 +1153,7 @@ Partial Public Class frmData
         Me.RemarkExpenses.ReadOnly = True
         ' PanelEmployeesList
         Me.PanelEmployeesList.Name = "PanelEmployeesList"
+        Me.PanelEmployeesList.Size = New System.Drawing.Size(1000, 610)
         Me.PanelEmployeesList.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelEmployeesList.Visible = False
         Me.Controls.Add(Me.PanelEmployeesList)
@@ -1164,7 +1170,7 @@ Partial Public Class frmData
         Me.Label3.Font = New System.Drawing.Font(Me.Font, System.Drawing.FontStyle.Bold)
         Me.PanelNewEditDeleteEmployeesList.Name = "PanelNewEditDeleteEmployeesList"
         Me.PanelNewEditDeleteEmployeesList.Location = New System.Drawing.Point(10, 48)
-        Me.PanelNewEditDeleteEmployeesList.Size = New System.Drawing.Size(600, 22)
+        Me.PanelNewEditDeleteEmployeesList.Size = New System.Drawing.Size(760, 22)
         Me.PanelEmployeesList.Controls.Add(Me.PanelNewEditDeleteEmployeesList)
         Me.LinkNewEmployee.Name = "LinkNewEmployee"
         Me.LinkNewEmployee.Location = New System.Drawing.Point(0, 3)
@@ -1172,12 +1178,12 @@ Partial Public Class frmData
         Me.LinkNewEmployee.AutoSize = True
         Me.PanelNewEditDeleteEmployeesList.Controls.Add(Me.LinkNewEmployee)
         Me.LinkLabelEditEmployee.Name = "LinkLabelEditEmployee"
-        Me.LinkLabelEditEmployee.Location = New System.Drawing.Point(110, 3)
+        Me.LinkLabelEditEmployee.Location = New System.Drawing.Point(190, 3)
         Me.LinkLabelEditEmployee.Text = "LinkLabelEditEmployee"
         Me.LinkLabelEditEmployee.AutoSize = True
         Me.PanelNewEditDeleteEmployeesList.Controls.Add(Me.LinkLabelEditEmployee)
         Me.LinkLabelDeleteEmployee.Name = "LinkLabelDeleteEmployee"
-        Me.LinkLabelDeleteEmployee.Location = New System.Drawing.Point(220, 3)
+        Me.LinkLabelDeleteEmployee.Location = New System.Drawing.Point(380, 3)
         Me.LinkLabelDeleteEmployee.Text = "LinkLabelDeleteEmployee"
         Me.LinkLabelDeleteEmployee.AutoSize = True
         Me.PanelNewEditDeleteEmployeesList.Controls.Add(Me.LinkLabelDeleteEmployee)
@@ -1251,6 +1257,7 @@ Partial Public Class frmData
         Me.JobDescriptionEmployees2.ReadOnly = True
         ' PanelEmployeesRates
         Me.PanelEmployeesRates.Name = "PanelEmployeesRates"
+        Me.PanelEmployeesRates.Size = New System.Drawing.Size(1000, 610)
         Me.PanelEmployeesRates.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelEmployeesRates.Visible = False
         Me.Controls.Add(Me.PanelEmployeesRates)
@@ -1267,7 +1274,7 @@ Partial Public Class frmData
         Me.Label17.Font = New System.Drawing.Font(Me.Font, System.Drawing.FontStyle.Bold)
         Me.PanelNewEditDeleteRate.Name = "PanelNewEditDeleteRate"
         Me.PanelNewEditDeleteRate.Location = New System.Drawing.Point(10, 48)
-        Me.PanelNewEditDeleteRate.Size = New System.Drawing.Size(600, 22)
+        Me.PanelNewEditDeleteRate.Size = New System.Drawing.Size(760, 22)
         Me.PanelEmployeesRates.Controls.Add(Me.PanelNewEditDeleteRate)
         Me.lnkNewRate.Name = "lnkNewRate"
         Me.lnkNewRate.Location = New System.Drawing.Point(0, 3)
@@ -1275,12 +1282,12 @@ Partial Public Class frmData
         Me.lnkNewRate.AutoSize = True
         Me.PanelNewEditDeleteRate.Controls.Add(Me.lnkNewRate)
         Me.lnkEditRate.Name = "lnkEditRate"
-        Me.lnkEditRate.Location = New System.Drawing.Point(110, 3)
+        Me.lnkEditRate.Location = New System.Drawing.Point(190, 3)
         Me.lnkEditRate.Text = "lnkEditRate"
         Me.lnkEditRate.AutoSize = True
         Me.PanelNewEditDeleteRate.Controls.Add(Me.lnkEditRate)
         Me.lnkDeleteRate.Name = "lnkDeleteRate"
-        Me.lnkDeleteRate.Location = New System.Drawing.Point(220, 3)
+        Me.lnkDeleteRate.Location = New System.Drawing.Point(380, 3)
         Me.lnkDeleteRate.Text = "lnkDeleteRate"
         Me.lnkDeleteRate.AutoSize = True
         Me.PanelNewEditDeleteRate.Controls.Add(Me.lnkDeleteRate)
@@ -1385,6 +1392,7 @@ Partial Public Class frmData
         Me.rateID.ReadOnly = True
         ' PanelAssignTasks
         Me.PanelAssignTasks.Name = "PanelAssignTasks"
+        Me.PanelAssignTasks.Size = New System.Drawing.Size(1000, 610)
         Me.PanelAssignTasks.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelAssignTasks.Visible = False
         Me.Controls.Add(Me.PanelAssignTasks)
@@ -1401,7 +1409,7 @@ Partial Public Class frmData
         Me.Label22.Font = New System.Drawing.Font(Me.Font, System.Drawing.FontStyle.Bold)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Location = New System.Drawing.Point(10, 48)
-        Me.Panel5.Size = New System.Drawing.Size(600, 22)
+        Me.Panel5.Size = New System.Drawing.Size(760, 22)
         Me.PanelAssignTasks.Controls.Add(Me.Panel5)
         Me.LinkLabel7.Name = "LinkLabel7"
         Me.LinkLabel7.Location = New System.Drawing.Point(0, 3)
@@ -1409,12 +1417,12 @@ Partial Public Class frmData
         Me.LinkLabel7.AutoSize = True
         Me.Panel5.Controls.Add(Me.LinkLabel7)
         Me.LinkLabel8.Name = "LinkLabel8"
-        Me.LinkLabel8.Location = New System.Drawing.Point(110, 3)
+        Me.LinkLabel8.Location = New System.Drawing.Point(190, 3)
         Me.LinkLabel8.Text = "LinkLabel8"
         Me.LinkLabel8.AutoSize = True
         Me.Panel5.Controls.Add(Me.LinkLabel8)
         Me.LinkLabel9.Name = "LinkLabel9"
-        Me.LinkLabel9.Location = New System.Drawing.Point(220, 3)
+        Me.LinkLabel9.Location = New System.Drawing.Point(380, 3)
         Me.LinkLabel9.Text = "LinkLabel9"
         Me.LinkLabel9.AutoSize = True
         Me.Panel5.Controls.Add(Me.LinkLabel9)
@@ -1486,6 +1494,7 @@ Partial Public Class frmData
         Me.PasswordDataGridViewTextBoxColumn2.ReadOnly = True
         ' PanelEmployeesToProjects
         Me.PanelEmployeesToProjects.Name = "PanelEmployeesToProjects"
+        Me.PanelEmployeesToProjects.Size = New System.Drawing.Size(1000, 610)
         Me.PanelEmployeesToProjects.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelEmployeesToProjects.Visible = False
         Me.Controls.Add(Me.PanelEmployeesToProjects)
@@ -1502,7 +1511,7 @@ Partial Public Class frmData
         Me.Label21.Font = New System.Drawing.Font(Me.Font, System.Drawing.FontStyle.Bold)
         Me.PanelNewEditDeleteAssign.Name = "PanelNewEditDeleteAssign"
         Me.PanelNewEditDeleteAssign.Location = New System.Drawing.Point(10, 48)
-        Me.PanelNewEditDeleteAssign.Size = New System.Drawing.Size(600, 22)
+        Me.PanelNewEditDeleteAssign.Size = New System.Drawing.Size(760, 22)
         Me.PanelEmployeesToProjects.Controls.Add(Me.PanelNewEditDeleteAssign)
         Me.LinkLabelNewAssign.Name = "LinkLabelNewAssign"
         Me.LinkLabelNewAssign.Location = New System.Drawing.Point(0, 3)
@@ -1510,12 +1519,12 @@ Partial Public Class frmData
         Me.LinkLabelNewAssign.AutoSize = True
         Me.PanelNewEditDeleteAssign.Controls.Add(Me.LinkLabelNewAssign)
         Me.LinkLabelEditAssign.Name = "LinkLabelEditAssign"
-        Me.LinkLabelEditAssign.Location = New System.Drawing.Point(110, 3)
+        Me.LinkLabelEditAssign.Location = New System.Drawing.Point(190, 3)
         Me.LinkLabelEditAssign.Text = "LinkLabelEditAssign"
         Me.LinkLabelEditAssign.AutoSize = True
         Me.PanelNewEditDeleteAssign.Controls.Add(Me.LinkLabelEditAssign)
         Me.LinkLabelDeleteAssign.Name = "LinkLabelDeleteAssign"
-        Me.LinkLabelDeleteAssign.Location = New System.Drawing.Point(220, 3)
+        Me.LinkLabelDeleteAssign.Location = New System.Drawing.Point(380, 3)
         Me.LinkLabelDeleteAssign.Text = "LinkLabelDeleteAssign"
         Me.LinkLabelDeleteAssign.AutoSize = True
         Me.PanelNewEditDeleteAssign.Controls.Add(Me.LinkLabelDeleteAssign)
@@ -1561,6 +1570,7 @@ Partial Public Class frmData
         Me.ProjectAssign.ReadOnly = True
         ' PanelClients
         Me.PanelClients.Name = "PanelClients"
+        Me.PanelClients.Size = New System.Drawing.Size(1000, 610)
         Me.PanelClients.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelClients.Visible = False
         Me.Controls.Add(Me.PanelClients)
@@ -1581,12 +1591,12 @@ Partial Public Class frmData
         Me.LinkNewClient.AutoSize = True
         Me.PanelClients.Controls.Add(Me.LinkNewClient)
         Me.LinkLabelEditClient.Name = "LinkLabelEditClient"
-        Me.LinkLabelEditClient.Location = New System.Drawing.Point(120, 51)
+        Me.LinkLabelEditClient.Location = New System.Drawing.Point(200, 51)
         Me.LinkLabelEditClient.Text = "LinkLabelEditClient"
         Me.LinkLabelEditClient.AutoSize = True
         Me.PanelClients.Controls.Add(Me.LinkLabelEditClient)
         Me.LinkLabelDeleteClient.Name = "LinkLabelDeleteClient"
-        Me.LinkLabelDeleteClient.Location = New System.Drawing.Point(230, 51)
+        Me.LinkLabelDeleteClient.Location = New System.Drawing.Point(390, 51)
         Me.LinkLabelDeleteClient.Text = "LinkLabelDeleteClient"
         Me.LinkLabelDeleteClient.AutoSize = True
         Me.PanelClients.Controls.Add(Me.LinkLabelDeleteClient)
@@ -1714,6 +1724,7 @@ Partial Public Class frmData
         Me.RemarkClients.ReadOnly = True
         ' PanelSubReports
         Me.PanelSubReports.Name = "PanelSubReports"
+        Me.PanelSubReports.Size = New System.Drawing.Size(1000, 610)
         Me.PanelSubReports.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelSubReports.Visible = False
         Me.Controls.Add(Me.PanelSubReports)
@@ -1734,12 +1745,12 @@ Partial Public Class frmData
         Me.LinkLabelNewSubReport.AutoSize = True
         Me.PanelSubReports.Controls.Add(Me.LinkLabelNewSubReport)
         Me.LinkLabelEditSubReport.Name = "LinkLabelEditSubReport"
-        Me.LinkLabelEditSubReport.Location = New System.Drawing.Point(120, 51)
+        Me.LinkLabelEditSubReport.Location = New System.Drawing.Point(200, 51)
         Me.LinkLabelEditSubReport.Text = "LinkLabelEditSubReport"
         Me.LinkLabelEditSubReport.AutoSize = True
         Me.PanelSubReports.Controls.Add(Me.LinkLabelEditSubReport)
         Me.LinkLabelDeleteSubReport.Name = "LinkLabelDeleteSubReport"
-        Me.LinkLabelDeleteSubReport.Location = New System.Drawing.Point(230, 51)
+        Me.LinkLabelDeleteSubReport.Location = New System.Drawing.Point(390, 51)
         Me.LinkLabelDeleteSubReport.Text = "LinkLabelDeleteSubReport"
         Me.LinkLabelDeleteSubReport.AutoSize = True
         Me.PanelSubReports.Controls.Add(Me.LinkLabelDeleteSubReport)
@@ -1921,6 +1932,7 @@ Partial Public Class frmData
         Me.subReportRemarks.ReadOnly = True
         ' PanelGrouping
         Me.PanelGrouping.Name = "PanelGrouping"
+        Me.PanelGrouping.Size = New System.Drawing.Size(1000, 610)
         Me.PanelGrouping.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelGrouping.Visible = False
         Me.Controls.Add(Me.PanelGrouping)
@@ -1941,12 +1953,12 @@ Partial Public Class frmData
         Me.LinkLabelNewGroup.AutoSize = True
         Me.PanelGrouping.Controls.Add(Me.LinkLabelNewGroup)
         Me.LinkLabelEditGroup.Name = "LinkLabelEditGroup"
-        Me.LinkLabelEditGroup.Location = New System.Drawing.Point(120, 51)
+        Me.LinkLabelEditGroup.Location = New System.Drawing.Point(200, 51)
         Me.LinkLabelEditGroup.Text = "LinkLabelEditGroup"
         Me.LinkLabelEditGroup.AutoSize = True
         Me.PanelGrouping.Controls.Add(Me.LinkLabelEditGroup)
         Me.LinkLabelDeleteGroup.Name = "LinkLabelDeleteGroup"
-        Me.LinkLabelDeleteGroup.Location = New System.Drawing.Point(230, 51)
+        Me.LinkLabelDeleteGroup.Location = New System.Drawing.Point(390, 51)
         Me.LinkLabelDeleteGroup.Text = "LinkLabelDeleteGroup"
         Me.LinkLabelDeleteGroup.AutoSize = True
         Me.PanelGrouping.Controls.Add(Me.LinkLabelDeleteGroup)
@@ -2025,6 +2037,7 @@ Partial Public Class frmData
         Me.R6DataGridViewTextBoxColumn.ReadOnly = True
         ' PanelAlerts
         Me.PanelAlerts.Name = "PanelAlerts"
+        Me.PanelAlerts.Size = New System.Drawing.Size(1000, 610)
         Me.PanelAlerts.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelAlerts.Visible = False
         Me.Controls.Add(Me.PanelAlerts)
@@ -2041,7 +2054,7 @@ Partial Public Class frmData
         Me.LabelTitle.Font = New System.Drawing.Font(Me.Font, System.Drawing.FontStyle.Bold)
         Me.Panel6.Name = "Panel6"
         Me.Panel6.Location = New System.Drawing.Point(10, 48)
-        Me.Panel6.Size = New System.Drawing.Size(600, 22)
+        Me.Panel6.Size = New System.Drawing.Size(760, 22)
         Me.PanelAlerts.Controls.Add(Me.Panel6)
         Me.LinkLabel1.Name = "LinkLabel1"
         Me.LinkLabel1.Location = New System.Drawing.Point(0, 3)
@@ -2049,12 +2062,12 @@ Partial Public Class frmData
         Me.LinkLabel1.AutoSize = True
         Me.Panel6.Controls.Add(Me.LinkLabel1)
         Me.LinkLabel2.Name = "LinkLabel2"
-        Me.LinkLabel2.Location = New System.Drawing.Point(110, 3)
+        Me.LinkLabel2.Location = New System.Drawing.Point(190, 3)
         Me.LinkLabel2.Text = "LinkLabel2"
         Me.LinkLabel2.AutoSize = True
         Me.Panel6.Controls.Add(Me.LinkLabel2)
         Me.LinkLabel3.Name = "LinkLabel3"
-        Me.LinkLabel3.Location = New System.Drawing.Point(220, 3)
+        Me.LinkLabel3.Location = New System.Drawing.Point(380, 3)
         Me.LinkLabel3.Text = "LinkLabel3"
         Me.LinkLabel3.AutoSize = True
         Me.Panel6.Controls.Add(Me.LinkLabel3)
@@ -2196,6 +2209,7 @@ Partial Public Class frmData
         Me.RelatedGroup.ReadOnly = True
         ' PanelAssignReminders
         Me.PanelAssignReminders.Name = "PanelAssignReminders"
+        Me.PanelAssignReminders.Size = New System.Drawing.Size(1000, 610)
         Me.PanelAssignReminders.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelAssignReminders.Visible = False
         Me.Controls.Add(Me.PanelAssignReminders)
@@ -2212,7 +2226,7 @@ Partial Public Class frmData
         Me.Label29.Font = New System.Drawing.Font(Me.Font, System.Drawing.FontStyle.Bold)
         Me.Panel7.Name = "Panel7"
         Me.Panel7.Location = New System.Drawing.Point(10, 48)
-        Me.Panel7.Size = New System.Drawing.Size(600, 22)
+        Me.Panel7.Size = New System.Drawing.Size(760, 22)
         Me.PanelAssignReminders.Controls.Add(Me.Panel7)
         Me.LinkLabel4.Name = "LinkLabel4"
         Me.LinkLabel4.Location = New System.Drawing.Point(0, 3)
@@ -2220,12 +2234,12 @@ Partial Public Class frmData
         Me.LinkLabel4.AutoSize = True
         Me.Panel7.Controls.Add(Me.LinkLabel4)
         Me.LinkLabel5.Name = "LinkLabel5"
-        Me.LinkLabel5.Location = New System.Drawing.Point(110, 3)
+        Me.LinkLabel5.Location = New System.Drawing.Point(190, 3)
         Me.LinkLabel5.Text = "LinkLabel5"
         Me.LinkLabel5.AutoSize = True
         Me.Panel7.Controls.Add(Me.LinkLabel5)
         Me.LinkLabel6.Name = "LinkLabel6"
-        Me.LinkLabel6.Location = New System.Drawing.Point(220, 3)
+        Me.LinkLabel6.Location = New System.Drawing.Point(380, 3)
         Me.LinkLabel6.Text = "LinkLabel6"
         Me.LinkLabel6.AutoSize = True
         Me.Panel7.Controls.Add(Me.LinkLabel6)
