@@ -10,14 +10,14 @@ Partial Class frmProject
     Friend WithEvents lblRetainerCurrency As System.Windows.Forms.Label
     Friend WithEvents ComboBoxInterval As System.Windows.Forms.ComboBox
     Friend WithEvents lblInterval As System.Windows.Forms.Label
-    Friend WithEvents DateTimePickerStatusDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents DateTimePickerStatusDate As System.Windows.Forms.DateTimePicker
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents txtBoxFixedPrice As System.Windows.Forms.TextBox
     Friend WithEvents lblFixedPriceCurrency As System.Windows.Forms.Label
     Friend WithEvents lblFixedPrice As System.Windows.Forms.Label
     Friend WithEvents TextBoxTotalExpenses As System.Windows.Forms.TextBox
     Friend WithEvents lblExpenses As System.Windows.Forms.Label
-    Friend WithEvents DatePickerStartDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents DatePickerStartDate As System.Windows.Forms.DateTimePicker
     Friend WithEvents lblCreationDate As System.Windows.Forms.Label
     Friend WithEvents cBoxProjectsSelection As System.Windows.Forms.ComboBox
     Friend WithEvents LinkLabelCurrencyList As System.Windows.Forms.LinkLabel

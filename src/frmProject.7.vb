@@ -186,7 +186,7 @@ Partial Public Class frmProject
 		Try
 			topic = StringDecoder.DecodeText("UAByAG8AagBlAGMAdABEAGUAdABhAGkAbABzAFcAaQBuAGQAbwB3AC4AaAB0AG0A")
 			helpFile = CStr(ConcatStrings(GetDirectoryPath(GetAppInfo(GetProviderInstance())), StringDecoder.DecodeText("XABIAGUAbABwAFwAVABpAG0AZQBHAHUAYQByAGQAMgBIAGUAbABwAC4AYwBoAG0A")))
-			ShowHelpTopic(Me, helpFile, HelpNavigator.Topic, topic)
+			ShowContextHelp(Me, helpFile, HelpNavigator.Topic, topic)
 		Catch ex As Exception
 			Msg = StringDecoder.DecodeText("SABlAGwAcAAgAGYAaQBsAGUAIAB3AGEAcwAgAG4AbwB0ACAAZgBvAHUAbgBkAC4A")
 			Style = MsgBoxStyle.Exclamation

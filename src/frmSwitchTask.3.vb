@@ -14,7 +14,7 @@ Partial Public Class frmSwitchTask
             ToolStripMenuItemEmployees.Visible = True
             ToolStripMenuItemExpensesTypes.Visible = True
             ToolStripSeparator5.Visible = False
-            ToolStripMenuItemTasksTypes.Visible = True
+            ToolStripMenuItemPrivateTasks.Visible = True
             chkShowPrice.Visible = True
             lblCurrency.Visible = True
         ElseIf CStr(frmMain.ObjectValue3) = StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA") Then
@@ -31,7 +31,7 @@ Partial Public Class frmSwitchTask
             ToolStripMenuItemExpensesTypes.Visible = True
             ToolStripSeparator1.Visible = True
             ToolStripSeparator5.Visible = False
-            ToolStripMenuItemTasksTypes.Visible = True
+            ToolStripMenuItemPrivateTasks.Visible = True
             chkShowPrice.Visible = True
             lblCurrency.Visible = True
         ElseIf CStr(frmMain.ObjectValue3) = StringDecoder.DecodeText("") Then
@@ -47,7 +47,7 @@ Partial Public Class frmSwitchTask
             ToolStripMenuItemEmployees.Visible = False
             ToolStripMenuItemExpensesTypes.Visible = False
             ToolStripSeparator5.Visible = False
-            ToolStripMenuItemTasksTypes.Visible = False
+            ToolStripMenuItemPrivateTasks.Visible = False
             chkShowPrice.Visible = False
             txtBoxPrice.Visible = False
             lblCurrency.Visible = False

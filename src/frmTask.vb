@@ -21,13 +21,13 @@ Partial Public Class frmTask
 
     'Richiesto da Progettazione Windows Form
     Private _components As Object
-    Friend WithEvents TasksListTableAdapter1 As MilaTra.WeldaLioDbDataSetTableAdapters.TasksListTableAdapter
-    Friend WithEvents ProjectsTableAdapter1 As MilaTra.WeldaLioDbDataSetTableAdapters.ProjectsTableAdapter
-    Friend WithEvents ClientsTableAdapter1 As MilaTra.WeldaLioDbDataSetTableAdapters.ClientsTableAdapter
-    Friend WithEvents lblCurrency As System.Windows.Forms.Label
+    Friend WithEvents TasksListTableAdapter As MilaTra.WeldaLioDbDataSetTableAdapters.TasksListTableAdapter
+    Friend WithEvents ProjectsTableAdapter As MilaTra.WeldaLioDbDataSetTableAdapters.ProjectsTableAdapter
+    Friend WithEvents ClientsTableAdapter As MilaTra.WeldaLioDbDataSetTableAdapters.ClientsTableAdapter
+    Friend WithEvents CurrencyLabel As System.Windows.Forms.Label
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents AutoNoteTableAdapter1 As MilaTra.WeldaLioDbDataSetTableAdapters.AutoNoteTableAdapter
-    Friend WithEvents ContextMenuStripRemarks As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents AutoNoteTableAdapter As MilaTra.WeldaLioDbDataSetTableAdapters.AutoNoteTableAdapter
+    Friend WithEvents RemarksContextMenu As System.Windows.Forms.ContextMenuStrip
 
     Friend BindingSource As Object
     Private TaskKey As Object
