@@ -151,7 +151,7 @@ Partial Public Class frmProject
         Dim index As Integer = 0
         ClearComboBoxItems(GetComboBoxItems(GetCurrencyComboBox(Me)))
         For index = 0 To rowCount - 1
-            AddComboBoxItem(GetComboBoxItems(GetCurrencyComboBox(Me)), CloneObjectValue(GetDataRowValue(GetDataRowAt(GetDataTableRows(GetCurrencyTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText(""))))
+            AddComboBoxItem(GetComboBoxItems(GetCurrencyComboBox(Me)), CloneObjectValue(GetDataRowValue(GetDataRowAt(GetDataTableRows(GetCurrencyTable(GetWeldaLioDbDataSet(Me))), index), WeldaLioDbDataSet1.Currency.CurrencyColumn.ColumnName)))
         Next
     End Sub
 
@@ -162,8 +162,8 @@ Partial Public Class frmProject
         Dim index As Integer = 0
         ClearComboBoxItems(GetComboBoxItems(GetClientNameComboBox(Me)))
         For index = 0 To rowCount - 1
-            AddComboBoxItem(GetComboBoxItems(GetClientNameComboBox(Me)), CloneObjectValue(GetDataRowValue(GetDataRowAt(GetDataTableRows(GetClientsTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText(""))))
-            AddListItem(_projectRows, CloneObjectValue(GetDataRowValue(GetDataRowAt(GetDataTableRows(GetClientsTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText(""))))
+            AddComboBoxItem(GetComboBoxItems(GetClientNameComboBox(Me)), CloneObjectValue(GetDataRowValue(GetDataRowAt(GetDataTableRows(GetClientsTable(GetWeldaLioDbDataSet(Me))), index), WeldaLioDbDataSet1.Clients.ClientNameColumn.ColumnName)))
+            AddListItem(_projectRows, CloneObjectValue(GetDataRowValue(GetDataRowAt(GetDataTableRows(GetClientsTable(GetWeldaLioDbDataSet(Me))), index), WeldaLioDbDataSet1.Clients.PrimaryKey(0).ColumnName)))
         Next
     End Sub
 

@@ -105,7 +105,7 @@ Partial Public Class frmSwitchTask
         For i = 0 To projectCount - 1
             rowView = projectsView(i)
             projectName = CStr(rowView(StringDecoder.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")))
-            clientId = CStr(rowView(StringDecoder.DecodeText("")))
+            clientId = CStr(rowView(WeldaLioDbDataSet1.Projects.ClientIDColumn.ColumnName))
             clientName = WeldaLioDbDataSet1.Clients.FindByClientID(clientId).ClientName
             status = CStr(rowView(StringDecoder.DecodeText("UwB0AGEAdAB1AHMA")))
             projectId = CStr(rowView(StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA")))
