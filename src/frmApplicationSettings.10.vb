@@ -335,7 +335,7 @@ Partial Class frmApplicationSettings
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub RestoreSettingsDefaults(target As Object)
-        DirectCast(target, frmApplicationSettings).ResetSettings()
+        DirectCast(target, frmApplicationSettings).LoadSettings()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>

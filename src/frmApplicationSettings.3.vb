@@ -35,7 +35,7 @@ Partial Public Class frmApplicationSettings
 
         Dim ioReset As New WeldaLio.IOfunctions()
         InvokeFunctionReset(ioReset)
-        UpdateMainData(ReadProviderRecord(GetSharedToken()))
+        InvokeActivityRefresh(ReadProviderRecord(GetSharedToken()))
         RefreshMainView(ReadProviderRecord(GetSharedToken()))
         ApplyMainLayout(ReadProviderRecord(GetSharedToken()))
 
@@ -90,7 +90,7 @@ Partial Public Class frmApplicationSettings
                 SetControlVisible(GetProjectNormalReportLabel(Me), False)
                 SetControlVisible(GetProjectsCheckedList(Me), False)
                 SetControlVisible(GetProjectMinimizedReportLabel(Me), False)
-                SetControlVisible(GetProjectReportOptionsControl(Me), False)
+                SetControlVisible(GetTasksCheckedList(Me), False)
                 SetControlVisible(GetProjectOtherSettingsGroupBox(Me), False)
                 SetControlVisible(GetCurrencyDefaultsGroupBox(Me), False)
                 SetToolStripItemVisible(GetProjectsListToolStripMenuItem(Me), False)
@@ -112,11 +112,11 @@ Partial Public Class frmApplicationSettings
                 SetControlVisible(GetShowSwitchTaskCheckBox(Me), False)
                 SetControlVisible(GetDbPathGroupBox(Me), False)
                 SetControlEnabled(GetDbPathGroupBox(Me), False)
-                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), GetAssemblyDirectory(ResolveAssemblyPath(GetSecondarySharedToken())))
+                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), GetAssemblyDirectory(GetAppInfo(GetSecondarySharedToken())))
             End If
 
             If CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).Edition, StringDecoder.s("UAByAG8A"), False) = 0 Then
-                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), GetAssemblyDirectory(ResolveAssemblyPath(GetSecondarySharedToken())))
+                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), GetAssemblyDirectory(GetAppInfo(GetSecondarySharedToken())))
                 SetControlVisible(GetDbPathGroupBox(Me), False)
                 SetControlEnabled(GetDbPathGroupBox(Me), False)
             End If

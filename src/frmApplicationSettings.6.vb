@@ -135,13 +135,13 @@ Partial Public Class frmApplicationSettings
 
     Private Sub SetPriorityLow(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         If IsRadioButtonChecked(GetSundayTimeRadioButton(Me)) Then
-            DirectCast(ReadProviderItem(GetSharedToken()), frmMain).irSTeVVlin = 1
+            DirectCast(ReadProviderItem(GetSharedToken()), frmMain).WeekStartDay = 1
         End If
     End Sub
 
     Private Sub SetPriorityHigh(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         If IsRadioButtonChecked(GetMondayTimeRadioButton(Me)) Then
-            DirectCast(ReadProviderItem(GetSharedToken()), frmMain).irSTeVVlin = 2
+            DirectCast(ReadProviderItem(GetSharedToken()), frmMain).WeekStartDay = 2
         End If
     End Sub
 
@@ -178,7 +178,7 @@ Partial Public Class frmApplicationSettings
     Private Sub RestoreMainWindow(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         If Not GetControlVisible(ReadProviderRecord(GetSharedToken())) Then
             SetControlVisible(ReadProviderSummary(GetSharedToken()), True)
-            SetControlVisible(MevPsfArea(ReadProviderRecord(GetSharedToken())), False)
+            SetControlVisible(GetActivityPanel(ReadProviderRecord(GetSharedToken())), False)
             SetControlVisible(GetExpensesPanel(ReadProviderRecord(GetSharedToken())), True)
             SetControlVisible(GetProjectsPanel(ReadProviderRecord(GetSharedToken())), False)
             DirectCast(ReadProviderItem(GetSharedToken()), frmMain).IntValue28 = 1
@@ -186,7 +186,7 @@ Partial Public Class frmApplicationSettings
             SetFormWindowState(ReadProviderRecord(GetSharedToken()), FormWindowState.Normal)
             SetFormTopMost(ReadProviderRecord(GetSharedToken()), True)
             SetFormTopMost(ReadProviderRecord(GetSharedToken()), False)
-            SetControlVisible(MevPsfArea(ReadProviderRecord(GetSharedToken())), False)
+            SetControlVisible(GetActivityPanel(ReadProviderRecord(GetSharedToken())), False)
             SetControlVisible(GetExpensesPanel(ReadProviderRecord(GetSharedToken())), True)
             SetControlVisible(GetProjectsPanel(ReadProviderRecord(GetSharedToken())), False)
             DirectCast(ReadProviderItem(GetSharedToken()), frmMain).IntValue28 = 1

@@ -8,7 +8,7 @@ Partial Public Class frmApplicationSettings
 	Private Sub ApplyWindowState(ByVal sender As Object, ByVal e As System.EventArgs)
 		If Not ReadProviderRecord(My.Forms).Visible Then
 			ReadProviderSummary(My.Forms).Visible = True
-			GetReportsPanel(ReadProviderRecord(My.Forms)).Visible = False
+			GetActivityPanel(ReadProviderRecord(My.Forms)).Visible = False
 			GetExpensesPanel(ReadProviderRecord(My.Forms)).Visible = False
 			GetProjectsPanel(ReadProviderRecord(My.Forms)).Visible = True
 			frmMain.IntValue28 = 2
@@ -16,7 +16,7 @@ Partial Public Class frmApplicationSettings
 			ReadProviderRecord(My.Forms).WindowState = System.Windows.Forms.FormWindowState.Normal
 			ReadProviderRecord(My.Forms).TopMost = True
 			ReadProviderRecord(My.Forms).TopMost = False
-			GetReportsPanel(ReadProviderRecord(My.Forms)).Visible = False
+			GetActivityPanel(ReadProviderRecord(My.Forms)).Visible = False
 			GetExpensesPanel(ReadProviderRecord(My.Forms)).Visible = False
 			GetProjectsPanel(ReadProviderRecord(My.Forms)).Visible = True
 			frmMain.IntValue28 = 2
