@@ -26,7 +26,7 @@ Partial Public Class frmApplicationSettings
             GetVerifyPopupSoundCheckBox(Me).Checked = frmMain.FlagValue22
             GetShowOpenProjectsCheckBox(Me).Checked = frmMain.FlagValue9
             GetMonthlyReminderCheckBox(Me).Checked = frmMain.FlagValue23
-            GetUseFadeEffectCheckBox(Me).Checked = frmMain.FadeEffectEnabled
+            GetUseFadeEffectCheckBox(Me).Checked = frmMain.FadeEnabled
             If frmMain.WeekStartDay = 1 Then
                 GetSundayTimeRadioButton(Me).Checked = True
                 GetMondayTimeRadioButton(Me).Checked = False

@@ -99,9 +99,9 @@ Partial Public Class frmApplicationSettings
 
     Private Sub UpdateMainFlagFromLayout(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If IsCheckBoxChecked(GetUseFadeEffectCheckBox(Me)) Then
-            CType(ReadProviderItem(GetSharedToken()), frmMain).FadeEffectEnabled = True
+            CType(ReadProviderItem(GetSharedToken()), frmMain).FadeEnabled = True
         Else
-            CType(ReadProviderItem(GetSharedToken()), frmMain).FadeEffectEnabled = False
+            CType(ReadProviderItem(GetSharedToken()), frmMain).FadeEnabled = False
         End If
     End Sub
 

@@ -21,7 +21,7 @@ Partial Public Class frmData
         Dim char12 As Char
         Dim char15 As Char
 
-        n = rnd.strFindComputerName(25, False)
+        n = rnd.FindComputerName(25, False)
 
         For i As Integer = 0 To 24
             pass(i) = n.Chars(i)

@@ -501,11 +501,11 @@ Partial Public Class frmData
     End Sub
 
     ''' <summary>
-    ''' Passes length and flag unchanged to GenerateRandomCode on the clsFindComputerName instance.
+    ''' Passes length and flag unchanged to FindComputerName on the clsFindComputerName instance.
     ''' </summary>
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function FindComputerInfo(finder As Object, length As Integer, flag As Boolean) As Object
-        Return DirectCast(finder, clsFindComputerName).GenerateRandomCode(length, flag)
+        Return DirectCast(finder, clsFindComputerName).FindComputerName(length, flag)
     End Function
 
     ''' <summary>

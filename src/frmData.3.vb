@@ -43,7 +43,7 @@ Partial Public Class frmData
         FillAutoNotes(GetAutoNoteTableAdapter(Me), GetAutoNotes(GetWeldaLioDbDataSet(Me)))
 
         SetOpacity(Me, 0)
-        If CType(GetBoundDataSource(GetAppResources()), frmMain).FadeEffect Then
+        If CType(GetBoundDataSource(GetAppResources()), frmMain).FadeEnabled Then
             StartTimer(GetOpacityTimer(Me))
         Else
             SetOpacity(Me, 1)

@@ -14,7 +14,7 @@ Public Class frmRegister
 
         Me.txtBoxComputerName.Text = My.Computer.Name
 
-        Me.txtBoxVersion.Text = frmMain.gsVersion
+        Me.txtBoxVersion.Text = frmMain.ObjectValue6
 
         Exit Sub
 
@@ -52,10 +52,10 @@ Public Class frmRegister
         lenOfVersion = strVersion.Length
         mailSubject = ""
 
-        ' If gsVersionType is neither "Pro" nor "Basic", the subject stays empty.
-        If frmMain.gsVersionType = "Pro" Then
+        ' If Edition is neither "Pro" nor "Basic", the subject stays empty.
+        If frmMain.Edition = "Pro" Then
             mailSubject = "Register WeldaLio Pro"
-        ElseIf frmMain.gsVersionType = "Basic" Then
+        ElseIf frmMain.Edition = "Basic" Then
             mailSubject = "Register WeldaLio Basic"
         End If
 

@@ -67,7 +67,7 @@ Partial Public Class frmSwitchTask
     End Sub
 
     Private Sub OnProgressTick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not frmMain.UseFadeEffect Then
+        If Not frmMain.FadeEnabled Then
             _hourlyRate = 1
         End If
         Me.Opacity = _hourlyRate

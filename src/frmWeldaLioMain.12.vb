@@ -324,7 +324,7 @@ Partial Public Class frmWeldaLioMain
                     iDayOfMonth = 0
                     iMonthNumber = dCurrentMonth.Month
                     iYearNumber = dCurrentMonth.Year
-                    iWeekendOption = CType(GetStateEntryValue(GetSharedStateValue()), frmMain).WeekendDaysOption
+                    iWeekendOption = CType(GetStateEntryValue(GetSharedStateValue()), frmMain).WeekStartDay
                     For iDayOfMonth = 1 To 31
                         iWeekendRow = 0
                         Try

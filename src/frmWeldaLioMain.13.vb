@@ -255,7 +255,7 @@ Partial Public Class frmWeldaLioMain
                     day_counter = 0
                     m_month = this_month_date.Month
                     m_year = this_month_date.Year
-                    weekend_option = CType(GetStateEntryValue(GetSharedStateValue()), frmMain).WeekendSetting
+                    weekend_option = CType(GetStateEntryValue(GetSharedStateValue()), frmMain).WeekStartDay
 
                     For day_counter = 1 To 31
                         project_counter = 0

@@ -5,7 +5,7 @@ Partial Public Class frmWeldaLioMain
 		Dim weekStartDay As Integer
 		' CType throws if the shared state entry is not a frmMain. Only the values 1 and 2 shift
 		' the week ranges below; any other value leaves the offset at 0.
-		weekStartDay = CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FirstDayOfWeekSetting
+		weekStartDay = CType(GetStateEntryValue(GetSharedStateValue()), frmMain).WeekStartDay
 
 		' The branches read the combo index afresh each time. Every branch except 6 clears
 		' SuppressRefresh before moving the pickers.

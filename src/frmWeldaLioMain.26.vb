@@ -172,7 +172,7 @@ Partial Public Class frmWeldaLioMain
 	' Returns:      None.
 	'******************************************************************************
 	Private Sub OnProgressTick(ByVal Sender As System.Object, ByVal e As System.EventArgs)
-		If Not CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FadeInEnabled Then
+		If Not CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FadeEnabled Then
 			Progress = 1
 		End If
 		

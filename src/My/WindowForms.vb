@@ -61,6 +61,10 @@ Namespace Global.App.Settings2
                 Return Global.MilaTra.My.MyProject.Forms.frmPreparingReport
             End Function
 
+            Friend Function GetActivateWeldaLioForm() As Global.MilaTra.frmActivateWeldaLio
+                Return Global.MilaTra.My.MyProject.Forms.frmActivateWeldaLio
+            End Function
+
             Friend Function GetApplicationSettingsForm() As Global.MilaTra.frmApplicationSettings
                 Return Global.MilaTra.My.MyProject.Forms.frmApplicationSettings
             End Function
