@@ -80,7 +80,7 @@ Partial Public Class frmMain
             End Try
 
             If CStr(Me.Edition) = "" Then
-                AppDomain.CurrentDomain.SetData(StringDecoder.DecodeText("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), Me.CachedCode & StringDecoder.DecodeText("XAA="))
+                AppDomain.CurrentDomain.SetData(StringDecoder.DecodeText("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), Me.CachedCode)
                 If Me.FlagValue7 = True Then   'users databases have moved to notebook
                     AppDomain.CurrentDomain.SetData(StringDecoder.DecodeText("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), My.Application.Info.DirectoryPath)
                     Me.CachedCode = My.Application.Info.DirectoryPath

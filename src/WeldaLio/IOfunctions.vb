@@ -95,7 +95,7 @@ Namespace WeldaLio
             main.IntValue23 = 30        ' remind to report after 30 minutes
             main.WeekStartDay = 1
             main.FadeEnabled = True
-            main.CachedCode = My.Application.Info.DirectoryPath
+            main.CachedCode = My.Application.Info.DirectoryPath & Path.DirectorySeparatorChar   ' the database folder; the database-file token is joined to it
             main.ConfigData = My.Application.Info.DirectoryPath
             main.SmtpHost = "127.0.0.1"
             main.SmtpPort = 8025
