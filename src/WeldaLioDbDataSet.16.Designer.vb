@@ -680,6 +680,7 @@ Partial Public Class WeldaLioDbDataSet
             Me._jobDescriptionColumn = AddTypedColumn(Me, StringDecoder.DecodeText(""), GetType(String), 50)
             SetPrimaryKeyColumn(Me, Me._employeeIdColumn)
             Me._employeeIdColumn.AutoIncrement = True
+            Me._employeeIdColumn.AutoIncrementSeed = 1
         End Sub
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
