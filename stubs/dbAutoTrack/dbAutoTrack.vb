@@ -7,7 +7,6 @@ Imports System.Drawing
 Namespace dbAutoTrack.DataReports
 
     Public Enum PageOrientation
-        Portrait
         Landscape
     End Enum
 
