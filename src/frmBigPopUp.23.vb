@@ -801,10 +801,7 @@ Partial Class frmBigPopUp
         AddHandler Me.cBoxTasksTypesAwayTab.TextChanged, AddressOf Me.UpdateDisplay
         AddHandler Me.cBoxTasksTypesAwayTab.DropDown, AddressOf Me.HandleEditModeCheck
         AddHandler Me.LinklblTasksListAway.LinkClicked, AddressOf Me.OpenLinkTarget
-        AddHandler Me.cBoxFromHourAway.SelectedIndexChanged, AddressOf Me.OnAwayTimeChanged
-        AddHandler Me.cBoxFromMinuteAway.SelectedIndexChanged, AddressOf Me.OnAwayTimeChanged
-        AddHandler Me.cBoxToHourAway.SelectedIndexChanged, AddressOf Me.OnAwayTimeChanged
-        AddHandler Me.cBoxToMinuteAway.SelectedIndexChanged, AddressOf Me.OnAwayTimeChanged
+        AddHandler Me.cBoxFromHourAway.TextChanged, AddressOf Me.OnAwayTimeChanged
         AddHandler Me.txtBoxReducedMinutes.TextChanged, AddressOf Me.HandleNumberValidation
         AddHandler Me.txtBoxReducedMinutes.Leave, AddressOf Me.HandleCountReset
         AddHandler Me.chkShowPriceAway.CheckedChanged, AddressOf Me.HandleShowPriceCheckedChanged

@@ -319,17 +319,15 @@ Partial Public Class frmBigPopUp
             If Not IsControlVisible(GetUserRemarkAwayRichTextBox(Me)) Then
                 SetControlVisible(GetAddNoteAwayLinkLabel(Me), True)
             End If
-            OnAwayTimeChanged(sender, e)
+            SetControlEnabled(GetAddTaskAwayButton(Me), True)
         Catch ex As Exception
             ShowMessageBox(NativeLoader.DecodeText("RQByAHIAbwByAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
     End Sub
 
-    ' The away-tab times: the minute list opens after the hour, the save button when all are set.
+    ' The away-tab times: the start-minute list opens once the start hour is set.
     Private Sub OnAwayTimeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlEnabled(GetFromMinuteAwayComboBox(Me), CStr(GetComboText(GetFromHourAwayComboBox(Me))) <> "")
-        SetControlEnabled(GetAddTaskAwayButton(Me), CStr(GetComboText(GetFromHourAwayComboBox(Me))) <> "" And CStr(GetComboText(GetFromMinuteAwayComboBox(Me))) <> "" _
-            And CStr(GetComboText(GetToHourAwayComboBox(Me))) <> "" And CStr(GetComboText(GetToMinuteAwayComboBox(Me))) <> "" And CStr(GetComboText(GetTasksTypesAwayComboBox(Me))) <> "")
     End Sub
 
     ' The away task's end must come after its start.
