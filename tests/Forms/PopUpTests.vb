@@ -1,0 +1,184 @@
+Imports System.Windows.Forms
+Imports MilaTra
+Imports MilaTra.WeldaLioDbDataSetTableAdapters
+
+' The pop-up's jobs on a temporary database, driven through its own controls: log in, start and stop a
+' task, an away task, an expense, and the checks that refuse bad input.
+Public Class PopUpTests
+    Implements IDisposable
+
+    ' Password "123456" in the form frmData stores it (GeneratePassword): the typed key's characters
+    ' 2, 4 and 6 at places 6, 14 and 17, and 97 minus its length at places 19 and 2.
+    Private Const StoredPassword As String = "ab1def2hijklmn4pq6s9uvwxy"
+    Private ReadOnly OpenStatus As String = StringDecoder.DecodeText("TwBwAGUAbgA=")
+    Private ReadOnly NotStartedStatus As String = StringDecoder.DecodeText("TgBvAHQAIABzAHQAYQByAHQAZQBkAA==")
+    Private ReadOnly _popUp As frmBigPopUp
+    Private ReadOnly _messages As New List(Of String)
+    Private ReadOnly _closer As New Timer()
+
+    Public Sub New()
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "popuptests-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        AppDomain.CurrentDomain.SetData(StringDecoder.DecodeText("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), folder & IO.Path.DirectorySeparatorChar)
+        Seed()
+        ' Message boxes are modal: a timer closes each one and keeps its text.
+        _closer.Interval = 200
+        AddHandler _closer.Tick, AddressOf CloseMessageBoxes
+        _closer.Start()
+        _popUp = Global.MilaTra.My.MyProject.Forms.frmBigPopUp
+        _popUp.Show()
+        Application.DoEvents()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _closer.Stop()
+        Global.MilaTra.My.MyProject.Forms.frmBigPopUp.Dispose()
+    End Sub
+
+    Private Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If form.GetType().Name.Contains("MessageBox") Then
+                _messages.Add(form.Text)
+                form.Close()
+            End If
+        Next
+    End Sub
+
+    Private Sub Seed()
+        Dim ds As New WeldaLioDbDataSet()
+        Dim employee As DataRow = ds.Employees.NewRow()
+        employee(ds.Employees.EmployeeIDColumn) = "7"
+        employee(ds.Employees.EmployeeNameColumn) = "Dana"
+        employee(ds.Employees.JobDescriptionColumn) = ""
+        employee(ds.Employees.PasswordColumn) = StoredPassword
+        ds.Employees.Rows.Add(employee)
+        Call New EmployeesTableAdapter().Update(ds.Employees)
+        ds.Projects.AddProjectsRow(OpenStatus, 10, "", 40, "EUR", "", "P1", "Bridge", Today, Today, 0, False, "", 0, "", "", "", "C1")
+        ds.Projects.AddProjectsRow(NotStartedStatus, 10, "", 40, "EUR", "", "P2", "Tunnel", Today, Today, 0, False, "", 0, "", "", "", "C1")
+        Call New ProjectsTableAdapter().Update(ds.Projects)
+        ds.TasksTypes.Rows.Add(New Object() {"T1", "P1", "Design", 40.0F, "", ""})
+        ds.TasksTypes.Rows.Add(New Object() {"T2", "P2", "Digging", 40.0F, "", ""})
+        Call New TasksTypesTableAdapter().Update(ds.TasksTypes)
+        ds.ExpensesTypes.Rows.Add(New Object() {"E1", "Fuel", "", ""})
+        Call New ExpensesTypesTableAdapter().Update(ds.ExpensesTypes)
+    End Sub
+
+    Private Sub LogIn(ByVal password As String)
+        _popUp.ComboBoxEmployeesProject.SelectedIndex = 0
+        _popUp.txtBoxPassword.Text = password
+        _popUp.btnPasswordOk.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function TasksList() As WeldaLioDbDataSet.TasksListDataTable
+        Dim table As New WeldaLioDbDataSet.TasksListDataTable()
+        Call New TasksListTableAdapter().Fill(table)
+        Return table
+    End Function
+
+    Private Sub WaitForMessage()
+        For i As Integer = 1 To 30
+            If _messages.Count > 0 Then Exit For
+            Threading.Thread.Sleep(50)
+            Application.DoEvents()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub StartAndStopRecordTheTask()
+        LogIn("123456")
+        _popUp.cBoxProjectListProjectTab.SelectedIndex = 0
+        _popUp.cBoxTasksTypesProjectTab.SelectedIndex = 0
+        _popUp.cBoxTaskStartAgo.SelectedItem = "10"
+        _popUp.btnStart.PerformClick()
+        _popUp.btnStop.PerformClick()
+
+        Dim rows As WeldaLioDbDataSet.TasksListDataTable = TasksList()
+        Assert.Equal(1, rows.Count)
+        Dim task As DataRow = rows.Rows(0)
+        Assert.Equal("P1", task(StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA")))
+        Assert.Equal("Design", task(StringDecoder.DecodeText("VABhAHMAawA=")))
+        Assert.Equal("7", task(NativeLoader.DecodeText("TenantID")))
+        Dim started As Date = CDate(task(StringDecoder.DecodeText("UwB0AGEAcgB0AFQAaQBtAGUA")))
+        Dim ended As Date = CDate(task(StringDecoder.DecodeText("RQBuAGQAVABpAG0AZQA=")))
+        Assert.InRange((Now - started).TotalMinutes, 9, 11)
+        Assert.InRange((Now - ended).TotalMinutes, 0, 1)
+    End Sub
+
+    <Fact>
+    Public Sub WrongPasswordIsRefused()
+        LogIn("654321")
+        Assert.True(_popUp.PanelPassword.Visible)
+        Assert.Equal("", _popUp.IntervalText)
+        LogIn("123456")
+        Assert.False(_popUp.PanelPassword.Visible)
+        Assert.Equal("Dana", _popUp.IntervalText)
+    End Sub
+
+    <Fact>
+    Public Sub ProjectNotStartedTakesNoTask()
+        LogIn("123456")
+        _popUp.cBoxProjectListProjectTab.SelectedIndex = 1
+        _popUp.cBoxTasksTypesProjectTab.SelectedIndex = 0
+        _popUp.btnStart.PerformClick()
+        WaitForMessage()
+        Assert.Equal(0, TasksList().Count)
+        Assert.NotEmpty(_messages)
+    End Sub
+
+    Private Sub FillAwayTask(ByVal fromHour As String, ByVal toHour As String)
+        _popUp.TabControl1.SelectedIndex = 1
+        Application.DoEvents()
+        _popUp.cBoxProjectListAwayTab.SelectedIndex = 0
+        _popUp.cBoxTasksTypesAwayTab.SelectedIndex = 0
+        _popUp.DateTimePickerAway.Value = Today.AddDays(-1)
+        _popUp.cBoxFromHourAway.Text = fromHour
+        _popUp.cBoxFromMinuteAway.Text = "00"
+        _popUp.cBoxToHourAway.Text = toHour
+        _popUp.cBoxToMinuteAway.Text = "30"
+        _popUp.btnAddTaskAway.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub AwayTaskIsSavedWithItsTimes()
+        LogIn("123456")
+        FillAwayTask("09", "10")
+
+        Dim rows As WeldaLioDbDataSet.TasksListDataTable = TasksList()
+        Assert.Equal(1, rows.Count)
+        Assert.Equal(Today.AddDays(-1).AddHours(9), rows.Rows(0)(StringDecoder.DecodeText("UwB0AGEAcgB0AFQAaQBtAGUA")))
+        Assert.Equal(Today.AddDays(-1).AddHours(10).AddMinutes(30), rows.Rows(0)(StringDecoder.DecodeText("RQBuAGQAVABpAG0AZQA=")))
+        Assert.Equal("7", rows.Rows(0)(NativeLoader.DecodeText("TenantID")))
+    End Sub
+
+    <Fact>
+    Public Sub AwayTaskEndingBeforeItStartsIsRefused()
+        LogIn("123456")
+        FillAwayTask("11", "10")
+        WaitForMessage()
+        Assert.Equal(0, TasksList().Count)
+        Assert.NotEmpty(_messages)
+    End Sub
+
+    <Fact>
+    Public Sub ExpenseTotalIsUnitsTimesPrice()
+        LogIn("123456")
+        _popUp.TabControl1.SelectedIndex = 2
+        Application.DoEvents()
+        _popUp.cBoxProjectListExpensesTab.SelectedIndex = 0
+        _popUp.cBoxExpensesListExpensesTab.SelectedIndex = 0
+        _popUp.txtBoxPriceExpense.Text = "2.5"
+        _popUp.txtBoxUnitsExpense.Text = "4"
+        Assert.Equal("10", _popUp.txtBoxTotalExpense.Text)
+        _popUp.btnSaveExpenses.PerformClick()
+
+        Dim expenses As New WeldaLioDbDataSet.ProjectsExpensesDataTable()
+        Call New ProjectsExpensesTableAdapter().Fill(expenses)
+        Assert.Equal(1, expenses.Count)
+        Assert.Equal(10.0F, expenses.Rows(0)(expenses.TotalPriceColumn))
+        Assert.Equal(4.0F, expenses.Rows(0)(expenses.QuantityColumn))
+        Assert.Equal("P1", expenses.Rows(0)(expenses.ProjectIDColumn))
+        Assert.Equal("7", expenses.Rows(0)(expenses.EmployeeIDColumn))
+    End Sub
+
+End Class
