@@ -37,13 +37,13 @@ Partial Public Class frmBigPopUp
             e += 1
             SetRowValue(Me.ReportDocument, NativeLoader.DecodeText("TenantID"), Me.ExpectedKey)
             e += 1
-            SetRowValue(Me.ReportDocument, NativeLoader.DecodeText("TaskDuration"), ToInteger(GetLabelText(GetMinReducedProjectLabel(Me))))
+            SetRowValue(Me.ReportDocument, NativeLoader.DecodeText("TaskDuration"), Me.RowIndex2)
             e += 1
 
             Dim taskStart As Date = ToDateValue(GetRowValue(Me.ReportDocument, NativeLoader.DecodeText("UwB0AGEAcgB0AFQAaQBtAGUA")))
             Dim taskEnd As Date = ToDateValue(GetRowValue(Me.ReportDocument, NativeLoader.DecodeText("RQBuAGQAVABpAG0AZQA=")))
             Dim taskMinutes As Long = CLng(RoundValue((taskEnd.Ticks - taskStart.Ticks) / 600000000.0#))
-            Dim reducedMinutes As Integer = ToInteger(GetLabelText(GetMinReducedProjectLabel(Me)))
+            Dim reducedMinutes As Integer = Me.RowIndex2
 
             If (taskMinutes - reducedMinutes) < 0 Then
                 SetRowValue(Me.ReportDocument, NativeLoader.DecodeText("TaskDuration"), NativeLoader.DecodeText("MAA="))

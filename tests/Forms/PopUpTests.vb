@@ -11,7 +11,7 @@ Public Class PopUpTests
     ' 2, 4 and 6 at places 6, 14 and 17, and 97 minus its length at places 19 and 2.
     Private Const StoredPassword As String = "ab1def2hijklmn4pq6s9uvwxy"
     Private ReadOnly OpenStatus As String = StringDecoder.DecodeText("TwBwAGUAbgA=")
-    Private ReadOnly NotStartedStatus As String = StringDecoder.DecodeText("TgBvAHQAIABzAHQAYQByAHQAZQBkAA==")
+    Private ReadOnly PerHour As String = NativeLoader.DecodeText("UABlAHIAIABoAG8AdQByAA==")
     Private ReadOnly _popUp As frmBigPopUp
     Private ReadOnly _messages As New List(Of String)
     Private ReadOnly _closer As New Timer()
@@ -53,8 +53,8 @@ Public Class PopUpTests
         employee(ds.Employees.PasswordColumn) = StoredPassword
         ds.Employees.Rows.Add(employee)
         Call New EmployeesTableAdapter().Update(ds.Employees)
-        ds.Projects.AddProjectsRow(OpenStatus, 10, "", 40, "EUR", "", "P1", "Bridge", Today, Today, 0, False, "", 0, "", "", "", "C1")
-        ds.Projects.AddProjectsRow(NotStartedStatus, 10, "", 40, "EUR", "", "P2", "Tunnel", Today, Today, 0, False, "", 0, "", "", "", "C1")
+        ds.Projects.AddProjectsRow(OpenStatus, 10, PerHour, 40, "EUR", "", "P1", "Bridge", Today, Today, 0, False, "", 0, "", "", "", "C1")
+        ds.Projects.AddProjectsRow("", 10, "", 40, "EUR", "", "P2", "Tunnel", Today, Today, 0, False, "", 0, "", "", "", "C1")
         Call New ProjectsTableAdapter().Update(ds.Projects)
         ds.TasksTypes.Rows.Add(New Object() {"T1", "P1", "Design", 40.0F, "", ""})
         ds.TasksTypes.Rows.Add(New Object() {"T2", "P2", "Digging", 40.0F, "", ""})
@@ -71,9 +71,9 @@ Public Class PopUpTests
     End Sub
 
     Private Shared Function TasksList() As WeldaLioDbDataSet.TasksListDataTable
-        Dim table As New WeldaLioDbDataSet.TasksListDataTable()
-        Call New TasksListTableAdapter().Fill(table)
-        Return table
+        Dim ds As New WeldaLioDbDataSet()
+        Call New TasksListTableAdapter().Fill(ds.TasksList)
+        Return ds.TasksList
     End Function
 
     Private Sub WaitForMessage()
@@ -94,7 +94,8 @@ Public Class PopUpTests
         _popUp.btnStop.PerformClick()
 
         Dim rows As WeldaLioDbDataSet.TasksListDataTable = TasksList()
-        Assert.Equal(1, rows.Count)
+        Assert.Empty(_messages)
+        Assert.Equal(1, rows.Rows.Count)
         Dim task As DataRow = rows.Rows(0)
         Assert.Equal("P1", task(StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA")))
         Assert.Equal("Design", task(StringDecoder.DecodeText("VABhAHMAawA=")))
@@ -116,13 +117,13 @@ Public Class PopUpTests
     End Sub
 
     <Fact>
-    Public Sub ProjectNotStartedTakesNoTask()
+    Public Sub ProjectWithoutStatusTakesNoTask()
         LogIn("123456")
         _popUp.cBoxProjectListProjectTab.SelectedIndex = 1
         _popUp.cBoxTasksTypesProjectTab.SelectedIndex = 0
         _popUp.btnStart.PerformClick()
         WaitForMessage()
-        Assert.Equal(0, TasksList().Count)
+        Assert.Equal(0, TasksList().Rows.Count)
         Assert.NotEmpty(_messages)
     End Sub
 
@@ -131,6 +132,7 @@ Public Class PopUpTests
         Application.DoEvents()
         _popUp.cBoxProjectListAwayTab.SelectedIndex = 0
         _popUp.cBoxTasksTypesAwayTab.SelectedIndex = 0
+        _popUp.txtBoxReducedMinutes.Text = "0"
         _popUp.DateTimePickerAway.Value = Today.AddDays(-1)
         _popUp.cBoxFromHourAway.Text = fromHour
         _popUp.cBoxFromMinuteAway.Text = "00"
@@ -145,7 +147,7 @@ Public Class PopUpTests
         FillAwayTask("09", "10")
 
         Dim rows As WeldaLioDbDataSet.TasksListDataTable = TasksList()
-        Assert.Equal(1, rows.Count)
+        Assert.Equal(1, rows.Rows.Count)
         Assert.Equal(Today.AddDays(-1).AddHours(9), rows.Rows(0)(StringDecoder.DecodeText("UwB0AGEAcgB0AFQAaQBtAGUA")))
         Assert.Equal(Today.AddDays(-1).AddHours(10).AddMinutes(30), rows.Rows(0)(StringDecoder.DecodeText("RQBuAGQAVABpAG0AZQA=")))
         Assert.Equal("7", rows.Rows(0)(NativeLoader.DecodeText("TenantID")))
@@ -156,7 +158,7 @@ Public Class PopUpTests
         LogIn("123456")
         FillAwayTask("11", "10")
         WaitForMessage()
-        Assert.Equal(0, TasksList().Count)
+        Assert.Equal(0, TasksList().Rows.Count)
         Assert.NotEmpty(_messages)
     End Sub
 
@@ -174,7 +176,8 @@ Public Class PopUpTests
 
         Dim expenses As New WeldaLioDbDataSet.ProjectsExpensesDataTable()
         Call New ProjectsExpensesTableAdapter().Fill(expenses)
-        Assert.Equal(1, expenses.Count)
+        Assert.Empty(_messages)
+        Assert.Equal(1, expenses.Rows.Count)
         Assert.Equal(10.0F, expenses.Rows(0)(expenses.TotalPriceColumn))
         Assert.Equal(4.0F, expenses.Rows(0)(expenses.QuantityColumn))
         Assert.Equal("P1", expenses.Rows(0)(expenses.ProjectIDColumn))
