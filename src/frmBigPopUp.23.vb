@@ -305,7 +305,7 @@ Partial Class frmBigPopUp
         Me.TabCurrentProject.Controls.Add(Me.cBoxHoursTaskStartProject)
         Me.lblColonFromToProject.Name = "lblColonFromToProject"
         Me.lblColonFromToProject.SetBounds(106, 162, 10, 18)
-        Me.lblColonFromToProject.Text = "Colon From To Project"
+        Me.lblColonFromToProject.Text = ":"
         Me.TabCurrentProject.Controls.Add(Me.lblColonFromToProject)
         Me.cBoxMinutesTaskStartProject.Name = "cBoxMinutesTaskStartProject"
         Me.cBoxMinutesTaskStartProject.SetBounds(117, 160, 50, 21)
@@ -357,7 +357,7 @@ Partial Class frmBigPopUp
         Me.TabCurrentProject.Controls.Add(Me.lblHours)
         Me.lblColonTimer.Name = "lblColonTimer"
         Me.lblColonTimer.SetBounds(119, 260, 10, 18)
-        Me.lblColonTimer.Text = "Colon Timer"
+        Me.lblColonTimer.Text = ":"
         Me.TabCurrentProject.Controls.Add(Me.lblColonTimer)
         Me.lblMinutes.Name = "lblMinutes"
         Me.lblMinutes.SetBounds(129, 260, 24, 18)
@@ -446,7 +446,7 @@ Partial Class frmBigPopUp
         Me.TabReportTasks.Controls.Add(Me.cBoxFromHourAway)
         Me.lblColonFromAway.Name = "lblColonFromAway"
         Me.lblColonFromAway.SetBounds(106, 152, 10, 18)
-        Me.lblColonFromAway.Text = "Colon From Away"
+        Me.lblColonFromAway.Text = ":"
         Me.TabReportTasks.Controls.Add(Me.lblColonFromAway)
         Me.cBoxFromMinuteAway.Name = "cBoxFromMinuteAway"
         Me.cBoxFromMinuteAway.SetBounds(117, 150, 50, 21)
@@ -462,7 +462,7 @@ Partial Class frmBigPopUp
         Me.TabReportTasks.Controls.Add(Me.cBoxToHourAway)
         Me.lblColonToAway.Name = "lblColonToAway"
         Me.lblColonToAway.SetBounds(261, 152, 10, 18)
-        Me.lblColonToAway.Text = "Colon To Away"
+        Me.lblColonToAway.Text = ":"
         Me.TabReportTasks.Controls.Add(Me.lblColonToAway)
         Me.cBoxToMinuteAway.Name = "cBoxToMinuteAway"
         Me.cBoxToMinuteAway.SetBounds(272, 150, 50, 21)
