@@ -107,6 +107,25 @@ Public Class PopUpTests
     End Sub
 
     <Fact>
+    Public Sub AdministratorsStartShowsTheSevenDayReminder()
+        Dim ds As New WeldaLioDbDataSet()
+        Call New EmployeesTableAdapter().Fill(ds.Employees)
+        ds.Employees.Rows(0)(ds.Employees.JobDescriptionColumn) = NativeLoader.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA=")
+        Call New EmployeesTableAdapter().Update(ds.Employees)
+        _popUp.Dispose()
+        Global.MilaTra.My.MyProject.Forms.frmBigPopUp.Show()
+        Dim popUp As frmBigPopUp = Global.MilaTra.My.MyProject.Forms.frmBigPopUp
+        popUp.ComboBoxEmployeesProject.SelectedIndex = 0
+        popUp.txtBoxPassword.Text = "123456"
+        popUp.btnPasswordOk.PerformClick()
+        popUp.cBoxProjectListProjectTab.SelectedIndex = 0
+        popUp.cBoxTasksTypesProjectTab.SelectedIndex = 0
+        popUp.btnStart.PerformClick()
+        Assert.True(Global.MilaTra.My.MyProject.Forms.frmRegister.Visible)
+        Assert.Equal(1, TasksList().Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub WrongPasswordIsRefused()
         LogIn("654321")
         Assert.True(_popUp.PanelPassword.Visible)
