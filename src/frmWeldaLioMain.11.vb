@@ -36,8 +36,8 @@ Partial Public Class frmWeldaLioMain
             For rowIndex = 0 To rowCount - 2
                 currentRow = GetGridRow(GetGridRows(GetDataGridViewExpenses(Me)), rowIndex)
                 nextRow = GetGridRow(GetGridRows(GetDataGridViewExpenses(Me)), rowIndex + 1)
-                currencyText = ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(currentRow), StringDecoder.DecodeText(""))))
-                If CompareStringsWithOption(ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(currentRow), StringDecoder.DecodeText("")))), ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(nextRow), StringDecoder.DecodeText("")))), False) <> 0 Then
+                currencyText = ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(currentRow), CurrencyExpenses.Name)))
+                If CompareStringsWithOption(ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(currentRow), CurrencyExpenses.Name))), ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(nextRow), CurrencyExpenses.Name))), False) <> 0 Then
                     isValid = False
                     Exit For
                 End If
@@ -45,7 +45,7 @@ Partial Public Class frmWeldaLioMain
 
             If rowCount = 1 Then
                 currentRow = GetGridRow(GetGridRows(GetDataGridViewExpenses(Me)), 0)
-                currencyText = ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(currentRow), StringDecoder.DecodeText(""))))
+                currencyText = ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(currentRow), CurrencyExpenses.Name)))
             End If
 
             If isValid And CompareStringsWithOption(currencyText, StringDecoder.DecodeText("JQA="), False) <> 0 Then

@@ -85,16 +85,16 @@ Partial Public Class frmWeldaLioMain
 
                 For intLooper = 0 To intCount - 1
 
-                    dblTotalExpensesForAllCurrencies += ConvertToSingle(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), StringDecoder.DecodeText(""), intLooper)))
+                    dblTotalExpensesForAllCurrencies += ConvertToSingle(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), TotalPriceExpenses2.Name, intLooper)))
 
-                    strCurrentCode = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), StringDecoder.DecodeText(""), intLooper))))
+                    strCurrentCode = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), CurrencyExpenses.Name, intLooper))))
 
                     If intLooper < intCount - 1 Then
 
                         Try
 
-                            strCurrentCode = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), StringDecoder.DecodeText(""), intLooper))))
-                            strNextCode = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), StringDecoder.DecodeText(""), intLooper + 1))))
+                            strCurrentCode = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), CurrencyExpenses.Name, intLooper))))
+                            strNextCode = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), CurrencyExpenses.Name, intLooper + 1))))
 
                             If strCurrentCode = strNextCode Then
 
@@ -168,7 +168,7 @@ Partial Public Class frmWeldaLioMain
 
                 blnMultipleCurrencies = True
 
-                strCurrentCode = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), StringDecoder.DecodeText(""), 0))))
+                strCurrentCode = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), CurrencyExpenses.Name, 0))))
 
                 SetControlForeColor(GetLblTotalExpenses(Me), GetBlackColor())
                 SetControlText(GetLblTotalExpenses(Me), StringDecoder.DecodeText("VABvAHQAYQBsACAAZQB4AHAAZQBuAHMAZQBzADoA"))

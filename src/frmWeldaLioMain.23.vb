@@ -123,7 +123,7 @@ Partial Public Class frmWeldaLioMain
             reducedMinutes = ConvertToInt(GetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), StringDecoder.DecodeText("UgBlAGQAdQBjAGUAZABNAGkAbgB1AHQAZQBzAEEAYwB0AGkAdgBpAHQAeQAyAA=="), i)))
             reducedTicks = MultiplyDecimal(reducedMinutes, 600000000D)
 
-            billingType = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), StringDecoder.DecodeText(""), i))))
+            billingType = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), BillingActivity.Name, i))))
 
             'net duration in hours
             elapsedTicks = SubtractDecimal(endTicks, startTicks)
@@ -133,11 +133,11 @@ Partial Public Class frmWeldaLioMain
             rate = ConvertToSingle(GetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), StringDecoder.DecodeText("VABhAHMAawBSAGEAdABlAEEAYwB0AGkAdgBpAHQAeQAyAA=="), i)))
             amount = CSng(RoundValue(hours * rate, 2))
 
-            SetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), StringDecoder.DecodeText(""), i), hours)
-            SetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), StringDecoder.DecodeText(""), i), amount)
+            SetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), TaskBillingTimeActivity.Name, i), hours)
+            SetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), totalTaskBillingActivity.Name, i), amount)
 
             If CompareStringsWithOption(billingType, StringDecoder.DecodeText("UABlAHIAIABoAG8AdQByAA=="), False) <> 0 Then
-                SetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), StringDecoder.DecodeText(""), i), 0)
+                SetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), totalTaskBillingActivity.Name, i), 0)
             End If
 
             AddToList(values, hours)
@@ -153,8 +153,8 @@ Partial Public Class frmWeldaLioMain
             totalReducedMinutes += DecimalToInt(reducedMinutes)
 
             If i < rowCount - 1 Then
-                currentKey = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), StringDecoder.DecodeText(""), i))))
-                nextKey = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), StringDecoder.DecodeText(""), i + 1))))
+                currentKey = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), CurrencyActivity.Name, i))))
+                nextKey = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), CurrencyActivity.Name, i + 1))))
             End If
 
         Next i
@@ -179,7 +179,7 @@ Partial Public Class frmWeldaLioMain
             SetTextBoxText(GetTasksTimeSumTextBox(Me), DoubleToText(RoundValue(tasksTimeSum, 3)))
 
             If CompareStringsWithOption(CType(GetStateEntryItem(GetSharedStateValue()), frmBigPopUp).UserRole, StringDecoder.DecodeText(""), False) <> 0 Then
-                SetControlText(GetCurrencyActivityLabel(Me), ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), StringDecoder.DecodeText(""), 0))))
+                SetControlText(GetCurrencyActivityLabel(Me), ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), CurrencyActivity.Name, 0))))
                 SetControlVisible(GetBillingTitleActivityLabel(Me), True)
                 SetControlVisible(GetSumActivityTextBox(Me), True)
                 SetTextBoxBaseReadOnly(GetSumActivityTextBox(Me), False)

@@ -6,7 +6,7 @@ Partial Public Class frmWeldaLioMain
 
 #Region "Manage Variables"
 
-    Private _pendingTarget As Object
+    Private _pendingTarget As Object = New ArrayList()
 
 #End Region
 
@@ -155,16 +155,16 @@ Partial Public Class frmWeldaLioMain
             ProjectManager = CStr(Me.WeldaLioDbDataSet.Projects.Rows(i)(NativeLoader.DecodeText("UAByAG8AagBlAGMAdABNAGEAbgBhAGcAZQByAA==")))
             If _isDataLoaded Then
                 CBoxProjectsActivity.Items.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(NativeLoader.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")))
-                _pendingTarget.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(NativeLoader.DecodeText("")))
+                _pendingTarget.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(Me.WeldaLioDbDataSet.Projects.ProjectIDColumn))
             ElseIf ProjectManager = frmBigPopUp.IntervalText And frmBigPopUp.UserRole = NativeLoader.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA") Then
                 CBoxProjectsActivity.Items.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(NativeLoader.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")))
-                _pendingTarget.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(NativeLoader.DecodeText("")))
+                _pendingTarget.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(Me.WeldaLioDbDataSet.Projects.ProjectIDColumn))
             ElseIf frmBigPopUp.UserRole = NativeLoader.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA=") Then
                 CBoxProjectsActivity.Items.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(NativeLoader.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")))
-                _pendingTarget.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(NativeLoader.DecodeText("")))
+                _pendingTarget.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(Me.WeldaLioDbDataSet.Projects.ProjectIDColumn))
             ElseIf frmBigPopUp.UserRole = NativeLoader.DecodeText("") Then
                 CBoxProjectsActivity.Items.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(NativeLoader.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")))
-                _pendingTarget.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(NativeLoader.DecodeText("")))
+                _pendingTarget.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(Me.WeldaLioDbDataSet.Projects.ProjectIDColumn))
             End If
         Next
         _pendingTarget.TrimToSize()

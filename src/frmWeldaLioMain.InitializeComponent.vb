@@ -1042,35 +1042,47 @@ Partial Public Class frmWeldaLioMain
         Me.DataGridViewExpenses.AutoGenerateColumns = False
         Me.DateExpenses.Name = StringDecoder.DecodeText("RABhAHQAZQBFAHgAcABlAG4AcwBlAHMA")
         Me.DateExpenses.HeaderText = "Date Expenses"
+        Me.DateExpenses.DataPropertyName = StringDecoder.DecodeText("RABhAHQAZQA=")
         Me.DescriptionExpenses.Name = "DescriptionExpenses"
         Me.DescriptionExpenses.HeaderText = "Description Expenses"
+        Me.DescriptionExpenses.DataPropertyName = StringDecoder.DecodeText("RABlAHMAYwByAGkAcAB0AGkAbwBuAA==")
         Me.QuantityExpenses.Name = "QuantityExpenses"
         Me.QuantityExpenses.HeaderText = "Quantity Expenses"
+        Me.QuantityExpenses.DataPropertyName = StringDecoder.DecodeText("UQB1AGEAbgB0AGkAdAB5AA==")
         Me.EmployeeNameExpenses2.Name = "EmployeeNameExpenses2"
         Me.EmployeeNameExpenses2.HeaderText = "Employee Name Expenses2"
+        Me.EmployeeNameExpenses2.DataPropertyName = Me.WeldaLioDbDataSet.ProjectExpensesDisplay.EmployeeNameColumn.ColumnName
         Me.ProjectNameExpenses2.Name = "ProjectNameExpenses2"
         Me.ProjectNameExpenses2.HeaderText = "Project Name Expenses2"
+        Me.ProjectNameExpenses2.DataPropertyName = StringDecoder.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")
         Me.SupplierExpenses.Name = "SupplierExpenses"
         Me.SupplierExpenses.HeaderText = "Supplier Expenses"
         Me.TotalPriceExpenses2.Name = "TotalPriceExpenses2"
         Me.TotalPriceExpenses2.HeaderText = "Total Price Expenses2"
+        Me.TotalPriceExpenses2.DataPropertyName = Me.WeldaLioDbDataSet.ProjectExpensesDisplay.TotalPriceColumn.ColumnName
         Me.CurrencyExpenses.Name = "CurrencyExpenses"
         Me.CurrencyExpenses.HeaderText = "Currency Expenses"
+        Me.CurrencyExpenses.DataPropertyName = Me.WeldaLioDbDataSet.ProjectExpensesDisplay.CurrencyColumn.ColumnName
         Me.RemarksExpenses.Name = "RemarksExpenses"
         Me.RemarksExpenses.HeaderText = "Remarks Expenses"
         Me.ExpenseIDExpenses2.Name = StringDecoder.DecodeText("RQB4AHAAZQBuAHMAZQBJAEQARQB4AHAAZQBuAHMAZQBzADIA")
         Me.ExpenseIDExpenses2.HeaderText = "Expense IDExpenses2"
+        Me.ExpenseIDExpenses2.DataPropertyName = Me.WeldaLioDbDataSet.ProjectExpensesDisplay.ExpenseIDColumn.ColumnName
         Me.EmployeeNameExpenses.Name = "EmployeeNameExpenses"
         Me.EmployeeNameExpenses.HeaderText = "Employee Name Expenses"
+        Me.EmployeeNameExpenses.DataPropertyName = Me.WeldaLioDbDataSet.ProjectExpensesDisplay.EmployeeNameColumn.ColumnName
         Me.EmployeeNameExpenses.Visible = False
         Me.ProjectNameExpenses.Name = "ProjectNameExpenses"
         Me.ProjectNameExpenses.HeaderText = "Project Name Expenses"
+        Me.ProjectNameExpenses.DataPropertyName = StringDecoder.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")
         Me.ProjectNameExpenses.Visible = False
         Me.TotalPriceExpenses.Name = "TotalPriceExpenses"
         Me.TotalPriceExpenses.HeaderText = "Total Price Expenses"
+        Me.TotalPriceExpenses.DataPropertyName = Me.WeldaLioDbDataSet.ProjectExpensesDisplay.TotalPriceColumn.ColumnName
         Me.TotalPriceExpenses.Visible = False
         Me.ExpenseIDExpenses.Name = "ExpenseIDExpenses"
         Me.ExpenseIDExpenses.HeaderText = "Expense IDExpenses"
+        Me.ExpenseIDExpenses.DataPropertyName = Me.WeldaLioDbDataSet.ProjectExpensesDisplay.ExpenseIDColumn.ColumnName
         Me.ExpenseIDExpenses.Visible = False
         Me.DataGridViewProjects.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.StartDateProjects, Me.ProjectNameProjects2, Me.ClientNameProjects2, Me.Project_manager, Me.StatusProjects, Me.BillingProjects, Me.PriceProjects, Me.CurrencyProjects, Me.EstimationProjects, Me.AlertIfExceedsTimeProjects2, Me.RemarksProjects, Me.ProjectIDProjects2, Me.ProjectNameProjects, Me.ClientNameProjects, Me.AlertIfExceedsTimeProjects, Me.ProjectIDProjects, Me.ExpensesestimationDataGridViewTextBoxColumn, Me.AlertifexceedsexpensesDataGridViewCheckBoxColumn, Me.ProjectreopenedDataGridViewCheckBoxColumn, Me.ClientnameDataGridViewTextBoxColumn, Me.ProjectIDDataGridViewTextBoxColumn, Me.EmployeeIDDataGridViewTextBoxColumn})
         Me.DataGridViewProjects.AllowUserToAddRows = False
@@ -1149,52 +1161,71 @@ Partial Public Class frmWeldaLioMain
         Me.DataGridViewActivity.AutoGenerateColumns = False
         Me.StartDateActivity.Name = "StartDateActivity"
         Me.StartDateActivity.HeaderText = "Start Date Activity"
+        Me.StartDateActivity.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.StartDateColumn.ColumnName
         Me.TaskActivity.Name = "TaskActivity"
         Me.TaskActivity.HeaderText = "Task Activity"
+        Me.TaskActivity.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.TaskColumn.ColumnName
         Me.ProjectNameActivity2.Name = "ProjectNameActivity2"
         Me.ProjectNameActivity2.HeaderText = "Project Name Activity2"
+        Me.ProjectNameActivity2.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.ProjectNameColumn.ColumnName
         Me.TaskBillingTimeActivity.Name = "TaskBillingTimeActivity"
         Me.TaskBillingTimeActivity.HeaderText = "Task Billing Time Activity"
         Me.StartTimeActivity2.Name = StringDecoder.DecodeText("UwB0AGEAcgB0AFQAaQBtAGUAQQBjAHQAaQB2AGkAdAB5ADIA")
         Me.StartTimeActivity2.HeaderText = "Start Time Activity2"
+        Me.StartTimeActivity2.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.StartTimeColumn.ColumnName
         Me.EndTimeActivity2.Name = StringDecoder.DecodeText("RQBuAGQAVABpAG0AZQBBAGMAdABpAHYAaQB0AHkAMgA=")
         Me.EndTimeActivity2.HeaderText = "End Time Activity2"
+        Me.EndTimeActivity2.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.EndTimeColumn.ColumnName
         Me.ReducedMinutesActivity2.Name = StringDecoder.DecodeText("UgBlAGQAdQBjAGUAZABNAGkAbgB1AHQAZQBzAEEAYwB0AGkAdgBpAHQAeQAyAA==")
         Me.ReducedMinutesActivity2.HeaderText = "Reduced Minutes Activity2"
+        Me.ReducedMinutesActivity2.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.ReducedTimeColumn.ColumnName
         Me.totalTaskBillingActivity.Name = "totalTaskBillingActivity"
         Me.totalTaskBillingActivity.HeaderText = "total Task Billing Activity"
         Me.CurrencyActivity.Name = "CurrencyActivity"
         Me.CurrencyActivity.HeaderText = "Currency Activity"
+        Me.CurrencyActivity.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.CurrencyColumn.ColumnName
         Me.TaskRateActivity2.Name = StringDecoder.DecodeText("VABhAHMAawBSAGEAdABlAEEAYwB0AGkAdgBpAHQAeQAyAA==")
         Me.TaskRateActivity2.HeaderText = "Task Rate Activity2"
+        Me.TaskRateActivity2.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.TaskRateColumn.ColumnName
         Me.BillingActivity.Name = "BillingActivity"
         Me.BillingActivity.HeaderText = "Billing Activity"
+        Me.BillingActivity.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.BillingColumn.ColumnName
         Me.EmployeeNameActivity2.Name = "EmployeeNameActivity2"
         Me.EmployeeNameActivity2.HeaderText = "Employee Name Activity2"
+        Me.EmployeeNameActivity2.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.EmployeeNameColumn.ColumnName
         Me.RemarksActivity.Name = "RemarksActivity"
         Me.RemarksActivity.HeaderText = "Remarks Activity"
+        Me.RemarksActivity.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.RemarksColumn.ColumnName
         Me.TaskIDActivity2.Name = StringDecoder.DecodeText("VABhAHMAawBJAEQAQQBjAHQAaQB2AGkAdAB5ADIA")
         Me.TaskIDActivity2.HeaderText = "Task IDActivity2"
+        Me.TaskIDActivity2.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.TaskIDColumn.ColumnName
         Me.ProjectNameActivity.Name = "ProjectNameActivity"
         Me.ProjectNameActivity.HeaderText = "Project Name Activity"
+        Me.ProjectNameActivity.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.ProjectNameColumn.ColumnName
         Me.ProjectNameActivity.Visible = False
         Me.StartTimeActivity.Name = "StartTimeActivity"
         Me.StartTimeActivity.HeaderText = "Start Time Activity"
+        Me.StartTimeActivity.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.StartTimeColumn.ColumnName
         Me.StartTimeActivity.Visible = False
         Me.EndTimeActivity.Name = "EndTimeActivity"
         Me.EndTimeActivity.HeaderText = "End Time Activity"
+        Me.EndTimeActivity.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.EndTimeColumn.ColumnName
         Me.EndTimeActivity.Visible = False
         Me.ReducedMinutesActivity.Name = "ReducedMinutesActivity"
         Me.ReducedMinutesActivity.HeaderText = "Reduced Minutes Activity"
+        Me.ReducedMinutesActivity.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.ReducedTimeColumn.ColumnName
         Me.ReducedMinutesActivity.Visible = False
         Me.TaskRateActivity.Name = "TaskRateActivity"
         Me.TaskRateActivity.HeaderText = "Task Rate Activity"
+        Me.TaskRateActivity.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.TaskRateColumn.ColumnName
         Me.TaskRateActivity.Visible = False
         Me.EmployeeNameActivity.Name = "EmployeeNameActivity"
         Me.EmployeeNameActivity.HeaderText = "Employee Name Activity"
+        Me.EmployeeNameActivity.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.EmployeeNameColumn.ColumnName
         Me.EmployeeNameActivity.Visible = False
         Me.TaskIDActivity.Name = "TaskIDActivity"
         Me.TaskIDActivity.HeaderText = "Task IDActivity"
+        Me.TaskIDActivity.DataPropertyName = Me.WeldaLioDbDataSet.TodayTasksDisplay.TaskIDColumn.ColumnName
         Me.TaskIDActivity.Visible = False
         Me.TaskBillingTime.Name = "TaskBillingTime"
         Me.TaskBillingTime.HeaderText = "Task Billing Time"
@@ -3190,6 +3221,52 @@ Partial Public Class frmWeldaLioMain
         Me.PanelUpdatingReport.BringToFront()
         Me.SaveFileDialog1.Filter = "Text (*.txt)|*.txt|All files (*.*)|*.*"
         Me.FileSystemWatcherMdbReports.EnableRaisingEvents = False
+        Me.ClientsBindingSource.DataSource = Me.WeldaLioDbDataSet.Clients
+        Me.ClientsBindingSource1.DataSource = Me.WeldaLioDbDataSet.Clients
+        Me.ClientsBindingSource2.DataSource = Me.WeldaLioDbDataSet.Clients
+        Me.CurrencyBindingSource.DataSource = Me.WeldaLioDbDataSet.Currency
+        Me.CurrencyBindingSource1.DataSource = Me.WeldaLioDbDataSet.Currency
+        Me.EmployeesBindingSource.DataSource = Me.WeldaLioDbDataSet.Employees
+        Me.EmployeesBindingSource2.DataSource = Me.WeldaLioDbDataSet.Employees
+        Me.ExpensesTypesBindingSource.DataSource = Me.WeldaLioDbDataSet.ExpensesTypes
+        Me.ProjectExpensesDisplayBindingSource.DataSource = Me.WeldaLioDbDataSet.ProjectExpensesDisplay
+        Me.ProjectsBindingSource.DataSource = Me.WeldaLioDbDataSet.Projects
+        Me.ProjectsDisplayBindingSource.DataSource = Me.WeldaLioDbDataSet.ProjectsDisplay
+        Me.ProjectsExpensesBindingSource.DataSource = Me.WeldaLioDbDataSet.ProjectsExpenses
+        Me.ProjectsListBindingSource1.DataSource = Me.WeldaLioDbDataSet.ProjectsList
+        Me.ProjectsListBindingSource2.DataSource = Me.WeldaLioDbDataSet.ProjectsList
+        Me.TasksTypesBindingSource.DataSource = Me.WeldaLioDbDataSet.TasksTypes
+        Me.TodayTasksDispalyBindingSource.DataSource = Me.WeldaLioDbDataSet.TodayTasksDisplay
+        Me.AssignEmployeesToProjectsBindingSource.DataSource = Me.WeldaLioDbDataSet.AssignEmployeesToProjects
+        Me.DataGridViewProjects.DataSource = Me.ProjectsDisplayBindingSource
+        Me.DataGridViewExpenses.DataSource = Me.ProjectExpensesDisplayBindingSource
+        Me.ComboBoxClientNameActivity.DisplayMember = Me.WeldaLioDbDataSet.Clients.ClientNameColumn.ColumnName
+        Me.ComboBoxClientNameActivity.ValueMember = Me.WeldaLioDbDataSet.Clients.ClientNameColumn.ColumnName
+        Me.ComboBoxClientNameActivity.DataSource = Me.ClientsBindingSource
+        Me.cBoxClientsListExpenses.DisplayMember = Me.WeldaLioDbDataSet.Clients.ClientNameColumn.ColumnName
+        Me.cBoxClientsListExpenses.ValueMember = Me.WeldaLioDbDataSet.Clients.ClientNameColumn.ColumnName
+        Me.cBoxClientsListExpenses.DataSource = Me.ClientsBindingSource1
+        Me.cBoxClientsNameProjects.DisplayMember = Me.WeldaLioDbDataSet.Clients.ClientNameColumn.ColumnName
+        Me.cBoxClientsNameProjects.ValueMember = Me.WeldaLioDbDataSet.Clients.ClientNameColumn.ColumnName
+        Me.cBoxClientsNameProjects.DataSource = Me.ClientsBindingSource2
+        Me.ComboBoxEmployeeActivity.DisplayMember = Me.WeldaLioDbDataSet.Employees.EmployeeNameColumn.ColumnName
+        Me.ComboBoxEmployeeActivity.ValueMember = Me.WeldaLioDbDataSet.Employees.EmployeeNameColumn.ColumnName
+        Me.ComboBoxEmployeeActivity.DataSource = Me.EmployeesBindingSource
+        Me.cBoxEmployeeExpenses.DisplayMember = Me.WeldaLioDbDataSet.Employees.EmployeeNameColumn.ColumnName
+        Me.cBoxEmployeeExpenses.ValueMember = Me.WeldaLioDbDataSet.Employees.EmployeeNameColumn.ColumnName
+        Me.cBoxEmployeeExpenses.DataSource = Me.EmployeesBindingSource2
+        Me.ComboBoxCurrencyActivity.DisplayMember = Me.WeldaLioDbDataSet.Currency.CurrencyColumn.ColumnName
+        Me.ComboBoxCurrencyActivity.ValueMember = Me.WeldaLioDbDataSet.Currency.CurrencyColumn.ColumnName
+        Me.ComboBoxCurrencyActivity.DataSource = Me.CurrencyBindingSource
+        Me.ComboBoxCurrencyExpenses.DisplayMember = Me.WeldaLioDbDataSet.Currency.CurrencyColumn.ColumnName
+        Me.ComboBoxCurrencyExpenses.ValueMember = Me.WeldaLioDbDataSet.Currency.CurrencyColumn.ColumnName
+        Me.ComboBoxCurrencyExpenses.DataSource = Me.CurrencyBindingSource1
+        Me.ComboBoxExpensesTypes.DisplayMember = StringDecoder.DecodeText("RABlAHMAYwByAGkAcAB0AGkAbwBuAA==")
+        Me.ComboBoxExpensesTypes.ValueMember = StringDecoder.DecodeText("RABlAHMAYwByAGkAcAB0AGkAbwBuAA==")
+        Me.ComboBoxExpensesTypes.DataSource = Me.ExpensesTypesBindingSource
+        Me.ComboBoxTaskActivity.DisplayMember = StringDecoder.DecodeText("VABhAHMAawA=")
+        Me.ComboBoxTaskActivity.ValueMember = StringDecoder.DecodeText("VABhAHMAawA=")
+        Me.ComboBoxTaskActivity.DataSource = Me.TasksTypesBindingSource
         AddHandler Me.Load, AddressOf HandleFormLoad2
         AddHandler Me.FormClosing, AddressOf HandleFormClosing
         AddHandler Me.FormClosed, AddressOf OnMainFormClosed

@@ -3417,46 +3417,4 @@ Partial Public Class frmWeldaLioMain
         End Get
     End Property
 
-    Friend ReadOnly Property cBoxPeriodActivity() As System.Windows.Forms.ComboBox
-        Get
-            Return ComboBoxPeriodActivity
-        End Get
-    End Property
-
-    Friend ReadOnly Property cBoxClientNameActivity() As System.Windows.Forms.ComboBox
-        Get
-            Return ComboBoxClientNameActivity
-        End Get
-    End Property
-
-    Friend ReadOnly Property cBoxTaskActivity() As System.Windows.Forms.ComboBox
-        Get
-            Return ComboBoxTaskActivity
-        End Get
-    End Property
-
-    Friend ReadOnly Property cBoxEmployeeActivity() As System.Windows.Forms.ComboBox
-        Get
-            Return ComboBoxEmployeeActivity
-        End Get
-    End Property
-
-    Friend ReadOnly Property cBoxPeriodExpenses() As System.Windows.Forms.ComboBox
-        Get
-            Return ComboBoxPeriodExpenses
-        End Get
-    End Property
-
-    Friend ReadOnly Property cBoxExpenseExpenses() As System.Windows.Forms.ComboBox
-        Get
-            Return ComboBoxExpensesTypes
-        End Get
-    End Property
-
-    Friend ReadOnly Property txtBoxTotalPriceExpenses() As System.Windows.Forms.TextBox
-        Get
-            Return txtBoxTotalExpenses
-        End Get
-    End Property
-
 End Class
