@@ -26,6 +26,13 @@ Partial Public Class frmWeldaLioMain
         DirectCast(form, frmWeldaLioMain).RefreshWeldaLio()
     End Sub
 
+    ' Expenses list: run the query (with its totals), then show the list and its count.
+    <MethodImpl(MethodImplOptions.NoInlining)>
+    Friend Shared Sub RunStepI(form As Object)
+        DirectCast(form, frmWeldaLioMain).LoadExpensesReport()
+        DirectCast(form, frmWeldaLioMain).ApplyGridChanges()
+    End Sub
+
     ' The builders of the monthly activity grids (employees/projects hours, billing, summaries)
     ' and of the expenses summary grid are in no fragment; these steps leave those grids as
     ' they are (README: report types without a builder).

@@ -2653,11 +2653,6 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStepI(form As Object)
-        DirectCast(form, frmWeldaLioMain).LoadExpensesReport()
-    End Sub
-
-    <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function CanRunStepJ(form As Object) As Boolean
         Return DirectCast(form, frmWeldaLioMain).ValidateGridRows()
     End Function
