@@ -2,6 +2,9 @@ Option Strict Off
 Option Explicit On
 Imports System.Runtime.CompilerServices
 
+' The window's tests (tests/Forms/MainWindowTests.vb) drive its Friend steps and controls.
+<Assembly: InternalsVisibleTo("MilaTra.Tests")>
+
 Partial Public Class frmWeldaLioMain
     Inherits System.Windows.Forms.Form
 

@@ -7,9 +7,10 @@ Namespace WeldaLio
     ''' projects), in the order the index-based period code expects: 0 today, 1 current week,
     ''' 2 previous week, 3 current month, 4 previous month, 5 all dates, 6 user defined period;
     ''' then a separator line and the twelve months (the period steps go up to index 19).
-    ''' The names are the program's own period captions (hidden strings, passed through the
-    ''' decoder as the captions of the projects period do); index 6 is the text the date handlers
-    ''' write into the combos.
+    ''' The names are hidden strings passed through the decoder: today and the current month are
+    ''' the names the window's Load selects, the user defined period the text its date handlers
+    ''' write; the names of the other periods are not in the code, so the captions that the
+    ''' projects view shows for those periods stand in for them.
     ''' </summary>
     Public Class clsReportPeriod
 
@@ -17,10 +18,10 @@ Namespace WeldaLio
 
         Public Sub New()
             _periods = New ArrayList()
-            _periods.Add(StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAHQAbwBkAGEAeQA="))
+            _periods.Add(StringDecoder.DecodeText("VABvAGQAYQB5AA=="))
             _periods.Add(StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAGMAdQByAHIAZQBuAHQAIAB3AGUAZQBrAA=="))
             _periods.Add(StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAHAAcgBlAHYAaQBvAHUAcwAgAHcAZQBlAGsA"))
-            _periods.Add(StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAGMAdQByAHIAZQBuAHQAIABtAG8AbgB0AGgA"))
+            _periods.Add(StringDecoder.DecodeText("VABoAGkAcwAgAG0AbwBuAHQAaAA="))
             _periods.Add(StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAHAAcgBlAHYAaQBvAHUAcwAgAG0AbwBuAHQAaAA="))
             _periods.Add(StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAGEAbABsACAAZABhAHQAZQBzAA=="))
             _periods.Add(StringDecoder.DecodeText("VQBzAGUAcgAgAGQAZQBmAGkAbgBlAGQAIABwAGUAcgBpAG8AZAA="))

@@ -1,0 +1,120 @@
+Imports System.Windows.Forms
+Imports MilaTra
+Imports MilaTra.WeldaLioDbDataSetTableAdapters
+
+' The main window (frmWeldaLioMain) on a temporary database: the activity, expenses and projects views
+' through the window's own steps, and the rules they rest on (period pickers, thresholds, role menus).
+Public Class MainWindowTests
+    Implements IDisposable
+
+    Private ReadOnly _form As frmWeldaLioMain
+    Private ReadOnly _weekStart As Date = Today.AddDays(1 - Weekday(Today, FirstDayOfWeek.Sunday))
+
+    Public Sub New()
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "mainwin-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        AppDomain.CurrentDomain.SetData(StringDecoder.DecodeText("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), folder & IO.Path.DirectorySeparatorChar)
+        Dim ds As New WeldaLioDbDataSet()
+        ds.Projects.AddProjectsRow("Open", 10, "Per hour", 50, "EUR", "", "P1", "Bridge", _weekStart, _weekStart, 0, False, "", 0, "Ann", "", "", "C1")
+        ds.Projects.AddProjectsRow("Open", 10, "Per hour", 40, "EUR", "", "P2", "Tunnel", _weekStart, _weekStart, 0, False, "", 0, "Ann", "", "", "C1")
+        ds.TasksList.AddTasksListRow("T1", "Design", 50, "P1", "1", _weekStart, _weekStart.AddHours(9), _weekStart.AddHours(10), "", 0, "")
+        ds.TasksList.AddTasksListRow("T2", "Review", 50, "P1", "1", _weekStart, _weekStart.AddHours(11), _weekStart.AddHours(13), "", 0, "")
+        ds.TasksList.AddTasksListRow("T3", "Digging", 40, "P2", "1", _weekStart, _weekStart.AddHours(14), _weekStart.AddHours(15.5), "", 0, "")
+        ds.TasksList.AddTasksListRow("T4", "Design", 50, "P1", "1", _weekStart.AddDays(-40), _weekStart.AddDays(-40).AddHours(9), _weekStart.AddDays(-40).AddHours(17), "", 0, "")
+        ds.TasksTypes.Rows.Add("TT1", "P1", "Design", 50, "", "")
+        ds.ProjectsExpenses.AddProjectsExpensesRow("Fuel", _weekStart, "", "", 1, "P1", "E1", "1", "X1", 20, "EUR")
+        ds.ProjectsExpenses.AddProjectsExpensesRow("Hotel", _weekStart, "", "", 1, "P2", "E2", "1", "X1", 35.5, "EUR")
+        Call New ProjectsTableAdapter().Update(ds.Projects)
+        Call New TasksListTableAdapter().Update(ds.TasksList)
+        Call New TasksTypesTableAdapter().Update(ds.TasksTypes)
+        Call New ProjectsExpensesTableAdapter().Update(ds.ProjectsExpenses)
+        _form = New frmWeldaLioMain()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _form.Dispose()
+    End Sub
+
+    ' Closes the next message box the code shows, so a step that ends in one can run here.
+    Private Shared Sub DismissNextMessageBox()
+        Dim timer As New Timer() With {.Interval = 300}
+        AddHandler timer.Tick, Sub()
+                                   For Each open As Form In Application.OpenForms
+                                       If open.Modal Then
+                                           timer.Stop()
+                                           open.Close()
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+    End Sub
+
+    Private Sub ShowActivityFor(ByVal fromDate As Date, ByVal toDate As Date)
+        _form.DateTimePickerActivityTasksFrom.Value = fromDate
+        _form.DateTimePickerActivityTasksTo.Value = toDate
+        frmWeldaLioMain.RunStepB(_form)
+    End Sub
+
+    <Fact>
+    Public Sub ActivityShowsThePeriodsTasksAndTheirHours()
+        ShowActivityFor(_weekStart, _weekStart.AddDays(6))
+        Assert.Equal(3, _form.DataGridViewActivity.Rows.Count)
+        Assert.Equal("4.5", _form.txtBoxTasksTimeSum.Text)
+        Assert.Equal("3", _form.txtBoxNumberOfTasks.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ActivityFilterByProjectNarrowsTheRows()
+        _form.chkSelectProjectActivity.Checked = True
+        _form.ComboBoxProjectsActivity.Items.Add("Bridge")
+        _form.ComboBoxProjectsActivity.Text = "Bridge"
+        ShowActivityFor(_weekStart, _weekStart.AddDays(6))
+        Assert.Equal(2, _form.DataGridViewActivity.Rows.Count)
+        Assert.Equal("3", _form.txtBoxTasksTimeSum.Text)
+        ShowActivityFor(_weekStart.AddDays(7), _weekStart.AddDays(13))
+        Assert.Equal(0, _form.DataGridViewActivity.Rows.Count)
+        Assert.Equal("0", _form.txtBoxTasksTimeSum.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ExpensesShowTheirTotal()
+        _form.DateTimePickerExpensesFrom.Value = _weekStart
+        _form.DateTimePickerExpensesTo.Value = _weekStart.AddDays(6)
+        frmWeldaLioMain.RunStepI(_form)
+        Assert.Equal(2, _form.DataGridViewExpenses.Rows.Count)
+        Assert.Equal("55.5", _form.txtBoxTotalExpenses.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingAProjectRemovesItsTasksTaskTypesAndExpenses()
+        _form.DateTimePickerProjectsFrom.Value = _weekStart.AddDays(-1)
+        _form.DateTimePickerProjectsTo.Value = _weekStart.AddDays(6)
+        frmWeldaLioMain.RunStepAD(_form)
+        _form.DataGridViewProjects.CurrentCell = _form.DataGridViewProjects.Rows(0).Cells(1)
+        Dim deleted As String = CStr(_form.DataGridViewProjects.CurrentRow.Cells(_form.ProjectIDProjects2.Index).Value)
+        frmWeldaLioMain.RunStepAB(_form)
+        Dim ds As New WeldaLioDbDataSet()
+        Call New TasksListTableAdapter().Fill(ds.TasksList)
+        Call New TasksTypesTableAdapter().Fill(ds.TasksTypes)
+        Call New ProjectsExpensesTableAdapter().Fill(ds.ProjectsExpenses)
+        Call New ProjectsTableAdapter().Fill(ds.Projects)
+        Assert.Equal(1, ds.Projects.Rows.Count)
+        Assert.DoesNotContain(ds.TasksList.Rows.Cast(Of DataRow)(), Function(r) CStr(r(ds.TasksList.ProjectIDColumn)) = deleted)
+        Assert.DoesNotContain(ds.TasksTypes.Rows.Cast(Of DataRow)(), Function(r) CStr(r(1)) = deleted)
+        Assert.DoesNotContain(ds.ProjectsExpenses.Rows.Cast(Of DataRow)(), Function(r) CStr(r(ds.ProjectsExpenses.ProjectIDColumn)) = deleted)
+    End Sub
+
+    <Fact>
+    Public Sub ExportWritesTheRowsOfTheView()
+        _form.Show()
+        ShowActivityFor(_weekStart, _weekStart.AddDays(6))
+        Dim path As String = IO.Path.GetTempFileName()
+        DismissNextMessageBox()
+        GetType(frmWeldaLioMain).GetMethod("WriteReportFile", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(_form, New Object() {path})
+        Dim lines As String() = IO.File.ReadAllLines(path)
+        Assert.Equal(4, lines.Length)
+        Assert.Contains("Review", lines(2))
+    End Sub
+
+End Class
