@@ -119,34 +119,38 @@ Partial Public Class frmData
     Private Sub HandleSavePublicTaskClick(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim description As String
         Dim remark As String
-
-        description = CStr(GetTextBoxText(Me.txtBoxPublicTaskDescription))
-        remark = CStr(GetTextBoxText(Me.txtBoxRemarkPublicTask))
-        If CompareTexts(description, "", False) = 0 Then
-            ShowMsgBox(NativeLoader.DecodeText("VABhAHMAawAgAHQAeQBwAGUAIABkAGUAcwBjAHIAaQBwAHQAaQBvAG4AIABpAHMAIABlAG0AcAB0AHkALgAgAFAAbABlAGEAcwBlACAAdAB5AHAAZQAgAHQAaABlACAAdABhAHMAawAgAHQAeQBwAGUAIABkAGUAcwBjAHIAaQBwAHQAaQBvAG4ALgA="), MsgBoxStyle.Exclamation, NativeLoader.DecodeText("TgBvACAAVABhAHMAawAgAFQAeQBwAGUAIABEAGUAcwBjAHIAaQBwAHQAaQBvAG4A"))
-            Return
-        End If
-        FillTaskTypesByDescriptionAndIndication(GetTasksTypesTableAdapter(Me), GetTasksTypesTable(GetWeldaLioDbDataSet(Me)), description, NativeLoader.DecodeText("LQAxAA=="))
-        If GetRowCount(GetTableRows(GetTasksTypesTable(GetWeldaLioDbDataSet(Me)))) > 0 AndAlso (_isNewPublicTask OrElse CompareTexts(ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetTasksTypesTable(GetWeldaLioDbDataSet(Me))), 0), NativeLoader.DecodeText("VABhAHMAawBUAHkAcABlAEkARAA="))), _publicTaskTypeId, False) <> 0) Then
-            FillTasksTypes(GetTasksTypesTableAdapter(Me), GetTasksTypesTable(GetWeldaLioDbDataSet(Me)))
-            ShowMsgBox(NativeLoader.DecodeText("VABoAGkAcwAgAHQAYQBzAGsAIAB0AHkAcABlACAAZABlAHMAYwByAGkAcAB0AGkAbwBuACAAYQBsAHIAZQBhAGQAeQAgAGUAeABpAHMAdAAgAGYAbwByACAAdABoAGUAIABzAGUAbABlAGMAdABlAGQAIABwAHIAbwBqAGUAYwB0AC4ADQAKAFMAYQB2AGkAbgBnACAAaQBzACAAYwBhAG4AYwBlAGwAZQBkAC4A"), MsgBoxStyle.Exclamation, NativeLoader.DecodeText("VABhAHMAawAgAFQAeQBwAGUAIABEAGUAcwBjAHIAaQBwAHQAaQBvAG4AIABFAHgAaQBzAHQA"))
-            Return
-        End If
-        If _isNewPublicTask Then
-            SeedRandom()
-            AddEmployeeRecord(Me, LongToText(CLng(TruncateToInteger(1.0E+14F * NextRandom()) + 1.0F)), description, remark)
-        Else
-            AddProjectRecord(Me, _publicTaskTypeId, description, remark)
-        End If
-        InvokeRefreshTaskTypes(Me)
-        SetTextBoxText(Me.txtBoxPublicTaskDescription, "")
-        SetTextBoxText(Me.txtBoxRemarkPublicTask, "")
-        SetControlEnabled(GetGroupBoxDefaultTask(Me), False)
-        SetTimerInterval(GetPopUpTimer(GetProviderCurrent(GetAppResources())), 100)
-        StartTimer(GetPopUpTimer(GetProviderCurrent(GetAppResources())))
+        Try
+            description = CStr(GetTextBoxText(Me.txtBoxPublicTaskDescription))
+            remark = CStr(GetTextBoxText(Me.txtBoxRemarkPublicTask))
+            If CompareTexts(description, "", False) = 0 Then
+                ShowMsgBox(NativeLoader.DecodeText("VABhAHMAawAgAHQAeQBwAGUAIABkAGUAcwBjAHIAaQBwAHQAaQBvAG4AIABpAHMAIABlAG0AcAB0AHkALgAgAFAAbABlAGEAcwBlACAAdAB5AHAAZQAgAHQAaABlACAAdABhAHMAawAgAHQAeQBwAGUAIABkAGUAcwBjAHIAaQBwAHQAaQBvAG4ALgA="), MsgBoxStyle.Exclamation, NativeLoader.DecodeText("TgBvACAAVABhAHMAawAgAFQAeQBwAGUAIABEAGUAcwBjAHIAaQBwAHQAaQBvAG4A"))
+                Return
+            End If
+            FillTaskTypesByDescriptionAndIndication(GetTasksTypesTableAdapter(Me), GetTasksTypesTable(GetWeldaLioDbDataSet(Me)), description, NativeLoader.DecodeText("LQAxAA=="))
+            If GetRowCount(GetTableRows(GetTasksTypesTable(GetWeldaLioDbDataSet(Me)))) > 0 AndAlso (_isNewPublicTask OrElse CompareTexts(ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetTasksTypesTable(GetWeldaLioDbDataSet(Me))), 0), NativeLoader.DecodeText("VABhAHMAawBUAHkAcABlAEkARAA="))), _publicTaskTypeId, False) <> 0) Then
+                FillTasksTypes(GetTasksTypesTableAdapter(Me), GetTasksTypesTable(GetWeldaLioDbDataSet(Me)))
+                ShowMsgBox(NativeLoader.DecodeText("VABoAGkAcwAgAHQAYQBzAGsAIAB0AHkAcABlACAAZABlAHMAYwByAGkAcAB0AGkAbwBuACAAYQBsAHIAZQBhAGQAeQAgAGUAeABpAHMAdAAgAGYAbwByACAAdABoAGUAIABzAGUAbABlAGMAdABlAGQAIABwAHIAbwBqAGUAYwB0AC4ADQAKAFMAYQB2AGkAbgBnACAAaQBzACAAYwBhAG4AYwBlAGwAZQBkAC4A"), MsgBoxStyle.Exclamation, NativeLoader.DecodeText("VABhAHMAawAgAFQAeQBwAGUAIABEAGUAcwBjAHIAaQBwAHQAaQBvAG4AIABFAHgAaQBzAHQA"))
+                Return
+            End If
+            If _isNewPublicTask Then
+                SeedRandom()
+                AddEmployeeRecord(Me, LongToText(CLng(TruncateToInteger(1.0E+14F * NextRandom()) + 1.0F)), description, remark)
+            Else
+                AddProjectRecord(Me, _publicTaskTypeId, description, remark)
+            End If
+            InvokeRefreshTaskTypes(Me)
+            SetTextBoxText(Me.txtBoxPublicTaskDescription, "")
+            SetTextBoxText(Me.txtBoxRemarkPublicTask, "")
+            SetControlEnabled(GetGroupBoxDefaultTask(Me), False)
+            SetTimerInterval(GetPopUpTimer(GetProviderCurrent(GetAppResources())), 100)
+            StartTimer(GetPopUpTimer(GetProviderCurrent(GetAppResources())))
+        Catch ex As Exception
+            ShowMessageBox(GetExceptionMessage(ex))
+        End Try
     End Sub
 
-    ' Adds a general task type (no project).
+    ' Adds a general task type (no project). Column 4 of the task-type table holds the remark (the column
+    ' PopulateTaskTypeRow writes the notes into; its name is a lost string).
     Private Sub SaveTaskType(ByVal taskTypeId As String, ByVal description As String, ByVal remark As String)
         Dim tasksTypes As WeldaLioDbDataSet.TasksTypesDataTable
         Dim row As DataRow
@@ -225,26 +229,29 @@ Partial Public Class frmData
     Private Sub HandleSaveAutoRemarkClick(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim autoNotes As WeldaLioDbDataSet.AutoNoteDataTable
         Dim row As DataRow
-
-        If CompareTexts(GetTextBoxText(GetAutoRemarkTextBox(Me)), "", False) = 0 Then Return
-        autoNotes = CType(GetAutoNoteTable(GetWeldaLioDbDataSet(Me)), WeldaLioDbDataSet.AutoNoteDataTable)
-        FillAutoNotes(GetAutoNoteTableAdapter(Me), autoNotes)
-        If _isDirty2 Then
-            SeedRandom()
-            row = CType(CreateNewRow(autoNotes), DataRow)
-            SetRowValue(row, StringDecoder.DecodeText("QQB1AHQAbwBOAG8AdABlAEkARAA="), LongToText(CLng(TruncateToInteger(1.0E+14F * NextRandom()) + 1.0F)))
-            SetRowValue(row, StringDecoder.DecodeText("QQB1AHQAbwBOAG8AdABlAFQAZQB4AHQA"), GetTextBoxText(GetAutoRemarkTextBox(Me)))
-            AddDataRow(GetTableRows(autoNotes), row)
-        Else
-            row = CType(FindRow(GetTableRows(autoNotes), _currentKey2), DataRow)
-            SetRowValue(row, StringDecoder.DecodeText("QQB1AHQAbwBOAG8AdABlAFQAZQB4AHQA"), GetTextBoxText(GetAutoRemarkTextBox(Me)))
-        End If
-        UpdateAutoNotes(GetAutoNoteTableAdapter(Me), autoNotes)
-        SetTextBoxText(GetAutoRemarkTextBox(Me), "")
-        SetControlEnabled(GetSaveButton(Me), False)
-        RefreshControl(GetDataGridViewAutoRemarks(Me))
-        SetTimerInterval(GetPopUpTimer(GetProviderCurrent(GetAppResources())), 100)
-        StartTimer(GetPopUpTimer(GetProviderCurrent(GetAppResources())))
+        Try
+            If CompareTexts(GetTextBoxText(GetAutoRemarkTextBox(Me)), "", False) = 0 Then Return
+            autoNotes = CType(GetAutoNoteTable(GetWeldaLioDbDataSet(Me)), WeldaLioDbDataSet.AutoNoteDataTable)
+            FillAutoNotes(GetAutoNoteTableAdapter(Me), autoNotes)
+            If _isDirty2 Then
+                SeedRandom()
+                row = CType(CreateNewRow(autoNotes), DataRow)
+                SetRowValue(row, StringDecoder.DecodeText("QQB1AHQAbwBOAG8AdABlAEkARAA="), LongToText(CLng(TruncateToInteger(1.0E+14F * NextRandom()) + 1.0F)))
+                SetRowValue(row, StringDecoder.DecodeText("QQB1AHQAbwBOAG8AdABlAFQAZQB4AHQA"), GetTextBoxText(GetAutoRemarkTextBox(Me)))
+                AddDataRow(GetTableRows(autoNotes), row)
+            Else
+                row = CType(FindRow(GetTableRows(autoNotes), _currentKey2), DataRow)
+                SetRowValue(row, StringDecoder.DecodeText("QQB1AHQAbwBOAG8AdABlAFQAZQB4AHQA"), GetTextBoxText(GetAutoRemarkTextBox(Me)))
+            End If
+            UpdateAutoNotes(GetAutoNoteTableAdapter(Me), autoNotes)
+            SetTextBoxText(GetAutoRemarkTextBox(Me), "")
+            SetControlEnabled(GetSaveButton(Me), False)
+            RefreshControl(GetDataGridViewAutoRemarks(Me))
+            SetTimerInterval(GetPopUpTimer(GetProviderCurrent(GetAppResources())), 100)
+            StartTimer(GetPopUpTimer(GetProviderCurrent(GetAppResources())))
+        Catch ex As Exception
+            ShowMessageBox(GetExceptionMessage(ex))
+        End Try
     End Sub
 
     Private Sub HandleNewCurrencyClicked(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -401,19 +408,22 @@ Partial Public Class frmData
     ' Saves the client in the details: a new one after "New" (_isLoading), the selected one after "Edit".
     Private Sub HandleSaveClientClick(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim clientId As String
-
-        If CompareTexts(GetTextBoxText(GetClientNameTextBox(Me)), "", False) = 0 Then Return
-        If _isLoading Then
-            SeedRandom()
-            clientId = CStr(LongToText(CLng(TruncateToInteger(1.0E+14F * NextRandom()) + 1.0F)))
-            SetClientRowValues(clientId, GetTextBoxText(GetClientNameTextBox(Me)), GetTextBoxText(GetContactPersonClientTextBox(Me)), GetTextBoxText(GetMobileClientTextBox(Me)), GetTextBoxText(GetTelClientTextBox(Me)), GetTextBoxText(GetFaxClientTextBox(Me)), GetTextBoxText(GetEmailClientTextBox(Me)), GetTextBoxText(GetAddressClientTextBox(Me)), GetTextBoxText(GetRemarkClientTextBox(Me)))
-        Else
-            clientId = ConvertToText(GetCellValue(Me.DataGridViewClients.Item(Me.ClientID.Index, GetBandIndex(GetCurrentGridRow(GetDataGridViewClients(Me))))))
-            FillClientRowFields(clientId, GetTextBoxText(GetClientNameTextBox(Me)), GetTextBoxText(GetContactPersonClientTextBox(Me)), GetTextBoxText(GetMobileClientTextBox(Me)), GetTextBoxText(GetTelClientTextBox(Me)), GetTextBoxText(GetFaxClientTextBox(Me)), GetTextBoxText(GetEmailClientTextBox(Me)), GetTextBoxText(GetAddressClientTextBox(Me)), GetTextBoxText(GetRemarkClientTextBox(Me)))
-        End If
-        ClearClientFields()
-        SetControlEnabled(GetGroupBoxClients(Me), False)
-        RefreshControl(GetDataGridViewClients(Me))
+        Try
+            If CompareTexts(GetTextBoxText(GetClientNameTextBox(Me)), "", False) = 0 Then Return
+            If _isLoading Then
+                SeedRandom()
+                clientId = CStr(LongToText(CLng(TruncateToInteger(1.0E+14F * NextRandom()) + 1.0F)))
+                SetClientRowValues(clientId, GetTextBoxText(GetClientNameTextBox(Me)), GetTextBoxText(GetContactPersonClientTextBox(Me)), GetTextBoxText(GetMobileClientTextBox(Me)), GetTextBoxText(GetTelClientTextBox(Me)), GetTextBoxText(GetFaxClientTextBox(Me)), GetTextBoxText(GetEmailClientTextBox(Me)), GetTextBoxText(GetAddressClientTextBox(Me)), GetTextBoxText(GetRemarkClientTextBox(Me)))
+            Else
+                clientId = ConvertToText(GetCellValue(Me.DataGridViewClients.Item(Me.ClientID.Index, GetBandIndex(GetCurrentGridRow(GetDataGridViewClients(Me))))))
+                FillClientRowFields(clientId, GetTextBoxText(GetClientNameTextBox(Me)), GetTextBoxText(GetContactPersonClientTextBox(Me)), GetTextBoxText(GetMobileClientTextBox(Me)), GetTextBoxText(GetTelClientTextBox(Me)), GetTextBoxText(GetFaxClientTextBox(Me)), GetTextBoxText(GetEmailClientTextBox(Me)), GetTextBoxText(GetAddressClientTextBox(Me)), GetTextBoxText(GetRemarkClientTextBox(Me)))
+            End If
+            ClearClientFields()
+            SetControlEnabled(GetGroupBoxClients(Me), False)
+            RefreshControl(GetDataGridViewClients(Me))
+        Catch ex As Exception
+            ShowMessageBox(GetExceptionMessage(ex))
+        End Try
     End Sub
 
 #End Region
