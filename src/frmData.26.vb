@@ -56,7 +56,7 @@ Partial Public Class frmData
         ClearArrayList(_codeFormat)
         For index = 0 To GetRowCount(GetTableRows(projects)) - 1
             row = CType(GetRowAt(GetTableRows(projects), index), DataRow)
-            AddComboItem(GetComboBoxItems(GetComboBoxProjectNamePrivateTasks(Me)), ConvertToText(row.Item(projects.ProjectNameColumn)))
+            AddComboItem(GetComboBoxItems(GetComboBoxProjectNamePrivateTasks(Me)), If(row.IsNull(projects.ProjectNameColumn), "", ConvertToText(row.Item(projects.ProjectNameColumn))))
             AddListItem(_nameFormat, ConvertToText(row.Item(projects.ProjectIDColumn)))
             AddListItem(_idFormat, If(row.IsNull(projects.BillingColumn), "", ConvertToText(row.Item(projects.BillingColumn))))
             AddListItem(_codeFormat, If(row.IsNull(projects.PriceColumn), "0", ConvertToText(row.Item(projects.PriceColumn))))
@@ -366,7 +366,7 @@ Partial Public Class frmData
         ClearArrayList(_bindingSource)
         For index = 0 To GetRowCount(GetTableRows(projects)) - 1
             row = CType(GetRowAt(GetTableRows(projects), index), DataRow)
-            AddListBoxItem(GetCheckedListBoxItems(GetAssignProjectsCheckedListBox(Me)), ConvertToText(row.Item(projects.ProjectNameColumn)))
+            AddListBoxItem(GetCheckedListBoxItems(GetAssignProjectsCheckedListBox(Me)), If(row.IsNull(projects.ProjectNameColumn), "", ConvertToText(row.Item(projects.ProjectNameColumn))))
             AddListItem(_bindingSource, ConvertToText(row.Item(projects.ProjectIDColumn)))
         Next
         TrimArrayList(_bindingSource)

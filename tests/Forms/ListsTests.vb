@@ -1,0 +1,212 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports MilaTra
+Imports MilaTra.WeldaLioDbDataSetTableAdapters
+
+' The lists form (frmData) on a temporary database, driven through its own handlers as its links and buttons
+' would; message boxes are answered by a timer and their texts (tokens) recorded.
+Public Class ListsTests
+    Implements IDisposable
+
+    Private Const Flags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
+    Private ReadOnly _closer As New Timer With {.Interval = 100}
+    Private ReadOnly _messages As New List(Of String)
+    Private _answer As DialogResult = DialogResult.Yes
+    Private _form As frmData
+
+    Public Sub New()
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "liststests-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(folder)
+        AppDomain.CurrentDomain.SetData(StringDecoder.DecodeText("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), folder & IO.Path.DirectorySeparatorChar)
+        AddHandler _closer.Tick, AddressOf AnswerMessageBox
+        _closer.Start()
+        ' The panels' role checks want an administrator.
+        Dim main As Object = Run(GetType(frmData), "GetBoundDataSource", Run(GetType(frmData), "GetAppResources"))
+        main.GetType().GetField("ObjectValue3", Flags).SetValue(main, StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _closer.Stop()
+        If _form IsNot Nothing Then _form.Dispose()
+    End Sub
+
+    Private Sub AnswerMessageBox(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms
+            If f.GetType().Name = "MessageBoxForm" Then
+                _messages.Add(CStr(f.GetType().GetField("msgbox_text", Flags).GetValue(f)))
+                f.DialogResult = _answer
+                f.Close()
+                Return
+            End If
+        Next
+    End Sub
+
+    Private Shared Function Run(ByVal target As Object, ByVal name As String, ParamArray args As Object()) As Object
+        Dim type As Type = If(TypeOf target Is Type, DirectCast(target, Type), target.GetType())
+        Dim method As MethodInfo = type.GetMethods(Flags).First(Function(m) m.Name = name AndAlso m.GetParameters().Length = args.Length)
+        Return method.Invoke(If(TypeOf target Is Type, Nothing, target), args)
+    End Function
+
+    Private Function Field(Of T)(ByVal name As String) As T
+        Return DirectCast(GetType(frmData).GetProperty(name, Flags).GetValue(_form), T)
+    End Function
+
+    ' Opens the form as the tray does: shown, then switched to a panel.
+    Private Sub Open(ByVal panelTag As String)
+        _form = New frmData()
+        _form.Show()
+        Application.DoEvents()
+        _messages.Clear()
+        Run(_form, "ShowPanel", panelTag)
+    End Sub
+
+    Private Sub Click(ByVal handler As String)
+        Run(_form, handler, Nothing, Nothing)
+        Application.DoEvents()
+    End Sub
+
+    Private Sub SelectRow(ByVal grid As String, ByVal index As Integer)
+        Dim view As DataGridView = Field(Of DataGridView)(grid)
+        view.CurrentCell = view.Rows(index).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+    End Sub
+
+    ' A table of a new DataSet filled from the database.
+    Private Shared Function FromDb(ByVal adapter As WeldaLioDbTableAdapter, ByVal table As Func(Of WeldaLioDbDataSet, DataTable)) As DataTable
+        Dim result As DataTable = table(New WeldaLioDbDataSet())
+        adapter.Fill(result)
+        Return result
+    End Function
+
+    Private Shared Sub Seed(ByVal adapter As WeldaLioDbTableAdapter, ByVal table As DataTable, ParamArray rows As Object()())
+        For Each values As Object() In rows
+            table.Rows.Add(values)
+        Next
+        adapter.Update(table)
+    End Sub
+
+    Private Shared ReadOnly ExpensesPanel As String = StringDecoder.DecodeText("UABhAG4AZQBsAEUAeABwAGUAbgBzAGUAcwA=")
+
+    <Fact>
+    Public Sub EachTagShowsItsPanel()
+        Open(StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
+        Assert.True(Field(Of Panel)("PanelCurrency").Visible)
+        Run(_form, "ShowPanel", StringDecoder.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"))
+        Assert.True(Field(Of Panel)("PanelClients").Visible)
+        Assert.False(Field(Of Panel)("PanelCurrency").Visible)
+        Run(_form, "ShowPanel", StringDecoder.DecodeText(""))
+        Assert.True(Field(Of Panel)("PanelTasksTypes").Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ExpenseTypesAreAddedEditedAndDeleted()
+        Seed(New ExpensesTypesTableAdapter(), New WeldaLioDbDataSet().ExpensesTypes, {"1", "Fuel", "", ""})
+        Open(ExpensesPanel)
+        For Each description As String In {"Taxi", "Hotel"}
+            Click("OnLinkClicked2")
+            Field(Of TextBox)("txtBoxDescriptionExpenses").Text = description
+            Click("SaveExpenseDescription")
+        Next
+        SelectRow("DataGridViewExpenses", 0)
+        Click("OnCancelClick")
+        Field(Of TextBox)("txtBoxDescriptionExpenses").Text = "Fuel and oil"
+        Click("SaveExpenseDescription")
+        SelectRow("DataGridViewExpenses", 2)
+        Click("HandleDeleteExpenseClicked")
+        Dim saved = FromDb(New ExpensesTypesTableAdapter(), Function(d) d.ExpensesTypes)
+        Assert.Equal(2, saved.Rows.Count)
+        Assert.Equal("Fuel and oil", saved.Rows.Find("1")(1))
+    End Sub
+
+    <Fact>
+    Public Sub ExpenseTypeDuplicateOrEmptyIsRefused()
+        Seed(New ExpensesTypesTableAdapter(), New WeldaLioDbDataSet().ExpensesTypes, {"1", "Fuel", "", ""})
+        Open(ExpensesPanel)
+        For Each description As String In {"Fuel", ""}
+            Click("OnLinkClicked2")
+            Field(Of TextBox)("txtBoxDescriptionExpenses").Text = description
+            Click("SaveExpenseDescription")
+        Next
+        Assert.Equal(1, FromDb(New ExpensesTypesTableAdapter(), Function(d) d.ExpensesTypes).Rows.Count)
+        Assert.StartsWith("VABoAGkAcwAgAGUAeABwAGUAbgBzAGUAIAB0AHkAcABlACAAZABlAHMAYwByAGkAcAB0AGkAbwBuACAAYQBsAHIAZQBh", _messages(0))
+        Assert.StartsWith("UABsAGUAYQBzAGUAIAB2AGUAcgBpAGYAeQAgAHQAaABhAHQAIAB5AG8AdQAgAGgAYQB2AGUAIABmAGkAbABsAGUAZAAgAHQAaABlACAAZQB4AHAAZQBuAHMAZQAgAGQAZQBzAGMAcgBpAHAAdABpAG8AbgAuAA==", _messages(1))
+    End Sub
+
+    <Fact>
+    Public Sub ExpenseTypeInUseIsNotDeleted()
+        Seed(New ExpensesTypesTableAdapter(), New WeldaLioDbDataSet().ExpensesTypes, {"1", "Fuel", "", ""})
+        Dim expenses As WeldaLioDbDataSet.ProjectsExpensesDataTable = New WeldaLioDbDataSet().ProjectsExpenses
+        Dim row As DataRow = expenses.NewRow()
+        row(expenses.ExpenseIDColumn) = "E1"
+        row(expenses.ExpenseTypeIDColumn) = "1"
+        expenses.Rows.Add(row)
+        Call New ProjectsExpensesTableAdapter().Update(expenses)
+        Open(ExpensesPanel)
+        SelectRow("DataGridViewExpenses", 0)
+        Click("HandleDeleteExpenseClicked")
+        Assert.Equal(1, FromDb(New ExpensesTypesTableAdapter(), Function(d) d.ExpensesTypes).Rows.Count)
+        Assert.StartsWith("VABoAGkAcwAgAGUAeABwAGUAbgBzAGUAIAB0AHkAcABlACAAaQBzACAAdQBzAGUAZAAgAGIAeQAgAA==", _messages.Single())
+    End Sub
+
+    <Fact>
+    Public Sub CurrencyInUseIsKeptAndAnUnusedOneDeleted()
+        Seed(New CurrencyTableAdapter(), New WeldaLioDbDataSet().Currency, {"EUR", "E"}, {"USD", "$"})
+        Dim projects As WeldaLioDbDataSet.ProjectsDataTable = New WeldaLioDbDataSet().Projects
+        Dim project As DataRow = projects.NewRow()
+        project(projects.ProjectIDColumn) = "P1"
+        project(projects.ProjectNameColumn) = "Bridge"
+        project(projects.CurrencyColumn) = "EUR"
+        projects.Rows.Add(project)
+        Call New ProjectsTableAdapter().Update(projects)
+        Open(StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
+        For Each index As Integer In {0, 1}
+            SelectRow("DataGridViewCurrency", index)
+            Click("ExtraLinkLabelClicked")
+        Next
+        Dim saved = FromDb(New CurrencyTableAdapter(), Function(d) d.Currency)
+        Assert.Equal("EUR", saved.Rows.Cast(Of DataRow)().Single()(0))
+        Assert.StartsWith("VABoAGkAcwAgAGMAdQByAHIAZQBuAGMAeQAgAGkAcwAgAHUAcwBlAGQAIABiAHkAIAA=", _messages(0))
+    End Sub
+
+    <Fact>
+    Public Sub AutoRemarksAreAddedEditedAndDeleted()
+        Open(StringDecoder.DecodeText("UABhAG4AZQBsAEEAdQB0AG8AUgBlAG0AYQByAGsAcwA="))
+        For Each text As String In {"Called client", "Travel"}
+            Click("OnHelpLinkClicked2")
+            Field(Of TextBox)("txtBoxAutoRemark").Text = text
+            Click("HandleSaveAutoRemarkClick")
+        Next
+        Dim grid As DataGridView = Field(Of DataGridView)("DataGridViewAutoRemarks")
+        SelectRow("DataGridViewAutoRemarks", grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Remarks").Value) = "Travel").Index)
+        Click("OnProcessLinkClicked")
+        Assert.Equal("Travel", Field(Of TextBox)("txtBoxAutoRemark").Text)
+        Field(Of TextBox)("txtBoxAutoRemark").Text = "Travel by train"
+        Click("HandleSaveAutoRemarkClick")
+        SelectRow("DataGridViewAutoRemarks", grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Remarks").Value) = "Called client").Index)
+        Click("OnSettingsLinkClicked")
+        Dim saved = FromDb(New AutoNoteTableAdapter(), Function(d) d.AutoNote)
+        Assert.Equal("Travel by train", saved.Rows.Cast(Of DataRow)().Single()(1))
+    End Sub
+
+    <Fact>
+    Public Sub GeneralTaskTypesAreAddedEditedDeletedAndDuplicatesRefused()
+        Open(StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
+        For Each description As String In {"Meeting", "Phone", "Phone", ""}
+            Click("HandleNewPublicTaskClicked")
+            Field(Of TextBox)("txtBoxPublicTaskDescription").Text = description
+            Click("HandleSavePublicTaskClick")
+        Next
+        Assert.Equal(2, _messages.Count)
+        Assert.StartsWith("VABhAHMAawAgAHQAeQBwAGUAIABkAGUAcwBjAHIAaQBwAHQAaQBvAG4AIABpAHMAIABlAG0AcAB0AHkA", _messages(1))
+        SelectRow("DataGridViewPublicTasks", 0)
+        Click("HandleEditPublicTaskClicked")
+        Field(Of TextBox)("txtBoxPublicTaskDescription").Text = Field(Of TextBox)("txtBoxPublicTaskDescription").Text & "s"
+        Click("HandleSavePublicTaskClick")
+        SelectRow("DataGridViewPublicTasks", 1)
+        Click("HandleDeletePublicTaskClicked")
+        Dim saved = FromDb(New TasksTypesTableAdapter(), Function(d) d.TasksTypes)
+        Assert.Equal(1, saved.Rows.Count)
+        Assert.EndsWith("s", CStr(saved.Rows(0)(2)))
+        Assert.Equal(StringDecoder.DecodeText("LQAxAA=="), saved.Rows(0)(1))
+    End Sub
+
+End Class
