@@ -1,3 +1,6 @@
+' The form tests (tests/Forms) reach the forms' Friend controls and fields.
+<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("MilaTra.Tests")>
+
 ' The form's designer part: the constructor, InitializeComponent (controls, menu, data components, handlers)
 ' and the load of an existing project into the controls.
 Partial Public Class frmProject
