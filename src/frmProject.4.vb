@@ -36,7 +36,7 @@ Partial Public Class frmProject
         i = 0
         For i = 0 To projectCount - 1
             projectRow = GetDataRowAt(GetDataTableRows(GetProjectsTable(GetWeldaLioDbDataSet(Me))), i)
-            If GetComboText(GetProjectsSelectionComboBox(Me)) = ConvertObjectToString(GetRowValueAt(projectRow, 1)) Then
+            If GetComboText(GetProjectsSelectionComboBox(Me)) = ConvertObjectToString(GetRowValueAt(projectRow, WeldaLioDbDataSet1.Projects.ProjectNameColumn.Ordinal)) Then
                 ShowMsgBox(NativeLoader.DecodeText("QQAgAHAAcgBvAGoAZQBjAHQAIAB3AGkAdABoACAAdABoAGEAdAAgAG4AYQBtAGUAIABhAGwAcgBlAGEAZAB5ACAAZQB4AGkAcwB0AC4AIABQAGwAZQBhAHMAZQAgAHMAZQBsAGUAYwB0ACAAYQBuAG8AdABoAGUAcgAgAG4AYQBtAGUALgA="), MsgBoxStyle.Exclamation, NativeLoader.DecodeText("UAByAG8AagBlAGMAdAAgAE4AYQBtAGUAIABFAHgAaQBzAHQA"))
                 Exit Sub
             End If
