@@ -343,9 +343,12 @@ Partial Public Class frmProject
         Return StrComp(DirectCast(first, String), DirectCast(second, String), If(textCompare, CompareMethod.Text, CompareMethod.Binary))
     End Function
 
+    ' Val, not CSng: the zeros that RefreshBillingDisplay and CalculateProjectProgress write into the number
+    ' boxes (some read-only) are hidden-string tokens at run time (StringDecoder returns them unchanged), and
+    ' SaveTimeRecord parses them without a Try.
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ParseFloatText(text As Object) As Single
-        Return CSng(DirectCast(text, String))
+        Return CSng(Val(DirectCast(text, String)))
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
