@@ -159,7 +159,7 @@ Partial Public Class frmProject
         Me.cBoxCurrency.DropDownStyle = ComboBoxStyle.DropDownList
         PlaceControl(Me, Me.LinkLabelCurrencyList, 425, 143, 170, "Currency list")
         PlaceControl(Me, Me.Label7, 12, 173, 150, "Billing type:")
-        PlaceControl(Me, Me.cBoxBillingType, 165, 170, 120, Nothing)
+        PlaceControl(Me, Me.cBoxBillingType, 165, 170, 250, Nothing)
         Me.cBoxBillingType.DropDownStyle = ComboBoxStyle.DropDownList
 
         ' The three billing panels share one place; UpdateControlStates shows the one of the billing type.
@@ -186,7 +186,7 @@ Partial Public Class frmProject
         PlaceControl(Me, Me.DatePickerStartDate, 165, 260, 150, Nothing)
         Me.DatePickerStartDate.Format = DateTimePickerFormat.Short
         PlaceControl(Me, Me.lblProjectStatusTitle, 12, 293, 150, "Project status:")
-        PlaceControl(Me, Me.cBoxProjectStatus, 165, 290, 120, Nothing)
+        PlaceControl(Me, Me.cBoxProjectStatus, 165, 290, 160, Nothing)
         Me.cBoxProjectStatus.DropDownStyle = ComboBoxStyle.DropDownList
         PlaceControl(Me, Me.Label6, 330, 293, 90, "Status date:")
         PlaceControl(Me, Me.DateTimePickerStatusDate, 425, 290, 150, Nothing)
