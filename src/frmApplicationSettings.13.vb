@@ -368,6 +368,7 @@ Partial Public Class frmApplicationSettings
         AddHandler Me.btnBrowse.Click, AddressOf Me.OnSaveSettingsRequested
         AddHandler Me.btnBrowseForDatabase.Click, AddressOf Me.RestoreDatabase
         AddHandler Me.btnBrowseBackupDirectory.Click, AddressOf Me.ChooseBackupsDirectory
+        AddHandler Me.btnClearDatabase.Click, AddressOf Me.CreateEmptyDatabaseTemplate
         AddHandler Me.btnClearDatabase.Click, AddressOf Me.ClearDatabaseConfirm
         AddHandler Me.btnBackupKeys.Click, AddressOf Me.SaveActivationKeys
         AddHandler Me.txtBoxDataBasePath.TextChanged, AddressOf Me.MarkDirtyAndRefresh
