@@ -1,9 +1,9 @@
-' The two strings that WeldaLioDbDataSet.7.Designer.vb (EmployeesRatesDataTable.GetTypedTableSchema) names the
-' schema attributes with; every other table's GetTypedTableSchema writes "Namespace" and "Prefix" in that place.
+' The module of hidden strings that WeldaLioDbDataSet.7.Designer.vb (EmployeesRatesDataTable.GetTypedTableSchema)
+' passes through NativeLoader.DecodeText. Its encoded values are lost, like the code's other empty tokens.
 Friend Module cgs
 
-    Friend Const Base64UTF16LE_Str669 As String = "Namespace"
+    Friend Const Base64UTF16LE_Str669 As String = ""
 
-    Friend Const Base64UTF16LE_Str670 As String = "Prefix"
+    Friend Const Base64UTF16LE_Str670 As String = ""
 
 End Module
