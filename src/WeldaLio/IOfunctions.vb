@@ -94,6 +94,10 @@ Namespace WeldaLio
             main.IntValue15 = 300       ' autosave every 5 minutes
             main.IntValue23 = 30        ' remind to report after 30 minutes
             main.WeekStartDay = 1
+            main.IntValue10 = 20        ' the main window's left, top, width and height
+            main.IntValue11 = 20
+            main.IntValue8 = 1000
+            main.IntValue9 = 700
             main.FadeEnabled = True
             main.CachedCode = My.Application.Info.DirectoryPath & Path.DirectorySeparatorChar   ' the database folder; the database-file token is joined to it
             main.ConfigData = My.Application.Info.DirectoryPath
