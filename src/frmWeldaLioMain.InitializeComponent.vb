@@ -862,11 +862,11 @@ Partial Public Class frmWeldaLioMain
         Me.ToolStripButtonNew.Image = BlankImage()
         Me.ToolStripButtonNew.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.ImageAndText
         Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Text = "1"
+        Me.ToolStripMenuItem1.Text = "ToolStripMenuItem1"
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Text = "2"
+        Me.ToolStripMenuItem2.Text = "ToolStripMenuItem2"
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Text = "3"
+        Me.ToolStripMenuItem3.Text = "ToolStripMenuItem3"
         Me.ToolStripMenuItemSelectAllExpensesDisabled.Name = "ToolStripMenuItemSelectAllExpensesDisabled"
         Me.ToolStripMenuItemSelectAllExpensesDisabled.Text = "Select All Expenses Disabled"
         Me.ToolStripMenuItemCopyCellsExpensesDisabled.Name = "ToolStripMenuItemCopyCellsExpensesDisabled"
@@ -1729,71 +1729,71 @@ Partial Public Class frmWeldaLioMain
         Me.CheckBoxRemarkTextActivity.Size = New System.Drawing.Size(150, 20)
         Me.labelTypeFreeTextRemarkActivity.Location = New System.Drawing.Point(250, 18)
         Me.labelTypeFreeTextRemarkActivity.Size = New System.Drawing.Size(110, 20)
-        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.LabelSelectOrTypeTaskTypeActivity)
-        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.PanelHideFromEmployeeActivity)
-        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.GroupBoxByRemarkActivity)
-        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.ComboBoxCurrencyActivity)
-        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.CheckBoxByCurrencyActivity)
-        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.ComboBoxBillingTypeActivity)
-        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.CheckBoxBillingTypeActivity)
         Me.GroupBoxActivityReportDefinition.Controls.Add(Me.PanelActivityReportsList)
         Me.GroupBoxActivityReportDefinition.Controls.Add(Me.PanelPeriodActivity)
-        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.ComboBoxProjectsActivity)
+        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.chkClientNameActivity)
+        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.ComboBoxClientNameActivity)
         Me.GroupBoxActivityReportDefinition.Controls.Add(Me.chkSelectProjectActivity)
+        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.ComboBoxProjectsActivity)
         Me.GroupBoxActivityReportDefinition.Controls.Add(Me.chkByTaskActivity)
         Me.GroupBoxActivityReportDefinition.Controls.Add(Me.ComboBoxTaskActivity)
         Me.GroupBoxActivityReportDefinition.Controls.Add(Me.chkByEmployeeActivity)
         Me.GroupBoxActivityReportDefinition.Controls.Add(Me.ComboBoxEmployeeActivity)
-        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.lblPeriodTitleActivity)
-        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.chkClientNameActivity)
-        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.ComboBoxClientNameActivity)
+        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.CheckBoxBillingTypeActivity)
+        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.ComboBoxBillingTypeActivity)
+        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.CheckBoxByCurrencyActivity)
+        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.ComboBoxCurrencyActivity)
         Me.GroupBoxActivityReportDefinition.Controls.Add(Me.chkShowOnlyOpenProjectsTasks)
+        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.LabelSelectOrTypeTaskTypeActivity)
+        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.PanelHideFromEmployeeActivity)
+        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.GroupBoxByRemarkActivity)
+        Me.GroupBoxActivityReportDefinition.Controls.Add(Me.lblPeriodTitleActivity)
         Me.GroupBoxActivityReportDefinition.Controls.Add(Me.lnkEditMinimizedViewActivity)
         Me.GroupBoxActivityReportDefinition.Controls.Add(Me.PictureBox1)
         Me.GroupBoxActivityReportDefinition.Controls.Add(Me.lblActivityTitle)
-        Me.LabelSelectOrTypeTaskTypeActivity.Location = New System.Drawing.Point(8, 18)
-        Me.LabelSelectOrTypeTaskTypeActivity.Size = New System.Drawing.Size(110, 20)
-        Me.PanelHideFromEmployeeActivity.Location = New System.Drawing.Point(124, 18)
-        Me.PanelHideFromEmployeeActivity.Size = New System.Drawing.Size(300, 30)
-        Me.GroupBoxByRemarkActivity.Location = New System.Drawing.Point(430, 18)
-        Me.GroupBoxByRemarkActivity.Size = New System.Drawing.Size(330, 52)
-        Me.ComboBoxCurrencyActivity.Location = New System.Drawing.Point(766, 18)
-        Me.ComboBoxCurrencyActivity.Size = New System.Drawing.Size(150, 21)
-        Me.CheckBoxByCurrencyActivity.Location = New System.Drawing.Point(8, 74)
-        Me.CheckBoxByCurrencyActivity.Size = New System.Drawing.Size(150, 20)
-        Me.ComboBoxBillingTypeActivity.Location = New System.Drawing.Point(164, 74)
-        Me.ComboBoxBillingTypeActivity.Size = New System.Drawing.Size(150, 21)
-        Me.CheckBoxBillingTypeActivity.Location = New System.Drawing.Point(320, 74)
-        Me.CheckBoxBillingTypeActivity.Size = New System.Drawing.Size(150, 20)
-        Me.PanelActivityReportsList.Location = New System.Drawing.Point(476, 74)
+        Me.PanelActivityReportsList.Location = New System.Drawing.Point(8, 18)
         Me.PanelActivityReportsList.Size = New System.Drawing.Size(440, 32)
-        Me.PanelPeriodActivity.Location = New System.Drawing.Point(8, 110)
+        Me.PanelPeriodActivity.Location = New System.Drawing.Point(8, 54)
         Me.PanelPeriodActivity.Size = New System.Drawing.Size(760, 62)
-        Me.ComboBoxProjectsActivity.Location = New System.Drawing.Point(774, 110)
-        Me.ComboBoxProjectsActivity.Size = New System.Drawing.Size(150, 21)
-        Me.chkSelectProjectActivity.Location = New System.Drawing.Point(8, 176)
-        Me.chkSelectProjectActivity.Size = New System.Drawing.Size(150, 20)
-        Me.chkByTaskActivity.Location = New System.Drawing.Point(164, 176)
-        Me.chkByTaskActivity.Size = New System.Drawing.Size(150, 20)
-        Me.ComboBoxTaskActivity.Location = New System.Drawing.Point(320, 176)
-        Me.ComboBoxTaskActivity.Size = New System.Drawing.Size(150, 21)
-        Me.chkByEmployeeActivity.Location = New System.Drawing.Point(476, 176)
-        Me.chkByEmployeeActivity.Size = New System.Drawing.Size(150, 20)
-        Me.ComboBoxEmployeeActivity.Location = New System.Drawing.Point(632, 176)
-        Me.ComboBoxEmployeeActivity.Size = New System.Drawing.Size(150, 21)
-        Me.lblPeriodTitleActivity.Location = New System.Drawing.Point(788, 176)
-        Me.lblPeriodTitleActivity.Size = New System.Drawing.Size(110, 20)
-        Me.chkClientNameActivity.Location = New System.Drawing.Point(8, 201)
+        Me.chkClientNameActivity.Location = New System.Drawing.Point(774, 54)
         Me.chkClientNameActivity.Size = New System.Drawing.Size(150, 20)
-        Me.ComboBoxClientNameActivity.Location = New System.Drawing.Point(164, 201)
+        Me.ComboBoxClientNameActivity.Location = New System.Drawing.Point(8, 120)
         Me.ComboBoxClientNameActivity.Size = New System.Drawing.Size(150, 21)
-        Me.chkShowOnlyOpenProjectsTasks.Location = New System.Drawing.Point(320, 201)
+        Me.chkSelectProjectActivity.Location = New System.Drawing.Point(164, 120)
+        Me.chkSelectProjectActivity.Size = New System.Drawing.Size(150, 20)
+        Me.ComboBoxProjectsActivity.Location = New System.Drawing.Point(320, 120)
+        Me.ComboBoxProjectsActivity.Size = New System.Drawing.Size(150, 21)
+        Me.chkByTaskActivity.Location = New System.Drawing.Point(476, 120)
+        Me.chkByTaskActivity.Size = New System.Drawing.Size(150, 20)
+        Me.ComboBoxTaskActivity.Location = New System.Drawing.Point(632, 120)
+        Me.ComboBoxTaskActivity.Size = New System.Drawing.Size(150, 21)
+        Me.chkByEmployeeActivity.Location = New System.Drawing.Point(788, 120)
+        Me.chkByEmployeeActivity.Size = New System.Drawing.Size(150, 20)
+        Me.ComboBoxEmployeeActivity.Location = New System.Drawing.Point(8, 145)
+        Me.ComboBoxEmployeeActivity.Size = New System.Drawing.Size(150, 21)
+        Me.CheckBoxBillingTypeActivity.Location = New System.Drawing.Point(164, 145)
+        Me.CheckBoxBillingTypeActivity.Size = New System.Drawing.Size(150, 20)
+        Me.ComboBoxBillingTypeActivity.Location = New System.Drawing.Point(320, 145)
+        Me.ComboBoxBillingTypeActivity.Size = New System.Drawing.Size(150, 21)
+        Me.CheckBoxByCurrencyActivity.Location = New System.Drawing.Point(476, 145)
+        Me.CheckBoxByCurrencyActivity.Size = New System.Drawing.Size(150, 20)
+        Me.ComboBoxCurrencyActivity.Location = New System.Drawing.Point(632, 145)
+        Me.ComboBoxCurrencyActivity.Size = New System.Drawing.Size(150, 21)
+        Me.chkShowOnlyOpenProjectsTasks.Location = New System.Drawing.Point(788, 145)
         Me.chkShowOnlyOpenProjectsTasks.Size = New System.Drawing.Size(150, 20)
-        Me.lnkEditMinimizedViewActivity.Location = New System.Drawing.Point(476, 201)
+        Me.LabelSelectOrTypeTaskTypeActivity.Location = New System.Drawing.Point(8, 170)
+        Me.LabelSelectOrTypeTaskTypeActivity.Size = New System.Drawing.Size(110, 20)
+        Me.PanelHideFromEmployeeActivity.Location = New System.Drawing.Point(124, 170)
+        Me.PanelHideFromEmployeeActivity.Size = New System.Drawing.Size(300, 30)
+        Me.GroupBoxByRemarkActivity.Location = New System.Drawing.Point(430, 170)
+        Me.GroupBoxByRemarkActivity.Size = New System.Drawing.Size(330, 52)
+        Me.lblPeriodTitleActivity.Location = New System.Drawing.Point(766, 170)
+        Me.lblPeriodTitleActivity.Size = New System.Drawing.Size(110, 20)
+        Me.lnkEditMinimizedViewActivity.Location = New System.Drawing.Point(8, 226)
         Me.lnkEditMinimizedViewActivity.Size = New System.Drawing.Size(110, 20)
-        Me.PictureBox1.Location = New System.Drawing.Point(592, 201)
+        Me.PictureBox1.Location = New System.Drawing.Point(124, 226)
         Me.PictureBox1.Size = New System.Drawing.Size(20, 20)
-        Me.lblActivityTitle.Location = New System.Drawing.Point(618, 201)
+        Me.lblActivityTitle.Location = New System.Drawing.Point(150, 226)
         Me.lblActivityTitle.Size = New System.Drawing.Size(110, 20)
         Me.GroupBoxByRemarkExpenses.Controls.Add(Me.CheckBoxByRemarkExpenses)
         Me.GroupBoxByRemarkExpenses.Controls.Add(Me.TextBoxRemarkExpenses)
@@ -1804,65 +1804,65 @@ Partial Public Class frmWeldaLioMain
         Me.TextBoxRemarkExpenses.Size = New System.Drawing.Size(80, 20)
         Me.LabelTypeFreeTextRemarkExpenses.Location = New System.Drawing.Point(250, 18)
         Me.LabelTypeFreeTextRemarkExpenses.Size = New System.Drawing.Size(110, 20)
+        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.PanelExpensesReportsList)
+        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.PanelPeriodExpenses)
+        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.chkByProjectsExpenses)
+        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.cBoxProjectsExpenses)
+        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.chkByExpenseExpenses)
+        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.ComboBoxExpensesTypes)
+        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.chkByEmployeeExpenses)
+        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.cBoxEmployeeExpenses)
+        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.chkByClientExpenses)
+        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.cBoxClientsListExpenses)
+        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.CheckBoxByCurrencyExpenses)
+        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.ComboBoxCurrencyExpenses)
         Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.LabelTypeFreeTextExpeseExpenses)
         Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.PanelHideFromEmployeeExpenses)
         Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.GroupBoxByRemarkExpenses)
         Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.GroupBoxBySupplierExpenses)
-        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.ComboBoxCurrencyExpenses)
-        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.CheckBoxByCurrencyExpenses)
         Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.lblExpenses)
         Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.pBoxExpensesIcon)
-        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.PanelExpensesReportsList)
-        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.PanelPeriodExpenses)
-        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.cBoxProjectsExpenses)
-        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.ComboBoxExpensesTypes)
-        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.chkByProjectsExpenses)
-        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.chkByExpenseExpenses)
-        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.chkByEmployeeExpenses)
-        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.cBoxEmployeeExpenses)
         Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.lblPeriodTitleExpenses)
-        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.chkByClientExpenses)
-        Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.cBoxClientsListExpenses)
         Me.GroupBoxExpensesReportsDefinition.Controls.Add(Me.lnkEditMinimizedViewExpenses)
-        Me.LabelTypeFreeTextExpeseExpenses.Location = New System.Drawing.Point(8, 18)
-        Me.LabelTypeFreeTextExpeseExpenses.Size = New System.Drawing.Size(110, 20)
-        Me.PanelHideFromEmployeeExpenses.Location = New System.Drawing.Point(124, 18)
-        Me.PanelHideFromEmployeeExpenses.Size = New System.Drawing.Size(460, 30)
-        Me.GroupBoxByRemarkExpenses.Location = New System.Drawing.Point(590, 18)
-        Me.GroupBoxByRemarkExpenses.Size = New System.Drawing.Size(330, 52)
-        Me.GroupBoxBySupplierExpenses.Location = New System.Drawing.Point(8, 74)
-        Me.GroupBoxBySupplierExpenses.Size = New System.Drawing.Size(330, 52)
-        Me.ComboBoxCurrencyExpenses.Location = New System.Drawing.Point(344, 74)
-        Me.ComboBoxCurrencyExpenses.Size = New System.Drawing.Size(150, 21)
-        Me.CheckBoxByCurrencyExpenses.Location = New System.Drawing.Point(500, 74)
-        Me.CheckBoxByCurrencyExpenses.Size = New System.Drawing.Size(150, 20)
-        Me.lblExpenses.Location = New System.Drawing.Point(656, 74)
-        Me.lblExpenses.Size = New System.Drawing.Size(110, 20)
-        Me.pBoxExpensesIcon.Location = New System.Drawing.Point(772, 74)
-        Me.pBoxExpensesIcon.Size = New System.Drawing.Size(20, 20)
-        Me.PanelExpensesReportsList.Location = New System.Drawing.Point(8, 130)
+        Me.PanelExpensesReportsList.Location = New System.Drawing.Point(8, 18)
         Me.PanelExpensesReportsList.Size = New System.Drawing.Size(440, 32)
-        Me.PanelPeriodExpenses.Location = New System.Drawing.Point(8, 166)
+        Me.PanelPeriodExpenses.Location = New System.Drawing.Point(8, 54)
         Me.PanelPeriodExpenses.Size = New System.Drawing.Size(760, 62)
-        Me.cBoxProjectsExpenses.Location = New System.Drawing.Point(774, 166)
-        Me.cBoxProjectsExpenses.Size = New System.Drawing.Size(150, 21)
-        Me.ComboBoxExpensesTypes.Location = New System.Drawing.Point(8, 232)
-        Me.ComboBoxExpensesTypes.Size = New System.Drawing.Size(150, 21)
-        Me.chkByProjectsExpenses.Location = New System.Drawing.Point(164, 232)
+        Me.chkByProjectsExpenses.Location = New System.Drawing.Point(774, 54)
         Me.chkByProjectsExpenses.Size = New System.Drawing.Size(150, 20)
-        Me.chkByExpenseExpenses.Location = New System.Drawing.Point(320, 232)
+        Me.cBoxProjectsExpenses.Location = New System.Drawing.Point(8, 120)
+        Me.cBoxProjectsExpenses.Size = New System.Drawing.Size(150, 21)
+        Me.chkByExpenseExpenses.Location = New System.Drawing.Point(164, 120)
         Me.chkByExpenseExpenses.Size = New System.Drawing.Size(150, 20)
-        Me.chkByEmployeeExpenses.Location = New System.Drawing.Point(476, 232)
+        Me.ComboBoxExpensesTypes.Location = New System.Drawing.Point(320, 120)
+        Me.ComboBoxExpensesTypes.Size = New System.Drawing.Size(150, 21)
+        Me.chkByEmployeeExpenses.Location = New System.Drawing.Point(476, 120)
         Me.chkByEmployeeExpenses.Size = New System.Drawing.Size(150, 20)
-        Me.cBoxEmployeeExpenses.Location = New System.Drawing.Point(632, 232)
+        Me.cBoxEmployeeExpenses.Location = New System.Drawing.Point(632, 120)
         Me.cBoxEmployeeExpenses.Size = New System.Drawing.Size(150, 21)
-        Me.lblPeriodTitleExpenses.Location = New System.Drawing.Point(788, 232)
-        Me.lblPeriodTitleExpenses.Size = New System.Drawing.Size(110, 20)
-        Me.chkByClientExpenses.Location = New System.Drawing.Point(8, 257)
+        Me.chkByClientExpenses.Location = New System.Drawing.Point(788, 120)
         Me.chkByClientExpenses.Size = New System.Drawing.Size(150, 20)
-        Me.cBoxClientsListExpenses.Location = New System.Drawing.Point(164, 257)
+        Me.cBoxClientsListExpenses.Location = New System.Drawing.Point(8, 145)
         Me.cBoxClientsListExpenses.Size = New System.Drawing.Size(150, 21)
-        Me.lnkEditMinimizedViewExpenses.Location = New System.Drawing.Point(320, 257)
+        Me.CheckBoxByCurrencyExpenses.Location = New System.Drawing.Point(164, 145)
+        Me.CheckBoxByCurrencyExpenses.Size = New System.Drawing.Size(150, 20)
+        Me.ComboBoxCurrencyExpenses.Location = New System.Drawing.Point(320, 145)
+        Me.ComboBoxCurrencyExpenses.Size = New System.Drawing.Size(150, 21)
+        Me.LabelTypeFreeTextExpeseExpenses.Location = New System.Drawing.Point(476, 145)
+        Me.LabelTypeFreeTextExpeseExpenses.Size = New System.Drawing.Size(110, 20)
+        Me.PanelHideFromEmployeeExpenses.Location = New System.Drawing.Point(8, 170)
+        Me.PanelHideFromEmployeeExpenses.Size = New System.Drawing.Size(460, 30)
+        Me.GroupBoxByRemarkExpenses.Location = New System.Drawing.Point(474, 170)
+        Me.GroupBoxByRemarkExpenses.Size = New System.Drawing.Size(330, 52)
+        Me.GroupBoxBySupplierExpenses.Location = New System.Drawing.Point(8, 226)
+        Me.GroupBoxBySupplierExpenses.Size = New System.Drawing.Size(330, 52)
+        Me.lblExpenses.Location = New System.Drawing.Point(344, 226)
+        Me.lblExpenses.Size = New System.Drawing.Size(110, 20)
+        Me.pBoxExpensesIcon.Location = New System.Drawing.Point(460, 226)
+        Me.pBoxExpensesIcon.Size = New System.Drawing.Size(20, 20)
+        Me.lblPeriodTitleExpenses.Location = New System.Drawing.Point(486, 226)
+        Me.lblPeriodTitleExpenses.Size = New System.Drawing.Size(110, 20)
+        Me.lnkEditMinimizedViewExpenses.Location = New System.Drawing.Point(602, 226)
         Me.lnkEditMinimizedViewExpenses.Size = New System.Drawing.Size(110, 20)
         Me.GroupBoxBySupplierExpenses.Controls.Add(Me.LabelTypeFreeTextSupplierExpenses)
         Me.GroupBoxBySupplierExpenses.Controls.Add(Me.CheckBoxBySupplierExpenses)
@@ -2342,39 +2342,39 @@ Partial Public Class frmWeldaLioMain
         Me.PanelUpdatingReport.Size = New System.Drawing.Size(220, 60)
         Me.PanelUpdatingReport.Location = New System.Drawing.Point(390, 300)
         Me.PanelUpdatingReport.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.PanelPeriodActivity.Controls.Add(Me.btnMinusDayFromActivity)
-        Me.PanelPeriodActivity.Controls.Add(Me.btnPlusDayFromActivity)
+        Me.PanelPeriodActivity.Controls.Add(Me.ComboBoxPeriodActivity)
         Me.PanelPeriodActivity.Controls.Add(Me.btnPeriodActivityMinus)
         Me.PanelPeriodActivity.Controls.Add(Me.btnPeriodActivityPlus)
         Me.PanelPeriodActivity.Controls.Add(Me.Label4)
-        Me.PanelPeriodActivity.Controls.Add(Me.Label5)
-        Me.PanelPeriodActivity.Controls.Add(Me.ComboBoxPeriodActivity)
-        Me.PanelPeriodActivity.Controls.Add(Me.DateTimePickerActivityTasksTo)
-        Me.PanelPeriodActivity.Controls.Add(Me.btnPlusDayToActivity)
-        Me.PanelPeriodActivity.Controls.Add(Me.btnMinusDayToActivity)
         Me.PanelPeriodActivity.Controls.Add(Me.DateTimePickerActivityTasksFrom)
-        Me.btnMinusDayFromActivity.Location = New System.Drawing.Point(8, 6)
-        Me.btnMinusDayFromActivity.Size = New System.Drawing.Size(26, 23)
-        Me.btnPlusDayFromActivity.Location = New System.Drawing.Point(40, 6)
-        Me.btnPlusDayFromActivity.Size = New System.Drawing.Size(26, 23)
-        Me.btnPeriodActivityMinus.Location = New System.Drawing.Point(72, 6)
-        Me.btnPeriodActivityMinus.Size = New System.Drawing.Size(26, 23)
-        Me.btnPeriodActivityPlus.Location = New System.Drawing.Point(104, 6)
-        Me.btnPeriodActivityPlus.Size = New System.Drawing.Size(26, 23)
-        Me.Label4.Location = New System.Drawing.Point(136, 6)
-        Me.Label4.Size = New System.Drawing.Size(110, 20)
-        Me.Label5.Location = New System.Drawing.Point(252, 6)
-        Me.Label5.Size = New System.Drawing.Size(110, 20)
-        Me.ComboBoxPeriodActivity.Location = New System.Drawing.Point(368, 6)
+        Me.PanelPeriodActivity.Controls.Add(Me.btnMinusDayFromActivity)
+        Me.PanelPeriodActivity.Controls.Add(Me.btnPlusDayFromActivity)
+        Me.PanelPeriodActivity.Controls.Add(Me.Label5)
+        Me.PanelPeriodActivity.Controls.Add(Me.DateTimePickerActivityTasksTo)
+        Me.PanelPeriodActivity.Controls.Add(Me.btnMinusDayToActivity)
+        Me.PanelPeriodActivity.Controls.Add(Me.btnPlusDayToActivity)
+        Me.ComboBoxPeriodActivity.Location = New System.Drawing.Point(8, 6)
         Me.ComboBoxPeriodActivity.Size = New System.Drawing.Size(150, 21)
-        Me.DateTimePickerActivityTasksTo.Location = New System.Drawing.Point(524, 6)
-        Me.DateTimePickerActivityTasksTo.Size = New System.Drawing.Size(110, 20)
-        Me.btnPlusDayToActivity.Location = New System.Drawing.Point(640, 6)
-        Me.btnPlusDayToActivity.Size = New System.Drawing.Size(26, 23)
-        Me.btnMinusDayToActivity.Location = New System.Drawing.Point(672, 6)
-        Me.btnMinusDayToActivity.Size = New System.Drawing.Size(26, 23)
-        Me.DateTimePickerActivityTasksFrom.Location = New System.Drawing.Point(704, 6)
+        Me.btnPeriodActivityMinus.Location = New System.Drawing.Point(164, 6)
+        Me.btnPeriodActivityMinus.Size = New System.Drawing.Size(26, 23)
+        Me.btnPeriodActivityPlus.Location = New System.Drawing.Point(196, 6)
+        Me.btnPeriodActivityPlus.Size = New System.Drawing.Size(26, 23)
+        Me.Label4.Location = New System.Drawing.Point(228, 6)
+        Me.Label4.Size = New System.Drawing.Size(110, 20)
+        Me.DateTimePickerActivityTasksFrom.Location = New System.Drawing.Point(344, 6)
         Me.DateTimePickerActivityTasksFrom.Size = New System.Drawing.Size(110, 20)
+        Me.btnMinusDayFromActivity.Location = New System.Drawing.Point(460, 6)
+        Me.btnMinusDayFromActivity.Size = New System.Drawing.Size(26, 23)
+        Me.btnPlusDayFromActivity.Location = New System.Drawing.Point(492, 6)
+        Me.btnPlusDayFromActivity.Size = New System.Drawing.Size(26, 23)
+        Me.Label5.Location = New System.Drawing.Point(524, 6)
+        Me.Label5.Size = New System.Drawing.Size(110, 20)
+        Me.DateTimePickerActivityTasksTo.Location = New System.Drawing.Point(640, 6)
+        Me.DateTimePickerActivityTasksTo.Size = New System.Drawing.Size(110, 20)
+        Me.btnMinusDayToActivity.Location = New System.Drawing.Point(756, 6)
+        Me.btnMinusDayToActivity.Size = New System.Drawing.Size(26, 23)
+        Me.btnPlusDayToActivity.Location = New System.Drawing.Point(788, 6)
+        Me.btnPlusDayToActivity.Size = New System.Drawing.Size(26, 23)
         Me.PanelOptionsExpensesList.Controls.Add(Me.lnkNewExpense)
         Me.PanelOptionsExpensesList.Controls.Add(Me.lnkEditExpense)
         Me.PanelOptionsExpensesList.Controls.Add(Me.lnkDeleteExpense)
@@ -2428,122 +2428,122 @@ Partial Public Class frmWeldaLioMain
         Me.LabelNoProjectsProjectsListGrid.Size = New System.Drawing.Size(110, 20)
         Me.DataGridViewProjects.Location = New System.Drawing.Point(124, 6)
         Me.DataGridViewProjects.Size = New System.Drawing.Size(100, 20)
+        Me.PanelPeriodExpenses.Controls.Add(Me.ComboBoxPeriodExpenses)
         Me.PanelPeriodExpenses.Controls.Add(Me.btnPeriodExpensesMinus)
         Me.PanelPeriodExpenses.Controls.Add(Me.btnPeriodExpensesPlus)
-        Me.PanelPeriodExpenses.Controls.Add(Me.DateTimePickerExpensesFrom)
-        Me.PanelPeriodExpenses.Controls.Add(Me.DateTimePickerExpensesTo)
-        Me.PanelPeriodExpenses.Controls.Add(Me.btnPlusDayToExpenses)
-        Me.PanelPeriodExpenses.Controls.Add(Me.ComboBoxPeriodExpenses)
-        Me.PanelPeriodExpenses.Controls.Add(Me.btnMinusDayToExpenses)
         Me.PanelPeriodExpenses.Controls.Add(Me.Label15)
-        Me.PanelPeriodExpenses.Controls.Add(Me.Label16)
-        Me.PanelPeriodExpenses.Controls.Add(Me.btnPlusDayFromExpenses)
+        Me.PanelPeriodExpenses.Controls.Add(Me.DateTimePickerExpensesFrom)
         Me.PanelPeriodExpenses.Controls.Add(Me.btnMinusDayFromExpenses)
+        Me.PanelPeriodExpenses.Controls.Add(Me.btnPlusDayFromExpenses)
+        Me.PanelPeriodExpenses.Controls.Add(Me.Label16)
+        Me.PanelPeriodExpenses.Controls.Add(Me.DateTimePickerExpensesTo)
+        Me.PanelPeriodExpenses.Controls.Add(Me.btnMinusDayToExpenses)
+        Me.PanelPeriodExpenses.Controls.Add(Me.btnPlusDayToExpenses)
         Me.PanelPeriodExpenses.Controls.Add(Me.Label17)
-        Me.btnPeriodExpensesMinus.Location = New System.Drawing.Point(8, 6)
-        Me.btnPeriodExpensesMinus.Size = New System.Drawing.Size(26, 23)
-        Me.btnPeriodExpensesPlus.Location = New System.Drawing.Point(40, 6)
-        Me.btnPeriodExpensesPlus.Size = New System.Drawing.Size(26, 23)
-        Me.DateTimePickerExpensesFrom.Location = New System.Drawing.Point(72, 6)
-        Me.DateTimePickerExpensesFrom.Size = New System.Drawing.Size(110, 20)
-        Me.DateTimePickerExpensesTo.Location = New System.Drawing.Point(188, 6)
-        Me.DateTimePickerExpensesTo.Size = New System.Drawing.Size(110, 20)
-        Me.btnPlusDayToExpenses.Location = New System.Drawing.Point(304, 6)
-        Me.btnPlusDayToExpenses.Size = New System.Drawing.Size(26, 23)
-        Me.ComboBoxPeriodExpenses.Location = New System.Drawing.Point(336, 6)
+        Me.ComboBoxPeriodExpenses.Location = New System.Drawing.Point(8, 6)
         Me.ComboBoxPeriodExpenses.Size = New System.Drawing.Size(150, 21)
-        Me.btnMinusDayToExpenses.Location = New System.Drawing.Point(492, 6)
-        Me.btnMinusDayToExpenses.Size = New System.Drawing.Size(26, 23)
-        Me.Label15.Location = New System.Drawing.Point(524, 6)
+        Me.btnPeriodExpensesMinus.Location = New System.Drawing.Point(164, 6)
+        Me.btnPeriodExpensesMinus.Size = New System.Drawing.Size(26, 23)
+        Me.btnPeriodExpensesPlus.Location = New System.Drawing.Point(196, 6)
+        Me.btnPeriodExpensesPlus.Size = New System.Drawing.Size(26, 23)
+        Me.Label15.Location = New System.Drawing.Point(228, 6)
         Me.Label15.Size = New System.Drawing.Size(110, 20)
-        Me.Label16.Location = New System.Drawing.Point(640, 6)
-        Me.Label16.Size = New System.Drawing.Size(110, 20)
-        Me.btnPlusDayFromExpenses.Location = New System.Drawing.Point(756, 6)
-        Me.btnPlusDayFromExpenses.Size = New System.Drawing.Size(26, 23)
-        Me.btnMinusDayFromExpenses.Location = New System.Drawing.Point(788, 6)
+        Me.DateTimePickerExpensesFrom.Location = New System.Drawing.Point(344, 6)
+        Me.DateTimePickerExpensesFrom.Size = New System.Drawing.Size(110, 20)
+        Me.btnMinusDayFromExpenses.Location = New System.Drawing.Point(460, 6)
         Me.btnMinusDayFromExpenses.Size = New System.Drawing.Size(26, 23)
+        Me.btnPlusDayFromExpenses.Location = New System.Drawing.Point(492, 6)
+        Me.btnPlusDayFromExpenses.Size = New System.Drawing.Size(26, 23)
+        Me.Label16.Location = New System.Drawing.Point(524, 6)
+        Me.Label16.Size = New System.Drawing.Size(110, 20)
+        Me.DateTimePickerExpensesTo.Location = New System.Drawing.Point(640, 6)
+        Me.DateTimePickerExpensesTo.Size = New System.Drawing.Size(110, 20)
+        Me.btnMinusDayToExpenses.Location = New System.Drawing.Point(756, 6)
+        Me.btnMinusDayToExpenses.Size = New System.Drawing.Size(26, 23)
+        Me.btnPlusDayToExpenses.Location = New System.Drawing.Point(788, 6)
+        Me.btnPlusDayToExpenses.Size = New System.Drawing.Size(26, 23)
         Me.Label17.Location = New System.Drawing.Point(820, 6)
         Me.Label17.Size = New System.Drawing.Size(110, 20)
-        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.cBoxProjectsStatusProjects)
         Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.cBoxPeriodProjects)
         Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.btnPeriodProjectsMinus)
         Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.btnPeriodProjectsPlus)
-        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.btnMinusDayFromProjects)
-        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.Label14)
         Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.Label6)
         Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.DateTimePickerProjectsFrom)
-        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.DateTimePickerProjectsTo)
-        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.cBoxBillingProjects)
-        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.btnPlusDayToProjects)
-        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.btnMinusDayToProjects)
-        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.Label13)
+        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.btnMinusDayFromProjects)
         Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.btnPlusDayFromProjects)
-        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.cBoxClientsNameProjects)
-        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.chkClientNameProjects)
-        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.chkByBillingProjects)
-        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.chkProjectsStatusProjects)
+        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.Label13)
+        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.DateTimePickerProjectsTo)
+        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.btnMinusDayToProjects)
+        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.btnPlusDayToProjects)
         Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.lblPeriodTitleProjects)
+        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.chkClientNameProjects)
+        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.cBoxClientsNameProjects)
+        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.chkProjectsStatusProjects)
+        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.cBoxProjectsStatusProjects)
+        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.chkByBillingProjects)
+        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.cBoxBillingProjects)
+        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.chkByManagerProjects)
+        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.cBoxManagerProjects)
+        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.Label14)
         Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.Label1)
         Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.lnkEditMinimizedViewProjects)
         Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.chkMinimizedViewModeProjects)
         Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.PictureBoxProjectsMinimized)
         Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.PictureBox2)
-        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.cBoxManagerProjects)
-        Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.chkByManagerProjects)
         Me.GroupBoxProjectsReportDefinition.Controls.Add(Me.lblProjectsTitle)
-        Me.cBoxProjectsStatusProjects.Location = New System.Drawing.Point(8, 18)
-        Me.cBoxProjectsStatusProjects.Size = New System.Drawing.Size(150, 21)
-        Me.cBoxPeriodProjects.Location = New System.Drawing.Point(164, 18)
+        Me.cBoxPeriodProjects.Location = New System.Drawing.Point(8, 18)
         Me.cBoxPeriodProjects.Size = New System.Drawing.Size(150, 21)
-        Me.btnPeriodProjectsMinus.Location = New System.Drawing.Point(320, 18)
+        Me.btnPeriodProjectsMinus.Location = New System.Drawing.Point(164, 18)
         Me.btnPeriodProjectsMinus.Size = New System.Drawing.Size(26, 23)
-        Me.btnPeriodProjectsPlus.Location = New System.Drawing.Point(352, 18)
+        Me.btnPeriodProjectsPlus.Location = New System.Drawing.Point(196, 18)
         Me.btnPeriodProjectsPlus.Size = New System.Drawing.Size(26, 23)
-        Me.btnMinusDayFromProjects.Location = New System.Drawing.Point(384, 18)
-        Me.btnMinusDayFromProjects.Size = New System.Drawing.Size(26, 23)
-        Me.Label14.Location = New System.Drawing.Point(416, 18)
-        Me.Label14.Size = New System.Drawing.Size(110, 20)
-        Me.Label6.Location = New System.Drawing.Point(532, 18)
+        Me.Label6.Location = New System.Drawing.Point(228, 18)
         Me.Label6.Size = New System.Drawing.Size(110, 20)
-        Me.DateTimePickerProjectsFrom.Location = New System.Drawing.Point(648, 18)
+        Me.DateTimePickerProjectsFrom.Location = New System.Drawing.Point(344, 18)
         Me.DateTimePickerProjectsFrom.Size = New System.Drawing.Size(110, 20)
-        Me.DateTimePickerProjectsTo.Location = New System.Drawing.Point(764, 18)
-        Me.DateTimePickerProjectsTo.Size = New System.Drawing.Size(110, 20)
-        Me.cBoxBillingProjects.Location = New System.Drawing.Point(8, 45)
-        Me.cBoxBillingProjects.Size = New System.Drawing.Size(150, 21)
-        Me.btnPlusDayToProjects.Location = New System.Drawing.Point(164, 45)
-        Me.btnPlusDayToProjects.Size = New System.Drawing.Size(26, 23)
-        Me.btnMinusDayToProjects.Location = New System.Drawing.Point(196, 45)
-        Me.btnMinusDayToProjects.Size = New System.Drawing.Size(26, 23)
-        Me.Label13.Location = New System.Drawing.Point(228, 45)
-        Me.Label13.Size = New System.Drawing.Size(110, 20)
-        Me.btnPlusDayFromProjects.Location = New System.Drawing.Point(344, 45)
+        Me.btnMinusDayFromProjects.Location = New System.Drawing.Point(460, 18)
+        Me.btnMinusDayFromProjects.Size = New System.Drawing.Size(26, 23)
+        Me.btnPlusDayFromProjects.Location = New System.Drawing.Point(492, 18)
         Me.btnPlusDayFromProjects.Size = New System.Drawing.Size(26, 23)
-        Me.cBoxClientsNameProjects.Location = New System.Drawing.Point(376, 45)
-        Me.cBoxClientsNameProjects.Size = New System.Drawing.Size(150, 21)
-        Me.chkClientNameProjects.Location = New System.Drawing.Point(532, 45)
-        Me.chkClientNameProjects.Size = New System.Drawing.Size(150, 20)
-        Me.chkByBillingProjects.Location = New System.Drawing.Point(688, 45)
-        Me.chkByBillingProjects.Size = New System.Drawing.Size(150, 20)
-        Me.chkProjectsStatusProjects.Location = New System.Drawing.Point(8, 72)
-        Me.chkProjectsStatusProjects.Size = New System.Drawing.Size(150, 20)
-        Me.lblPeriodTitleProjects.Location = New System.Drawing.Point(164, 72)
+        Me.Label13.Location = New System.Drawing.Point(524, 18)
+        Me.Label13.Size = New System.Drawing.Size(110, 20)
+        Me.DateTimePickerProjectsTo.Location = New System.Drawing.Point(640, 18)
+        Me.DateTimePickerProjectsTo.Size = New System.Drawing.Size(110, 20)
+        Me.btnMinusDayToProjects.Location = New System.Drawing.Point(756, 18)
+        Me.btnMinusDayToProjects.Size = New System.Drawing.Size(26, 23)
+        Me.btnPlusDayToProjects.Location = New System.Drawing.Point(788, 18)
+        Me.btnPlusDayToProjects.Size = New System.Drawing.Size(26, 23)
+        Me.lblPeriodTitleProjects.Location = New System.Drawing.Point(820, 18)
         Me.lblPeriodTitleProjects.Size = New System.Drawing.Size(110, 20)
-        Me.Label1.Location = New System.Drawing.Point(280, 72)
-        Me.Label1.Size = New System.Drawing.Size(110, 20)
-        Me.lnkEditMinimizedViewProjects.Location = New System.Drawing.Point(396, 72)
-        Me.lnkEditMinimizedViewProjects.Size = New System.Drawing.Size(110, 20)
-        Me.chkMinimizedViewModeProjects.Location = New System.Drawing.Point(512, 72)
-        Me.chkMinimizedViewModeProjects.Size = New System.Drawing.Size(150, 20)
-        Me.PictureBoxProjectsMinimized.Location = New System.Drawing.Point(668, 72)
-        Me.PictureBoxProjectsMinimized.Size = New System.Drawing.Size(20, 20)
-        Me.PictureBox2.Location = New System.Drawing.Point(694, 72)
-        Me.PictureBox2.Size = New System.Drawing.Size(20, 20)
-        Me.cBoxManagerProjects.Location = New System.Drawing.Point(720, 72)
-        Me.cBoxManagerProjects.Size = New System.Drawing.Size(150, 21)
-        Me.chkByManagerProjects.Location = New System.Drawing.Point(8, 97)
+        Me.chkClientNameProjects.Location = New System.Drawing.Point(8, 45)
+        Me.chkClientNameProjects.Size = New System.Drawing.Size(150, 20)
+        Me.cBoxClientsNameProjects.Location = New System.Drawing.Point(164, 45)
+        Me.cBoxClientsNameProjects.Size = New System.Drawing.Size(150, 21)
+        Me.chkProjectsStatusProjects.Location = New System.Drawing.Point(320, 45)
+        Me.chkProjectsStatusProjects.Size = New System.Drawing.Size(150, 20)
+        Me.cBoxProjectsStatusProjects.Location = New System.Drawing.Point(476, 45)
+        Me.cBoxProjectsStatusProjects.Size = New System.Drawing.Size(150, 21)
+        Me.chkByBillingProjects.Location = New System.Drawing.Point(632, 45)
+        Me.chkByBillingProjects.Size = New System.Drawing.Size(150, 20)
+        Me.cBoxBillingProjects.Location = New System.Drawing.Point(788, 45)
+        Me.cBoxBillingProjects.Size = New System.Drawing.Size(150, 21)
+        Me.chkByManagerProjects.Location = New System.Drawing.Point(8, 70)
         Me.chkByManagerProjects.Size = New System.Drawing.Size(150, 20)
-        Me.lblProjectsTitle.Location = New System.Drawing.Point(164, 97)
+        Me.cBoxManagerProjects.Location = New System.Drawing.Point(164, 70)
+        Me.cBoxManagerProjects.Size = New System.Drawing.Size(150, 21)
+        Me.Label14.Location = New System.Drawing.Point(320, 70)
+        Me.Label14.Size = New System.Drawing.Size(110, 20)
+        Me.Label1.Location = New System.Drawing.Point(436, 70)
+        Me.Label1.Size = New System.Drawing.Size(110, 20)
+        Me.lnkEditMinimizedViewProjects.Location = New System.Drawing.Point(552, 70)
+        Me.lnkEditMinimizedViewProjects.Size = New System.Drawing.Size(110, 20)
+        Me.chkMinimizedViewModeProjects.Location = New System.Drawing.Point(668, 70)
+        Me.chkMinimizedViewModeProjects.Size = New System.Drawing.Size(150, 20)
+        Me.PictureBoxProjectsMinimized.Location = New System.Drawing.Point(824, 70)
+        Me.PictureBoxProjectsMinimized.Size = New System.Drawing.Size(20, 20)
+        Me.PictureBox2.Location = New System.Drawing.Point(850, 70)
+        Me.PictureBox2.Size = New System.Drawing.Size(20, 20)
+        Me.lblProjectsTitle.Location = New System.Drawing.Point(8, 95)
         Me.lblProjectsTitle.Size = New System.Drawing.Size(110, 20)
         Me.Panel1.Controls.Add(Me.LinkNewProject)
         Me.Panel1.Controls.Add(Me.LinkShowEditProject)
@@ -2575,23 +2575,23 @@ Partial Public Class frmWeldaLioMain
         Me.btnMinusDayToManagement.Name = "btnMinusDayToManagement"
         Me.btnMinusDayToManagement.Text = "-"
         Me.Label7.Name = "Label7"
-        Me.Label7.Text = "7"
+        Me.Label7.Text = "Label7"
         Me.Label8.Name = "Label8"
-        Me.Label8.Text = "8"
+        Me.Label8.Text = "Label8"
         Me.btnPlusDayFromManagement.Name = "btnPlusDayFromManagement"
         Me.btnPlusDayFromManagement.Text = "+"
         Me.btnMinusDayFromManagement.Name = "btnMinusDayFromManagement"
         Me.btnMinusDayFromManagement.Text = "-"
         Me.Label9.Name = "Label9"
-        Me.Label9.Text = "9"
+        Me.Label9.Text = "Label9"
         Me.LinkLabel2.Name = "LinkLabel2"
-        Me.LinkLabel2.Text = "2"
+        Me.LinkLabel2.Text = "LinkLabel2"
         Me.Label10.Name = "Label10"
-        Me.Label10.Text = "10"
+        Me.Label10.Text = "Label10"
         Me.LinkLabel3.Name = "LinkLabel3"
-        Me.LinkLabel3.Text = "3"
+        Me.LinkLabel3.Text = "LinkLabel3"
         Me.LinkLabel4.Name = "LinkLabel4"
-        Me.LinkLabel4.Text = "4"
+        Me.LinkLabel4.Text = "LinkLabel4"
         Me.PictureBox4.Name = "PictureBox4"
         Me.PictureBox4.Image = BlankImage()
         Me.LabelReport.Name = "LabelReport"
@@ -2601,7 +2601,7 @@ Partial Public Class frmWeldaLioMain
         Me.LinkLabelDefineReports.Name = "LinkLabelDefineReports"
         Me.LinkLabelDefineReports.Text = "Define Reports"
         Me.Label3.Name = "Label3"
-        Me.Label3.Text = "3"
+        Me.Label3.Text = "Label3"
         Me.LabelSelectReport.Name = "LabelSelectReport"
         Me.LabelSelectReport.Text = "Select Report"
         Me.LabelSelectSubReport.Name = "LabelSelectSubReport"
@@ -2703,7 +2703,7 @@ Partial Public Class frmWeldaLioMain
         Me.ButtonReportExepnsesRight.Name = "ButtonReportExepnsesRight"
         Me.ButtonReportExepnsesRight.Text = ">"
         Me.Label2.Name = "Label2"
-        Me.Label2.Text = "2"
+        Me.Label2.Text = "Label2"
         Me.ComboBoxReportTypeExpenses.Name = "ComboBoxReportTypeExpenses"
         Me.ComboBoxReportTypeExpenses.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.PanelOptionsExpensesList.Name = "PanelOptionsExpensesList"
@@ -3018,7 +3018,7 @@ Partial Public Class frmWeldaLioMain
         Me.btnMinusDayFromProjects.Name = "btnMinusDayFromProjects"
         Me.btnMinusDayFromProjects.Text = "-"
         Me.Label14.Name = "Label14"
-        Me.Label14.Text = "14"
+        Me.Label14.Text = "Label14"
         Me.LinkNewProject.Name = "LinkNewProject"
         Me.LinkNewProject.Text = "New Project"
         Me.LinkShowEditProject.Name = "LinkShowEditProject"
@@ -3030,15 +3030,15 @@ Partial Public Class frmWeldaLioMain
         Me.ComboBoxPeriodExpenses.Name = "ComboBoxPeriodExpenses"
         Me.ComboBoxPeriodExpenses.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Label4.Name = "Label4"
-        Me.Label4.Text = "4"
+        Me.Label4.Text = "Label4"
         Me.Label5.Name = "Label5"
-        Me.Label5.Text = "5"
+        Me.Label5.Text = "Label5"
         Me.ComboBoxPeriodActivity.Name = "ComboBoxPeriodActivity"
         Me.ComboBoxPeriodActivity.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.DateTimePickerActivityTasksTo.Name = "DateTimePickerActivityTasksTo"
         Me.DateTimePickerActivityTasksTo.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.Label6.Name = "Label6"
-        Me.Label6.Text = "6"
+        Me.Label6.Text = "Label6"
         Me.btnPlusDayToActivity.Name = "btnPlusDayToActivity"
         Me.btnPlusDayToActivity.Text = "+"
         Me.btnMinusDayToActivity.Name = "btnMinusDayToActivity"
@@ -3062,21 +3062,21 @@ Partial Public Class frmWeldaLioMain
         Me.lblProjectStartTime.Name = "lblProjectStartTime"
         Me.lblProjectStartTime.Text = "Project Start Time"
         Me.Label13.Name = "Label13"
-        Me.Label13.Text = "13"
+        Me.Label13.Text = "Label13"
         Me.btnPlusDayFromProjects.Name = "btnPlusDayFromProjects"
         Me.btnPlusDayFromProjects.Text = "+"
         Me.btnMinusDayToExpenses.Name = "btnMinusDayToExpenses"
         Me.btnMinusDayToExpenses.Text = "-"
         Me.Label15.Name = "Label15"
-        Me.Label15.Text = "15"
+        Me.Label15.Text = "Label15"
         Me.Label16.Name = "Label16"
-        Me.Label16.Text = "16"
+        Me.Label16.Text = "Label16"
         Me.btnPlusDayFromExpenses.Name = "btnPlusDayFromExpenses"
         Me.btnPlusDayFromExpenses.Text = "+"
         Me.btnMinusDayFromExpenses.Name = "btnMinusDayFromExpenses"
         Me.btnMinusDayFromExpenses.Text = "-"
         Me.Label17.Name = "Label17"
-        Me.Label17.Text = "17"
+        Me.Label17.Text = "Label17"
         Me.chkSelectProjectActivity.Name = "chkSelectProjectActivity"
         Me.chkSelectProjectActivity.Text = "Select Project Activity"
         Me.chkByTaskActivity.Name = "chkByTaskActivity"
@@ -3121,15 +3121,15 @@ Partial Public Class frmWeldaLioMain
         Me.LabelReportTypeHeadline.Name = "LabelReportTypeHeadline"
         Me.LabelReportTypeHeadline.Text = "Report Type Headline"
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Text = "1"
+        Me.GroupBox1.Text = "GroupBox1"
         Me.ComboBoxSubReports.Name = "ComboBoxSubReports"
         Me.ComboBoxSubReports.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cBoxPeriodManagement.Name = "cBoxPeriodManagement"
         Me.cBoxPeriodManagement.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Button1.Name = "Button1"
-        Me.Button1.Text = "1"
+        Me.Button1.Text = "Button1"
         Me.Button2.Name = "Button2"
-        Me.Button2.Text = "2"
+        Me.Button2.Text = "Button2"
         Me.DateTimePickerManagementFrom.Name = "DateTimePickerManagementFrom"
         Me.DateTimePickerManagementFrom.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.DateTimePickerManagementTo.Name = "DateTimePickerManagementTo"
@@ -3151,7 +3151,7 @@ Partial Public Class frmWeldaLioMain
         Me.txtBoxNumberOfProjects.Name = "txtBoxNumberOfProjects"
         Me.txtBoxNumberOfProjects.ReadOnly = True
         Me.Label1.Name = "Label1"
-        Me.Label1.Text = "1"
+        Me.Label1.Text = "Label1"
         Me.ComboBoxExpensesTypes.Name = "ComboBoxExpensesTypes"
         Me.ComboBoxExpensesTypes.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.chkByProjectsExpenses.Name = "chkByProjectsExpenses"
