@@ -2,8 +2,8 @@ Imports System.Windows.Forms
 Imports MilaTra
 Imports MilaTra.WeldaLioDbDataSetTableAdapters
 
-' The main window (frmWeldaLioMain) on a temporary database: the activity, expenses and projects views
-' through the window's own steps, and the rules they rest on (period pickers, thresholds, role menus).
+' The main window (frmWeldaLioMain) on a temporary database: the activity, expenses and projects views through
+' the window's own steps, and the rules they rest on (period pickers, thresholds, role menus).
 Public Class MainWindowTests
     Implements IDisposable
 
@@ -28,16 +28,25 @@ Public Class MainWindowTests
         Call New TasksListTableAdapter().Update(ds.TasksList)
         Call New TasksTypesTableAdapter().Update(ds.TasksTypes)
         Call New ProjectsExpensesTableAdapter().Update(ds.ProjectsExpenses)
+        ' Signed in as an administrator, the role the window's Load handles with all its names.
+        MainForm().ObjectValue3 = StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA=")
         _form = New frmWeldaLioMain()
+        _form.Show()
+        Application.DoEvents()
     End Sub
 
+    Private Shared Function MainForm() As frmMain
+        Return CType(frmWeldaLioMain.GetStateEntryValue(frmWeldaLioMain.GetSharedStateValue()), frmMain)
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        _form.Close()
         _form.Dispose()
     End Sub
 
-    ' Closes the next message box the code shows, so a step that ends in one can run here.
-    Private Shared Sub DismissNextMessageBox()
-        Dim timer As New Timer() With {.Interval = 300}
+    ' Closes the next modal window (a message box), so that a step which ends in one can run here.
+    Private Shared Sub CloseNextMessageBox()
+        Dim timer As New Timer() With {.Interval = 200}
         AddHandler timer.Tick, Sub()
                                    For Each open As Form In Application.OpenForms
                                        If open.Modal Then
@@ -65,25 +74,25 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub ActivityFilterByProjectNarrowsTheRows()
+    Public Sub ActivityFilteredByProjectShowsItsRowsAndAnEmptyPeriodNone()
         _form.chkSelectProjectActivity.Checked = True
-        _form.ComboBoxProjectsActivity.Items.Add("Bridge")
         _form.ComboBoxProjectsActivity.Text = "Bridge"
         ShowActivityFor(_weekStart, _weekStart.AddDays(6))
         Assert.Equal(2, _form.DataGridViewActivity.Rows.Count)
         Assert.Equal("3", _form.txtBoxTasksTimeSum.Text)
         ShowActivityFor(_weekStart.AddDays(7), _weekStart.AddDays(13))
         Assert.Equal(0, _form.DataGridViewActivity.Rows.Count)
-        Assert.Equal("0", _form.txtBoxTasksTimeSum.Text)
+        Assert.Equal(StringDecoder.DecodeText("MAA="), _form.txtBoxTasksTimeSum.Text)
     End Sub
 
     <Fact>
-    Public Sub ExpensesShowTheirTotal()
+    Public Sub ExpensesShowTheirRowsAndTotal()
         _form.DateTimePickerExpensesFrom.Value = _weekStart
         _form.DateTimePickerExpensesTo.Value = _weekStart.AddDays(6)
         frmWeldaLioMain.RunStepI(_form)
         Assert.Equal(2, _form.DataGridViewExpenses.Rows.Count)
         Assert.Equal("55.5", _form.txtBoxTotalExpenses.Text)
+        Assert.Equal("2", _form.txtBoxNumberOfExpenses.Text)
     End Sub
 
     <Fact>
@@ -94,27 +103,56 @@ Public Class MainWindowTests
         _form.DataGridViewProjects.CurrentCell = _form.DataGridViewProjects.Rows(0).Cells(1)
         Dim deleted As String = CStr(_form.DataGridViewProjects.CurrentRow.Cells(_form.ProjectIDProjects2.Index).Value)
         frmWeldaLioMain.RunStepAB(_form)
+        Assert.Equal(1, _form.DataGridViewProjects.Rows.Count)
         Dim ds As New WeldaLioDbDataSet()
         Call New TasksListTableAdapter().Fill(ds.TasksList)
         Call New TasksTypesTableAdapter().Fill(ds.TasksTypes)
         Call New ProjectsExpensesTableAdapter().Fill(ds.ProjectsExpenses)
-        Call New ProjectsTableAdapter().Fill(ds.Projects)
-        Assert.Equal(1, ds.Projects.Rows.Count)
-        Assert.DoesNotContain(ds.TasksList.Rows.Cast(Of DataRow)(), Function(r) CStr(r(ds.TasksList.ProjectIDColumn)) = deleted)
-        Assert.DoesNotContain(ds.TasksTypes.Rows.Cast(Of DataRow)(), Function(r) CStr(r(1)) = deleted)
-        Assert.DoesNotContain(ds.ProjectsExpenses.Rows.Cast(Of DataRow)(), Function(r) CStr(r(ds.ProjectsExpenses.ProjectIDColumn)) = deleted)
+        Assert.Equal(0, ds.TasksList.Rows.Cast(Of DataRow)().Count(Function(r) CStr(r(3)) = deleted))
+        Assert.Equal(0, ds.TasksTypes.Rows.Cast(Of DataRow)().Count(Function(r) CStr(r(1)) = deleted))
+        Assert.Equal(0, ds.ProjectsExpenses.Rows.Cast(Of DataRow)().Count(Function(r) CStr(r(ds.ProjectsExpenses.ProjectIDColumn)) = deleted))
+        Assert.Equal(1, ds.ProjectsExpenses.Rows.Count)
     End Sub
 
     <Fact>
-    Public Sub ExportWritesTheRowsOfTheView()
-        _form.Show()
+    Public Sub ExportWritesTheHeaderAndTheRowsOfTheView()
         ShowActivityFor(_weekStart, _weekStart.AddDays(6))
         Dim path As String = IO.Path.GetTempFileName()
-        DismissNextMessageBox()
+        CloseNextMessageBox()
         GetType(frmWeldaLioMain).GetMethod("WriteReportFile", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(_form, New Object() {path})
         Dim lines As String() = IO.File.ReadAllLines(path)
         Assert.Equal(4, lines.Length)
         Assert.Contains("Review", lines(2))
+        Assert.Contains("Tunnel", lines(3))
+    End Sub
+
+    <Fact>
+    Public Sub ExpensesPeriodMovesThePickersToThatPeriod()
+        _form.ComboBoxPeriodExpenses.SelectedIndex = 2
+        Assert.Equal(_weekStart.AddDays(-7), _form.DateTimePickerExpensesFrom.Value.Date)
+        Assert.Equal(_weekStart.AddDays(-1), _form.DateTimePickerExpensesTo.Value.Date)
+    End Sub
+
+    <Fact>
+    Public Sub LessThanThresholdMustStayBelowMoreThan()
+        _form.TextBoxMoreThanEmployeesHours.Enabled = True
+        _form.TextBoxMoreThanEmployeesHours.Text = "5"
+        _form.TextBoxLessThanEmployeesHours.Text = "3"
+        Assert.True(frmWeldaLioMain.CanRunStepO(_form))
+        _form.TextBoxLessThanEmployeesHours.Text = "10"
+        CloseNextMessageBox()
+        Assert.False(frmWeldaLioMain.CanRunStepO(_form))
+        Assert.NotEqual("10", _form.TextBoxLessThanEmployeesHours.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ProjectManagerLosesDatabaseMenusAndProjectDelete()
+        MainForm().ObjectValue3 = StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA")
+        frmWeldaLioMain.InvokeMainFormStepM(_form)
+        Assert.False(_form.ToolStripMenuItemBackupDatabase.Visible)
+        Assert.False(_form.ToolStripMenuItemDatabaseRecovery.Visible)
+        Assert.False(_form.LinkDeleteProject.Enabled)
+        Assert.True(_form.chkByManagerProjects.Checked)
     End Sub
 
 End Class
