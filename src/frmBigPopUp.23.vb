@@ -778,6 +778,7 @@ Partial Class frmBigPopUp
         AddHandler Me.cBoxHoursTaskStartProject.SelectedIndexChanged, AddressOf Me.ValidateHours
         AddHandler Me.cBoxMinutesTaskStartProject.SelectedIndexChanged, AddressOf Me.ValidateMinutes
         AddHandler Me.cBoxTaskStartAgo.SelectedIndexChanged, AddressOf Me.OnTaskStartAgoChanged
+        AddHandler Me.chkShowPriceProject.CheckedChanged, AddressOf Me.OnShowPriceProjectChanged
         AddHandler Me.btnStart.Click, AddressOf Me.CheckTrialExpiry
         AddHandler Me.btnStop.Click, AddressOf Me.RefreshTimeStatus
         AddHandler Me.btnPause.Click, AddressOf Me.OnPauseClick

@@ -404,6 +404,18 @@ Partial Public Class frmBigPopUp
         StartTimer(GetDetectMouseStartMoveTimer(Me))
     End Sub
 
+    ' The project tab's price box shows with its check box, as HandleShowPriceCheckedChanged does on
+    ' the away tab.
+    Private Sub OnShowPriceProjectChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        SetControlVisible(GetPriceProjectTextBox(Me), IsCheckBoxChecked(GetShowPriceProjectCheckBox(Me)))
+        SetControlVisible(GetCurrencyProjectLabel(Me), IsCheckBoxChecked(GetShowPriceProjectCheckBox(Me)))
+        If IsCheckBoxChecked(GetShowPriceProjectCheckBox(Me)) Then
+            SetButtonBaseText(GetShowPriceProjectCheckBox(Me), "")
+        Else
+            SetButtonBaseText(GetShowPriceProjectCheckBox(Me), NativeLoader.DecodeText("UwBoAG8AdwAgAHAALgA="))
+        End If
+    End Sub
+
     Private Sub OnPauseClick(ByVal sender As Object, ByVal e As System.EventArgs)
         StopTimer(GetTaskAndNotifyIconTimer(Me))
         StartTimer(GetCountPausedMinutesTimer(Me))
