@@ -799,6 +799,7 @@ Partial Class frmBigPopUp
         AddHandler Me.cBoxProjectListAwayTab.DropDown, AddressOf Me.HandleEditModeCheck
         AddHandler Me.lnkProjectsListAway.LinkClicked, AddressOf Me.HandleOpenProjectLinkClick
         AddHandler Me.cBoxTasksTypesAwayTab.SelectedIndexChanged, AddressOf Me.OnAwayTabTaskTypeChanged
+        AddHandler Me.cBoxTasksTypesAwayTab.TextChanged, AddressOf Me.OnAwayTabTaskTypeChanged
         AddHandler Me.cBoxTasksTypesAwayTab.TextChanged, AddressOf Me.UpdateDisplay
         AddHandler Me.cBoxTasksTypesAwayTab.DropDown, AddressOf Me.HandleEditModeCheck
         AddHandler Me.LinklblTasksListAway.LinkClicked, AddressOf Me.OpenLinkTarget

@@ -289,18 +289,18 @@ Partial Public Class frmBigPopUp
             ExpectedOwner = ConvertToString(projectRow(projects.ProjectManagerColumn))
             TimeLimit = ConvertToSingle(projectRow(projects.PriceColumn))
             SetLabelText(GetCurrencyAwayLabel(Me), ConvertToString(projectRow(projects.CurrencyColumn)))
-            ApplyControlStates()
             LoadProjects()
         Catch ex As Exception
             ShowMessageBox(NativeLoader.DecodeText("RQByAHIAbwByAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
     End Sub
 
-    ' Task type picked on the away tab: SelectedKey, the rate, and the time fields open.
+    ' Task type picked on the away tab (also when the same type is picked again after a save, which
+    ' changes only the text): SelectedKey, the rate, and the time fields open.
     Private Sub OnAwayTabTaskTypeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             Dim selectedIndex As Integer = GetComboSelectedIndex(GetTasksTypesAwayComboBox(Me))
-            If selectedIndex < 0 Then Exit Sub
+            If selectedIndex < 0 Or CStr(GetComboText(GetTasksTypesAwayComboBox(Me))) = "" Then Exit Sub
             SelectedKey = GetListItem(_awayTaskTypeKeys, selectedIndex)
             If CStr(SelectedKey) = "" Then Exit Sub
             Dim projects As WeldaLioDbDataSet.ProjectsDataTable = CType(GetProjects(GetWeldaLioDbDataSet1(Me)), WeldaLioDbDataSet.ProjectsDataTable)
@@ -315,6 +315,7 @@ Partial Public Class frmBigPopUp
             SetControlEnabled(GetColonToAwayLabel(Me), True)
             SetControlEnabled(GetReducedMinutesAwayLabel(Me), True)
             SetControlEnabled(GetReducedMinutesTextBox(Me), True)
+            SetTextBoxText(GetReducedMinutesTextBox(Me), IntegerToString(0))
             SetControlEnabled(GetAddNoteAwayLinkLabel(Me), True)
             If Not IsControlVisible(GetUserRemarkAwayRichTextBox(Me)) Then
                 SetControlVisible(GetAddNoteAwayLinkLabel(Me), True)

@@ -150,8 +150,8 @@ Public Class PopUpTests
         _popUp.TabControl1.SelectedIndex = 1
         Application.DoEvents()
         _popUp.cBoxProjectListAwayTab.SelectedIndex = 0
+        _popUp.cBoxTasksTypesAwayTab.SelectedIndex = -1
         _popUp.cBoxTasksTypesAwayTab.SelectedIndex = 0
-        _popUp.txtBoxReducedMinutes.Text = "0"
         _popUp.DateTimePickerAway.Value = Today.AddDays(-1)
         _popUp.cBoxFromHourAway.Text = fromHour
         _popUp.cBoxFromMinuteAway.Text = "00"
@@ -164,12 +164,14 @@ Public Class PopUpTests
     Public Sub AwayTaskIsSavedWithItsTimes()
         LogIn("123456")
         FillAwayTask("09", "10")
+        FillAwayTask("11", "11")
 
-        Dim rows As WeldaLioDbDataSet.TasksListDataTable = TasksList()
-        Assert.Equal(1, rows.Rows.Count)
-        Assert.Equal(Today.AddDays(-1).AddHours(9), rows.Rows(0)(StringDecoder.DecodeText("UwB0AGEAcgB0AFQAaQBtAGUA")))
-        Assert.Equal(Today.AddDays(-1).AddHours(10).AddMinutes(30), rows.Rows(0)(StringDecoder.DecodeText("RQBuAGQAVABpAG0AZQA=")))
-        Assert.Equal("7", rows.Rows(0)(NativeLoader.DecodeText("TenantID")))
+        Dim rows As DataRow() = TasksList().Select("", StringDecoder.DecodeText("UwB0AGEAcgB0AFQAaQBtAGUA"))
+        Assert.Equal(2, rows.Length)
+        Assert.Equal(Today.AddDays(-1).AddHours(9), rows(0)(StringDecoder.DecodeText("UwB0AGEAcgB0AFQAaQBtAGUA")))
+        Assert.Equal(Today.AddDays(-1).AddHours(10).AddMinutes(30), rows(0)(StringDecoder.DecodeText("RQBuAGQAVABpAG0AZQA=")))
+        Assert.Equal("7", rows(0)(NativeLoader.DecodeText("TenantID")))
+        Assert.Equal(Today.AddDays(-1).AddHours(11), rows(1)(StringDecoder.DecodeText("UwB0AGEAcgB0AFQAaQBtAGUA")))
     End Sub
 
     <Fact>
