@@ -2,6 +2,9 @@ Option Strict Off
 Option Explicit On
 Imports System.Runtime.CompilerServices
 
+' The window's tests (tests/Forms/MainWindowTests.vb) drive its Friend steps and controls.
+<Assembly: InternalsVisibleTo("MilaTra.Tests")>
+
 Partial Public Class frmWeldaLioMain
     Inherits System.Windows.Forms.Form
 
@@ -24,6 +27,13 @@ Partial Public Class frmWeldaLioMain
     Friend Shared Sub RunStepB(form As Object)
         DirectCast(form, frmWeldaLioMain).FillTodayTasks()
         DirectCast(form, frmWeldaLioMain).RefreshWeldaLio()
+    End Sub
+
+    ' Expenses list: run the query (with its totals), then show the list and its count.
+    <MethodImpl(MethodImplOptions.NoInlining)>
+    Friend Shared Sub RunStepI(form As Object)
+        DirectCast(form, frmWeldaLioMain).LoadExpensesReport()
+        DirectCast(form, frmWeldaLioMain).ApplyGridChanges()
     End Sub
 
     ' The builders of the monthly activity grids (employees/projects hours, billing, summaries)
