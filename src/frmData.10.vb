@@ -117,8 +117,8 @@ Partial Public Class frmData
 
         FillCurrency(GetCurrencyTableAdapter(Me), GetCurrencyTable(GetWeldaLioDbDataSet(Me)))
         drNew = CreateNewRow(GetCurrencyTable(GetWeldaLioDbDataSet(Me)))
-        SetRowValue(drNew, NativeLoader.DecodeText(""), strName)
-        SetRowValue(drNew, NativeLoader.DecodeText(""), strSymbol)
+        SetRowValue(drNew, GetColumnName(GetCurrencyTable(GetWeldaLioDbDataSet(Me)), 0), strName)
+        SetRowValue(drNew, GetColumnName(GetCurrencyTable(GetWeldaLioDbDataSet(Me)), 1), strSymbol)
         AddDataRow(GetTableRows(GetCurrencyTable(GetWeldaLioDbDataSet(Me))), drNew)
         UpdateCurrency(GetCurrencyTableAdapter(Me), GetCurrencyTable(GetWeldaLioDbDataSet(Me)))
 
@@ -131,8 +131,8 @@ Partial Public Class frmData
         FillCurrency(GetCurrencyTableAdapter(Me), GetCurrencyTable(GetWeldaLioDbDataSet(Me)))
         'find the row in the datatable corresponding to the current selection
         drCurrency = FindRow(GetTableRows(GetCurrencyTable(GetWeldaLioDbDataSet(Me))), strCurrencyKey)
-        SetRowValue(drCurrency, NativeLoader.DecodeText(""), strName)
-        SetRowValue(drCurrency, NativeLoader.DecodeText(""), strSymbol)
+        SetRowValue(drCurrency, GetColumnName(GetCurrencyTable(GetWeldaLioDbDataSet(Me)), 0), strName)
+        SetRowValue(drCurrency, GetColumnName(GetCurrencyTable(GetWeldaLioDbDataSet(Me)), 1), strSymbol)
         UpdateCurrency(GetCurrencyTableAdapter(Me), GetCurrencyTable(GetWeldaLioDbDataSet(Me)))
 
     End Sub
@@ -167,12 +167,12 @@ Partial Public Class frmData
                 drCurrency = FindRow(GetTableRows(GetCurrencyTable(GetWeldaLioDbDataSet(Me))), SelectedCurrencyKey)
 
                 Try
-                    SavedDescription = ConvertToText(GetRowValue(drCurrency, NativeLoader.DecodeText("")))
+                    SavedDescription = ConvertToText(GetRowValue(drCurrency, GetColumnName(GetCurrencyTable(GetWeldaLioDbDataSet(Me)), 0)))
                 Catch ex As Exception
                     SavedDescription = ""
                 End Try
 
-                Dim strSymbol As String = ConvertToText(GetRowValue(drCurrency, NativeLoader.DecodeText("")))
+                Dim strSymbol As String = ConvertToText(GetRowValue(drCurrency, GetColumnName(GetCurrencyTable(GetWeldaLioDbDataSet(Me)), 1)))
                 SetTextBoxText(GetCurrencyNameTextBox(Me), SavedDescription)
                 SetTextBoxText(GetSymbolTextBox(Me), strSymbol)
                 IsDirty = False

@@ -116,7 +116,7 @@ Partial Public Class frmData
                 _selectedIndex = Me.dataGridViewEmployees.CurrentRow.Index
 
                 EmployeeId = CStr(Me.dataGridViewEmployees.Item(StringDecoder.DecodeText(""), _selectedIndex).Value)
-                EmployeeName = CStr(Me.dataGridViewEmployees.Item(StringDecoder.DecodeText(""), _selectedIndex).Value)
+                EmployeeName = CStr(Me.dataGridViewEmployees.Item(Me.EmployeeNameEmployees2.Index, _selectedIndex).Value)
 
                 If EmployeeName = StringDecoder.DecodeText("QQBkAG0AaQBuAA==") Then
 
@@ -285,9 +285,9 @@ Partial Public Class frmData
         EmployeeRow = Me.WeldaLioDbDataSet.Employees.NewRow()
 
         With Me.WeldaLioDbDataSet.Employees
-            EmployeeRow(StringDecoder.DecodeText("")) = employeeName
-            EmployeeRow(StringDecoder.DecodeText("")) = description
-            EmployeeRow(StringDecoder.DecodeText("")) = details
+            EmployeeRow(GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 2)) = employeeName
+            EmployeeRow(GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 3)) = description
+            EmployeeRow(GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 1)) = details
             EmployeeRow(StringDecoder.DecodeText("UAUyWLBTemW1KC0QgcTbOW==")) = password
         End With
 
@@ -308,9 +308,9 @@ Partial Public Class frmData
         EmployeeRow = Me.WeldaLioDbDataSet.Employees.Rows.Find(employeeId)
 
         With Me.WeldaLioDbDataSet.Employees
-            EmployeeRow(StringDecoder.DecodeText("")) = employeeName
-            EmployeeRow(StringDecoder.DecodeText("")) = description
-            EmployeeRow(StringDecoder.DecodeText("")) = details
+            EmployeeRow(GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 2)) = employeeName
+            EmployeeRow(GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 3)) = description
+            EmployeeRow(GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 1)) = details
             EmployeeRow(StringDecoder.DecodeText("UAUyWLBTemW1KC0QgcTbOW==")) = password
         End With
 

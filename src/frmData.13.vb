@@ -211,7 +211,7 @@ Partial Public Class frmData
                 PrimaryFilter = ConvertToText(GetListItemAt(_dataSource, GetComboSelectedIndex(GetRatesProjectsComboBox(Me))))
                 _isMouseDown = False
                 strProjectId = DirectCast(ConvertToText(GetListItemAt(_dataSource, GetComboSelectedIndex(GetRatesProjectsComboBox(Me)))), String)
-                strCurrency = DirectCast(ConvertToText(GetRowValue(FindProjectById(GetProjectsTable(GetWeldaLioDbDataSet(Me)), strProjectId), StringDecoder.DecodeText(""))), String)
+                strCurrency = DirectCast(ConvertToText(GetRowValue(FindProjectById(GetProjectsTable(GetWeldaLioDbDataSet(Me)), strProjectId), GetColumnName(GetProjectsTable(GetWeldaLioDbDataSet(Me)), 4))), String)
                 SetComboBoxText(GetRateCurrencyComboBox(Me), strCurrency)
                 RefreshSettingsView(Me)
             End If

@@ -123,12 +123,12 @@ Partial Public Class frmData
         rateRow = CType(FindEmployeeRate(GetEmployeesRates(GetWeldaLioDbDataSet(Me)), rateId), DataRow)
         With rateRow
             .Item(StringDecoder.DecodeText("UgBhAHQAZQBJAEQA")) = rateId
-            .Item(StringDecoder.DecodeText("")) = employeeId
+            .Item(GetColumnName(GetEmployeesRates(GetWeldaLioDbDataSet(Me)), 1)) = employeeId
             .Item(StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA")) = projectId
             .Item(StringDecoder.DecodeText("VABhAHMAawBUAHkAcABlAEkARAA=")) = taskTypeId
-            .Item(StringDecoder.DecodeText("")) = currency
-            .Item(StringDecoder.DecodeText("")) = remark
-            .Item(StringDecoder.DecodeText("")) = entryDate
+            .Item(GetColumnName(GetEmployeesRates(GetWeldaLioDbDataSet(Me)), 4)) = currency
+            .Item(GetColumnName(GetEmployeesRates(GetWeldaLioDbDataSet(Me)), 5)) = remark
+            .Item(GetColumnName(GetEmployeesRates(GetWeldaLioDbDataSet(Me)), 6)) = entryDate
             .Item(StringDecoder.DecodeText("SABvAHUAcgBQAHIAaQBjAGUA")) = hourPrice
         End With
         UpdateEmployeeRates(GetEmployeesRatesTableAdapter(Me), GetEmployeesRates(GetWeldaLioDbDataSet(Me)))
@@ -139,12 +139,12 @@ Partial Public Class frmData
         newRow = CType(CreateNewRow(GetEmployeesRates(GetWeldaLioDbDataSet(Me))), DataRow)
         With CType(GetEmployeesRates(GetWeldaLioDbDataSet(Me)), MilaTra.WeldaLioDbDataSet.EmployeesRatesDataTable)
             newRow.Item(StringDecoder.DecodeText("UgBhAHQAZQBJAEQA")) = rateId
-            newRow.Item(StringDecoder.DecodeText("")) = employeeId
+            newRow.Item(GetColumnName(GetEmployeesRates(GetWeldaLioDbDataSet(Me)), 1)) = employeeId
             newRow.Item(StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA")) = projectId
             newRow.Item(StringDecoder.DecodeText("VABhAHMAawBUAHkAcABlAEkARAA=")) = taskTypeId
-            newRow.Item(StringDecoder.DecodeText("")) = currency
-            newRow.Item(StringDecoder.DecodeText("")) = remark
-            newRow.Item(StringDecoder.DecodeText("")) = entryDate
+            newRow.Item(GetColumnName(GetEmployeesRates(GetWeldaLioDbDataSet(Me)), 4)) = currency
+            newRow.Item(GetColumnName(GetEmployeesRates(GetWeldaLioDbDataSet(Me)), 5)) = remark
+            newRow.Item(GetColumnName(GetEmployeesRates(GetWeldaLioDbDataSet(Me)), 6)) = entryDate
             newRow.Item(StringDecoder.DecodeText("SABvAHUAcgBQAHIAaQBjAGUA")) = hourPrice
         End With
         AddDataRow(GetTableRows(GetEmployeesRates(GetWeldaLioDbDataSet(Me))), newRow)
@@ -176,8 +176,8 @@ Partial Public Class frmData
             For i = 0 To lastIndex
                 projectRow = CType(GetViewRow(projectsView, i), DataRowView)
                 projectName = CStr(GetDataRowViewValue(projectRow, StringDecoder.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")))
-                rateType = CStr(GetDataRowViewValue(projectRow, StringDecoder.DecodeText("")))
-                clientId = CStr(GetDataRowViewValue(projectRow, StringDecoder.DecodeText("")))
+                rateType = CStr(GetDataRowViewValue(projectRow, GetColumnName(GetProjectsTable(GetWeldaLioDbDataSet(Me)), 2)))
+                clientId = CStr(GetDataRowViewValue(projectRow, GetColumnName(GetProjectsTable(GetWeldaLioDbDataSet(Me)), 17)))
                 clientName = CStr(GetClientName(FindClientByID(GetClients(GetWeldaLioDbDataSet(Me)), clientId)))
                 If rateType = StringDecoder.DecodeText("UABlAHIAIABoAG8AdQByAA==") Then
                     AddListItem(_dataSource, CStr(GetDataRowViewValue(projectRow, StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA"))))

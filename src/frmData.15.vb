@@ -53,7 +53,7 @@ Partial Public Class frmData
 
             For i = 0 To rowCount - 1
                 currencyRow = CType(GetRowAt(GetTableRows(GetCurrencyTable(GetWeldaLioDbDataSet(Me))), i), DataRow)
-                AddComboItem(GetComboBoxItems(GetRateCurrencyComboBox(Me)), GetRowValue(currencyRow, StringDecoder.DecodeText("")))
+                AddComboItem(GetComboBoxItems(GetRateCurrencyComboBox(Me)), GetRowValue(currencyRow, GetColumnName(GetCurrencyTable(GetWeldaLioDbDataSet(Me)), 0)))
             Next i
 
         Catch ex As Exception

@@ -335,7 +335,7 @@ Partial Public Class frmData
             With DirectCast(GetAssignEmployeesToProjects(GetWeldaLioDbDataSet(Me)), MilaTra.WeldaLioDbDataSet.AssignEmployeesToProjectsDataTable)
 
                 SetRowValue(row, NativeLoader.DecodeText("QQBzAHMAaQBnAG4ASQBEAA=="), firstValue)
-                SetRowValue(row, NativeLoader.DecodeText(""), secondValue)
+                SetRowValue(row, GetColumnName(GetAssignEmployeesToProjects(GetWeldaLioDbDataSet(Me)), 1), secondValue)
                 SetRowValue(row, NativeLoader.DecodeText("UAByAG8AagBlAGMAdABJAEQA"), thirdValue)
 
             End With

@@ -28,15 +28,15 @@ Partial Public Class frmData
         Dim nr As DataRow
         nr = CreateNewRow(GetClients(GetWeldaLioDbDataSet(Me)))
         With GetClients(GetWeldaLioDbDataSet(Me))
-            SetRowValue(nr, StringDecoder.DecodeText(""), clientId)
-            SetRowValue(nr, StringDecoder.DecodeText(""), clientName)
+            SetRowValue(nr, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 8), clientId)
+            SetRowValue(nr, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 3), clientName)
             SetRowValue(nr, StringDecoder.DecodeText("QwBvAG4AdABhAGMAdABQAGUAcgBzAG8AbgA="), contactPerson)
-            SetRowValue(nr, StringDecoder.DecodeText(""), mobile)
-            SetRowValue(nr, StringDecoder.DecodeText(""), tel)
-            SetRowValue(nr, StringDecoder.DecodeText(""), fax)
-            SetRowValue(nr, StringDecoder.DecodeText(""), email)
+            SetRowValue(nr, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 0), mobile)
+            SetRowValue(nr, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 1), tel)
+            SetRowValue(nr, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 5), fax)
+            SetRowValue(nr, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 2), email)
             SetRowValue(nr, StringDecoder.DecodeText("QQBkAGQAcgBlAHMAcwA="), address)
-            SetRowValue(nr, StringDecoder.DecodeText(""), remark)
+            SetRowValue(nr, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 6), remark)
         End With
         AddDataRow(GetTableRows(GetClients(GetWeldaLioDbDataSet(Me))), nr)
         UpdateClients(GetClientsTableAdapter(Me), GetClients(GetWeldaLioDbDataSet(Me)))
@@ -48,15 +48,15 @@ Partial Public Class frmData
         FillClients(GetClientsTableAdapter(Me), GetClients(GetWeldaLioDbDataSet(Me)))
         nr = FindRow(GetTableRows(GetClients(GetWeldaLioDbDataSet(Me))), clientId)
         With GetClients(GetWeldaLioDbDataSet(Me))
-            SetRowValue(nr, StringDecoder.DecodeText(""), clientId)
-            SetRowValue(nr, StringDecoder.DecodeText(""), clientName)
+            SetRowValue(nr, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 8), clientId)
+            SetRowValue(nr, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 3), clientName)
             SetRowValue(nr, StringDecoder.DecodeText("QwBvAG4AdABhAGMAdABQAGUAcgBzAG8AbgA="), contactPerson)
-            SetRowValue(nr, StringDecoder.DecodeText(""), mobile)
-            SetRowValue(nr, StringDecoder.DecodeText(""), tel)
-            SetRowValue(nr, StringDecoder.DecodeText(""), fax)
-            SetRowValue(nr, StringDecoder.DecodeText(""), email)
+            SetRowValue(nr, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 0), mobile)
+            SetRowValue(nr, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 1), tel)
+            SetRowValue(nr, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 5), fax)
+            SetRowValue(nr, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 2), email)
             SetRowValue(nr, StringDecoder.DecodeText("QQBkAGQAcgBlAHMAcwA="), address)
-            SetRowValue(nr, StringDecoder.DecodeText(""), remark)
+            SetRowValue(nr, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 6), remark)
         End With
         UpdateClients(GetClientsTableAdapter(Me), GetClients(GetWeldaLioDbDataSet(Me)))
     End Sub
@@ -74,7 +74,7 @@ Partial Public Class frmData
                 clientName = ""
                 Dim tel As String
                 Try
-                    clientName = ConvertToText(GetRowValue(row, StringDecoder.DecodeText("")))
+                    clientName = ConvertToText(GetRowValue(row, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 3)))
                 Catch ex As Exception
                     clientName = ""
                 End Try
@@ -87,25 +87,25 @@ Partial Public Class frmData
                 End Try
                 mobile = ""
                 Try
-                    mobile = ConvertToText(GetRowValue(row, StringDecoder.DecodeText("")))
+                    mobile = ConvertToText(GetRowValue(row, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 0)))
                 Catch ex As Exception
                     mobile = ""
                 End Try
                 tel = ""
                 Try
-                    tel = ConvertToText(GetRowValue(row, StringDecoder.DecodeText("")))
+                    tel = ConvertToText(GetRowValue(row, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 1)))
                 Catch ex As Exception
                     tel = ""
                 End Try
                 fax = ""
                 Try
-                    fax = ConvertToText(GetRowValue(row, StringDecoder.DecodeText("")))
+                    fax = ConvertToText(GetRowValue(row, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 5)))
                 Catch ex As Exception
                     fax = ""
                 End Try
                 email = ""
                 Try
-                    email = ConvertToText(GetRowValue(row, StringDecoder.DecodeText("")))
+                    email = ConvertToText(GetRowValue(row, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 2)))
                 Catch ex As Exception
                     email = ""
                 End Try
@@ -117,7 +117,7 @@ Partial Public Class frmData
                 End Try
                 remark = ""
                 Try
-                    remark = ConvertToText(GetRowValue(row, StringDecoder.DecodeText("")))
+                    remark = ConvertToText(GetRowValue(row, GetColumnName(GetClients(GetWeldaLioDbDataSet(Me)), 6)))
                 Catch ex As Exception
                     remark = ""
                 End Try

@@ -141,8 +141,8 @@ Partial Public Class frmData
 		ClearListBoxItems(GetCheckedListBoxItems(GetCheckedListBoxEmployeesSubReports(Me)))
 		ClearArrayList(_logWriter)
 		For index = 0 To count - 1
-			AddListItem(_logWriter, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetEmployees(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText(""))))
-			AddListItem(_logWriter, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetEmployees(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText(""))))
+			AddListItem(_logWriter, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetEmployees(GetWeldaLioDbDataSet(Me))), index), GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 1))))
+			AddListItem(_logWriter, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetEmployees(GetWeldaLioDbDataSet(Me))), index), GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 2))))
 		Next
 	End Sub
 
@@ -156,7 +156,7 @@ Partial Public Class frmData
 		For index = 0 To count - 1
 			typeName = ""
 			Try
-				typeName = DirectCast(ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText(""))), String)
+				typeName = DirectCast(ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me))), index), GetColumnName(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me)), 1))), String)
 			Catch ex As Exception
 				typeName = ""
 			End Try
@@ -178,7 +178,7 @@ Partial Public Class frmData
 		For index = 0 To count - 1
 			typeName = ""
 			Try
-				typeName = DirectCast(ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText(""))), String)
+				typeName = DirectCast(ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me))), index), GetColumnName(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me)), 1))), String)
 			Catch ex As Exception
 				typeName = ""
 			End Try

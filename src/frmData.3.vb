@@ -144,10 +144,10 @@ Partial Public Class frmData
         For index = 0 To rowCount - 1
             itemText = ""
             row = DirectCast(GetEmployeeRow(GetEmployees(GetWeldaLioDbDataSet(Me)), index), DataRow)
-            itemText = CStr(ConcatFourStrings(ConvertToText(GetRowValue(row, "")), StringDecoder.DecodeText("IAAgACAAKABJAEQAIAA="), ConvertToText(GetRowValue(row, "")), StringDecoder.DecodeText("KQA=")))
+            itemText = CStr(ConcatFourStrings(ConvertToText(GetRowValue(row, GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 2))), StringDecoder.DecodeText("IAAgACAAKABJAEQAIAA="), ConvertToText(GetRowValue(row, GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 1))), StringDecoder.DecodeText("KQA=")))
             AddListBoxItem(GetCheckedListBoxItems(GetEmployeesCheckedListBox(Me)), itemText)
-            AddListItem(SourceRows, CopyObjectValue(GetRowValue(row, "")))
-            If CompareTexts(selectedValue, ConvertToText(GetRowValue(row, "")), False) = 0 Then
+            AddListItem(SourceRows, CopyObjectValue(GetRowValue(row, GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 1))))
+            If CompareTexts(selectedValue, ConvertToText(GetRowValue(row, GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 1))), False) = 0 Then
                 SetItemChecked(GetEmployeesCheckedListBox(Me), index, True)
             End If
         Next
@@ -168,10 +168,10 @@ Partial Public Class frmData
         For index = 0 To rowCount - 1
             itemText = ""
             row = DirectCast(GetEmployeeRow(GetEmployees(GetWeldaLioDbDataSet(Me)), index), DataRow)
-            itemText = CStr(ConcatFourStrings(ConvertToText(GetRowValue(row, "")), StringDecoder.DecodeText("IAAgACAAKABJAEQAIAA="), ConvertToText(GetRowValue(row, "")), StringDecoder.DecodeText("KQA=")))
+            itemText = CStr(ConcatFourStrings(ConvertToText(GetRowValue(row, GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 2))), StringDecoder.DecodeText("IAAgACAAKABJAEQAIAA="), ConvertToText(GetRowValue(row, GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 1))), StringDecoder.DecodeText("KQA=")))
             AddListBoxItem(GetCheckedListBoxItems(GetFilterCheckedListBox(Me)), itemText)
-            AddListItem(_filterBindingSource, CopyObjectValue(GetRowValue(row, "")))
-            If CompareTexts(selectedValue, ConvertToText(GetRowValue(row, "")), False) = 0 Then
+            AddListItem(_filterBindingSource, CopyObjectValue(GetRowValue(row, GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 1))))
+            If CompareTexts(selectedValue, ConvertToText(GetRowValue(row, GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 1))), False) = 0 Then
                 SetItemChecked(GetFilterCheckedListBox(Me), index, True)
             End If
         Next

@@ -22,7 +22,7 @@ Partial Public Class frmData
                 _dataSourceHolder = GetListItemAt(_idFormat, GetComboSelectedIndex(GetComboBoxProjectNamePrivateTasks(Me)))
                 _pendingValue = GetListItemAt(_codeFormat, GetComboSelectedIndex(GetComboBoxProjectNamePrivateTasks(Me)))
                 SetComboBoxDropDownStyle(GetComboBoxProjectNamePrivateTasks(Me), ComboBoxStyle.DropDownList)
-                filteredTable = CType(GetTableByName(GetDataSetTables(GetWeldaLioDbDataSet(Me)), NativeLoader.DecodeText("")), DataTable)
+                filteredTable = CType(GetTableByName(GetDataSetTables(GetWeldaLioDbDataSet(Me)), GetTableName(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me)))), DataTable)
                 filteredView = New DataView(filteredTable)
                 SetViewRowFilter(filteredView, NativeLoader.DecodeText("WwBQAHIAbwBqAGUAYwB0AEkARABdACAAPQAgACcA") & _filterValue & NativeLoader.DecodeText("JwA="))
                 RefreshControl(GetDataGridViewTasksTypes(Me))
@@ -53,7 +53,7 @@ Partial Public Class frmData
                 End If
 
             ElseIf GetComboText(GetComboBoxProjectNamePrivateTasks(Me)) = "" And GetComboItemCount(GetComboBoxItems(GetComboBoxProjectNamePrivateTasks(Me))) > 0 Then
-                allTable = CType(GetTableByName(GetDataSetTables(GetWeldaLioDbDataSet(Me)), NativeLoader.DecodeText("")), DataTable)
+                allTable = CType(GetTableByName(GetDataSetTables(GetWeldaLioDbDataSet(Me)), GetTableName(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me)))), DataTable)
                 allView = New DataView(allTable)
                 SetViewRowFilter(allView, NativeLoader.DecodeText(""))
                 RefreshControl(GetDataGridViewTasksTypes(Me))

@@ -33,7 +33,7 @@ Partial Public Class frmData
                     _projectIdValue = ConvertToText(GetRowValue(taskTypeRow, StringDecoder.s("UAByAG8AagBlAGMAdABJAEQA")))
                     _taskNameValue = ConvertToText(GetRowValue(taskTypeRow, StringDecoder.s("VABhAHMAawA=")))
                     Try
-                        _subTaskValue = ConvertToText(GetRowValue(taskTypeRow, StringDecoder.s("")))
+                        _subTaskValue = ConvertToText(GetRowValue(taskTypeRow, GetColumnName(GetTasksTypesTable(GetWeldaLioDbDataSet(Me)), 5)))
                     Catch ex As Exception
                         _subTaskValue = ""
                     End Try
@@ -44,7 +44,7 @@ Partial Public Class frmData
                         _rate = 0
                     End Try
                     Try
-                        _notesValue = ConvertToText(GetRowValue(taskTypeRow, StringDecoder.s("")))
+                        _notesValue = ConvertToText(GetRowValue(taskTypeRow, GetColumnName(GetTasksTypesTable(GetWeldaLioDbDataSet(Me)), 4)))
                     Catch ex As Exception
                         _notesValue = ""
                     End Try

@@ -104,7 +104,7 @@ Partial Public Class frmData
                 SaveActivityEntry(Me, _entryId, _projectId, _taskNameValue, newRate, notes, _subTaskText)
 
                 projectRow = FindProjectById(GetProjectsTable(GetWeldaLioDbDataSet(Me)), _projectId)
-                projectIdText = ConvertToText(GetRowValue(projectRow, NativeLoader.DecodeText("")))
+                projectIdText = ConvertToText(GetRowValue(projectRow, GetColumnName(GetProjectsTable(GetWeldaLioDbDataSet(Me)), 6)))
                 projectName = ConvertToText(GetRowValue(projectRow, NativeLoader.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")))
 
                 FillTasksTypesDisplay(GetTasksTypesDisplayTableAdapter(Me), GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me)))
@@ -276,7 +276,7 @@ Partial Public Class frmData
                         Dim projectIdText As String
                         Dim projectName As String
                         projectRow = FindProjectById(GetProjectsTable(GetWeldaLioDbDataSet(Me)), _projectId)
-                        projectIdText = ConvertToText(GetRowValue(projectRow, NativeLoader.DecodeText("")))
+                        projectIdText = ConvertToText(GetRowValue(projectRow, GetColumnName(GetProjectsTable(GetWeldaLioDbDataSet(Me)), 6)))
                         projectName = ConvertToText(GetRowValue(projectRow, NativeLoader.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")))
 
                         SetControlEnabled(GetGroupBoxDefaultTask(Me), True)

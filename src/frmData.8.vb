@@ -57,7 +57,7 @@ Partial Public Class frmData
         SetRowValue(Data, StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA"), TaskEnabledIndex)
         SetRowValue(Data, StringDecoder.DecodeText("VABhAHMAawA="), TaskDescription)
         SetRowValue(Data, StringDecoder.DecodeText("VABhAHMAawBSAGEAdABlAA=="), TaskReward)
-        SetRowValue(Data, StringDecoder.DecodeText(""), Prefix)
+        SetRowValue(Data, GetColumnName(GetTasksTypesTable(GetWeldaLioDbDataSet(Me)), 4), Prefix)
         SetRowValue(Data, "TaskDescription", DefaultApp)
 
         TasksTypes = Nothing
@@ -88,7 +88,7 @@ Partial Public Class frmData
         SetRowValue(Data, StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA"), TaskEnabledIndex)
         SetRowValue(Data, StringDecoder.DecodeText("VABhAHMAawA="), TaskDescription)
         SetRowValue(Data, StringDecoder.DecodeText("VABhAHMAawBSAGEAdABlAA=="), TaskReward)
-        SetRowValue(Data, StringDecoder.DecodeText(""), Prefix)
+        SetRowValue(Data, GetColumnName(GetTasksTypesTable(GetWeldaLioDbDataSet(Me)), 4), Prefix)
         SetRowValue(Data, "TaskDescription", DefaultApp)
 
         TasksTypes = Nothing

@@ -76,7 +76,7 @@ Partial Public Class frmData
                 Dim intRowIndex As Integer = GetBandIndex(GetCurrentGridRow(GetDataGridViewCurrency(Me)))
                 Dim strKey As String = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewCurrency(Me), StringDecoder.DecodeText("QwB1AHIAcgBlAG4AYwB5AEMAdQByAHIAZQBuAGMAaQBlAHMA"), intRowIndex))))
                 Dim rowCurrency As DataRow = CType(FindRow(GetTableRows(GetCurrencyTable(GetWeldaLioDbDataSet(Me))), strKey), DataRow)
-                Dim strOldCurName As String = CStr(ConvertToText(GetRowValue(rowCurrency, StringDecoder.DecodeText(""))))
+                Dim strOldCurName As String = CStr(ConvertToText(GetRowValue(rowCurrency, GetColumnName(GetCurrencyTable(GetWeldaLioDbDataSet(Me)), 0))))
                 strCurName = CStr(GetTextBoxText(GetCurrencyNameTextBox(Me)))
 
                 'checking the changed currency name
@@ -104,7 +104,7 @@ Partial Public Class frmData
                 'checking the changed currency symbol
                 rowCurrency = CType(FindRow(GetTableRows(GetCurrencyTable(GetWeldaLioDbDataSet(Me))), strKey), DataRow)
                 If Not IsDirty Then
-                    Dim strOldSymbol As String = CStr(ConvertToText(GetRowValue(rowCurrency, StringDecoder.DecodeText(""))))
+                    Dim strOldSymbol As String = CStr(ConvertToText(GetRowValue(rowCurrency, GetColumnName(GetCurrencyTable(GetWeldaLioDbDataSet(Me)), 1))))
                     Dim strCurSymbol As String = CStr(GetTextBoxText(GetSymbolTextBox(Me)))
                     If CompareTexts(strOldSymbol, strCurSymbol, False) <> 0 Then
                         Try

@@ -1,8 +1,8 @@
 Partial Public Class frmData
     Inherits System.Windows.Forms.Form
 
-    ' Binds the grids and lists to the DataSet's tables (by column position: several column names are lost
-    ' strings) and fills the combos whose items the designer held.
+    ' Binds the grids and lists to the DataSet's tables (by column position, as the adapters map them: several
+    ' column names are lost strings) and fills the combos whose items the designer held.
     Private Sub BindLists()
         Dim ds As Global.MilaTra.WeldaLioDbDataSet = Me.WeldaLioDbDataSet
 
@@ -38,13 +38,13 @@ Partial Public Class frmData
 
         ' Private task types: SaveTaskType() sets a filtered view of the task-type display table as source.
         Me.TaskPrivateTasks.DataPropertyName = ds.TasksTypesDisplay.Columns(0).ColumnName
-        Me.RemarkPrivateTasks.DataPropertyName = ds.TasksTypesDisplay.Columns(1).ColumnName
-        Me.CurrencyPrivateTasks.DataPropertyName = ds.TasksTypesDisplay.Columns(2).ColumnName
+        Me.SubTaskIndication.DataPropertyName = ds.TasksTypesDisplay.Columns(1).ColumnName
+        Me.RemarkPrivateTasks.DataPropertyName = ds.TasksTypesDisplay.Columns(2).ColumnName
         Me.TaskTypeIDPrivateTasks2.DataPropertyName = ds.TasksTypesDisplay.Columns(3).ColumnName
         Me.ProjectIDPrivateTasks2.DataPropertyName = ds.TasksTypesDisplay.Columns(4).ColumnName
         Me.TaskRatePrivateTasks2.DataPropertyName = ds.TasksTypesDisplay.Columns(5).ColumnName
         Me.ProjectNamePrivateTasks2.DataPropertyName = ds.TasksTypesDisplay.Columns(6).ColumnName
-        Me.SubTaskIndication.DataPropertyName = ds.TasksTypesDisplay.Columns(7).ColumnName
+        Me.CurrencyPrivateTasks.DataPropertyName = ds.TasksTypesDisplay.Columns(7).ColumnName
         Me.TaskTypeIDPrivateTasks2.Visible = False
         Me.ProjectIDPrivateTasks2.Visible = False
 
@@ -108,7 +108,10 @@ Partial Public Class frmData
         Me.ClientID.DataPropertyName = ds.Clients.Columns(8).ColumnName
         Me.ClientNameClients2.DataPropertyName = ds.Clients.Columns(3).ColumnName
         Me.ContactPersonClients2.DataPropertyName = ds.Clients.Columns(7).ColumnName
+        Me.MobileClients.DataPropertyName = ds.Clients.Columns(0).ColumnName
         Me.TelClients.DataPropertyName = ds.Clients.Columns(1).ColumnName
+        Me.FaxClients.DataPropertyName = ds.Clients.Columns(5).ColumnName
+        Me.RemarkClients.DataPropertyName = ds.Clients.Columns(6).ColumnName
         Me.EmailClients.DataPropertyName = ds.Clients.Columns(2).ColumnName
         Me.AddressClients.DataPropertyName = ds.Clients.Columns(4).ColumnName
         Me.ClientID.Visible = False

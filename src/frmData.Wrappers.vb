@@ -1905,4 +1905,14 @@ Partial Public Class frmData
         DirectCast(form, frmData).OnApplyClick(form, EventArgs.Empty)
     End Sub
 
+    <MethodImpl(MethodImplOptions.NoInlining)>
+    Friend Shared Function GetColumnName(table As Object, index As Integer) As String
+        Return DirectCast(table, DataTable).Columns(index).ColumnName
+    End Function
+
+    <MethodImpl(MethodImplOptions.NoInlining)>
+    Friend Shared Function GetTableName(table As Object) As String
+        Return DirectCast(table, DataTable).TableName
+    End Function
+
 End Class
