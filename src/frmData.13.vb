@@ -91,7 +91,7 @@ Partial Public Class frmData
                 blnFound = False
                 Try
                     For intIndex = 0 To intListSize - 1
-                        If CompareTexts(strCurrency, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetCurrencyTable(GetWeldaLioDbDataSet(Me))), intIndex), StringDecoder.DecodeText(""))), False) = 0 Then
+                        If CompareTexts(strCurrency, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetCurrencyTable(GetWeldaLioDbDataSet(Me))), intIndex), GetColumnName(GetCurrencyTable(GetWeldaLioDbDataSet(Me)), 0))), False) = 0 Then
                             blnFound = True
                         End If
                     Next

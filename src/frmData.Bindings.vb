@@ -116,9 +116,10 @@ Partial Public Class frmData
         Me.AddressClients.DataPropertyName = ds.Clients.Columns(4).ColumnName
         Me.ClientID.Visible = False
 
-        ' Rates: LoadRateGrid adds the rows itself; the load sorts them by a column whose name is a lost string.
+        ' Rates: LoadRateGrid adds the rows itself; the load sorts them, and ValidateGridRows checks the employee, by a
+        ' column whose name is a lost string.
         Me.rateID.Visible = False
-        Me.RuleDate.Name = StringDecoder.DecodeText("")
+        Me.Employee.Name = StringDecoder.DecodeText("")
 
         ' Sub-reports: the report-type combo's items were the designer's (lost); one blank item stands in.
         Me.ComboBoxReportTypeManagementDefinitions.Items.Add("")
