@@ -209,4 +209,75 @@ Public Class ListsTests
         Assert.Equal(StringDecoder.DecodeText("LQAxAA=="), saved.Rows(0)(1))
     End Sub
 
+    Private Shared Sub SeedEmployeeAndProject()
+        Seed(New EmployeesTableAdapter(), New WeldaLioDbDataSet().Employees, {"x", 1, "Boss", ""})
+        Dim ds As New WeldaLioDbDataSet()
+        ds.Projects.AddProjectsRow("Open", 10, "Hourly", 50, "EUR", "", "P1", "Bridge", #1/5/2024#, #1/5/2024#, 0, False, "", 0, "Ann", "", "", "C1")
+        Call New ProjectsTableAdapter().Update(ds.Projects)
+    End Sub
+
+    <Fact>
+    Public Sub CurrenciesAreAddedAndDuplicateOrEmptyRefused()
+        Seed(New CurrencyTableAdapter(), New WeldaLioDbDataSet().Currency, {"EUR", "E"})
+        Open(StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
+        For Each currency As String() In {New String() {"USD", "$"}, New String() {"GBP", "P"}, New String() {"USD", "U"}, New String() {"", ""}}
+            Click("HandleNewCurrencyClicked")
+            Field(Of TextBox)("txtBoxCurrencyName").Text = currency(0)
+            Field(Of TextBox)("txtBoxSymbol").Text = currency(1)
+            Click("SaveCurrencyClick")
+        Next
+        Assert.Equal(3, FromDb(New CurrencyTableAdapter(), Function(d) d.Currency).Rows.Count)
+        Assert.StartsWith("VABoAGkAcwAgAGMAdQByAHIAZQBuAGMAeQAgAG4AYQBtAGUAIABhAGwAcgBlAGEAZAB5ACAAZQB4AGkAcwB0AC4A", _messages(0))
+        Assert.StartsWith("UABsAGUAYQBzAGUAIAB2AGUAcgBpAGYAeQAgAHQAaABhAHQAIAB5AG8AdQAgAGgAYQB2AGUAIAB0AHkAcABlAGQAIABjAHUAcgByAGUAbgBjAHkA", _messages(1))
+    End Sub
+
+    <Fact>
+    Public Sub ClientsAreAddedEditedAndDeleted()
+        Open(StringDecoder.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"))
+        For Each name As String In {"Acme", "Beta"}
+            Click("HandleNewClientClicked")
+            Field(Of TextBox)("txtBoxClientName").Text = name
+            Click("HandleSaveClientClick")
+        Next
+        SelectRow("DataGridViewClients", 0)
+        Click("HandleEditClientClicked")
+        Field(Of TextBox)("txtBoxClientName").Text = Field(Of TextBox)("txtBoxClientName").Text & " Ltd"
+        Click("HandleSaveClientClick")
+        SelectRow("DataGridViewClients", 1)
+        Click("HandleDeleteClientClicked")
+        Dim saved = FromDb(New ClientsTableAdapter(), Function(d) d.Clients)
+        Assert.EndsWith(" Ltd", CStr(saved.Rows.Cast(Of DataRow)().Single()(3)))
+    End Sub
+
+    <Fact>
+    Public Sub LoadListsTheEmployeesAndARateIsSavedAndDeleted()
+        SeedEmployeeAndProject()
+        Open(StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
+        Dim employees As CheckedListBox = Field(Of CheckedListBox)("CheckedListBoxEmployees")
+        Assert.Equal(1, employees.Items.Count)
+        Click("OnSecondLinkClicked")
+        employees.SetItemChecked(0, True)
+        Field(Of TextBox)("txtBoxRateHourPrice").Text = "50"
+        Click("HandleSaveRateClick")
+        Assert.Equal(1, FromDb(New EmployeesRatesTableAdapter(), Function(d) d.EmployeesRates).Rows.Count)
+        SelectRow("DataGridViewRates", 0)
+        Click("HandleLinkClicked2")
+        Assert.Equal(0, FromDb(New EmployeesRatesTableAdapter(), Function(d) d.EmployeesRates).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub EmployeeIsAssignedToAProjectAndUnassigned()
+        SeedEmployeeAndProject()
+        Open(StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
+        Click("HandleSecondLinkClicked")
+        Field(Of CheckedListBox)("CheckedListBoxAssignEmployees").SetItemChecked(0, True)
+        Field(Of CheckedListBox)("CheckedListBoxAssignProjects").SetItemChecked(0, True)
+        Click("HandleButtonClick")
+        Dim saved = FromDb(New AssignEmployeesToProjectsTableAdapter(), Function(d) d.AssignEmployeesToProjects)
+        Assert.Equal("P1", saved.Rows.Cast(Of DataRow)().Single()(2))
+        SelectRow("DataGridViewEmployeesToProjects", 0)
+        Click("HandleLinkClicked")
+        Assert.Equal(0, FromDb(New AssignEmployeesToProjectsTableAdapter(), Function(d) d.AssignEmployeesToProjects).Rows.Count)
+    End Sub
+
 End Class
