@@ -2653,11 +2653,6 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStepI(form As Object)
-        DirectCast(form, frmWeldaLioMain).LoadExpensesReport()
-    End Sub
-
-    <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function CanRunStepJ(form As Object) As Boolean
         Return DirectCast(form, frmWeldaLioMain).ValidateGridRows()
     End Function
@@ -3414,48 +3409,6 @@ Partial Public Class frmWeldaLioMain
     Friend ReadOnly Property ClientNameProjectsCheckBox() As System.Windows.Forms.CheckBox
         Get
             Return chkClientNameProjects
-        End Get
-    End Property
-
-    Friend ReadOnly Property cBoxPeriodActivity() As System.Windows.Forms.ComboBox
-        Get
-            Return ComboBoxPeriodActivity
-        End Get
-    End Property
-
-    Friend ReadOnly Property cBoxClientNameActivity() As System.Windows.Forms.ComboBox
-        Get
-            Return ComboBoxClientNameActivity
-        End Get
-    End Property
-
-    Friend ReadOnly Property cBoxTaskActivity() As System.Windows.Forms.ComboBox
-        Get
-            Return ComboBoxTaskActivity
-        End Get
-    End Property
-
-    Friend ReadOnly Property cBoxEmployeeActivity() As System.Windows.Forms.ComboBox
-        Get
-            Return ComboBoxEmployeeActivity
-        End Get
-    End Property
-
-    Friend ReadOnly Property cBoxPeriodExpenses() As System.Windows.Forms.ComboBox
-        Get
-            Return ComboBoxPeriodExpenses
-        End Get
-    End Property
-
-    Friend ReadOnly Property cBoxExpenseExpenses() As System.Windows.Forms.ComboBox
-        Get
-            Return ComboBoxExpensesTypes
-        End Get
-    End Property
-
-    Friend ReadOnly Property txtBoxTotalPriceExpenses() As System.Windows.Forms.TextBox
-        Get
-            Return txtBoxTotalExpenses
         End Get
     End Property
 
