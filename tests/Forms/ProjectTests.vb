@@ -6,6 +6,7 @@ Imports MilaTra.WeldaLioDbDataSetTableAdapters
 ' The project form, the switch-task form and their checks, run through the forms' own handlers on a temporary
 ' database. Message boxes are closed by a timer; their captions are kept in Shown.
 Public Class ProjectTests
+    Implements IDisposable
 
     Private Shared ReadOnly PerHour As String = StringDecoder.DecodeText("UABlAHIAIABoAG8AdQByAA==")
     Private Shared ReadOnly Retainer As String = StringDecoder.DecodeText("UgBlAHQAYQBpAG4AZQByAA==")
@@ -29,6 +30,10 @@ Public Class ProjectTests
         Call New ProjectsTableAdapter().Update(ds.Projects)
         Global.MilaTra.My.MyProject.Forms.frmBigPopUp.IntervalText = "Ann"
         Closer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Closer.Stop()
     End Sub
 
     Private Sub CloseMessageBoxes(sender As Object, e As EventArgs) Handles Closer.Tick
