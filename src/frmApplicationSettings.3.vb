@@ -112,11 +112,11 @@ Partial Public Class frmApplicationSettings
                 SetControlVisible(GetShowSwitchTaskCheckBox(Me), False)
                 SetControlVisible(GetDbPathGroupBox(Me), False)
                 SetControlEnabled(GetDbPathGroupBox(Me), False)
-                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), GetAssemblyDirectory(GetAppInfo(GetSecondarySharedToken())))
+                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), ConcatStrings(GetAssemblyDirectory(GetAppInfo(GetSecondarySharedToken())), IO.Path.DirectorySeparatorChar.ToString()))
             End If
 
             If CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).Edition, StringDecoder.s("UAByAG8A"), False) = 0 Then
-                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), GetAssemblyDirectory(GetAppInfo(GetSecondarySharedToken())))
+                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), ConcatStrings(GetAssemblyDirectory(GetAppInfo(GetSecondarySharedToken())), IO.Path.DirectorySeparatorChar.ToString()))
                 SetControlVisible(GetDbPathGroupBox(Me), False)
                 SetControlEnabled(GetDbPathGroupBox(Me), False)
             End If
