@@ -28,10 +28,10 @@ Public Class frmExpense
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.ResumeLayout(False)
         Me.PerformLayout()
-        AddHandler Me.VisibleChanged, AddressOf OnVisibleChanged
+        AddHandler Me.VisibleChanged, AddressOf ShowExpenseKey
     End Sub
 
-    Private Sub OnVisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ShowExpenseKey(ByVal sender As Object, ByVal e As System.EventArgs)
         lblExpenseID.Text = _employeeKey
     End Sub
 
