@@ -30,6 +30,9 @@ Public Class MainWindowTests
         Call New ProjectsExpensesTableAdapter().Update(ds.ProjectsExpenses)
         ' Signed in as an administrator, the role the window's Load handles with all its names.
         MainForm().ObjectValue3 = StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA=")
+        ' The window's saved size and place, which Load restores.
+        MainForm().IntValue8 = 1000
+        MainForm().IntValue9 = 700
         _form = New frmWeldaLioMain()
         _form.Show()
         Application.DoEvents()
