@@ -5,7 +5,7 @@ Imports System.Drawing.Printing
 ' Handlers that no fragment held, written after their twins in the other views: the activity
 ' period combo and its steps, the activity filters, the timer that hides the updating panel,
 ' and the export, print and e-mail of the visible view (BuildExportLines / WriteReportFile,
-' BuildReportLines with WeldaLio.TextDocument in PrintDocument1).
+' BuildReportLines with WeldaLio.TextDocument in PrintDocument1, or by e-mail).
 Partial Public Class frmWeldaLioMain
     Inherits System.Windows.Forms.Form
 
@@ -157,6 +157,19 @@ Partial Public Class frmWeldaLioMain
             y += lineHeight
         Loop
         e.HasMorePages = document.Offset < document.Text.Length
+    End Sub
+
+    ' E-mail the report text of the visible view (WeldaLio.clsSendEmail, SMTP server of the settings)
+    ' to the address typed in.
+    Private Sub OnEmailReportClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim sendTo As String = InputBox(EmailReportToolStripMenuItem.Text, ToolStripButtonEmail.Text)
+        If sendTo = "" Then
+            Exit Sub
+        End If
+        Dim lines As String() = CType(BuildReportLines(), String())
+        If Not New WeldaLio.clsSendEmail().SendEmailInBackground(sendTo, If(lines(0), Me.Text), String.Join(vbCrLf, lines)) Then
+            MessageBox.Show(sendTo, StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End If
     End Sub
 
 #End Region
