@@ -21,6 +21,9 @@ Public Class PopUpTests
         IO.Directory.CreateDirectory(folder)
         AppDomain.CurrentDomain.SetData(StringDecoder.DecodeText("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), folder & IO.Path.DirectorySeparatorChar)
         Seed()
+        ' The settings these jobs rest on: every project listed, no minimum task length.
+        Global.MilaTra.My.MyProject.Forms.frmMain.FlagValue9 = False
+        Global.MilaTra.My.MyProject.Forms.frmMain.IntValue14 = 0
         ' Message boxes are modal: a timer closes each one and keeps its text.
         _closer.Interval = 200
         AddHandler _closer.Tick, AddressOf CloseMessageBoxes
