@@ -290,6 +290,7 @@ Partial Public Class frmBigPopUp
             TimeLimit = ConvertToSingle(projectRow(projects.PriceColumn))
             SetLabelText(GetCurrencyAwayLabel(Me), ConvertToString(projectRow(projects.CurrencyColumn)))
             LoadProjects()
+            SetControlEnabled(GetTasksTypesAwayComboBox(Me), True)
         Catch ex As Exception
             ShowMessageBox(NativeLoader.DecodeText("RQByAHIAbwByAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try

@@ -67,10 +67,21 @@ Public Class PopUpTests
     End Sub
 
     Private Sub LogIn(ByVal password As String)
-        _popUp.ComboBoxEmployeesProject.SelectedIndex = 0
+        Pick(_popUp.ComboBoxEmployeesProject, 0)
         _popUp.txtBoxPassword.Text = password
         _popUp.btnPasswordOk.PerformClick()
         Application.DoEvents()
+    End Sub
+
+    ' A user can pick only from a list that is open.
+    Private Shared Sub Pick(ByVal comboBox As ComboBox, ByVal index As Integer)
+        Assert.True(comboBox.Enabled, comboBox.Name)
+        comboBox.SelectedIndex = index
+    End Sub
+
+    Private Shared Sub Enter(ByVal control As Control, ByVal text As String)
+        Assert.True(control.Enabled, control.Name)
+        control.Text = text
     End Sub
 
     Private Shared Function TasksList() As WeldaLioDbDataSet.TasksListDataTable
@@ -90,8 +101,8 @@ Public Class PopUpTests
     <Fact>
     Public Sub StartAndStopRecordTheTask()
         LogIn("123456")
-        _popUp.cBoxProjectListProjectTab.SelectedIndex = 0
-        _popUp.cBoxTasksTypesProjectTab.SelectedIndex = 0
+        Pick(_popUp.cBoxProjectListProjectTab, 0)
+        Pick(_popUp.cBoxTasksTypesProjectTab, 0)
         _popUp.cBoxTaskStartAgo.SelectedItem = "10"
         _popUp.btnStart.PerformClick()
         _popUp.btnStop.PerformClick()
@@ -118,11 +129,11 @@ Public Class PopUpTests
         _popUp.Dispose()
         Global.MilaTra.My.MyProject.Forms.frmBigPopUp.Show()
         Dim popUp As frmBigPopUp = Global.MilaTra.My.MyProject.Forms.frmBigPopUp
-        popUp.ComboBoxEmployeesProject.SelectedIndex = 0
+        Pick(popUp.ComboBoxEmployeesProject, 0)
         popUp.txtBoxPassword.Text = "123456"
         popUp.btnPasswordOk.PerformClick()
-        popUp.cBoxProjectListProjectTab.SelectedIndex = 0
-        popUp.cBoxTasksTypesProjectTab.SelectedIndex = 0
+        Pick(popUp.cBoxProjectListProjectTab, 0)
+        Pick(popUp.cBoxTasksTypesProjectTab, 0)
         popUp.btnStart.PerformClick()
         Assert.True(Global.MilaTra.My.MyProject.Forms.frmRegister.Visible)
         Assert.Equal(1, TasksList().Rows.Count)
@@ -141,8 +152,8 @@ Public Class PopUpTests
     <Fact>
     Public Sub ProjectWithoutStatusTakesNoTask()
         LogIn("123456")
-        _popUp.cBoxProjectListProjectTab.SelectedIndex = 1
-        _popUp.cBoxTasksTypesProjectTab.SelectedIndex = 0
+        Pick(_popUp.cBoxProjectListProjectTab, 1)
+        Pick(_popUp.cBoxTasksTypesProjectTab, 0)
         _popUp.btnStart.PerformClick()
         WaitForMessage()
         Assert.Equal(0, TasksList().Rows.Count)
@@ -152,14 +163,14 @@ Public Class PopUpTests
     Private Sub FillAwayTask(ByVal fromHour As String, ByVal toHour As String)
         _popUp.TabControl1.SelectedIndex = 1
         Application.DoEvents()
-        _popUp.cBoxProjectListAwayTab.SelectedIndex = 0
+        Pick(_popUp.cBoxProjectListAwayTab, 0)
         _popUp.cBoxTasksTypesAwayTab.SelectedIndex = -1
-        _popUp.cBoxTasksTypesAwayTab.SelectedIndex = 0
+        Pick(_popUp.cBoxTasksTypesAwayTab, 0)
         _popUp.DateTimePickerAway.Value = Today.AddDays(-1)
-        _popUp.cBoxFromHourAway.Text = fromHour
-        _popUp.cBoxFromMinuteAway.Text = "00"
-        _popUp.cBoxToHourAway.Text = toHour
-        _popUp.cBoxToMinuteAway.Text = "30"
+        Enter(_popUp.cBoxFromHourAway, fromHour)
+        Enter(_popUp.cBoxFromMinuteAway, "00")
+        Enter(_popUp.cBoxToHourAway, toHour)
+        Enter(_popUp.cBoxToMinuteAway, "30")
         _popUp.btnAddTaskAway.PerformClick()
     End Sub
 
@@ -191,10 +202,10 @@ Public Class PopUpTests
         LogIn("123456")
         _popUp.TabControl1.SelectedIndex = 2
         Application.DoEvents()
-        _popUp.cBoxProjectListExpensesTab.SelectedIndex = 0
-        _popUp.cBoxExpensesListExpensesTab.SelectedIndex = 0
-        _popUp.txtBoxPriceExpense.Text = "2.5"
-        _popUp.txtBoxUnitsExpense.Text = "4"
+        Pick(_popUp.cBoxProjectListExpensesTab, 0)
+        Pick(_popUp.cBoxExpensesListExpensesTab, 0)
+        Enter(_popUp.txtBoxPriceExpense, "2.5")
+        Enter(_popUp.txtBoxUnitsExpense, "4")
         Assert.Equal("10", _popUp.txtBoxTotalExpense.Text)
         _popUp.btnSaveExpenses.PerformClick()
 
