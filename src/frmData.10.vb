@@ -228,8 +228,8 @@ Partial Public Class frmData
                         strRemark = ""
                     End Try
 
-                    Dim intRowIndex As Integer = GetBandIndex(GetCurrentGridRow(GetDataGridViewExpenses(Me)))
-                    Dim strTypeId As String = ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), NativeLoader.DecodeText("RQB4AHAAZQBuAHMAZQBUAHkAcABlAEkARABFAHgAcABlAG4AcwBlAHMAMgA="), intRowIndex)))
+                    Dim intRowIndex As Integer = If(GetCurrentGridRow(GetDataGridViewExpenses(Me)) Is Nothing, -1, GetBandIndex(GetCurrentGridRow(GetDataGridViewExpenses(Me))))
+                    Dim strTypeId As String = If(intRowIndex = -1, "", ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), NativeLoader.DecodeText("RQB4AHAAZQBuAHMAZQBUAHkAcABlAEkARABFAHgAcABlAG4AcwBlAHMAMgA="), intRowIndex))))
                     Dim drExpense As DataRow = FindRow(GetTableRows(GetProjectsExpensesTable(GetWeldaLioDbDataSet(Me))), strTypeId)
                     Dim strSearchDescription As String = GetTextBoxText(GetExpensesDescriptionTextBox(Me))
 

@@ -73,10 +73,10 @@ Partial Public Class frmData
                 End If
 
                 'getting the currency selected in the grid
-                Dim intRowIndex As Integer = GetBandIndex(GetCurrentGridRow(GetDataGridViewCurrency(Me)))
-                Dim strKey As String = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewCurrency(Me), StringDecoder.DecodeText("QwB1AHIAcgBlAG4AYwB5AEMAdQByAHIAZQBuAGMAaQBlAHMA"), intRowIndex))))
+                Dim intRowIndex As Integer = If(GetCurrentGridRow(GetDataGridViewCurrency(Me)) Is Nothing, -1, GetBandIndex(GetCurrentGridRow(GetDataGridViewCurrency(Me))))
+                Dim strKey As String = If(intRowIndex = -1, "", CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewCurrency(Me), StringDecoder.DecodeText("QwB1AHIAcgBlAG4AYwB5AEMAdQByAHIAZQBuAGMAaQBlAHMA"), intRowIndex)))))
                 Dim rowCurrency As DataRow = CType(FindRow(GetTableRows(GetCurrencyTable(GetWeldaLioDbDataSet(Me))), strKey), DataRow)
-                Dim strOldCurName As String = CStr(ConvertToText(GetRowValue(rowCurrency, GetColumnName(GetCurrencyTable(GetWeldaLioDbDataSet(Me)), 0))))
+                Dim strOldCurName As String = If(rowCurrency Is Nothing, "", CStr(ConvertToText(GetRowValue(rowCurrency, GetColumnName(GetCurrencyTable(GetWeldaLioDbDataSet(Me)), 0)))))
                 strCurName = CStr(GetTextBoxText(GetCurrencyNameTextBox(Me)))
 
                 'checking the changed currency name

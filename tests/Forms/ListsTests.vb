@@ -218,7 +218,6 @@ Public Class ListsTests
 
     <Fact>
     Public Sub CurrenciesAreAddedAndDuplicateOrEmptyRefused()
-        Seed(New CurrencyTableAdapter(), New WeldaLioDbDataSet().Currency, {"EUR", "E"})
         Open(StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
         For Each currency As String() In {New String() {"USD", "$"}, New String() {"GBP", "P"}, New String() {"USD", "U"}, New String() {"", ""}}
             Click("HandleNewCurrencyClicked")
@@ -226,7 +225,7 @@ Public Class ListsTests
             Field(Of TextBox)("txtBoxSymbol").Text = currency(1)
             Click("SaveCurrencyClick")
         Next
-        Assert.Equal(3, FromDb(New CurrencyTableAdapter(), Function(d) d.Currency).Rows.Count)
+        Assert.Equal(2, FromDb(New CurrencyTableAdapter(), Function(d) d.Currency).Rows.Count)
         Assert.StartsWith("VABoAGkAcwAgAGMAdQByAHIAZQBuAGMAeQAgAG4AYQBtAGUAIABhAGwAcgBlAGEAZAB5ACAAZQB4AGkAcwB0AC4A", _messages(0))
         Assert.StartsWith("UABsAGUAYQBzAGUAIAB2AGUAcgBpAGYAeQAgAHQAaABhAHQAIAB5AG8AdQAgAGgAYQB2AGUAIAB0AHkAcABlAGQAIABjAHUAcgByAGUAbgBjAHkA", _messages(1))
     End Sub
