@@ -122,7 +122,6 @@ Partial Public Class frmProject
             style = MsgBoxStyle.Information
             title = NativeLoader.DecodeText("")
             result = ShowMsgBox(message, style, title)
-            SetDateTimePickerValue(GetStatusDateTimePicker(Me), GetPickerDate(GetStartDateTimePicker(Me)))
         End If
     End Sub
 
