@@ -778,6 +778,7 @@ Partial Class frmBigPopUp
         AddHandler Me.cBoxHoursTaskStartProject.SelectedIndexChanged, AddressOf Me.ValidateHours
         AddHandler Me.cBoxMinutesTaskStartProject.SelectedIndexChanged, AddressOf Me.ValidateMinutes
         AddHandler Me.cBoxTaskStartAgo.SelectedIndexChanged, AddressOf Me.OnTaskStartAgoChanged
+        AddHandler Me.chkShowPriceProject.CheckedChanged, AddressOf Me.OnShowPriceProjectChanged
         AddHandler Me.btnStart.Click, AddressOf Me.CheckTrialExpiry
         AddHandler Me.btnStop.Click, AddressOf Me.RefreshTimeStatus
         AddHandler Me.btnPause.Click, AddressOf Me.OnPauseClick
@@ -798,6 +799,7 @@ Partial Class frmBigPopUp
         AddHandler Me.cBoxProjectListAwayTab.DropDown, AddressOf Me.HandleEditModeCheck
         AddHandler Me.lnkProjectsListAway.LinkClicked, AddressOf Me.HandleOpenProjectLinkClick
         AddHandler Me.cBoxTasksTypesAwayTab.SelectedIndexChanged, AddressOf Me.OnAwayTabTaskTypeChanged
+        AddHandler Me.cBoxTasksTypesAwayTab.TextChanged, AddressOf Me.OnAwayTabTaskTypeChanged
         AddHandler Me.cBoxTasksTypesAwayTab.TextChanged, AddressOf Me.UpdateDisplay
         AddHandler Me.cBoxTasksTypesAwayTab.DropDown, AddressOf Me.HandleEditModeCheck
         AddHandler Me.LinklblTasksListAway.LinkClicked, AddressOf Me.OpenLinkTarget
