@@ -106,7 +106,6 @@ Partial Public Class frmApplicationSettings
             End If
 
             ApplyUserPermissions(Me)
-            _savedPathValue = ReadTextBoxText(GetDataBasePathTextBox(Me))
 
             If CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).Edition, StringDecoder.s(""), False) = 0 Then
                 SetControlVisible(GetShowSwitchTaskCheckBox(Me), False)
@@ -122,6 +121,7 @@ Partial Public Class frmApplicationSettings
             End If
 
             RestoreSettingsDefaults(Me)
+            _savedPathValue = ReadTextBoxText(GetDataBasePathTextBox(Me))
         Catch ex As Exception
         End Try
     End Sub

@@ -25,12 +25,13 @@ Public Class SettingsTests
         Return Friendly(GetType(frmApplicationSettings), "ReadProviderItem", Friendly(GetType(frmApplicationSettings), "GetSharedToken"))
     End Function
 
-    ' A new folder holding a database, made the main form's database folder as frmMain makes it.
+    ' A new folder holding a database, made the main form's database (and backups) folder as frmMain makes it.
     Private Shared Function DatabaseFolder() As String
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "settingstests-" & Guid.NewGuid().ToString("N"))
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "settingstests-" & Guid.NewGuid().ToString("N")) & IO.Path.DirectorySeparatorChar
         IO.Directory.CreateDirectory(folder)
         AppDomain.CurrentDomain.SetData(DataDirectoryKey, folder)
         MainForm().GetType().GetField("CachedCode", AnyMember).SetValue(MainForm(), folder)
+        MainForm().GetType().GetField("ConfigData", AnyMember).SetValue(MainForm(), folder)
         Dim ds As New WeldaLioDbDataSet()
         ds.Currency.Rows.Add("EUR", "E")
         Call New CurrencyTableAdapter().Update(ds.Currency)
@@ -57,6 +58,7 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub SavedValueIsReadBackAfterReload()
+        Friendly(New WeldaLio.IOfunctions(), "ReadSettingsFile")
         DatabaseFolder()
         Dim form As New frmApplicationSettings()
         form.Show()
@@ -66,7 +68,7 @@ Public Class SettingsTests
         AnswerMessageBoxes(AddressOf form.Close)
 
         MainForm().GetType().GetField("FlagValue23", AnyMember).SetValue(MainForm(), Not saved)
-        Friendly(New WeldaLio.IOfunctions(), "LoadSettingsFile")
+        Friendly(New WeldaLio.IOfunctions(), "ReadSettingsFile")
         Dim again As New frmApplicationSettings()
         again.Show()
         Assert.Equal(saved, CType(Friendly(again, "chkMonthlyReminder"), CheckBox).Checked)
@@ -79,7 +81,7 @@ Public Class SettingsTests
         Dim form As New frmApplicationSettings()
         form.Show()
         Dim path As TextBox = Friendly(form, "txtBoxDataBasePath")
-        path.Text = IO.Directory.CreateDirectory(folder & "-empty").FullName
+        path.Text = IO.Directory.CreateDirectory(folder & "empty").FullName
         Dim captions As List(Of String) = AnswerMessageBoxes(AddressOf CType(Friendly(form, "btnClose"), Button).PerformClick)
 
         Assert.Equal({StringDecoder.DecodeText("RABhAHQAYQBiAGEAcwBlACAATgBvAHQAIABGAG8AdQBuAGQA")}, captions.Take(1))
@@ -101,7 +103,7 @@ Public Class SettingsTests
         End If
 
         Dim folder As String = DatabaseFolder()
-        Dim start As New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" -method SettingsTests.ClearDatabaseLeavesEmptyTables -noshadow", Environment.GetCommandLineArgs()(0), GetType(SettingsTests).Assembly.Location))
+        Dim start As New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}"" -method {2}.ClearDatabaseLeavesEmptyTables -noshadow", Environment.GetCommandLineArgs()(0), GetType(SettingsTests).Assembly.Location, GetType(SettingsTests).FullName))
         start.UseShellExecute = False
         start.EnvironmentVariables("SETTINGS_TESTS_CLEAR") = folder
         Using run As Process = Process.Start(start)
