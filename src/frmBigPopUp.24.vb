@@ -289,18 +289,18 @@ Partial Public Class frmBigPopUp
             ExpectedOwner = ConvertToString(projectRow(projects.ProjectManagerColumn))
             TimeLimit = ConvertToSingle(projectRow(projects.PriceColumn))
             SetLabelText(GetCurrencyAwayLabel(Me), ConvertToString(projectRow(projects.CurrencyColumn)))
-            ApplyControlStates()
             LoadProjects()
         Catch ex As Exception
             ShowMessageBox(NativeLoader.DecodeText("RQByAHIAbwByAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
     End Sub
 
-    ' Task type picked on the away tab: SelectedKey, the rate, and the time fields open.
+    ' Task type picked on the away tab (also when the same type is picked again after a save, which
+    ' changes only the text): SelectedKey, the rate, and the time fields open.
     Private Sub OnAwayTabTaskTypeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             Dim selectedIndex As Integer = GetComboSelectedIndex(GetTasksTypesAwayComboBox(Me))
-            If selectedIndex < 0 Then Exit Sub
+            If selectedIndex < 0 Or CStr(GetComboText(GetTasksTypesAwayComboBox(Me))) = "" Then Exit Sub
             SelectedKey = GetListItem(_awayTaskTypeKeys, selectedIndex)
             If CStr(SelectedKey) = "" Then Exit Sub
             Dim projects As WeldaLioDbDataSet.ProjectsDataTable = CType(GetProjects(GetWeldaLioDbDataSet1(Me)), WeldaLioDbDataSet.ProjectsDataTable)
@@ -315,21 +315,20 @@ Partial Public Class frmBigPopUp
             SetControlEnabled(GetColonToAwayLabel(Me), True)
             SetControlEnabled(GetReducedMinutesAwayLabel(Me), True)
             SetControlEnabled(GetReducedMinutesTextBox(Me), True)
+            SetTextBoxText(GetReducedMinutesTextBox(Me), IntegerToString(0))
             SetControlEnabled(GetAddNoteAwayLinkLabel(Me), True)
             If Not IsControlVisible(GetUserRemarkAwayRichTextBox(Me)) Then
                 SetControlVisible(GetAddNoteAwayLinkLabel(Me), True)
             End If
-            OnAwayTimeChanged(sender, e)
+            SetControlEnabled(GetAddTaskAwayButton(Me), True)
         Catch ex As Exception
             ShowMessageBox(NativeLoader.DecodeText("RQByAHIAbwByAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
     End Sub
 
-    ' The away-tab times: the minute list opens after the hour, the save button when all are set.
+    ' The away-tab times: the start-minute list opens once the start hour is set.
     Private Sub OnAwayTimeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlEnabled(GetFromMinuteAwayComboBox(Me), CStr(GetComboText(GetFromHourAwayComboBox(Me))) <> "")
-        SetControlEnabled(GetAddTaskAwayButton(Me), CStr(GetComboText(GetFromHourAwayComboBox(Me))) <> "" And CStr(GetComboText(GetFromMinuteAwayComboBox(Me))) <> "" _
-            And CStr(GetComboText(GetToHourAwayComboBox(Me))) <> "" And CStr(GetComboText(GetToMinuteAwayComboBox(Me))) <> "" And CStr(GetComboText(GetTasksTypesAwayComboBox(Me))) <> "")
     End Sub
 
     ' The away task's end must come after its start.
@@ -404,6 +403,18 @@ Partial Public Class frmBigPopUp
     ' Watches the cursor for the first move after an idle period.
     Friend Sub TrackCursorActivity()
         StartTimer(GetDetectMouseStartMoveTimer(Me))
+    End Sub
+
+    ' The project tab's price box shows with its check box, as HandleShowPriceCheckedChanged does on
+    ' the away tab.
+    Private Sub OnShowPriceProjectChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        SetControlVisible(GetPriceProjectTextBox(Me), IsCheckBoxChecked(GetShowPriceProjectCheckBox(Me)))
+        SetControlVisible(GetCurrencyProjectLabel(Me), IsCheckBoxChecked(GetShowPriceProjectCheckBox(Me)))
+        If IsCheckBoxChecked(GetShowPriceProjectCheckBox(Me)) Then
+            SetButtonBaseText(GetShowPriceProjectCheckBox(Me), "")
+        Else
+            SetButtonBaseText(GetShowPriceProjectCheckBox(Me), NativeLoader.DecodeText("UwBoAG8AdwAgAHAALgA="))
+        End If
     End Sub
 
     Private Sub OnPauseClick(ByVal sender As Object, ByVal e As System.EventArgs)
