@@ -13,6 +13,8 @@ Public Class ListsTests
     Private ReadOnly _messages As New List(Of String)
     Private _answer As DialogResult = DialogResult.Yes
     Private _form As frmData
+    Private ReadOnly _main As Object
+    Private ReadOnly _role As Object
 
     Public Sub New()
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "liststests-" & Guid.NewGuid().ToString("N"))
@@ -21,13 +23,17 @@ Public Class ListsTests
         AddHandler _closer.Tick, AddressOf AnswerMessageBox
         _closer.Start()
         ' The panels' role checks want an administrator.
-        Dim main As Object = Run(GetType(frmData), "GetBoundDataSource", Run(GetType(frmData), "GetAppResources"))
-        main.GetType().GetField("ObjectValue3", Flags).SetValue(main, StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="))
+        _main = Run(GetType(frmData), "GetBoundDataSource", Run(GetType(frmData), "GetAppResources"))
+        _role = _main.GetType().GetField("ObjectValue3", Flags).GetValue(_main)
+        _main.GetType().GetField("ObjectValue3", Flags).SetValue(_main, StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         _closer.Stop()
         If _form IsNot Nothing Then _form.Dispose()
+        ' The saves refresh the pop-up (and start its reload timer) with this test's data; the next test gets a new one.
+        DirectCast(Run(GetType(frmData), "GetProviderCurrent", Run(GetType(frmData), "GetAppResources")), Form).Dispose()
+        _main.GetType().GetField("ObjectValue3", Flags).SetValue(_main, _role)
     End Sub
 
     Private Sub AnswerMessageBox(ByVal sender As Object, ByVal e As EventArgs)
