@@ -694,7 +694,7 @@ Partial Public Class frmData
         Me.PanelTasksTypes.Controls.Add(Me.lblProjectSelection)
         Me.ComboBoxProjectNamePrivateTasks.Name = "ComboBoxProjectNamePrivateTasks"
         Me.ComboBoxProjectNamePrivateTasks.Location = New System.Drawing.Point(140, 48)
-        Me.ComboBoxProjectNamePrivateTasks.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBoxProjectNamePrivateTasks.Size = New System.Drawing.Size(165, 21)
         Me.PanelTasksTypes.Controls.Add(Me.ComboBoxProjectNamePrivateTasks)
         Me.LinkNewPrivateTaskType.Name = "LinkNewPrivateTaskType"
         Me.LinkNewPrivateTaskType.Location = New System.Drawing.Point(10, 79)
@@ -740,8 +740,8 @@ Partial Public Class frmData
         Me.lblProject.AutoSize = True
         Me.GroupBoxPrivateTaskType.Controls.Add(Me.lblProject)
         Me.TextBoxProjectTasks.Name = "TextBoxProjectTasks"
-        Me.TextBoxProjectTasks.Location = New System.Drawing.Point(130, 20)
-        Me.TextBoxProjectTasks.Size = New System.Drawing.Size(200, 20)
+        Me.TextBoxProjectTasks.Location = New System.Drawing.Point(185, 20)
+        Me.TextBoxProjectTasks.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxPrivateTaskType.Controls.Add(Me.TextBoxProjectTasks)
         Me.lblTask.Name = "lblTask"
         Me.lblTask.Location = New System.Drawing.Point(10, 48)
@@ -749,8 +749,8 @@ Partial Public Class frmData
         Me.lblTask.AutoSize = True
         Me.GroupBoxPrivateTaskType.Controls.Add(Me.lblTask)
         Me.txtBoxPrivateTaskTypes.Name = "txtBoxPrivateTaskTypes"
-        Me.txtBoxPrivateTaskTypes.Location = New System.Drawing.Point(130, 48)
-        Me.txtBoxPrivateTaskTypes.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxPrivateTaskTypes.Location = New System.Drawing.Point(185, 48)
+        Me.txtBoxPrivateTaskTypes.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxPrivateTaskType.Controls.Add(Me.txtBoxPrivateTaskTypes)
         Me.Label1.Name = "Label1"
         Me.Label1.Location = New System.Drawing.Point(10, 76)
@@ -758,8 +758,8 @@ Partial Public Class frmData
         Me.Label1.AutoSize = True
         Me.GroupBoxPrivateTaskType.Controls.Add(Me.Label1)
         Me.txtBoxPrivateTasksRate.Name = "txtBoxPrivateTasksRate"
-        Me.txtBoxPrivateTasksRate.Location = New System.Drawing.Point(130, 76)
-        Me.txtBoxPrivateTasksRate.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxPrivateTasksRate.Location = New System.Drawing.Point(185, 76)
+        Me.txtBoxPrivateTasksRate.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxPrivateTaskType.Controls.Add(Me.txtBoxPrivateTasksRate)
         Me.lblCurrencyPerHour.Name = "lblCurrencyPerHour"
         Me.lblCurrencyPerHour.Location = New System.Drawing.Point(10, 104)
@@ -772,8 +772,8 @@ Partial Public Class frmData
         Me.lblRemark.AutoSize = True
         Me.GroupBoxPrivateTaskType.Controls.Add(Me.lblRemark)
         Me.txtBoxPrivateTaskRemark.Name = "txtBoxPrivateTaskRemark"
-        Me.txtBoxPrivateTaskRemark.Location = New System.Drawing.Point(130, 132)
-        Me.txtBoxPrivateTaskRemark.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxPrivateTaskRemark.Location = New System.Drawing.Point(185, 132)
+        Me.txtBoxPrivateTaskRemark.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxPrivateTaskType.Controls.Add(Me.txtBoxPrivateTaskRemark)
         Me.CheckBoxItsSubTask.Name = "CheckBoxItsSubTask"
         Me.CheckBoxItsSubTask.Location = New System.Drawing.Point(10, 160)
@@ -781,7 +781,7 @@ Partial Public Class frmData
         Me.CheckBoxItsSubTask.AutoSize = True
         Me.GroupBoxPrivateTaskType.Controls.Add(Me.CheckBoxItsSubTask)
         Me.btnSavePrivateTaskType.Name = "btnSavePrivateTaskType"
-        Me.btnSavePrivateTaskType.Location = New System.Drawing.Point(130, 188)
+        Me.btnSavePrivateTaskType.Location = New System.Drawing.Point(185, 188)
         Me.btnSavePrivateTaskType.Size = New System.Drawing.Size(100, 26)
         Me.btnSavePrivateTaskType.Text = "btnSavePrivateTaskType"
         Me.GroupBoxPrivateTaskType.Controls.Add(Me.btnSavePrivateTaskType)
@@ -876,8 +876,8 @@ Partial Public Class frmData
         Me.Label2.AutoSize = True
         Me.GroupBoxDefaultTask.Controls.Add(Me.Label2)
         Me.txtBoxPublicTaskDescription.Name = "txtBoxPublicTaskDescription"
-        Me.txtBoxPublicTaskDescription.Location = New System.Drawing.Point(130, 20)
-        Me.txtBoxPublicTaskDescription.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxPublicTaskDescription.Location = New System.Drawing.Point(185, 20)
+        Me.txtBoxPublicTaskDescription.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxDefaultTask.Controls.Add(Me.txtBoxPublicTaskDescription)
         Me.lblRemarkPublicTasks.Name = "lblRemarkPublicTasks"
         Me.lblRemarkPublicTasks.Location = New System.Drawing.Point(10, 48)
@@ -885,11 +885,11 @@ Partial Public Class frmData
         Me.lblRemarkPublicTasks.AutoSize = True
         Me.GroupBoxDefaultTask.Controls.Add(Me.lblRemarkPublicTasks)
         Me.txtBoxRemarkPublicTask.Name = "txtBoxRemarkPublicTask"
-        Me.txtBoxRemarkPublicTask.Location = New System.Drawing.Point(130, 48)
-        Me.txtBoxRemarkPublicTask.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxRemarkPublicTask.Location = New System.Drawing.Point(185, 48)
+        Me.txtBoxRemarkPublicTask.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxDefaultTask.Controls.Add(Me.txtBoxRemarkPublicTask)
         Me.btnSavePublicTask.Name = "btnSavePublicTask"
-        Me.btnSavePublicTask.Location = New System.Drawing.Point(130, 76)
+        Me.btnSavePublicTask.Location = New System.Drawing.Point(185, 76)
         Me.btnSavePublicTask.Size = New System.Drawing.Size(100, 26)
         Me.btnSavePublicTask.Text = "btnSavePublicTask"
         Me.GroupBoxDefaultTask.Controls.Add(Me.btnSavePublicTask)
@@ -961,11 +961,11 @@ Partial Public Class frmData
         Me.lblRemarkText.AutoSize = True
         Me.GroupBoxEditAutoRemarks.Controls.Add(Me.lblRemarkText)
         Me.txtBoxAutoRemark.Name = "txtBoxAutoRemark"
-        Me.txtBoxAutoRemark.Location = New System.Drawing.Point(130, 20)
-        Me.txtBoxAutoRemark.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxAutoRemark.Location = New System.Drawing.Point(185, 20)
+        Me.txtBoxAutoRemark.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxEditAutoRemarks.Controls.Add(Me.txtBoxAutoRemark)
         Me.btnSaveAutoRemark.Name = "btnSaveAutoRemark"
-        Me.btnSaveAutoRemark.Location = New System.Drawing.Point(130, 48)
+        Me.btnSaveAutoRemark.Location = New System.Drawing.Point(185, 48)
         Me.btnSaveAutoRemark.Size = New System.Drawing.Size(100, 26)
         Me.btnSaveAutoRemark.Text = "btnSaveAutoRemark"
         Me.GroupBoxEditAutoRemarks.Controls.Add(Me.btnSaveAutoRemark)
@@ -1034,8 +1034,8 @@ Partial Public Class frmData
         Me.lblCurrencyNameCurrency.AutoSize = True
         Me.GroupBoxEditCurrencies.Controls.Add(Me.lblCurrencyNameCurrency)
         Me.txtBoxCurrencyName.Name = "txtBoxCurrencyName"
-        Me.txtBoxCurrencyName.Location = New System.Drawing.Point(130, 20)
-        Me.txtBoxCurrencyName.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxCurrencyName.Location = New System.Drawing.Point(185, 20)
+        Me.txtBoxCurrencyName.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxEditCurrencies.Controls.Add(Me.txtBoxCurrencyName)
         Me.lblCurrencySymbolCurrencies.Name = "lblCurrencySymbolCurrencies"
         Me.lblCurrencySymbolCurrencies.Location = New System.Drawing.Point(10, 48)
@@ -1043,11 +1043,11 @@ Partial Public Class frmData
         Me.lblCurrencySymbolCurrencies.AutoSize = True
         Me.GroupBoxEditCurrencies.Controls.Add(Me.lblCurrencySymbolCurrencies)
         Me.txtBoxSymbol.Name = "txtBoxSymbol"
-        Me.txtBoxSymbol.Location = New System.Drawing.Point(130, 48)
-        Me.txtBoxSymbol.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxSymbol.Location = New System.Drawing.Point(185, 48)
+        Me.txtBoxSymbol.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxEditCurrencies.Controls.Add(Me.txtBoxSymbol)
         Me.btnSaveCurrency.Name = "btnSaveCurrency"
-        Me.btnSaveCurrency.Location = New System.Drawing.Point(130, 76)
+        Me.btnSaveCurrency.Location = New System.Drawing.Point(185, 76)
         Me.btnSaveCurrency.Size = New System.Drawing.Size(100, 26)
         Me.btnSaveCurrency.Text = "btnSaveCurrency"
         Me.GroupBoxEditCurrencies.Controls.Add(Me.btnSaveCurrency)
@@ -1113,8 +1113,8 @@ Partial Public Class frmData
         Me.lblDescription.AutoSize = True
         Me.GroupBoxExpenseDetails.Controls.Add(Me.lblDescription)
         Me.txtBoxDescriptionExpenses.Name = "txtBoxDescriptionExpenses"
-        Me.txtBoxDescriptionExpenses.Location = New System.Drawing.Point(130, 20)
-        Me.txtBoxDescriptionExpenses.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxDescriptionExpenses.Location = New System.Drawing.Point(185, 20)
+        Me.txtBoxDescriptionExpenses.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxExpenseDetails.Controls.Add(Me.txtBoxDescriptionExpenses)
         Me.lblSupplierExpenses.Name = "lblSupplierExpenses"
         Me.lblSupplierExpenses.Location = New System.Drawing.Point(10, 48)
@@ -1122,8 +1122,8 @@ Partial Public Class frmData
         Me.lblSupplierExpenses.AutoSize = True
         Me.GroupBoxExpenseDetails.Controls.Add(Me.lblSupplierExpenses)
         Me.txtBoxSupplierExpenses.Name = "txtBoxSupplierExpenses"
-        Me.txtBoxSupplierExpenses.Location = New System.Drawing.Point(130, 48)
-        Me.txtBoxSupplierExpenses.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxSupplierExpenses.Location = New System.Drawing.Point(185, 48)
+        Me.txtBoxSupplierExpenses.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxExpenseDetails.Controls.Add(Me.txtBoxSupplierExpenses)
         Me.lblRemarkExpenses.Name = "lblRemarkExpenses"
         Me.lblRemarkExpenses.Location = New System.Drawing.Point(10, 76)
@@ -1131,11 +1131,11 @@ Partial Public Class frmData
         Me.lblRemarkExpenses.AutoSize = True
         Me.GroupBoxExpenseDetails.Controls.Add(Me.lblRemarkExpenses)
         Me.txtBoxRemarkExpenses.Name = "txtBoxRemarkExpenses"
-        Me.txtBoxRemarkExpenses.Location = New System.Drawing.Point(130, 76)
-        Me.txtBoxRemarkExpenses.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxRemarkExpenses.Location = New System.Drawing.Point(185, 76)
+        Me.txtBoxRemarkExpenses.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxExpenseDetails.Controls.Add(Me.txtBoxRemarkExpenses)
         Me.btnSaveExpenseType.Name = "btnSaveExpenseType"
-        Me.btnSaveExpenseType.Location = New System.Drawing.Point(130, 104)
+        Me.btnSaveExpenseType.Location = New System.Drawing.Point(185, 104)
         Me.btnSaveExpenseType.Size = New System.Drawing.Size(100, 26)
         Me.btnSaveExpenseType.Text = "btnSaveExpenseType"
         Me.GroupBoxExpenseDetails.Controls.Add(Me.btnSaveExpenseType)
@@ -1211,8 +1211,8 @@ Partial Public Class frmData
         Me.Label5.AutoSize = True
         Me.GroupBoxEmployee.Controls.Add(Me.Label5)
         Me.txtBoxEmployeeName.Name = "txtBoxEmployeeName"
-        Me.txtBoxEmployeeName.Location = New System.Drawing.Point(130, 20)
-        Me.txtBoxEmployeeName.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxEmployeeName.Location = New System.Drawing.Point(185, 20)
+        Me.txtBoxEmployeeName.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxEmployee.Controls.Add(Me.txtBoxEmployeeName)
         Me.Label9.Name = "Label9"
         Me.Label9.Location = New System.Drawing.Point(10, 48)
@@ -1220,12 +1220,12 @@ Partial Public Class frmData
         Me.Label9.AutoSize = True
         Me.GroupBoxEmployee.Controls.Add(Me.Label9)
         Me.cBoxDescription.Name = "cBoxDescription"
-        Me.cBoxDescription.Location = New System.Drawing.Point(130, 48)
-        Me.cBoxDescription.Size = New System.Drawing.Size(200, 21)
+        Me.cBoxDescription.Location = New System.Drawing.Point(185, 48)
+        Me.cBoxDescription.Size = New System.Drawing.Size(165, 21)
         Me.GroupBoxEmployee.Controls.Add(Me.cBoxDescription)
         Me.txtBoxEmployeeId.Name = "txtBoxEmployeeId"
         Me.txtBoxEmployeeId.Location = New System.Drawing.Point(10, 76)
-        Me.txtBoxEmployeeId.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxEmployeeId.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxEmployee.Controls.Add(Me.txtBoxEmployeeId)
         Me.lblPassword.Name = "lblPassword"
         Me.lblPassword.Location = New System.Drawing.Point(10, 104)
@@ -1233,8 +1233,8 @@ Partial Public Class frmData
         Me.lblPassword.AutoSize = True
         Me.GroupBoxEmployee.Controls.Add(Me.lblPassword)
         Me.txtBoxPassword.Name = "txtBoxPassword"
-        Me.txtBoxPassword.Location = New System.Drawing.Point(130, 104)
-        Me.txtBoxPassword.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxPassword.Location = New System.Drawing.Point(185, 104)
+        Me.txtBoxPassword.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxEmployee.Controls.Add(Me.txtBoxPassword)
         Me.lblStatus.Name = "lblStatus"
         Me.lblStatus.Location = New System.Drawing.Point(10, 132)
@@ -1242,7 +1242,7 @@ Partial Public Class frmData
         Me.lblStatus.AutoSize = True
         Me.GroupBoxEmployee.Controls.Add(Me.lblStatus)
         Me.btnSaveEmployee.Name = "btnSaveEmployee"
-        Me.btnSaveEmployee.Location = New System.Drawing.Point(130, 160)
+        Me.btnSaveEmployee.Location = New System.Drawing.Point(185, 160)
         Me.btnSaveEmployee.Size = New System.Drawing.Size(100, 26)
         Me.btnSaveEmployee.Text = "btnSaveEmployee"
         Me.GroupBoxEmployee.Controls.Add(Me.btnSaveEmployee)
@@ -1319,12 +1319,12 @@ Partial Public Class frmData
         Me.CheckBoxRatesByProject.AutoSize = True
         Me.GroupBoxRates.Controls.Add(Me.CheckBoxRatesByProject)
         Me.ComboBoxRatesProjects.Name = "ComboBoxRatesProjects"
-        Me.ComboBoxRatesProjects.Location = New System.Drawing.Point(130, 135)
-        Me.ComboBoxRatesProjects.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBoxRatesProjects.Location = New System.Drawing.Point(185, 135)
+        Me.ComboBoxRatesProjects.Size = New System.Drawing.Size(165, 21)
         Me.GroupBoxRates.Controls.Add(Me.ComboBoxRatesProjects)
         Me.ComboBoxAnyProject.Name = "ComboBoxAnyProject"
-        Me.ComboBoxAnyProject.Location = New System.Drawing.Point(130, 163)
-        Me.ComboBoxAnyProject.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBoxAnyProject.Location = New System.Drawing.Point(185, 163)
+        Me.ComboBoxAnyProject.Size = New System.Drawing.Size(165, 21)
         Me.GroupBoxRates.Controls.Add(Me.ComboBoxAnyProject)
         Me.CheckBoxRatesByTask.Name = "CheckBoxRatesByTask"
         Me.CheckBoxRatesByTask.Location = New System.Drawing.Point(10, 191)
@@ -1332,12 +1332,12 @@ Partial Public Class frmData
         Me.CheckBoxRatesByTask.AutoSize = True
         Me.GroupBoxRates.Controls.Add(Me.CheckBoxRatesByTask)
         Me.ComboBoxRatesTasks.Name = "ComboBoxRatesTasks"
-        Me.ComboBoxRatesTasks.Location = New System.Drawing.Point(130, 191)
-        Me.ComboBoxRatesTasks.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBoxRatesTasks.Location = New System.Drawing.Point(185, 191)
+        Me.ComboBoxRatesTasks.Size = New System.Drawing.Size(165, 21)
         Me.GroupBoxRates.Controls.Add(Me.ComboBoxRatesTasks)
         Me.ComboBoxAnyTask.Name = "ComboBoxAnyTask"
-        Me.ComboBoxAnyTask.Location = New System.Drawing.Point(130, 219)
-        Me.ComboBoxAnyTask.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBoxAnyTask.Location = New System.Drawing.Point(185, 219)
+        Me.ComboBoxAnyTask.Size = New System.Drawing.Size(165, 21)
         Me.GroupBoxRates.Controls.Add(Me.ComboBoxAnyTask)
         Me.Label7.Name = "Label7"
         Me.Label7.Location = New System.Drawing.Point(10, 247)
@@ -1345,12 +1345,12 @@ Partial Public Class frmData
         Me.Label7.AutoSize = True
         Me.GroupBoxRates.Controls.Add(Me.Label7)
         Me.txtBoxRateHourPrice.Name = "txtBoxRateHourPrice"
-        Me.txtBoxRateHourPrice.Location = New System.Drawing.Point(130, 247)
-        Me.txtBoxRateHourPrice.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxRateHourPrice.Location = New System.Drawing.Point(185, 247)
+        Me.txtBoxRateHourPrice.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxRates.Controls.Add(Me.txtBoxRateHourPrice)
         Me.ComboBoxRateCurrency.Name = "ComboBoxRateCurrency"
-        Me.ComboBoxRateCurrency.Location = New System.Drawing.Point(130, 275)
-        Me.ComboBoxRateCurrency.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBoxRateCurrency.Location = New System.Drawing.Point(185, 275)
+        Me.ComboBoxRateCurrency.Size = New System.Drawing.Size(165, 21)
         Me.GroupBoxRates.Controls.Add(Me.ComboBoxRateCurrency)
         Me.lblRateRemark.Name = "lblRateRemark"
         Me.lblRateRemark.Location = New System.Drawing.Point(10, 303)
@@ -1358,11 +1358,11 @@ Partial Public Class frmData
         Me.lblRateRemark.AutoSize = True
         Me.GroupBoxRates.Controls.Add(Me.lblRateRemark)
         Me.txtBoxRemarkRate.Name = "txtBoxRemarkRate"
-        Me.txtBoxRemarkRate.Location = New System.Drawing.Point(130, 303)
-        Me.txtBoxRemarkRate.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxRemarkRate.Location = New System.Drawing.Point(185, 303)
+        Me.txtBoxRemarkRate.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxRates.Controls.Add(Me.txtBoxRemarkRate)
         Me.btnSaveRate.Name = "btnSaveRate"
-        Me.btnSaveRate.Location = New System.Drawing.Point(130, 331)
+        Me.btnSaveRate.Location = New System.Drawing.Point(185, 331)
         Me.btnSaveRate.Size = New System.Drawing.Size(100, 26)
         Me.btnSaveRate.Text = "btnSaveRate"
         Me.GroupBoxRates.Controls.Add(Me.btnSaveRate)
@@ -1450,8 +1450,8 @@ Partial Public Class frmData
         Me.Label23.AutoSize = True
         Me.GroupBox3.Controls.Add(Me.Label23)
         Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Location = New System.Drawing.Point(130, 20)
-        Me.ComboBox1.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBox1.Location = New System.Drawing.Point(185, 20)
+        Me.ComboBox1.Size = New System.Drawing.Size(165, 21)
         Me.GroupBox3.Controls.Add(Me.ComboBox1)
         Me.Label24.Name = "Label24"
         Me.Label24.Location = New System.Drawing.Point(10, 48)
@@ -1459,8 +1459,8 @@ Partial Public Class frmData
         Me.Label24.AutoSize = True
         Me.GroupBox3.Controls.Add(Me.Label24)
         Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Location = New System.Drawing.Point(130, 48)
-        Me.TextBox9.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox9.Location = New System.Drawing.Point(185, 48)
+        Me.TextBox9.Size = New System.Drawing.Size(165, 20)
         Me.GroupBox3.Controls.Add(Me.TextBox9)
         Me.Label25.Name = "Label25"
         Me.Label25.Location = New System.Drawing.Point(10, 76)
@@ -1468,15 +1468,15 @@ Partial Public Class frmData
         Me.Label25.AutoSize = True
         Me.GroupBox3.Controls.Add(Me.Label25)
         Me.TextBox10.Name = "TextBox10"
-        Me.TextBox10.Location = New System.Drawing.Point(130, 76)
-        Me.TextBox10.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox10.Location = New System.Drawing.Point(185, 76)
+        Me.TextBox10.Size = New System.Drawing.Size(165, 20)
         Me.GroupBox3.Controls.Add(Me.TextBox10)
         Me.TextBox11.Name = "TextBox11"
         Me.TextBox11.Location = New System.Drawing.Point(10, 104)
-        Me.TextBox11.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox11.Size = New System.Drawing.Size(165, 20)
         Me.GroupBox3.Controls.Add(Me.TextBox11)
         Me.Button3.Name = "Button3"
-        Me.Button3.Location = New System.Drawing.Point(130, 132)
+        Me.Button3.Location = New System.Drawing.Point(185, 132)
         Me.Button3.Size = New System.Drawing.Size(100, 26)
         Me.Button3.Text = "Button3"
         Me.GroupBox3.Controls.Add(Me.Button3)
@@ -1555,7 +1555,7 @@ Partial Public Class frmData
         Me.CheckedListBoxAssignProjects.Size = New System.Drawing.Size(330, 109)
         Me.GroupBoxEmployeesToProjects.Controls.Add(Me.CheckedListBoxAssignProjects)
         Me.btnSaveEmployeesAassignments.Name = "btnSaveEmployeesAassignments"
-        Me.btnSaveEmployeesAassignments.Location = New System.Drawing.Point(130, 250)
+        Me.btnSaveEmployeesAassignments.Location = New System.Drawing.Point(185, 250)
         Me.btnSaveEmployeesAassignments.Size = New System.Drawing.Size(100, 26)
         Me.btnSaveEmployeesAassignments.Text = "btnSaveEmployeesAassignments"
         Me.GroupBoxEmployeesToProjects.Controls.Add(Me.btnSaveEmployeesAassignments)
@@ -1624,8 +1624,8 @@ Partial Public Class frmData
         Me.lblClientNameClients.AutoSize = True
         Me.GroupBoxClients.Controls.Add(Me.lblClientNameClients)
         Me.txtBoxClientName.Name = "txtBoxClientName"
-        Me.txtBoxClientName.Location = New System.Drawing.Point(130, 20)
-        Me.txtBoxClientName.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxClientName.Location = New System.Drawing.Point(185, 20)
+        Me.txtBoxClientName.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxClients.Controls.Add(Me.txtBoxClientName)
         Me.lblContactPersonClients.Name = "lblContactPersonClients"
         Me.lblContactPersonClients.Location = New System.Drawing.Point(10, 48)
@@ -1633,8 +1633,8 @@ Partial Public Class frmData
         Me.lblContactPersonClients.AutoSize = True
         Me.GroupBoxClients.Controls.Add(Me.lblContactPersonClients)
         Me.txtBoxContactPersonClient.Name = "txtBoxContactPersonClient"
-        Me.txtBoxContactPersonClient.Location = New System.Drawing.Point(130, 48)
-        Me.txtBoxContactPersonClient.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxContactPersonClient.Location = New System.Drawing.Point(185, 48)
+        Me.txtBoxContactPersonClient.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxClients.Controls.Add(Me.txtBoxContactPersonClient)
         Me.lblMobileClients.Name = "lblMobileClients"
         Me.lblMobileClients.Location = New System.Drawing.Point(10, 76)
@@ -1642,8 +1642,8 @@ Partial Public Class frmData
         Me.lblMobileClients.AutoSize = True
         Me.GroupBoxClients.Controls.Add(Me.lblMobileClients)
         Me.txtBoxMobileClient.Name = "txtBoxMobileClient"
-        Me.txtBoxMobileClient.Location = New System.Drawing.Point(130, 76)
-        Me.txtBoxMobileClient.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxMobileClient.Location = New System.Drawing.Point(185, 76)
+        Me.txtBoxMobileClient.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxClients.Controls.Add(Me.txtBoxMobileClient)
         Me.lblTelClients.Name = "lblTelClients"
         Me.lblTelClients.Location = New System.Drawing.Point(10, 104)
@@ -1651,8 +1651,8 @@ Partial Public Class frmData
         Me.lblTelClients.AutoSize = True
         Me.GroupBoxClients.Controls.Add(Me.lblTelClients)
         Me.txtBoxTelClient.Name = "txtBoxTelClient"
-        Me.txtBoxTelClient.Location = New System.Drawing.Point(130, 104)
-        Me.txtBoxTelClient.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxTelClient.Location = New System.Drawing.Point(185, 104)
+        Me.txtBoxTelClient.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxClients.Controls.Add(Me.txtBoxTelClient)
         Me.lblFaxClients.Name = "lblFaxClients"
         Me.lblFaxClients.Location = New System.Drawing.Point(10, 132)
@@ -1660,8 +1660,8 @@ Partial Public Class frmData
         Me.lblFaxClients.AutoSize = True
         Me.GroupBoxClients.Controls.Add(Me.lblFaxClients)
         Me.txtBoxFaxClient.Name = "txtBoxFaxClient"
-        Me.txtBoxFaxClient.Location = New System.Drawing.Point(130, 132)
-        Me.txtBoxFaxClient.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxFaxClient.Location = New System.Drawing.Point(185, 132)
+        Me.txtBoxFaxClient.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxClients.Controls.Add(Me.txtBoxFaxClient)
         Me.lblEmailClients.Name = "lblEmailClients"
         Me.lblEmailClients.Location = New System.Drawing.Point(10, 160)
@@ -1669,8 +1669,8 @@ Partial Public Class frmData
         Me.lblEmailClients.AutoSize = True
         Me.GroupBoxClients.Controls.Add(Me.lblEmailClients)
         Me.txtBoxEmailClient.Name = "txtBoxEmailClient"
-        Me.txtBoxEmailClient.Location = New System.Drawing.Point(130, 160)
-        Me.txtBoxEmailClient.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxEmailClient.Location = New System.Drawing.Point(185, 160)
+        Me.txtBoxEmailClient.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxClients.Controls.Add(Me.txtBoxEmailClient)
         Me.lblAddressClients.Name = "lblAddressClients"
         Me.lblAddressClients.Location = New System.Drawing.Point(10, 188)
@@ -1678,8 +1678,8 @@ Partial Public Class frmData
         Me.lblAddressClients.AutoSize = True
         Me.GroupBoxClients.Controls.Add(Me.lblAddressClients)
         Me.txtBoxAddressClient.Name = "txtBoxAddressClient"
-        Me.txtBoxAddressClient.Location = New System.Drawing.Point(130, 188)
-        Me.txtBoxAddressClient.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxAddressClient.Location = New System.Drawing.Point(185, 188)
+        Me.txtBoxAddressClient.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxClients.Controls.Add(Me.txtBoxAddressClient)
         Me.lblRemarkClients.Name = "lblRemarkClients"
         Me.lblRemarkClients.Location = New System.Drawing.Point(10, 216)
@@ -1687,11 +1687,11 @@ Partial Public Class frmData
         Me.lblRemarkClients.AutoSize = True
         Me.GroupBoxClients.Controls.Add(Me.lblRemarkClients)
         Me.txtBoxRemarkClient.Name = "txtBoxRemarkClient"
-        Me.txtBoxRemarkClient.Location = New System.Drawing.Point(130, 216)
-        Me.txtBoxRemarkClient.Size = New System.Drawing.Size(200, 20)
+        Me.txtBoxRemarkClient.Location = New System.Drawing.Point(185, 216)
+        Me.txtBoxRemarkClient.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxClients.Controls.Add(Me.txtBoxRemarkClient)
         Me.btnSaveClient.Name = "btnSaveClient"
-        Me.btnSaveClient.Location = New System.Drawing.Point(130, 244)
+        Me.btnSaveClient.Location = New System.Drawing.Point(185, 244)
         Me.btnSaveClient.Size = New System.Drawing.Size(100, 26)
         Me.btnSaveClient.Text = "btnSaveClient"
         Me.GroupBoxClients.Controls.Add(Me.btnSaveClient)
@@ -1778,8 +1778,8 @@ Partial Public Class frmData
         Me.LabelTitleSubReport.AutoSize = True
         Me.GroupBoxSubReportDetails.Controls.Add(Me.LabelTitleSubReport)
         Me.TextBoxReportName.Name = "TextBoxReportName"
-        Me.TextBoxReportName.Location = New System.Drawing.Point(130, 20)
-        Me.TextBoxReportName.Size = New System.Drawing.Size(200, 20)
+        Me.TextBoxReportName.Location = New System.Drawing.Point(185, 20)
+        Me.TextBoxReportName.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxSubReportDetails.Controls.Add(Me.TextBoxReportName)
         Me.LabelReportType.Name = "LabelReportType"
         Me.LabelReportType.Location = New System.Drawing.Point(10, 48)
@@ -1787,8 +1787,8 @@ Partial Public Class frmData
         Me.LabelReportType.AutoSize = True
         Me.GroupBoxSubReportDetails.Controls.Add(Me.LabelReportType)
         Me.ComboBoxReportTypeManagementDefinitions.Name = "ComboBoxReportTypeManagementDefinitions"
-        Me.ComboBoxReportTypeManagementDefinitions.Location = New System.Drawing.Point(130, 48)
-        Me.ComboBoxReportTypeManagementDefinitions.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBoxReportTypeManagementDefinitions.Location = New System.Drawing.Point(185, 48)
+        Me.ComboBoxReportTypeManagementDefinitions.Size = New System.Drawing.Size(165, 21)
         Me.GroupBoxSubReportDetails.Controls.Add(Me.ComboBoxReportTypeManagementDefinitions)
         Me.LabelSelectReport.Name = "LabelSelectReport"
         Me.LabelSelectReport.Location = New System.Drawing.Point(10, 76)
@@ -1796,8 +1796,8 @@ Partial Public Class frmData
         Me.LabelSelectReport.AutoSize = True
         Me.GroupBoxSubReportDetails.Controls.Add(Me.LabelSelectReport)
         Me.ComboBoxParentReportTypeReports.Name = "ComboBoxParentReportTypeReports"
-        Me.ComboBoxParentReportTypeReports.Location = New System.Drawing.Point(130, 76)
-        Me.ComboBoxParentReportTypeReports.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBoxParentReportTypeReports.Location = New System.Drawing.Point(185, 76)
+        Me.ComboBoxParentReportTypeReports.Size = New System.Drawing.Size(165, 21)
         Me.GroupBoxSubReportDetails.Controls.Add(Me.ComboBoxParentReportTypeReports)
         Me.LabelReport.Name = "LabelReport"
         Me.LabelReport.Location = New System.Drawing.Point(10, 104)
@@ -1810,11 +1810,11 @@ Partial Public Class frmData
         Me.LabelTitleRemarkSubReports.AutoSize = True
         Me.GroupBoxSubReportDetails.Controls.Add(Me.LabelTitleRemarkSubReports)
         Me.TextBoxLabelRemarkReports.Name = "TextBoxLabelRemarkReports"
-        Me.TextBoxLabelRemarkReports.Location = New System.Drawing.Point(130, 132)
-        Me.TextBoxLabelRemarkReports.Size = New System.Drawing.Size(200, 20)
+        Me.TextBoxLabelRemarkReports.Location = New System.Drawing.Point(185, 132)
+        Me.TextBoxLabelRemarkReports.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxSubReportDetails.Controls.Add(Me.TextBoxLabelRemarkReports)
         Me.ButtonSaveSubReport.Name = "ButtonSaveSubReport"
-        Me.ButtonSaveSubReport.Location = New System.Drawing.Point(130, 160)
+        Me.ButtonSaveSubReport.Location = New System.Drawing.Point(185, 160)
         Me.ButtonSaveSubReport.Size = New System.Drawing.Size(100, 26)
         Me.ButtonSaveSubReport.Text = "ButtonSaveSubReport"
         Me.GroupBoxSubReportDetails.Controls.Add(Me.ButtonSaveSubReport)
@@ -1986,8 +1986,8 @@ Partial Public Class frmData
         Me.Label15.AutoSize = True
         Me.GroupBoxGroupDetails.Controls.Add(Me.Label15)
         Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Location = New System.Drawing.Point(130, 20)
-        Me.TextBox6.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox6.Location = New System.Drawing.Point(185, 20)
+        Me.TextBox6.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxGroupDetails.Controls.Add(Me.TextBox6)
         Me.Label18.Name = "Label18"
         Me.Label18.Location = New System.Drawing.Point(10, 48)
@@ -1995,8 +1995,8 @@ Partial Public Class frmData
         Me.Label18.AutoSize = True
         Me.GroupBoxGroupDetails.Controls.Add(Me.Label18)
         Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Location = New System.Drawing.Point(130, 48)
-        Me.TextBox7.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox7.Location = New System.Drawing.Point(185, 48)
+        Me.TextBox7.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxGroupDetails.Controls.Add(Me.TextBox7)
         Me.Label19.Name = "Label19"
         Me.Label19.Location = New System.Drawing.Point(10, 76)
@@ -2004,8 +2004,8 @@ Partial Public Class frmData
         Me.Label19.AutoSize = True
         Me.GroupBoxGroupDetails.Controls.Add(Me.Label19)
         Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Location = New System.Drawing.Point(130, 76)
-        Me.TextBox8.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox8.Location = New System.Drawing.Point(185, 76)
+        Me.TextBox8.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxGroupDetails.Controls.Add(Me.TextBox8)
         Me.Label20.Name = "Label20"
         Me.Label20.Location = New System.Drawing.Point(10, 104)
@@ -2013,7 +2013,7 @@ Partial Public Class frmData
         Me.Label20.AutoSize = True
         Me.GroupBoxGroupDetails.Controls.Add(Me.Label20)
         Me.Button2.Name = "Button2"
-        Me.Button2.Location = New System.Drawing.Point(130, 132)
+        Me.Button2.Location = New System.Drawing.Point(185, 132)
         Me.Button2.Size = New System.Drawing.Size(100, 26)
         Me.Button2.Text = "Button2"
         Me.GroupBoxGroupDetails.Controls.Add(Me.Button2)
@@ -2095,8 +2095,8 @@ Partial Public Class frmData
         Me.LabelAlertName.AutoSize = True
         Me.GroupBoxAlertDetails.Controls.Add(Me.LabelAlertName)
         Me.TextBoxAlertName.Name = "TextBoxAlertName"
-        Me.TextBoxAlertName.Location = New System.Drawing.Point(130, 20)
-        Me.TextBoxAlertName.Size = New System.Drawing.Size(200, 20)
+        Me.TextBoxAlertName.Location = New System.Drawing.Point(185, 20)
+        Me.TextBoxAlertName.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxAlertDetails.Controls.Add(Me.TextBoxAlertName)
         Me.Label16.Name = "Label16"
         Me.Label16.Location = New System.Drawing.Point(10, 48)
@@ -2104,8 +2104,8 @@ Partial Public Class frmData
         Me.Label16.AutoSize = True
         Me.GroupBoxAlertDetails.Controls.Add(Me.Label16)
         Me.TextBox2.Name = "TextBox2"
-        Me.TextBox2.Location = New System.Drawing.Point(130, 48)
-        Me.TextBox2.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox2.Location = New System.Drawing.Point(185, 48)
+        Me.TextBox2.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxAlertDetails.Controls.Add(Me.TextBox2)
         Me.Label27.Name = "Label27"
         Me.Label27.Location = New System.Drawing.Point(10, 76)
@@ -2113,8 +2113,8 @@ Partial Public Class frmData
         Me.Label27.AutoSize = True
         Me.GroupBoxAlertDetails.Controls.Add(Me.Label27)
         Me.ComboBox2.Name = "ComboBox2"
-        Me.ComboBox2.Location = New System.Drawing.Point(130, 76)
-        Me.ComboBox2.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBox2.Location = New System.Drawing.Point(185, 76)
+        Me.ComboBox2.Size = New System.Drawing.Size(165, 21)
         Me.GroupBoxAlertDetails.Controls.Add(Me.ComboBox2)
         Me.Label14.Name = "Label14"
         Me.Label14.Location = New System.Drawing.Point(10, 104)
@@ -2122,8 +2122,8 @@ Partial Public Class frmData
         Me.Label14.AutoSize = True
         Me.GroupBoxAlertDetails.Controls.Add(Me.Label14)
         Me.ComboBox3.Name = "ComboBox3"
-        Me.ComboBox3.Location = New System.Drawing.Point(130, 104)
-        Me.ComboBox3.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBox3.Location = New System.Drawing.Point(185, 104)
+        Me.ComboBox3.Size = New System.Drawing.Size(165, 21)
         Me.GroupBoxAlertDetails.Controls.Add(Me.ComboBox3)
         Me.Label28.Name = "Label28"
         Me.Label28.Location = New System.Drawing.Point(10, 132)
@@ -2131,49 +2131,49 @@ Partial Public Class frmData
         Me.Label28.AutoSize = True
         Me.GroupBoxAlertDetails.Controls.Add(Me.Label28)
         Me.ComboBox4.Name = "ComboBox4"
-        Me.ComboBox4.Location = New System.Drawing.Point(130, 132)
-        Me.ComboBox4.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBox4.Location = New System.Drawing.Point(185, 132)
+        Me.ComboBox4.Size = New System.Drawing.Size(165, 21)
         Me.GroupBoxAlertDetails.Controls.Add(Me.ComboBox4)
         Me.ComboBox5.Name = "ComboBox5"
         Me.ComboBox5.Location = New System.Drawing.Point(10, 160)
-        Me.ComboBox5.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBox5.Size = New System.Drawing.Size(165, 21)
         Me.GroupBoxAlertDetails.Controls.Add(Me.ComboBox5)
         Me.ComboBox6.Name = "ComboBox6"
-        Me.ComboBox6.Location = New System.Drawing.Point(130, 188)
-        Me.ComboBox6.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBox6.Location = New System.Drawing.Point(181, 160)
+        Me.ComboBox6.Size = New System.Drawing.Size(165, 21)
         Me.GroupBoxAlertDetails.Controls.Add(Me.ComboBox6)
         Me.ComboBox7.Name = "ComboBox7"
-        Me.ComboBox7.Location = New System.Drawing.Point(130, 216)
-        Me.ComboBox7.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBox7.Location = New System.Drawing.Point(185, 188)
+        Me.ComboBox7.Size = New System.Drawing.Size(165, 21)
         Me.GroupBoxAlertDetails.Controls.Add(Me.ComboBox7)
         Me.ComboBox8.Name = "ComboBox8"
-        Me.ComboBox8.Location = New System.Drawing.Point(130, 244)
-        Me.ComboBox8.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBox8.Location = New System.Drawing.Point(185, 216)
+        Me.ComboBox8.Size = New System.Drawing.Size(165, 21)
         Me.GroupBoxAlertDetails.Controls.Add(Me.ComboBox8)
         Me.ComboBox9.Name = "ComboBox9"
-        Me.ComboBox9.Location = New System.Drawing.Point(130, 272)
-        Me.ComboBox9.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBox9.Location = New System.Drawing.Point(185, 244)
+        Me.ComboBox9.Size = New System.Drawing.Size(165, 21)
         Me.GroupBoxAlertDetails.Controls.Add(Me.ComboBox9)
         Me.CheckBox1.Name = "CheckBox1"
-        Me.CheckBox1.Location = New System.Drawing.Point(10, 300)
+        Me.CheckBox1.Location = New System.Drawing.Point(10, 272)
         Me.CheckBox1.Text = "CheckBox1"
         Me.CheckBox1.AutoSize = True
         Me.GroupBoxAlertDetails.Controls.Add(Me.CheckBox1)
         Me.CheckBox2.Name = "CheckBox2"
-        Me.CheckBox2.Location = New System.Drawing.Point(10, 328)
+        Me.CheckBox2.Location = New System.Drawing.Point(10, 300)
         Me.CheckBox2.Text = "CheckBox2"
         Me.CheckBox2.AutoSize = True
         Me.GroupBoxAlertDetails.Controls.Add(Me.CheckBox2)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Location = New System.Drawing.Point(130, 328)
-        Me.TextBox3.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox3.Location = New System.Drawing.Point(185, 300)
+        Me.TextBox3.Size = New System.Drawing.Size(165, 20)
         Me.GroupBoxAlertDetails.Controls.Add(Me.TextBox3)
         Me.CheckedListBox5.Name = "CheckedListBox5"
-        Me.CheckedListBox5.Location = New System.Drawing.Point(10, 356)
+        Me.CheckedListBox5.Location = New System.Drawing.Point(10, 328)
         Me.CheckedListBox5.Size = New System.Drawing.Size(330, 109)
         Me.GroupBoxAlertDetails.Controls.Add(Me.CheckedListBox5)
         Me.Button4.Name = "Button4"
-        Me.Button4.Location = New System.Drawing.Point(130, 471)
+        Me.Button4.Location = New System.Drawing.Point(185, 443)
         Me.Button4.Size = New System.Drawing.Size(100, 26)
         Me.Button4.Text = "Button4"
         Me.GroupBoxAlertDetails.Controls.Add(Me.Button4)
@@ -2267,8 +2267,8 @@ Partial Public Class frmData
         Me.Label30.AutoSize = True
         Me.GroupBox1.Controls.Add(Me.Label30)
         Me.ComboBox10.Name = "ComboBox10"
-        Me.ComboBox10.Location = New System.Drawing.Point(130, 20)
-        Me.ComboBox10.Size = New System.Drawing.Size(200, 21)
+        Me.ComboBox10.Location = New System.Drawing.Point(185, 20)
+        Me.ComboBox10.Size = New System.Drawing.Size(165, 21)
         Me.GroupBox1.Controls.Add(Me.ComboBox10)
         Me.Label31.Name = "Label31"
         Me.Label31.Location = New System.Drawing.Point(10, 48)
@@ -2276,8 +2276,8 @@ Partial Public Class frmData
         Me.Label31.AutoSize = True
         Me.GroupBox1.Controls.Add(Me.Label31)
         Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Location = New System.Drawing.Point(130, 48)
-        Me.TextBox4.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox4.Location = New System.Drawing.Point(185, 48)
+        Me.TextBox4.Size = New System.Drawing.Size(165, 20)
         Me.GroupBox1.Controls.Add(Me.TextBox4)
         Me.Label32.Name = "Label32"
         Me.Label32.Location = New System.Drawing.Point(10, 76)
@@ -2285,8 +2285,8 @@ Partial Public Class frmData
         Me.Label32.AutoSize = True
         Me.GroupBox1.Controls.Add(Me.Label32)
         Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Location = New System.Drawing.Point(130, 76)
-        Me.TextBox5.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox5.Location = New System.Drawing.Point(185, 76)
+        Me.TextBox5.Size = New System.Drawing.Size(165, 20)
         Me.GroupBox1.Controls.Add(Me.TextBox5)
         Me.Label33.Name = "Label33"
         Me.Label33.Location = New System.Drawing.Point(10, 104)
@@ -2294,11 +2294,11 @@ Partial Public Class frmData
         Me.Label33.AutoSize = True
         Me.GroupBox1.Controls.Add(Me.Label33)
         Me.TextBox12.Name = "TextBox12"
-        Me.TextBox12.Location = New System.Drawing.Point(130, 104)
-        Me.TextBox12.Size = New System.Drawing.Size(200, 20)
+        Me.TextBox12.Location = New System.Drawing.Point(185, 104)
+        Me.TextBox12.Size = New System.Drawing.Size(165, 20)
         Me.GroupBox1.Controls.Add(Me.TextBox12)
         Me.Button5.Name = "Button5"
-        Me.Button5.Location = New System.Drawing.Point(130, 132)
+        Me.Button5.Location = New System.Drawing.Point(185, 132)
         Me.Button5.Size = New System.Drawing.Size(100, 26)
         Me.Button5.Text = "Button5"
         Me.GroupBox1.Controls.Add(Me.Button5)
