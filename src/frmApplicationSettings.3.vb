@@ -106,22 +106,22 @@ Partial Public Class frmApplicationSettings
             End If
 
             ApplyUserPermissions(Me)
-            _savedPathValue = ReadTextBoxText(GetDataBasePathTextBox(Me))
 
             If CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).Edition, StringDecoder.s(""), False) = 0 Then
                 SetControlVisible(GetShowSwitchTaskCheckBox(Me), False)
                 SetControlVisible(GetDbPathGroupBox(Me), False)
                 SetControlEnabled(GetDbPathGroupBox(Me), False)
-                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), GetAssemblyDirectory(GetAppInfo(GetSecondarySharedToken())))
+                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), ConcatStrings(GetAssemblyDirectory(GetAppInfo(GetSecondarySharedToken())), IO.Path.DirectorySeparatorChar.ToString()))
             End If
 
             If CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).Edition, StringDecoder.s("UAByAG8A"), False) = 0 Then
-                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), GetAssemblyDirectory(GetAppInfo(GetSecondarySharedToken())))
+                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), ConcatStrings(GetAssemblyDirectory(GetAppInfo(GetSecondarySharedToken())), IO.Path.DirectorySeparatorChar.ToString()))
                 SetControlVisible(GetDbPathGroupBox(Me), False)
                 SetControlEnabled(GetDbPathGroupBox(Me), False)
             End If
 
             RestoreSettingsDefaults(Me)
+            _savedPathValue = ReadTextBoxText(GetDataBasePathTextBox(Me))
         Catch ex As Exception
         End Try
     End Sub

@@ -91,7 +91,7 @@ Partial Public Class frmData
                 blnFound = False
                 Try
                     For intIndex = 0 To intListSize - 1
-                        If CompareTexts(strCurrency, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetCurrencyTable(GetWeldaLioDbDataSet(Me))), intIndex), StringDecoder.DecodeText(""))), False) = 0 Then
+                        If CompareTexts(strCurrency, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetCurrencyTable(GetWeldaLioDbDataSet(Me))), intIndex), GetColumnName(GetCurrencyTable(GetWeldaLioDbDataSet(Me)), 0))), False) = 0 Then
                             blnFound = True
                         End If
                     Next
@@ -211,7 +211,7 @@ Partial Public Class frmData
                 PrimaryFilter = ConvertToText(GetListItemAt(_dataSource, GetComboSelectedIndex(GetRatesProjectsComboBox(Me))))
                 _isMouseDown = False
                 strProjectId = DirectCast(ConvertToText(GetListItemAt(_dataSource, GetComboSelectedIndex(GetRatesProjectsComboBox(Me)))), String)
-                strCurrency = DirectCast(ConvertToText(GetRowValue(FindProjectById(GetProjectsTable(GetWeldaLioDbDataSet(Me)), strProjectId), StringDecoder.DecodeText(""))), String)
+                strCurrency = DirectCast(ConvertToText(GetRowValue(FindProjectById(GetProjectsTable(GetWeldaLioDbDataSet(Me)), strProjectId), GetColumnName(GetProjectsTable(GetWeldaLioDbDataSet(Me)), 4))), String)
                 SetComboBoxText(GetRateCurrencyComboBox(Me), strCurrency)
                 RefreshSettingsView(Me)
             End If
