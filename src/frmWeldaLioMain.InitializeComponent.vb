@@ -3365,7 +3365,6 @@ Partial Public Class frmWeldaLioMain
         AddHandler Me.btnPlusDayFromExpenses.Click, AddressOf IncrementDateAndRefresh
         AddHandler Me.btnMinusDayToExpenses.Click, AddressOf DecrementDateAndUpdateLabel
         AddHandler Me.btnPlusDayToExpenses.Click, AddressOf HandleFormLoad
-        AddHandler Me.PrivateTasksTypesInProjectsMenuItem.Click, AddressOf OnFormLoadComplete
         AddHandler Me.ExitToolStripMenuItem.Click, AddressOf OnRefreshRequested
         AddHandler Me.ToolStripButtonActivity.Click, AddressOf OnReportItemClicked
         AddHandler Me.ToolStripButtonProjects.Click, AddressOf OnExportItemClicked
@@ -3567,6 +3566,7 @@ Partial Public Class frmWeldaLioMain
         AddHandler Me.PrintDocument1.PrintPage, AddressOf OnPrintDocumentPage
         AddHandler Me.EmailReportToolStripMenuItem.Click, AddressOf OnEmailReportClick
         AddHandler Me.ToolStripButtonEmail.Click, AddressOf OnEmailReportClick
+        AddHandler Me.ManageProjectsToolStripMenuItem.Click, AddressOf OnExportItemClicked
         Me.ClientSize = New System.Drawing.Size(1000, 700)
         Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "frmWeldaLioMain"
