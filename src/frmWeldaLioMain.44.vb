@@ -67,8 +67,10 @@ Partial Public Class frmWeldaLioMain
     Friend Shared Sub RunStepM(form As Object)
     End Sub
 
-    ' Deleting a task from the activity list: no fragment holds it (README).
-    Friend Sub DeleteTask()
+    ' Deleting a task from the activity list (Delete key, Edit > Delete): no fragment holds it and
+    ' the data layer has no query for it (README).
+    <MethodImpl(MethodImplOptions.NoInlining)>
+    Friend Shared Sub RecalculateTotals(form As Object)
     End Sub
 
     ' The same steps called from this form's own code without the form argument.

@@ -2987,11 +2987,6 @@ Partial Public Class frmWeldaLioMain
         DirectCast(form, frmWeldaLioMain).DoNothing()
     End Sub
 
-    <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RecalculateTotals(form As Object)
-        DirectCast(form, frmWeldaLioMain).DeleteTask()
-    End Sub
-
     ' Helpers that other classes hold under the same name; a wrapper is visible only in its own class.
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function AddComboItem(items As Object, item As Object) As Integer
