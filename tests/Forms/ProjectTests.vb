@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports MilaTra
 Imports MilaTra.WeldaLioDbDataSetTableAdapters
 
-' The project form, the switch-task form and their checks, run through the forms' own handlers on a temporary
+' The project form, the switch-task form, the task form and the checks they make, run through the forms' own handlers on a temporary
 ' database. Message boxes are closed by a timer; their captions are kept in Shown.
 Public Class ProjectTests
     Implements IDisposable
@@ -170,6 +170,28 @@ Public Class ProjectTests
         Assert.Equal(50.0F, task(2))
         Assert.False(task.IsNull(7))
         Assert.Empty(Shown)
+    End Sub
+
+    <Fact>
+    Public Sub TaskFormShowsTheTaskAndSavesItsTimes()
+        Dim ds As New WeldaLioDbDataSet()
+        ds.TasksList.AddTasksListRow("T1", "Design", 40, "P1", "1", #3/1/2024#, #3/1/2024 9:05:00 AM#, #3/1/2024 10:40:00 AM#, "first draft", 5, "")
+        Call New TasksListTableAdapter().Update(ds.TasksList)
+        Dim form As New frmTask()
+        form.BindingSource = "T1"
+        form.Visible = True
+        Application.DoEvents()
+        Assert.Equal("Bridge", form.ProjectsNamesTextBox.Text)
+        Assert.Equal("09", form.FromHourComboBox.Text)
+        Assert.Equal("40", form.ToMinuteComboBox.Text)
+        Assert.Equal("first draft", form.UserNoteRichTextBox.Text)
+        form.ToHourComboBox.Text = "11"
+        form.SaveTaskButton.PerformClick()
+
+        ds = New WeldaLioDbDataSet()
+        Call New TasksListTableAdapter().Fill(ds.TasksList)
+        Assert.Equal(#3/1/2024 11:40:00 AM#, ds.TasksList.Rows(0)(7))
+        Assert.Equal(5, ds.TasksList.Rows(0)(9))
     End Sub
 
 End Class
