@@ -3,8 +3,8 @@ Imports System.Windows.Forms
 Imports MilaTra
 Imports MilaTra.WeldaLioDbDataSetTableAdapters
 
-' The project form, the switch-task form, the task form and the checks they make, run through the forms' own handlers on a temporary
-' database. Message boxes are closed by a timer; their captions are kept in Shown.
+' The project form, the switch-task form, the task form and the checks they make, run through the forms' own
+' handlers on a temporary database. Message boxes are closed by a timer; their captions are kept in Shown.
 Public Class ProjectTests
     Implements IDisposable
 
