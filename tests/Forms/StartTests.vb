@@ -15,6 +15,7 @@ Public Class StartTests
     Private ReadOnly DataDirectoryKey As String = StringDecoder.DecodeText("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA=")
 
     Public Sub New()
+        RemoveFiles()
         IO.Directory.CreateDirectory(_folder)
         AppDomain.CurrentDomain.SetData(DataDirectoryKey, _folder)
         AddHandler _closer.Tick, AddressOf CloseMessageBoxes
@@ -25,6 +26,22 @@ Public Class StartTests
         _closer.Stop()
         _main.TimerEndProgram.Stop()
         _main.TimerCountForVerifyPopup.Stop()
+        RemoveFiles()
+        ' The forms these tests opened go, so other tests get fresh default instances.
+        With Global.MilaTra.My.MyProject.Forms
+            .frmMain = Nothing
+            .frmActivateWeldaLio = Nothing
+            .frmApplicationSettings = Nothing
+            .frmData = Nothing
+            .frmLoadingData = Nothing
+            .frmProject = Nothing
+            .frmPleaseWait = Nothing
+            .frmWeldaLioMain = Nothing
+            .frmBigPopUp = Nothing
+        End With
+    End Sub
+
+    Private Sub RemoveFiles()
         For Each name As String In New String() {"Settings.txt", "License.txt", "Columns.txt", "Summary.txt"}
             IO.File.Delete(IO.Path.Combine(_appFolder, name))
         Next
