@@ -51,6 +51,13 @@ Namespace WeldaLioDbDataSetTableAdapters
                 End If
                 command.CommandText = schema
                 command.ExecuteNonQuery()
+                ' A new database gets the one employee the code keeps from deletion (frmData.12): the
+                ' administrator, without a password, as whom a new user logs in on the pop-up.
+                command.CommandText = "INSERT INTO Employees (Password, EmployeeName, JobDescription) VALUES (@password, @name, @role)"
+                command.Parameters.AddWithValue("@password", "")
+                command.Parameters.AddWithValue("@name", StringDecoder.DecodeText("QQBkAG0AaQBuAA=="))
+                command.Parameters.AddWithValue("@role", StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="))
+                command.ExecuteNonQuery()
             End Using
         End Sub
 

@@ -112,11 +112,12 @@ Partial Public Class frmBigPopUp
         RunPopUpClose(Me)
     End Sub
 
-    ' Log-in: the typed password must pass IsKeyValid for the selected employee.
+    ' Log-in: the typed password must pass IsKeyValid for the selected employee; an employee stored
+    ' without a password (the administrator a new database starts with) logs in with an empty one.
     Friend Sub LogInEmployee()
         Try
             Dim selectedIndex As Integer = GetComboSelectedIndex(GetEmployeesProjectComboBox(Me))
-            If selectedIndex < 0 Or Not IsKeyValid() Then
+            If selectedIndex < 0 OrElse Not (IsKeyValid() Or (CStr(GetNoteAt(NoteText, selectedIndex)) = "" And CStr(GetTextBoxText(GetPasswordTextBox(Me))) = "")) Then
                 SetTextBoxText(GetPasswordTextBox(Me), "")
                 FocusControl(GetPasswordTextBox(Me))
                 Exit Sub

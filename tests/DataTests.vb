@@ -49,7 +49,7 @@ Public Class DataTests
             ds.TasksTypesDisplay, ds.TasksListDisplay}
         For i As Integer = 0 To adapters.Length - 1
             Dim columns As Integer = tables(i).Columns.Count
-            Assert.Equal(0, adapters(i).Fill(tables(i)))
+            Assert.Equal(If(tables(i) Is ds.Employees, 1, 0), adapters(i).Fill(tables(i))) ' a new database holds the administrator
             Assert.Equal(columns, tables(i).Columns.Count)
         Next
     End Sub
@@ -111,7 +111,7 @@ Public Class DataTests
         adapter.Update(ds.Employees)
 
         Dim again As New WeldaLioDbDataSet()
-        Assert.Equal(1, adapter.Fill(again.Employees))
+        Assert.Equal(2, adapter.Fill(again.Employees)) ' the new one and the administrator a new database holds
         Assert.Equal("secret", again.Employees.FindByEmployeeID(CInt(row(ds.Employees.EmployeeIDColumn)))(again.Employees.PasswordColumn))
     End Sub
 

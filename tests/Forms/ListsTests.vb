@@ -216,7 +216,7 @@ Public Class ListsTests
     End Sub
 
     Private Shared Sub SeedEmployeeAndProject()
-        Seed(New EmployeesTableAdapter(), New WeldaLioDbDataSet().Employees, {"x", 1, "Boss", ""})
+        Seed(New EmployeesTableAdapter(), New WeldaLioDbDataSet().Employees, {"x", 2, "Boss", ""})
         Dim ds As New WeldaLioDbDataSet()
         ds.Projects.AddProjectsRow("Open", 10, "Hourly", 50, "EUR", "", "P1", "Bridge", #1/5/2024#, #1/5/2024#, 0, False, "", 0, "Ann", "", "", "C1")
         Call New ProjectsTableAdapter().Update(ds.Projects)
@@ -259,7 +259,7 @@ Public Class ListsTests
         SeedEmployeeAndProject()
         Open(StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
         Dim employees As CheckedListBox = Field(Of CheckedListBox)("CheckedListBoxEmployees")
-        Assert.Equal(1, employees.Items.Count)
+        Assert.Equal(2, employees.Items.Count) ' Boss and the administrator a new database holds
         Click("OnSecondLinkClicked")
         employees.SetItemChecked(0, True)
         Field(Of TextBox)("txtBoxRateHourPrice").Text = "50"

@@ -124,7 +124,11 @@ Public Class PopUpTests
     Public Sub AdministratorsStartShowsTheSevenDayReminder()
         Dim ds As New WeldaLioDbDataSet()
         Call New EmployeesTableAdapter().Fill(ds.Employees)
-        ds.Employees.Rows(0)(ds.Employees.JobDescriptionColumn) = NativeLoader.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA=")
+        For Each employee As DataRow In ds.Employees.Rows
+            If CStr(employee(ds.Employees.EmployeeNameColumn)) = "Dana" Then
+                employee(ds.Employees.JobDescriptionColumn) = NativeLoader.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA=")
+            End If
+        Next
         Call New EmployeesTableAdapter().Update(ds.Employees)
         _popUp.Dispose()
         Global.MilaTra.My.MyProject.Forms.frmBigPopUp.Show()

@@ -116,7 +116,7 @@ Public Class SettingsTests
             Call New Mono.Data.Sqlite.SqliteDataAdapter("SELECT name FROM sqlite_master WHERE type = 'table'", connection).Fill(tables)
             Assert.NotEmpty(tables.Rows)
             For Each table As DataRow In tables.Rows
-                Assert.Equal(0L, New Mono.Data.Sqlite.SqliteCommand("SELECT count(*) FROM " & CStr(table(0)), connection).ExecuteScalar())
+                Assert.Equal(If(CStr(table(0)) = "Employees", 1L, 0L), New Mono.Data.Sqlite.SqliteCommand("SELECT count(*) FROM " & CStr(table(0)), connection).ExecuteScalar()) ' but the administrator a new database holds
             Next
         End Using
     End Sub
