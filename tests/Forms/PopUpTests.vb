@@ -28,6 +28,8 @@ Public Class PopUpTests
         _closer.Interval = 200
         AddHandler _closer.Tick, AddressOf CloseMessageBoxes
         _closer.Start()
+        ' A pop-up another test class made would still read its own database.
+        Global.MilaTra.My.MyProject.Forms.frmBigPopUp = Nothing
         _popUp = Global.MilaTra.My.MyProject.Forms.frmBigPopUp
         _popUp.Show()
         Application.DoEvents()
@@ -74,8 +76,8 @@ Public Class PopUpTests
     End Sub
 
     ' A user can pick only from a list that is open.
-    Private Shared Sub Pick(ByVal comboBox As ComboBox, ByVal index As Integer)
-        Assert.True(comboBox.Enabled, comboBox.Name)
+    Private Sub Pick(ByVal comboBox As ComboBox, ByVal index As Integer)
+        Assert.True(comboBox.Enabled, comboBox.Name & " " & String.Join(" | ", _messages))
         comboBox.SelectedIndex = index
     End Sub
 
@@ -201,8 +203,7 @@ Public Class PopUpTests
         Assert.NotEmpty(_messages)
     End Sub
 
-    <Fact>
-    Public Sub ExpenseTotalIsUnitsTimesPrice()
+    Private Sub FillExpense()
         LogIn("123456")
         _popUp.TabControl1.SelectedIndex = 2
         Application.DoEvents()
@@ -210,17 +211,37 @@ Public Class PopUpTests
         Pick(_popUp.cBoxExpensesListExpensesTab, 0)
         Enter(_popUp.txtBoxPriceExpense, "2.5")
         Enter(_popUp.txtBoxUnitsExpense, "4")
+    End Sub
+
+    Private Shared Function ProjectsExpenses() As WeldaLioDbDataSet.ProjectsExpensesDataTable
+        Dim expenses As New WeldaLioDbDataSet.ProjectsExpensesDataTable()
+        Call New ProjectsExpensesTableAdapter().Fill(expenses)
+        Return expenses
+    End Function
+
+    <Fact>
+    Public Sub ExpenseTotalIsUnitsTimesPrice()
+        FillExpense()
         Assert.Equal("10", _popUp.txtBoxTotalExpense.Text)
         _popUp.btnSaveExpenses.PerformClick()
 
-        Dim expenses As New WeldaLioDbDataSet.ProjectsExpensesDataTable()
-        Call New ProjectsExpensesTableAdapter().Fill(expenses)
+        Dim expenses As WeldaLioDbDataSet.ProjectsExpensesDataTable = ProjectsExpenses()
         Assert.Empty(_messages)
         Assert.Equal(1, expenses.Rows.Count)
         Assert.Equal(10.0F, expenses.Rows(0)(expenses.TotalPriceColumn))
         Assert.Equal(4.0F, expenses.Rows(0)(expenses.QuantityColumn))
         Assert.Equal("P1", expenses.Rows(0)(expenses.ProjectIDColumn))
         Assert.Equal("7", expenses.Rows(0)(expenses.EmployeeIDColumn))
+    End Sub
+
+    <Fact>
+    Public Sub ExpenseWithoutProjectNameIsRefused()
+        FillExpense()
+        _popUp.cBoxProjectListExpensesTab.Text = ""
+        _popUp.btnSaveExpenses.PerformClick()
+        WaitForMessage()
+        Assert.NotEmpty(_messages)
+        Assert.Equal(0, ProjectsExpenses().Rows.Count)
     End Sub
 
 End Class
