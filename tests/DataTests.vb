@@ -4,14 +4,20 @@ Imports MilaTra.WeldaLioDbDataSetTableAdapters
 ' The data layer on a temporary database: rows written through the DataSet and the adapters, read back by the
 ' queries the program's jobs use.
 Public Class DataTests
+    Implements IDisposable
 
     Private Shared ReadOnly AnyValue As String = StringDecoder.DecodeText("JQA=")
 
+    Private ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "datatests-" & Guid.NewGuid().ToString("N"))
+
     Public Sub New()
         ' A fresh data folder per test, stored where frmMain stores it.
-        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "datatests-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(folder)
         AppDomain.CurrentDomain.SetData(StringDecoder.DecodeText("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), folder & IO.Path.DirectorySeparatorChar)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        IO.Directory.Delete(folder, True)
     End Sub
 
     Private Shared Sub AddProject(ByVal ds As WeldaLioDbDataSet, ByVal id As String, ByVal name As String, ByVal currency As String)
