@@ -117,7 +117,7 @@ Partial Public Class frmBigPopUp
     Friend Sub LogInEmployee()
         Try
             Dim selectedIndex As Integer = GetComboSelectedIndex(GetEmployeesProjectComboBox(Me))
-            If selectedIndex < 0 OrElse Not (IsKeyValid() Or (CStr(GetNoteAt(NoteText, selectedIndex)) = "" And CStr(GetTextBoxText(GetPasswordTextBox(Me))) = "")) Then
+            If selectedIndex < 0 OrElse CStr(GetItemAt(StatusText, selectedIndex)) = "" OrElse Not (IsKeyValid() Or (CStr(GetNoteAt(NoteText, selectedIndex)) = "" And CStr(GetTextBoxText(GetPasswordTextBox(Me))) = "")) Then
                 SetTextBoxText(GetPasswordTextBox(Me), "")
                 FocusControl(GetPasswordTextBox(Me))
                 Exit Sub
