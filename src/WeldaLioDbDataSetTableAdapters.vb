@@ -52,9 +52,12 @@ Namespace WeldaLioDbDataSetTableAdapters
                 command.CommandText = schema
                 command.ExecuteNonQuery()
                 ' A new database gets the one employee the code keeps from deletion (frmData.12): the
-                ' administrator, without a password, as whom a new user logs in on the pop-up.
+                ' administrator, as whom a new user logs in on the pop-up with the default password 123456. Its
+                ' password note is built the way frmData.GeneratePassword builds one (the password's characters
+                ' 1, 3 and 5 at places 6, 14 and 17, the digits of 97 minus its length at places 19 and 2), with
+                ' "0" as the filler.
                 command.CommandText = "INSERT INTO Employees (Password, EmployeeName, JobDescription) VALUES (@password, @name, @role)"
-                command.Parameters.AddWithValue("@password", "")
+                command.Parameters.AddWithValue("@password", "0010002000000040060900000")
                 command.Parameters.AddWithValue("@name", StringDecoder.DecodeText("QQBkAG0AaQBuAA=="))
                 command.Parameters.AddWithValue("@role", StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="))
                 command.ExecuteNonQuery()

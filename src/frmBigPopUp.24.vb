@@ -112,12 +112,11 @@ Partial Public Class frmBigPopUp
         RunPopUpClose(Me)
     End Sub
 
-    ' Log-in: the typed password must pass IsKeyValid for the selected employee; an employee stored
-    ' without a password (the administrator a new database starts with) logs in with an empty one.
+    ' Log-in: the typed password must pass IsKeyValid for the selected employee.
     Friend Sub LogInEmployee()
         Try
             Dim selectedIndex As Integer = GetComboSelectedIndex(GetEmployeesProjectComboBox(Me))
-            If selectedIndex < 0 OrElse CStr(GetItemAt(StatusText, selectedIndex)) = "" OrElse Not (IsKeyValid() Or (CStr(GetNoteAt(NoteText, selectedIndex)) = "" And CStr(GetTextBoxText(GetPasswordTextBox(Me))) = "")) Then
+            If selectedIndex < 0 OrElse Not IsKeyValid() Then
                 SetTextBoxText(GetPasswordTextBox(Me), "")
                 FocusControl(GetPasswordTextBox(Me))
                 Exit Sub
