@@ -320,6 +320,10 @@ Namespace WeldaLioDbDataSetTableAdapters
             Return Me.ExecuteQuery("DELETE FROM TasksList WHERE ProjectID = @p0", ProjectID)
         End Function
 
+        Public Overridable Function DeleteTaskById(ByVal TaskID As String) As Integer
+            Return Me.ExecuteQuery("DELETE FROM TasksList WHERE TaskID = @p0", TaskID)
+        End Function
+
         Public Overridable Overloads Function Update(ByVal dataSet As Global.MilaTra.WeldaLioDbDataSet) As Integer
             Return Me.Update(dataSet.TasksList)
         End Function

@@ -67,10 +67,10 @@ Partial Public Class frmWeldaLioMain
     Friend Shared Sub RunStepM(form As Object)
     End Sub
 
-    ' Deleting a task from the activity list (Delete key, Edit > Delete): no fragment holds it and
-    ' the data layer has no query for it (README).
+    ' Deleting the selected task from the activity list (Delete key, Edit > Delete, the delete link).
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub RecalculateTotals(form As Object)
+        DirectCast(form, frmWeldaLioMain).DeleteTask()
     End Sub
 
     ' The same steps called from this form's own code without the form argument.

@@ -47,14 +47,14 @@ Public Class MainWindowTests
         _form.Dispose()
     End Sub
 
-    ' Closes the next modal window (a message box), so that a step which ends in one can run here.
-    Private Shared Sub CloseNextMessageBox()
+    ' Closes the next modal window (a message box) with the given answer, so that a step which ends in one can run here.
+    Private Shared Sub CloseNextMessageBox(Optional ByVal answer As DialogResult = DialogResult.Cancel)
         Dim timer As New Timer() With {.Interval = 200}
         AddHandler timer.Tick, Sub()
                                    For Each open As Form In Application.OpenForms
                                        If open.Modal Then
                                            timer.Stop()
-                                           open.Close()
+                                           open.DialogResult = answer
                                            Exit For
                                        End If
                                    Next
@@ -96,6 +96,43 @@ Public Class MainWindowTests
         Assert.Equal(2, _form.DataGridViewExpenses.Rows.Count)
         Assert.Equal("55.5", _form.txtBoxTotalExpenses.Text)
         Assert.Equal("2", _form.txtBoxNumberOfExpenses.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingATaskAsksThenRemovesItsRowAndRecounts()
+        ShowActivityFor(_weekStart, _weekStart.AddDays(6))
+        _form.DataGridViewActivity.CurrentCell = _form.DataGridViewActivity.Rows(1).Cells(1)
+        Dim deleted As String = CStr(_form.DataGridViewActivity.CurrentRow.Cells(_form.TaskIDActivity2.Index).Value)
+        CloseNextMessageBox(DialogResult.No)
+        frmWeldaLioMain.RecalculateTotals(_form)
+        Assert.Equal(3, _form.DataGridViewActivity.Rows.Count)
+        CloseNextMessageBox(DialogResult.Yes)
+        frmWeldaLioMain.RecalculateTotals(_form)
+        Assert.Equal(2, _form.DataGridViewActivity.Rows.Count)
+        Assert.Equal("2", _form.txtBoxNumberOfTasks.Text)
+        Assert.Equal("2.5", _form.txtBoxTasksTimeSum.Text)
+        Dim ds As New WeldaLioDbDataSet()
+        Call New TasksListTableAdapter().Fill(ds.TasksList)
+        Assert.Null(ds.TasksList.Rows.Find(deleted))
+        Assert.Equal(3, ds.TasksList.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ExpenseEditorShowsAnExpenseAndSavesItsUnits()
+        Dim editor As New frmExpense()
+        editor._employeeKey = "E2"
+        editor.Visible = True
+        Application.DoEvents()
+        Assert.Equal("Tunnel", editor.ProjectComboBox.Text)
+        Assert.Equal("35.5", editor.PriceExpenseTextBox.Text)
+        editor.UnitsExpenseTextBox.Text = "2"
+        editor.btnSaveExpense.PerformClick()
+        Dim ds As New WeldaLioDbDataSet()
+        Call New ProjectsExpensesTableAdapter().Fill(ds.ProjectsExpenses)
+        Dim saved As DataRow = ds.ProjectsExpenses.Rows.Find("E2")
+        Assert.Equal(2.0F, saved(ds.ProjectsExpenses.QuantityColumn))
+        Assert.Equal(71.0F, saved(ds.ProjectsExpenses.TotalPriceColumn))
+        Assert.Equal("P2", saved(ds.ProjectsExpenses.ProjectIDColumn))
     End Sub
 
     <Fact>
