@@ -286,7 +286,7 @@ Partial Public Class frmWeldaLioMain
 	
 	Private Sub OnKeyDownDeleteItem(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
 		
-		' Only the Delete key triggers recalculation. Other keys pass through untouched.
+		' Only the Delete key deletes the selected task (RecalculateTotals). Other keys pass through untouched.
 		If GetKeyCode(eventArgs) = System.Windows.Forms.Keys.Delete Then
 			RecalculateTotals(Me)
 		End If
