@@ -95,7 +95,7 @@ Partial Public Class frmData
     End Sub
 
     Private Sub HandleProjectStateChange(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ActivePanel = StringDecoder.DecodeText("")
+        ActivePanel = GetControlName(GetPanelEmployeesList(Me))
         InvokeSetStatusText(Me, ActivePanel)
         InvokeFillComboBoxes(Me)
         RefreshControl(GetDataGridViewEmployees(Me))

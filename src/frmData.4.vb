@@ -92,7 +92,7 @@ Partial Public Class frmData
             SetControlVisible(GetPanelAssignReminders(Me), False)
             BringControlToFront(GetPanelExpenses(Me))
             FocusControl(GetDataGridViewExpenses(Me))
-        ElseIf CompareTexts(strTag, StringDecoder.DecodeText(""), False) = 0 Then
+        ElseIf CompareTexts(strTag, GetControlName(GetPanelEmployeesList(Me)), False) = 0 Then
             SetControlVisible(GetPanelDefaultTasks(Me), False)
             SetControlVisible(GetPanelTasksTypes(Me), False)
             SetControlVisible(GetPanelAutoRemarks(Me), False)
@@ -249,5 +249,7 @@ Partial Public Class frmData
             BringControlToFront(GetPanelAlerts(Me))
             FocusControl(GetDataGridViewGrouping(Me))
         End If
+        ' Each opener shows the loading window before this form and ends here; Load hides it only on the first showing.
+        SetControlVisible(GetProviderItems(GetAppResources()), False)
     End Sub
 End Class

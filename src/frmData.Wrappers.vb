@@ -401,6 +401,11 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
+    Friend Shared Function GetControlName(control As Object) As Object
+        Return DirectCast(control, Control).Name
+    End Function
+
+    <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetPanelEmployeesRates(form As Object) As Object
         Return DirectCast(form, frmData).PanelEmployeesRates
     End Function

@@ -17,7 +17,7 @@ Partial Public Class frmMain
         SetFormTopMost(GetRecordSourceLabel(GetTertiarySharedValue()), True)
         SetFormTopMost(GetRecordSourceLabel(GetTertiarySharedValue()), False)
         SetControlVisible(GetTasksTypesPanel(GetRecordSourceLabel(GetTertiarySharedValue())), False)
-        ApplyDataFilter(GetRecordSourceLabel(GetTertiarySharedValue()), StringDecoder.DecodeText(""))
+        ApplyDataFilter(GetRecordSourceLabel(GetTertiarySharedValue()), GetEmployeesListPanelName(GetRecordSourceLabel(GetTertiarySharedValue())))
     End Sub
 
     Private Sub OnActivityReportClick(ByVal sender As System.Object, ByVal e As System.EventArgs)

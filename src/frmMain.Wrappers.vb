@@ -194,6 +194,11 @@ Partial Public Class frmMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
+    Friend Shared Function GetEmployeesListPanelName(form As Object) As Object
+        Return DirectCast(form, frmData).PanelEmployeesList.Name
+    End Function
+
+    <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetActivityPanel(form As Object) As Object
         Return DirectCast(form, frmWeldaLioMain).PanelActivity
     End Function

@@ -104,6 +104,16 @@ Public Class ListsTests
     End Sub
 
     <Fact>
+    Public Sub TrayItemShowsTheEmployeesListAndHidesTheLoadingWindowEachTime()
+        For Each time As Integer In {1, 2}
+            Run(_main, "OnToggleWindowClick", Nothing, Nothing)
+        Next
+        _form = Global.MilaTra.My.MyProject.Forms.frmData
+        Assert.True(Field(Of Panel)("PanelEmployeesList").Visible)
+        Assert.False(Global.MilaTra.My.MyProject.Forms.frmLoadingData.Visible)
+    End Sub
+
+    <Fact>
     Public Sub ExpenseTypesAreAddedEditedAndDeleted()
         Seed(New ExpensesTypesTableAdapter(), New WeldaLioDbDataSet().ExpensesTypes, {"1", "Fuel", "", ""})
         Open(ExpensesPanel)
