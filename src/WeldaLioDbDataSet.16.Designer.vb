@@ -878,7 +878,7 @@ Partial Public Class WeldaLioDbDataSet
 
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Private Sub InitClass()
-            Me.StringColumnA = AddTypedColumn(Me, NativeLoader.DecodeText("UwB0AGEAdAB1AHMA"), GetType(String), 12)
+            Me.StringColumnA = AddTypedColumn(Me, NativeLoader.DecodeText("UwB0AGEAdAB1AHMA"), GetType(String), 50)
             Me.FloatColumnA = AddTypedColumn(Me, NativeLoader.DecodeText(""), GetType(Single), 0)
             Me.StringColumnB = AddTypedColumn(Me, NativeLoader.DecodeText(""), GetType(String), 50)
             Me.FloatColumnB = AddTypedColumn(Me, NativeLoader.DecodeText(""), GetType(Single), 0)

@@ -139,7 +139,7 @@ Partial Public Class frmWeldaLioMain
                         i = 0
                         Total = 0
                         For i = 0 To RowCount - 1
-                            Total += CSng(Me.DataGridViewExpenses.Item(StringDecoder.DecodeText(""), i).Value)
+                            Total += CSng(Me.DataGridViewExpenses.Item(Me.TotalPriceExpenses2.Name, i).Value)
                         Next
                         Me.TxtBoxTotalExpenses.Text = Math.Round(Total, 2).ToString()
                         Me.TxtBoxNumberOfExpenses.Text = Me.DataGridViewExpenses.Rows.Count.ToString()

@@ -1099,6 +1099,7 @@ Partial Public Class frmWeldaLioMain
         Me.ProjectNameProjects2.DataPropertyName = NativeLoader.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")
         Me.ClientNameProjects2.Name = "ClientNameProjects2"
         Me.ClientNameProjects2.HeaderText = "Client Name Projects2"
+        Me.ClientNameProjects2.DataPropertyName = Me.WeldaLioDbDataSet.ProjectsDisplay.Columns(15).ColumnName
         Me.Project_manager.Name = "Project_manager"
         Me.Project_manager.HeaderText = "Project manager"
         Me.Project_manager.DataPropertyName = NativeLoader.DecodeText("UAByAG8AagBlAGMAdABNAGEAbgBhAGcAZQByAA==")
@@ -1107,16 +1108,22 @@ Partial Public Class frmWeldaLioMain
         Me.StatusProjects.DataPropertyName = NativeLoader.DecodeText("UwB0AGEAdAB1AHMA")
         Me.BillingProjects.Name = "BillingProjects"
         Me.BillingProjects.HeaderText = "Billing Projects"
+        Me.BillingProjects.DataPropertyName = Me.WeldaLioDbDataSet.ProjectsDisplay.Columns(8).ColumnName
         Me.PriceProjects.Name = "PriceProjects"
         Me.PriceProjects.HeaderText = "Price Projects"
+        Me.PriceProjects.DataPropertyName = Me.WeldaLioDbDataSet.ProjectsDisplay.Columns(9).ColumnName
         Me.CurrencyProjects.Name = "CurrencyProjects"
         Me.CurrencyProjects.HeaderText = "Currency Projects"
+        Me.CurrencyProjects.DataPropertyName = Me.WeldaLioDbDataSet.ProjectsDisplay.Columns(10).ColumnName
         Me.EstimationProjects.Name = "EstimationProjects"
         Me.EstimationProjects.HeaderText = "Estimation Projects"
+        Me.EstimationProjects.DataPropertyName = Me.WeldaLioDbDataSet.ProjectsDisplay.Columns(6).ColumnName
         Me.AlertIfExceedsTimeProjects2.Name = "AlertIfExceedsTimeProjects2"
         Me.AlertIfExceedsTimeProjects2.HeaderText = "Alert If Exceeds Time Projec"
+        Me.AlertIfExceedsTimeProjects2.DataPropertyName = Me.WeldaLioDbDataSet.ProjectsDisplay.Columns(7).ColumnName
         Me.RemarksProjects.Name = "RemarksProjects"
         Me.RemarksProjects.HeaderText = "Remarks Projects"
+        Me.RemarksProjects.DataPropertyName = Me.WeldaLioDbDataSet.ProjectsDisplay.Columns(13).ColumnName
         Me.ProjectIDProjects2.Name = StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQAUAByAG8AagBlAGMAdABzADIA")
         Me.ProjectIDProjects2.HeaderText = "Project IDProjects2"
         Me.ProjectIDProjects2.DataPropertyName = NativeLoader.DecodeText("UAByAG8AagBlAGMAdABJAEQA")
@@ -3241,13 +3248,13 @@ Partial Public Class frmWeldaLioMain
         Me.DataGridViewProjects.DataSource = Me.ProjectsDisplayBindingSource
         Me.DataGridViewExpenses.DataSource = Me.ProjectExpensesDisplayBindingSource
         Me.ComboBoxClientNameActivity.DisplayMember = Me.WeldaLioDbDataSet.Clients.ClientNameColumn.ColumnName
-        Me.ComboBoxClientNameActivity.ValueMember = Me.WeldaLioDbDataSet.Clients.ClientNameColumn.ColumnName
+        Me.ComboBoxClientNameActivity.ValueMember = Me.WeldaLioDbDataSet.Clients.Columns(8).ColumnName
         Me.ComboBoxClientNameActivity.DataSource = Me.ClientsBindingSource
         Me.cBoxClientsListExpenses.DisplayMember = Me.WeldaLioDbDataSet.Clients.ClientNameColumn.ColumnName
-        Me.cBoxClientsListExpenses.ValueMember = Me.WeldaLioDbDataSet.Clients.ClientNameColumn.ColumnName
+        Me.cBoxClientsListExpenses.ValueMember = Me.WeldaLioDbDataSet.Clients.Columns(8).ColumnName
         Me.cBoxClientsListExpenses.DataSource = Me.ClientsBindingSource1
         Me.cBoxClientsNameProjects.DisplayMember = Me.WeldaLioDbDataSet.Clients.ClientNameColumn.ColumnName
-        Me.cBoxClientsNameProjects.ValueMember = Me.WeldaLioDbDataSet.Clients.ClientNameColumn.ColumnName
+        Me.cBoxClientsNameProjects.ValueMember = Me.WeldaLioDbDataSet.Clients.Columns(8).ColumnName
         Me.cBoxClientsNameProjects.DataSource = Me.ClientsBindingSource2
         Me.ComboBoxEmployeeActivity.DisplayMember = Me.WeldaLioDbDataSet.Employees.EmployeeNameColumn.ColumnName
         Me.ComboBoxEmployeeActivity.ValueMember = Me.WeldaLioDbDataSet.Employees.EmployeeNameColumn.ColumnName
@@ -3267,6 +3274,12 @@ Partial Public Class frmWeldaLioMain
         Me.ComboBoxTaskActivity.DisplayMember = StringDecoder.DecodeText("VABhAHMAawA=")
         Me.ComboBoxTaskActivity.ValueMember = StringDecoder.DecodeText("VABhAHMAawA=")
         Me.ComboBoxTaskActivity.DataSource = Me.TasksTypesBindingSource
+        Me.cBoxManagerProjects.DisplayMember = Me.WeldaLioDbDataSet.Employees.EmployeeNameColumn.ColumnName
+        Me.cBoxManagerProjects.DataSource = Me.WeldaLioDbDataSet.Employees
+        ' The status and billing items of frmProject (RefreshBillingDisplay), the values the projects store.
+        Me.cBoxProjectsStatusProjects.Items.AddRange(New Object() {StringDecoder.DecodeText("TgBvAHQAIABzAHQAYQByAHQAZQBkAA=="), StringDecoder.DecodeText("TwBwAGUAbgA="), StringDecoder.DecodeText("")})
+        Me.cBoxBillingProjects.Items.AddRange(New Object() {StringDecoder.DecodeText("UABlAHIAIABoAG8AdQByAA=="), StringDecoder.DecodeText(""), StringDecoder.DecodeText("UgBlAHQAYQBpAG4AZQByAA==")})
+        Me.ComboBoxBillingTypeActivity.Items.AddRange(New Object() {StringDecoder.DecodeText("UABlAHIAIABoAG8AdQByAA=="), StringDecoder.DecodeText(""), StringDecoder.DecodeText("UgBlAHQAYQBpAG4AZQByAA==")})
         AddHandler Me.Load, AddressOf HandleFormLoad2
         AddHandler Me.FormClosing, AddressOf HandleFormClosing
         AddHandler Me.FormClosed, AddressOf OnMainFormClosed
@@ -3299,7 +3312,7 @@ Partial Public Class frmWeldaLioMain
         AddHandler Me.DataGridViewEmployeesHours.Resize, AddressOf CenterPanelInForm
         AddHandler Me.DataGridViewActivity.KeyDown, AddressOf OnKeyDownDeleteItem
         AddHandler Me.DataGridViewActivity.MouseDown, AddressOf OnMouseDownDrag
-        AddHandler Me.DateTimePickerProjectsTo.ValueChanged, AddressOf OnPeriodSelectionChanged
+        AddHandler Me.DateTimePickerProjectsTo.CloseUp, AddressOf OnPeriodSelectionChanged
         AddHandler Me.btnMinusDayFromProjects.Click, AddressOf OnPreviousDayClicked
         AddHandler Me.btnPlusDayFromProjects.Click, AddressOf OnNextDayClicked
         AddHandler Me.btnMinusDayToProjects.Click, AddressOf OnEndDateStepBack

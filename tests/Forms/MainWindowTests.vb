@@ -16,7 +16,7 @@ Public Class MainWindowTests
         AppDomain.CurrentDomain.SetData(StringDecoder.DecodeText("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), folder & IO.Path.DirectorySeparatorChar)
         Dim ds As New WeldaLioDbDataSet()
         ds.Projects.AddProjectsRow("Open", 10, "Per hour", 50, "EUR", "", "P1", "Bridge", _weekStart, _weekStart, 0, False, "", 0, "Ann", "", "", "C1")
-        ds.Projects.AddProjectsRow("Open", 10, "Per hour", 40, "EUR", "", "P2", "Tunnel", _weekStart, _weekStart, 0, False, "", 0, "Ann", "", "", "C1")
+        ds.Projects.AddProjectsRow("Open", 10, "Per hour", 40, "EUR", "", "P2", "Tunnel", _weekStart, _weekStart, 0, False, "", 0, "Ann", "", "", "C2")
         ds.TasksList.AddTasksListRow("T1", "Design", 50, "P1", "1", _weekStart, _weekStart.AddHours(9), _weekStart.AddHours(10), "", 0, "")
         ds.TasksList.AddTasksListRow("T2", "Review", 50, "P1", "1", _weekStart, _weekStart.AddHours(11), _weekStart.AddHours(13), "", 0, "")
         ds.TasksList.AddTasksListRow("T3", "Digging", 40, "P2", "1", _weekStart, _weekStart.AddHours(14), _weekStart.AddHours(15.5), "", 0, "")
@@ -24,6 +24,9 @@ Public Class MainWindowTests
         ds.TasksTypes.Rows.Add("TT1", "P1", "Design", 50, "", "")
         ds.ProjectsExpenses.AddProjectsExpensesRow("Fuel", _weekStart, "", "", 1, "P1", "E1", "1", "X1", 20, "EUR")
         ds.ProjectsExpenses.AddProjectsExpensesRow("Hotel", _weekStart, "", "", 1, "P2", "E2", "1", "X1", 35.5, "EUR")
+        ds.Clients.Rows.Add("", "", "", "Acme", "", "", "", "", "C1")
+        ds.Clients.Rows.Add("", "", "", "Delve", "", "", "", "", "C2")
+        Call New ClientsTableAdapter().Update(ds.Clients)
         Call New ProjectsTableAdapter().Update(ds.Projects)
         Call New TasksListTableAdapter().Update(ds.TasksList)
         Call New TasksTypesTableAdapter().Update(ds.TasksTypes)
@@ -47,20 +50,26 @@ Public Class MainWindowTests
         _form.Dispose()
     End Sub
 
-    ' Closes the next modal window (a message box), so that a step which ends in one can run here.
-    Private Shared Sub CloseNextMessageBox()
+    ' Closes the next modal window (a message box), so that a step which ends in one can run here; with an answer,
+    ' answers it and every later one until the returned timer is stopped.
+    Private Shared Function CloseNextMessageBox(Optional ByVal answer As DialogResult = DialogResult.None) As Timer
         Dim timer As New Timer() With {.Interval = 200}
         AddHandler timer.Tick, Sub()
                                    For Each open As Form In Application.OpenForms
                                        If open.Modal Then
-                                           timer.Stop()
-                                           open.Close()
+                                           If answer = DialogResult.None Then
+                                               timer.Stop()
+                                               open.Close()
+                                           Else
+                                               open.DialogResult = answer
+                                           End If
                                            Exit For
                                        End If
                                    Next
                                End Sub
         timer.Start()
-    End Sub
+        Return timer
+    End Function
 
     Private Sub ShowActivityFor(ByVal fromDate As Date, ByVal toDate As Date)
         _form.DateTimePickerActivityTasksFrom.Value = fromDate
@@ -96,6 +105,29 @@ Public Class MainWindowTests
         Assert.Equal(2, _form.DataGridViewExpenses.Rows.Count)
         Assert.Equal("55.5", _form.txtBoxTotalExpenses.Text)
         Assert.Equal("2", _form.txtBoxNumberOfExpenses.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingAnExpenseRecountsTheTotal()
+        _form.DateTimePickerExpensesFrom.Value = _weekStart
+        _form.DateTimePickerExpensesTo.Value = _weekStart.AddDays(6)
+        frmWeldaLioMain.RunStepI(_form)
+        _form.DataGridViewExpenses.CurrentCell = _form.DataGridViewExpenses.Rows(1).Cells(1)
+        Dim answering As Timer = CloseNextMessageBox(DialogResult.Yes)
+        frmWeldaLioMain.RunStepAE(_form)
+        answering.Stop()
+        Assert.Equal("1", _form.txtBoxNumberOfExpenses.Text)
+        Assert.Equal(CStr(_form.DataGridViewExpenses.Rows(0).Cells(_form.TotalPriceExpenses2.Index).Value), _form.txtBoxTotalExpenses.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ClientFilterShowsThatClientsProjects()
+        _form.DateTimePickerProjectsFrom.Value = _weekStart.AddDays(-1)
+        _form.DateTimePickerProjectsTo.Value = _weekStart.AddDays(6)
+        _form.chkClientNameProjects.Checked = True
+        _form.cBoxClientsNameProjects.SelectedIndex = _form.cBoxClientsNameProjects.FindStringExact("Delve")
+        Assert.Equal(1, _form.DataGridViewProjects.Rows.Count)
+        Assert.Equal("Tunnel", _form.DataGridViewProjects.Rows(0).Cells(1).Value)
     End Sub
 
     <Fact>
