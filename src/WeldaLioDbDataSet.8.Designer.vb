@@ -179,7 +179,7 @@ Partial Public Class WeldaLioDbDataSet
             MyBase.Columns.Add(Me._clientIdColumn)
             Me._projectIdColumn.MaxLength = 50
             Me._projectNameColumn.MaxLength = 100
-            Me._statusColumn.MaxLength = 12
+            Me._statusColumn.MaxLength = 50
             Me._billingColumn.MaxLength = 50
             Me._currencyColumn.MaxLength = 50
             Me._retainerIntervalColumn.MaxLength = 50

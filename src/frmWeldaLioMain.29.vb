@@ -15,6 +15,7 @@ Partial Public Class frmWeldaLioMain
 
     Private Sub OnRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         RunMainTaskOne(Me)
+        ReloadSettings(Me)
     End Sub
 
     Private Sub OnReloadClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
