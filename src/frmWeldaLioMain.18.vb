@@ -133,13 +133,13 @@ Partial Public Class frmWeldaLioMain
                                 Exit For
                             End If
                         Next
-                        Me.DataGridViewExpenses.Rows.RemoveAt(RowIndex)
+                        CType(Me.DataGridViewExpenses.Rows(RowIndex).DataBoundItem, DataRowView).Delete()
                         'Recalculates the totals
                         RowCount = Me.DataGridViewExpenses.Rows.Count
                         i = 0
                         Total = 0
                         For i = 0 To RowCount - 1
-                            Total += CSng(Me.DataGridViewExpenses.Item(StringDecoder.DecodeText(""), i).Value)
+                            Total += CSng(Me.DataGridViewExpenses.Item(Me.TotalPriceExpenses2.Name, i).Value)
                         Next
                         Me.TxtBoxTotalExpenses.Text = Math.Round(Total, 2).ToString()
                         Me.TxtBoxNumberOfExpenses.Text = Me.DataGridViewExpenses.Rows.Count.ToString()
