@@ -59,7 +59,8 @@ Partial Public Class frmBigPopUp
 
             Try
 
-                'clear the remark boxes
+                'clear the remark boxes (the task goes first, so clearing its remark autosaves nothing into it)
+                _inputValue = Nothing
                 SetRichTextBoxText(GetUserRemarkProjectRichTextBox(Me), "")
                 SetControlVisible(GetUserRemarkProjectRichTextBox(Me), False)
                 SetControlEnabled(GetUserRemarkProjectRichTextBox(Me), False)
@@ -119,8 +120,6 @@ Partial Public Class frmBigPopUp
                 SetLabelText(GetMinReducedProjectLabel(Me), NativeLoader.DecodeText("MAA="))
                 SetControlVisible(GetMinReducedProjectLabel(Me), False)
                 SetControlVisible(GetMinProjectLabel(Me), False)
-
-                _inputValue = Nothing
 
             Catch ex As Exception
 

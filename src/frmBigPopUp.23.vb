@@ -860,5 +860,9 @@ Partial Class frmBigPopUp
         AddHandler Me.TimerCheckIfToBackupNetworkDb.Tick, AddressOf Me.HandleLoad
         AddHandler Me.TimerSystemWatcher.Tick, AddressOf Me.OnFormClosed
         AddHandler Me.FileSystemWatcherMdb.Changed, AddressOf Me.OnMdbFileChanged
+        AddHandler Me.lnkRegister.LinkClicked, AddressOf ShowRegisterForm
+        AddHandler Me.ApplicationSettingsToolStripMenuItem.Click, AddressOf frmMain.OnApplicationSettingsClick
+        AddHandler Me.lnkHelp.LinkClicked, AddressOf frmMain.ShowTrayHelp
+        AddHandler Me.ToolStripMenuItemHelp.Click, AddressOf frmMain.ShowTrayHelp
     End Sub
 End Class

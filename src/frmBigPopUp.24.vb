@@ -127,6 +127,7 @@ Partial Public Class frmBigPopUp
             ExpectedKey = GetItemAt(StatusText, selectedIndex)
             UserRole = GetItemAt(DetailText, selectedIndex)
             CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).ObjectValue3 = UserRole
+            CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).CurrentUser = ExpectedKey
             SetLabelText(GetEmployeeNameProjectsLabel(Me), IntervalText)
             SetControlForeColor(GetEmployeeNameProjectsLabel(Me), SystemColors.ControlText)
             SetControlVisible(GetEmployeeNameProjectsLabel(Me), True)
@@ -458,14 +459,25 @@ Partial Public Class frmBigPopUp
         End If
     End Sub
 
-    ' Copies the database file into the backups folder.
+    ' Copies the database file into the backups folder, never onto itself.
     Friend Sub BackupDatabase()
         Dim dbPath As String = WeldaLioDbDataSetTableAdapters.WeldaLioDb.DatabasePath()
         Dim backupsFolder As String = CStr(CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).ConfigData)
-        If FileExists(dbPath) And backupsFolder <> "" Then
+        Dim backupPath As String = System.IO.Path.Combine(backupsFolder, System.IO.Path.GetFileName(dbPath))
+        If FileExists(dbPath) And backupsFolder <> "" And System.IO.Path.GetFullPath(backupPath) <> System.IO.Path.GetFullPath(dbPath) Then
             System.IO.Directory.CreateDirectory(backupsFolder)
-            CopyFileTo(GetFileSystem(My.Computer), dbPath, System.IO.Path.Combine(backupsFolder, System.IO.Path.GetFileName(dbPath)), True)
+            CopyFileTo(GetFileSystem(My.Computer), dbPath, backupPath, True)
         End If
+    End Sub
+
+    ' The main window's Backup database item runs the backup step.
+    Friend Shared Sub OnBackupDatabaseClick(ByVal sender As Object, ByVal e As System.EventArgs)
+        My.Forms.frmBigPopUp.BackupDatabase()
+    End Sub
+
+    ' The Register link and the main window's Register item show the registration form as CheckTrialExpiry does.
+    Friend Shared Sub ShowRegisterForm(ByVal sender As Object, ByVal e As System.EventArgs)
+        SetControlVisible(ReadDBrtValue(GetSharedResourceValue()), True)
     End Sub
 
 End Class

@@ -6,7 +6,7 @@ Partial Public Class frmMain
 
     ' Settings that other forms read on frmMain (saved in the settings file with the other fields).
     Friend WeekStartDay As Integer      ' 1: the week starts on Sunday (Saturday is weekend); 2: on Monday (Sunday is weekend)
-    Friend CurrentUser As Object
+    Friend CurrentUser As Object        ' the logged-in employee's ID (set at log-in; the switch-task form's Stop writes it)
     Friend SmtpHost As Object           ' the SMTP server of clsSendEmail
     Friend SmtpPort As Integer
 
@@ -145,11 +145,22 @@ Partial Public Class frmMain
         AddHandler Me.ToolStripMenuItemExit.Click, AddressOf OnExitClick
     End Sub
 
-    ' The Application Settings item had no handler: it opens the settings form.
-    Private Sub OnApplicationSettingsClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ' The Application Settings item had no handler: it opens the settings form (also the pop-up's item).
+    Friend Shared Sub OnApplicationSettingsClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetRecordSourceOptions(GetTertiarySharedValue()), True)
         SetFormTopMost(GetRecordSourceOptions(GetTertiarySharedValue()), True)
         SetFormTopMost(GetRecordSourceOptions(GetTertiarySharedValue()), False)
+    End Sub
+
+    ' The pop-up's Help link and item and the main window's second Help item make the tray Help's call.
+    Friend Shared Sub ShowTrayHelp(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        My.Forms.frmMain.OnHelpClick(sender, e)
+    End Sub
+
+    ' The main window's Activate item shows the activation form as the start does.
+    Friend Shared Sub ShowActivationForm(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetControlVisible(GetRecordSourceElement(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetRecordSourceElement(GetTertiarySharedValue()), True)
     End Sub
 
 End Class

@@ -3403,6 +3403,10 @@ Partial Public Class frmWeldaLioMain
         AddHandler Me.ZentavanSoftwareWebsiteToolStripMenuItem.Click, AddressOf OnHomeLinkClicked
         AddHandler Me.CheckForUpdatesToolStripMenuItem.Click, AddressOf OnSecondaryLinkClicked
         AddHandler Me.TopicsToolStripMenuItemHelp.Click, AddressOf OnOpenUrlClicked
+        AddHandler Me.HelpToolStripMenuItem1.Click, AddressOf frmMain.ShowTrayHelp
+        AddHandler Me.ToolStripMenuItemRegisterWeldaLio.Click, AddressOf frmBigPopUp.ShowRegisterForm
+        AddHandler Me.ToolStripMenuItemActivateWeldaLio.Click, AddressOf frmMain.ShowActivationForm
+        AddHandler Me.ToolStripMenuItemBackupDatabase.Click, AddressOf frmBigPopUp.OnBackupDatabaseClick
         AddHandler Me.GetFreeTechnicalSupportToolStripMenuItem.Click, AddressOf OnSupportLinkClicked
         AddHandler Me.chkClientReportModeActivity.CheckedChanged, AddressOf UpdateAppState
         AddHandler Me.chkClientReportModeExpenses.CheckedChanged, AddressOf HandleStatusChanged

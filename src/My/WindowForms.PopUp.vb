@@ -46,8 +46,9 @@ Namespace Global.App.Settings2
                 Return Global.MilaTra.My.MyProject.Forms.frmSupportTitle
             End Function
 
-            Friend Function GetSupportEntriesForm() As Global.MilaTra.frmSupportEntries
-                Return Global.MilaTra.My.MyProject.Forms.frmSupportEntries
+            ' The Real Time items' window: the real-time task window.
+            Friend Function GetSupportEntriesForm() As Global.MilaTra.frmSwitchTask
+                Return Global.MilaTra.My.MyProject.Forms.frmSwitchTask
             End Function
         End Class
     End Class

@@ -100,7 +100,7 @@ Namespace WeldaLio
             main.IntValue9 = 700
             main.FadeEnabled = True
             main.CachedCode = My.Application.Info.DirectoryPath & Path.DirectorySeparatorChar   ' the database folder; the database-file token is joined to it
-            main.ConfigData = My.Application.Info.DirectoryPath
+            main.ConfigData = main.CachedCode & NativeLoader.DecodeText("XABCAGEAYwBrAHUAcABfAEQAYgA=")   ' the backups folder, in the database folder under the name the settings form gives it
             main.SmtpHost = "127.0.0.1"
             main.SmtpPort = 8025
         End Sub

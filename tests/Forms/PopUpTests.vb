@@ -58,6 +58,11 @@ Public Class PopUpTests
         employee(ds.Employees.PasswordColumn) = StoredPassword
         ds.Employees.Rows.Add(employee)
         Call New EmployeesTableAdapter().Update(ds.Employees)
+        Dim client As DataRow = ds.Clients.NewRow()
+        client(ds.Clients.PrimaryKey(0)) = "C1"
+        client(ds.Clients.ClientNameColumn) = "Acme"
+        ds.Clients.Rows.Add(client)
+        Call New ClientsTableAdapter().Update(ds.Clients)
         ds.Projects.AddProjectsRow(OpenStatus, 10, PerHour, 40, "EUR", "", "P1", "Bridge", Today, Today, 0, False, "", 0, "", "", "", "C1")
         ds.Projects.AddProjectsRow("", 10, "", 40, "EUR", "", "P2", "Tunnel", Today, Today, 0, False, "", 0, "", "", "", "C1")
         Call New ProjectsTableAdapter().Update(ds.Projects)
@@ -120,6 +125,63 @@ Public Class PopUpTests
         Dim ended As Date = CDate(task(StringDecoder.DecodeText("RQBuAGQAVABpAG0AZQA=")))
         Assert.InRange((Now - started).TotalMinutes, 9, 11)
         Assert.InRange((Now - ended).TotalMinutes, 0, 1)
+    End Sub
+
+    <Fact>
+    Public Sub RemarkTypedDuringATaskIsInItsRowAfterStop()
+        LogIn("123456")
+        Pick(_popUp.cBoxProjectListProjectTab, 0)
+        Pick(_popUp.cBoxTasksTypesProjectTab, 0)
+        _popUp.btnStart.PerformClick()
+        _popUp.RichTextBoxUserRemarkProject.Text = "North joint welded"
+        _popUp.btnStop.PerformClick()
+        Assert.Equal("North joint welded", TasksList().Rows(0)(8))
+    End Sub
+
+    <Fact>
+    Public Sub RealTimeStartAndStopGiveATasksListRow()
+        LogIn("123456")
+        Global.MilaTra.My.MyProject.Forms.frmMain.ToolStripMenuItemRealTime.PerformClick()
+        Dim switchTask As frmSwitchTask = Global.MilaTra.My.MyProject.Forms.frmSwitchTask
+        Assert.True(switchTask.Visible)
+        Pick(switchTask.cBoxProjectList, 0)
+        Pick(switchTask.cBoxTasksTypes, 0)
+        switchTask.btnStart.PerformClick()
+        switchTask.btnStop.PerformClick()
+        Global.MilaTra.My.MyProject.Forms.frmSwitchTask = Nothing
+
+        Dim task As DataRow = TasksList().Rows(0)
+        Assert.Equal(New Object() {"Design", "P1", "7"}, New Object() {task(1), task(3), task(4)})
+        Assert.InRange((Now - CDate(task(6))).TotalMinutes, 0, 1)
+        Assert.InRange((Now - CDate(task(7))).TotalMinutes, 0, 1)
+    End Sub
+
+    <Fact>
+    Public Sub BackupTickKeepsTheDatabaseAndCopiesIt()
+        ' A new user's settings: the database in the application folder, the backups folder of the defaults.
+        Dim main As frmMain = Global.MilaTra.My.MyProject.Forms.frmMain
+        Call New WeldaLio.IOfunctions().ResetFormDefaults()
+        AppDomain.CurrentDomain.SetData(StringDecoder.DecodeText("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), main.CachedCode)
+        IO.File.Delete(WeldaLioDb.DatabasePath())
+        Seed()
+        _popUp.TimerCheckIfToBackupNetworkDb.Start()
+        GetType(frmBigPopUp).GetMethod("HandleLoad", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(_popUp, New Object() {Nothing, EventArgs.Empty})
+        Dim backup As String = IO.Path.Combine(CStr(main.ConfigData), IO.Path.GetFileName(WeldaLioDb.DatabasePath()))
+        Assert.False(_popUp.TimerCheckIfToBackupNetworkDb.Enabled, String.Join(" | ", _messages))
+        Dim projects As New WeldaLioDbDataSet.ProjectsDataTable()
+        Call New ProjectsTableAdapter().Fill(projects)
+        Assert.Equal(2, projects.Rows.Count)
+        Assert.True(IO.File.Exists(backup))
+        IO.File.Delete(WeldaLioDb.DatabasePath())
+        IO.Directory.Delete(CStr(main.ConfigData), True)
+    End Sub
+
+    <Fact>
+    Public Sub RegisterLinkOpensTheRegistrationForm()
+        Global.MilaTra.My.MyProject.Forms.frmRegister = Nothing
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(_popUp.lnkRegister, New Object() {New LinkLabelLinkClickedEventArgs(Nothing)})
+        Assert.True(Global.MilaTra.My.MyProject.Forms.frmRegister.Visible)
+        Global.MilaTra.My.MyProject.Forms.frmRegister = Nothing
     End Sub
 
     <Fact>
