@@ -36,35 +36,42 @@ Partial Public Class frmWeldaLioMain
         DirectCast(form, frmWeldaLioMain).ApplyGridChanges()
     End Sub
 
-    ' The builders of the monthly activity grids (employees/projects hours, billing, summaries)
-    ' and of the expenses summary grid are in no fragment; these steps leave those grids as
-    ' they are (README: report types without a builder).
+    ' The monthly activity grids of the activity view's report types (frmWeldaLioMain.Reports.vb): employees
+    ' and projects hours (C, D), employees and projects billing (F, G), and the summaries, which add the projects
+    ' grid's rows below the employees grid's (E, H; M for the expenses summary).
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub RunStepC(form As Object)
+        DirectCast(form, frmWeldaLioMain).BuildEmployeesHoursGrid()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub RunStepD(form As Object)
+        DirectCast(form, frmWeldaLioMain).BuildProjectsHoursGrid()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub RunStepE(form As Object)
+        DirectCast(form, frmWeldaLioMain).BuildActivitySummaryGrid(DirectCast(form, frmWeldaLioMain).DataGridViewEmployeesHours, DirectCast(form, frmWeldaLioMain).DataGridViewProjectsHours)
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub RunStepF(form As Object)
+        DirectCast(form, frmWeldaLioMain).BuildEmployeesBillingGrid()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub RunStepG(form As Object)
+        DirectCast(form, frmWeldaLioMain).BuildProjectsBillingGrid()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub RunStepH(form As Object)
+        DirectCast(form, frmWeldaLioMain).BuildActivitySummaryGrid(DirectCast(form, frmWeldaLioMain).DataGridViewEmployeesBilling, DirectCast(form, frmWeldaLioMain).DataGridViewProjectsBilling)
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub RunStepM(form As Object)
+        DirectCast(form, frmWeldaLioMain).BuildExpensesSummaryGrid()
     End Sub
 
     ' Deleting a task from the activity list (Delete key, Edit > Delete): no fragment holds it and

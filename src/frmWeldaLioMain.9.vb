@@ -93,7 +93,7 @@ Partial Public Class frmWeldaLioMain
                         ShowMessageBox(StringDecoder.DecodeText("UgBlAHAAbwByAHQAIABFAHIAcgBvAHIAIAAoADIANgAyADMAMgAyADcAKQAuAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     End Try
                     Try
-                        SetColumnHeaderText(GetGridColumn(GetGridColumns(GetDataGridViewEmployeesHours(Me)), 0), StringDecoder.DecodeText("RABhAHQAZQAgACAAIAAgAC8AIAAgACAAIABQAHIAbwBqAGUAYwB0ACAAIAAgACAA"))
+                        SetColumnHeaderText(GetGridColumn(GetGridColumns(GetDataGridViewProjectsHours(Me)), 0), StringDecoder.DecodeText("RABhAHQAZQAgACAAIAAgAC8AIAAgACAAIABQAHIAbwBqAGUAYwB0ACAAIAAgACAA"))
                     Catch ex As Exception
                         ShowMessageBox(StringDecoder.DecodeText("UgBlAHAAbwByAHQAIABFAHIAcgBvAHIAIAAoADgAOQAyADMAOAAyADMAKQAuAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     End Try
@@ -313,15 +313,15 @@ Partial Public Class frmWeldaLioMain
                         For index = 0 To rowCount - 2
                             row1 = GetGridRow(GetGridRows(GetDataGridViewActivity(Me)), index)
                             row2 = GetGridRow(GetGridRows(GetDataGridViewActivity(Me)), index + 1)
-                            currency = ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(row1), StringDecoder.DecodeText(""))))
-                            If CompareStringsWithOption(ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(row1), StringDecoder.DecodeText("")))), ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(row2), StringDecoder.DecodeText("")))), False) <> 0 Then
+                            currency = ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(row1), CurrencyActivity.Name)))
+                            If CompareStringsWithOption(ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(row1), CurrencyActivity.Name))), ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(row2), CurrencyActivity.Name))), False) <> 0 Then
                                 sameCurrency = False
                                 Exit For
                             End If
                         Next
                         If rowCount = 1 Then
                             row1 = GetGridRow(GetGridRows(GetDataGridViewActivity(Me)), 0)
-                            currency = ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(row1), StringDecoder.DecodeText(""))))
+                            currency = ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(row1), CurrencyActivity.Name)))
                         End If
                         If sameCurrency And Not (CompareStringsWithOption(currency, StringDecoder.DecodeText("JQA="), False) = 0) Then
                             CurrentCurrency = currency
@@ -371,15 +371,15 @@ Partial Public Class frmWeldaLioMain
                         For index = 0 To rowCount - 2
                             row1 = GetGridRow(GetGridRows(GetDataGridViewActivity(Me)), index)
                             row2 = GetGridRow(GetGridRows(GetDataGridViewActivity(Me)), index + 1)
-                            currency = ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(row1), StringDecoder.DecodeText(""))))
-                            If CompareStringsWithOption(ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(row1), StringDecoder.DecodeText("")))), ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(row2), StringDecoder.DecodeText("")))), False) <> 0 Then
+                            currency = ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(row1), CurrencyActivity.Name)))
+                            If CompareStringsWithOption(ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(row1), CurrencyActivity.Name))), ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(row2), CurrencyActivity.Name))), False) <> 0 Then
                                 sameCurrency = False
                                 Exit For
                             End If
                         Next
                         If rowCount = 1 Then
                             row1 = GetGridRow(GetGridRows(GetDataGridViewActivity(Me)), 0)
-                            currency = ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(row1), StringDecoder.DecodeText(""))))
+                            currency = ConvertToText(GetCellValue(GetGridCellByName(GetRowCells(row1), CurrencyActivity.Name)))
                         End If
                         If sameCurrency And Not (CompareStringsWithOption(currency, StringDecoder.DecodeText("JQA="), False) = 0) Then
                             CurrentCurrency = currency
@@ -408,7 +408,7 @@ Partial Public Class frmWeldaLioMain
                         ShowMessageBox(StringDecoder.DecodeText("UgBlAHAAbwByAHQAIABFAHIAcgBvAHIAIAAoADkAMgA3ADMAMgAzADMAKQAuAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     End Try
                     Try
-                        SetColumnHeaderText(GetGridColumn(GetGridColumns(GetDataGridViewEmployeesBilling(Me)), 0), StringDecoder.DecodeText("RABhAHQAZQAgACAAIAAgAC8AIAAgACAAIABQAHIAbwBqAGUAYwB0ACAAIAAgACAA"))
+                        SetColumnHeaderText(GetGridColumn(GetGridColumns(GetDataGridViewProjectsBilling(Me)), 0), StringDecoder.DecodeText("RABhAHQAZQAgACAAIAAgAC8AIAAgACAAIABQAHIAbwBqAGUAYwB0ACAAIAAgACAA"))
                     Catch ex As Exception
                         ShowMessageBox(StringDecoder.DecodeText("UgBlAHAAbwByAHQAIABFAHIAcgBvAHIAIAAoADMANAA3ADYAMgAzADYAMgApAC4A"), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     End Try

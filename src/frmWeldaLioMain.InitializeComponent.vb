@@ -1231,6 +1231,8 @@ Partial Public Class frmWeldaLioMain
         Me.TaskBillingTime.HeaderText = "Task Billing Time"
         Me.TaskBillingTime.Visible = False
         Me.DataGridViewProjectsHours.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn63, Me.DataGridViewTextBoxColumn64, Me.DataGridViewTextBoxColumn65, Me.DataGridViewTextBoxColumn66, Me.DataGridViewTextBoxColumn67, Me.DataGridViewTextBoxColumn68, Me.DataGridViewTextBoxColumn69, Me.LastColumn})
+        ' The monthly grids fill columns 0 to 34 (name, total, average, days, days 1 to 31); the fragments keep fewer column fields.
+        Me.DataGridViewProjectsHours.ColumnCount = 35
         Me.DataGridViewProjectsHours.AllowUserToAddRows = False
         Me.DataGridViewProjectsHours.AllowUserToDeleteRows = False
         Me.DataGridViewProjectsHours.ReadOnly = True
@@ -1485,6 +1487,8 @@ Partial Public Class frmWeldaLioMain
         Me.DataGridViewTextBoxColumn177.Name = "DataGridViewTextBoxColumn177"
         Me.DataGridViewTextBoxColumn177.HeaderText = "Data Grid View Text Box Colu"
         Me.DataGridViewEmployeesHours.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn39, Me.DataGridViewTextBoxColumn40, Me.DataGridViewTextBoxColumn41, Me.DataGridViewTextBoxColumn42, Me.DataGridViewTextBoxColumn43, Me.DataGridViewTextBoxColumn44, Me.DataGridViewTextBoxColumn45, Me.DataGridViewTextBoxColumn46, Me.DataGridViewTextBoxColumn47, Me.DataGridViewTextBoxColumn48, Me.DataGridViewTextBoxColumn49, Me.DataGridViewTextBoxColumn50, Me.DataGridViewTextBoxColumn51, Me.DataGridViewTextBoxColumn52, Me.DataGridViewTextBoxColumn53, Me.DataGridViewTextBoxColumn54, Me.DataGridViewTextBoxColumn55, Me.DataGridViewTextBoxColumn56, Me.DataGridViewTextBoxColumn57, Me.DataGridViewTextBoxColumn58, Me.DataGridViewTextBoxColumn59, Me.DataGridViewTextBoxColumn60, Me.DataGridViewTextBoxColumn61, Me.DataGridViewTextBoxColumn62})
+        ' The monthly grids fill columns 0 to 34 (name, total, average, days, days 1 to 31); the fragments keep fewer column fields.
+        Me.DataGridViewEmployeesHours.ColumnCount = 35
         Me.DataGridViewEmployeesHours.AllowUserToAddRows = False
         Me.DataGridViewEmployeesHours.AllowUserToDeleteRows = False
         Me.DataGridViewEmployeesHours.ReadOnly = True
@@ -1539,6 +1543,8 @@ Partial Public Class frmWeldaLioMain
         Me.DataGridViewTextBoxColumn62.Name = "DataGridViewTextBoxColumn62"
         Me.DataGridViewTextBoxColumn62.HeaderText = "Data Grid View Text Box Colu"
         Me.DataGridViewEmployeesBilling.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn32, Me.DataGridViewTextBoxColumn15, Me.DataGridViewTextBoxColumn16, Me.DataGridViewTextBoxColumn17, Me.DataGridViewTextBoxColumn20, Me.DataGridViewTextBoxColumn30, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3, Me.StartdateDataGridViewTextBoxColumn, Me.StarttimeDataGridViewTextBoxColumn, Me.EndtimeDataGridViewTextBoxColumn, Me.DataGridViewTextBoxColumn4, Me.RemarksDataGridViewTextBoxColumn, Me.CurrencyDataGridViewTextBoxColumn, Me.DataGridViewTextBoxColumn13, Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn8, Me.DataGridViewTextBoxColumn12, Me.CreationdateDataGridViewTextBoxColumn})
+        ' The monthly grids fill columns 0 to 34 (name, total, average, days, days 1 to 31); the fragments keep fewer column fields.
+        Me.DataGridViewEmployeesBilling.ColumnCount = 35
         Me.DataGridViewEmployeesBilling.AllowUserToAddRows = False
         Me.DataGridViewEmployeesBilling.AllowUserToDeleteRows = False
         Me.DataGridViewEmployeesBilling.ReadOnly = True

@@ -89,6 +89,18 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub WorkHoursByProjectsSumsEachProjectsHoursPerDay()
+        _form.DateTimePickerActivityTasksFrom.Value = _weekStart
+        _form.DateTimePickerActivityTasksTo.Value = _weekStart.AddDays(6)
+        _form.ComboBoxReportTypeActivity.SelectedIndex = 4
+        Dim grid As DataGridView = _form.DataGridViewProjectsHours
+        Assert.Equal({"Bridge", "3", "1"}, {grid(0, 1).Value, grid(1, 1).Value, grid(3, 1).Value}.Select(Function(v) CStr(v)))
+        Assert.Equal({"Tunnel", "1.5"}, {grid(0, 2).Value, grid(_weekStart.Day + 3, 2).Value}.Select(Function(v) CStr(v)))
+        Assert.Equal({"4.5", "2"}, {grid(1, 3).Value, grid(3, 3).Value}.Select(Function(v) CStr(v)))
+        Assert.Equal("4.5", _form.TextBoxTotalHoursProject.Text)
+    End Sub
+
+    <Fact>
     Public Sub ExpensesShowTheirRowsAndTotal()
         _form.DateTimePickerExpensesFrom.Value = _weekStart
         _form.DateTimePickerExpensesTo.Value = _weekStart.AddDays(6)
