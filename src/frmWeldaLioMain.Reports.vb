@@ -12,6 +12,7 @@ Partial Public Class frmWeldaLioMain
         Dim firstDisplayedRow As Integer = grid.FirstDisplayedScrollingRowIndex
         RunStepB(Me)
         IsDirty2 = False
+        ShowActivityPanel(grid)
         Dim keys As New List(Of String)
         Dim firstMonth As Date = Date.MaxValue
         Dim lastMonth As Date = Date.MinValue
@@ -99,6 +100,13 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
+    ' The activity view shows the panel of the grid built, in place of the tasks list and the other grids.
+    Private Sub ShowActivityPanel(grid As DataGridView)
+        For Each panel As Control In New Control() {PanelTasksList, PanelEmployeesMonthlyActivity, PanelProjectsMonthlyActivity, PanelEmployeesMonthlyBilling, PanelProjectsMonthlyBilling}
+            panel.Visible = panel Is grid.Parent
+        Next
+    End Sub
+
     ' Columns 1 to 3 of a row: total, daily average and days.
     Private Shared Sub SetActivityTotals(grid As DataGridView, row As Integer, total As Double, days As Integer, color As Color)
         grid(1, row).Value = Math.Round(total, 2)
@@ -142,6 +150,7 @@ Partial Public Class frmWeldaLioMain
         If IsDirty2 And Not Aborted Then
             IsDirty2 = False
             AppendGridRows(target, source)
+            ShowActivityPanel(target)
         End If
     End Sub
 
