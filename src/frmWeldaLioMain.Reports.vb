@@ -119,6 +119,7 @@ Partial Public Class frmWeldaLioMain
 
     ' The summary report types (RunStepE, H, M) show the employees grid with the projects grid's rows below it.
     Private Shared Sub AppendGridRows(target As DataGridView, source As DataGridView)
+        If source.RowCount = 0 Then Exit Sub
         Dim first As Integer = target.RowCount + 1
         target.RowCount = first + source.RowCount
         For r As Integer = 0 To source.RowCount - 1
