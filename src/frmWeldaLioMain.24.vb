@@ -251,6 +251,7 @@ Partial Public Class frmWeldaLioMain
                 ProjectsListBindingSource1.ResetBindings(True)
                 ProjectsListBindingSource2.ResetBindings(True)
                 DataGridViewProjects.Refresh()
+                SetTextBoxText(GetNumberOfProjectsTextBox(Me), IntToText(CountGridRows(GetGridRows(GetDataGridViewProjects(Me)))))
 
                 IsGuardActive = True
                 RefreshAfterProjectDelete()

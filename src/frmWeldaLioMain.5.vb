@@ -80,6 +80,7 @@ Partial Public Class frmWeldaLioMain
             SortGridByColumn(GetDataGridViewActivity(Me), activityColumn, System.ComponentModel.ListSortDirection.Ascending)
             projectsColumn = CType(GetColumnByName(GetGridColumns(GetDataGridViewProjects(Me)), StringDecoder.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAFAAcgBvAGoAZQBjAHQAcwAyAA==")), DataGridViewColumn)
             SortGridByColumn(GetDataGridViewProjects(Me), projectsColumn, System.ComponentModel.ListSortDirection.Ascending)
+            SetTextBoxText(GetNumberOfProjectsTextBox(Me), IntToText(CountGridRows(GetGridRows(GetDataGridViewProjects(Me)))))
             expensesColumn = CType(GetColumnByName(GetGridColumns(GetDataGridViewExpenses(Me)), StringDecoder.DecodeText("RABhAHQAZQBFAHgAcABlAG4AcwBlAHMA")), DataGridViewColumn)
             SortGridByColumn(GetDataGridViewExpenses(Me), expensesColumn, System.ComponentModel.ListSortDirection.Ascending)
             AutoResizeGridColumns(GetDataGridViewExpenses(Me))

@@ -1057,6 +1057,7 @@ Partial Public Class frmWeldaLioMain
         Me.ProjectNameExpenses2.DataPropertyName = StringDecoder.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")
         Me.SupplierExpenses.Name = "SupplierExpenses"
         Me.SupplierExpenses.HeaderText = "Supplier Expenses"
+        Me.SupplierExpenses.DataPropertyName = Me.WeldaLioDbDataSet.ProjectExpensesDisplay.SupplierColumn.ColumnName
         Me.TotalPriceExpenses2.Name = "TotalPriceExpenses2"
         Me.TotalPriceExpenses2.HeaderText = "Total Price Expenses2"
         Me.TotalPriceExpenses2.DataPropertyName = Me.WeldaLioDbDataSet.ProjectExpensesDisplay.TotalPriceColumn.ColumnName
@@ -1065,6 +1066,7 @@ Partial Public Class frmWeldaLioMain
         Me.CurrencyExpenses.DataPropertyName = Me.WeldaLioDbDataSet.ProjectExpensesDisplay.CurrencyColumn.ColumnName
         Me.RemarksExpenses.Name = "RemarksExpenses"
         Me.RemarksExpenses.HeaderText = "Remarks Expenses"
+        Me.RemarksExpenses.DataPropertyName = Me.WeldaLioDbDataSet.ProjectExpensesDisplay.RemarksColumn.ColumnName
         Me.ExpenseIDExpenses2.Name = StringDecoder.DecodeText("RQB4AHAAZQBuAHMAZQBJAEQARQB4AHAAZQBuAHMAZQBzADIA")
         Me.ExpenseIDExpenses2.HeaderText = "Expense IDExpenses2"
         Me.ExpenseIDExpenses2.DataPropertyName = Me.WeldaLioDbDataSet.ProjectExpensesDisplay.ExpenseIDColumn.ColumnName

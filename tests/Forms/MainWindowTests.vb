@@ -22,7 +22,7 @@ Public Class MainWindowTests
         ds.TasksList.AddTasksListRow("T3", "Digging", 40, "P2", "1", _weekStart, _weekStart.AddHours(14), _weekStart.AddHours(15.5), "", 0, "")
         ds.TasksList.AddTasksListRow("T4", "Design", 50, "P1", "1", _weekStart.AddDays(-40), _weekStart.AddDays(-40).AddHours(9), _weekStart.AddDays(-40).AddHours(17), "", 0, "")
         ds.TasksTypes.Rows.Add("TT1", "P1", "Design", 50, "", "")
-        ds.ProjectsExpenses.AddProjectsExpensesRow("Fuel", _weekStart, "", "", 1, "P1", "E1", "1", "X1", 20, "EUR")
+        ds.ProjectsExpenses.AddProjectsExpensesRow("Fuel", _weekStart, "Shell", "Full tank", 1, "P1", "E1", "1", "X1", 20, "EUR")
         ds.ProjectsExpenses.AddProjectsExpensesRow("Hotel", _weekStart, "", "", 1, "P2", "E2", "1", "X1", 35.5, "EUR")
         ds.Clients.Rows.Add("", "", "", "Acme", "", "", "", "", "C1")
         ds.Clients.Rows.Add("", "", "", "Delve", "", "", "", "", "C2")
@@ -117,6 +117,15 @@ Public Class MainWindowTests
         Assert.Equal(2, _form.DataGridViewExpenses.Rows.Count)
         Assert.Equal("55.5", _form.txtBoxTotalExpenses.Text)
         Assert.Equal("2", _form.txtBoxNumberOfExpenses.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ExpensesGridShowsEachExpensesSupplierAndRemark()
+        _form.DateTimePickerExpensesFrom.Value = _weekStart
+        _form.DateTimePickerExpensesTo.Value = _weekStart.AddDays(6)
+        frmWeldaLioMain.RunStepI(_form)
+        Dim fuel As DataGridViewRow = _form.DataGridViewExpenses.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(_form.ExpenseIDExpenses2.Index).Value) = "E1")
+        Assert.Equal({"Shell", "Full tank"}, {CStr(fuel.Cells(_form.SupplierExpenses.Index).Value), CStr(fuel.Cells(_form.RemarksExpenses.Index).Value)})
     End Sub
 
     <Fact>
