@@ -110,20 +110,13 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub ExpensesShowTheirRowsAndTotal()
+    Public Sub ExpensesShowTheirRowsSupplierRemarkAndTotal()
         _form.DateTimePickerExpensesFrom.Value = _weekStart
         _form.DateTimePickerExpensesTo.Value = _weekStart.AddDays(6)
         frmWeldaLioMain.RunStepI(_form)
         Assert.Equal(2, _form.DataGridViewExpenses.Rows.Count)
         Assert.Equal("55.5", _form.txtBoxTotalExpenses.Text)
         Assert.Equal("2", _form.txtBoxNumberOfExpenses.Text)
-    End Sub
-
-    <Fact>
-    Public Sub ExpensesGridShowsEachExpensesSupplierAndRemark()
-        _form.DateTimePickerExpensesFrom.Value = _weekStart
-        _form.DateTimePickerExpensesTo.Value = _weekStart.AddDays(6)
-        frmWeldaLioMain.RunStepI(_form)
         Dim fuel As DataGridViewRow = _form.DataGridViewExpenses.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(_form.ExpenseIDExpenses2.Index).Value) = "E1")
         Assert.Equal({"Shell", "Full tank"}, {CStr(fuel.Cells(_form.SupplierExpenses.Index).Value), CStr(fuel.Cells(_form.RemarksExpenses.Index).Value)})
     End Sub
