@@ -1158,7 +1158,7 @@ Partial Public Class DataReport1
         '
         Me.DbATLabel10.ForeColor = System.Drawing.SystemColors.Desktop
         Me.DbATLabel10.Height = 18.0!
-        Me.DbATLabel10.Left = 294.0!
+        Me.DbATLabel10.Left = 288.0!
         Me.DbATLabel10.Name = "DbATLabel10"
         Me.DbATLabel10.Parent = Me.GroupHeader1
         Me.DbATLabel10.TextFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
