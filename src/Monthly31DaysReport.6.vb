@@ -102,9 +102,9 @@ Partial Public Class Monthly31DaysReport
             SetControlWidth(GetHeaderDay30(Me), _employeeHours)
             SetControlWidth(GetHeaderDay31(Me), _employeeHours)
 
-            ' The first header cell is always anchored to ReadDays plus _marginTop plus 0.01,
-            ' whatever anchor CalculateLayout chose.
-            SetControlLeft(GetHeaderDay1(Me), CSng(GetControlLeft(ReadDays(Me)) + GetControlWidth(ReadDays(Me)) + _marginTop + 0.01))
+            ' The first header cell starts at _baseOffset, the same anchor CalculateLayout chose
+            ' for the detail row.
+            SetControlLeft(GetHeaderDay1(Me), _baseOffset)
             ' Each cell's left is read from the cell before it, so these lines must stay in day
             ' order. A cell placed out of order would start from that cell's old position.
             SetControlLeft(GetHeaderDay2(Me), GetControlLeft(GetHeaderDay1(Me)) + _employeeHours + _marginTop)
@@ -181,8 +181,8 @@ Partial Public Class Monthly31DaysReport
         SetControlWidth(GetGroupHeaderDetail30(Me), _employeeHours)
         SetControlWidth(GetDayHeader31(Me), _employeeHours)
 
-        ' The detail row starts at _baseOffset. The header row starts at ReadDays + _marginTop +
-        ' 0.01, so the two rows only line up when those values are equal.
+        ' The detail row starts at _baseOffset. The header row starts at _baseOffset too, so the
+        ' two rows line up.
         SetControlLeft(GetDayHeader1(Me), _baseOffset)
         ' The chain runs from cell 1 to cell 31, and each left is read from the cell just placed.
         ' Cell 31's right edge ends at 9.688 - 0.01 - _marginTop.
