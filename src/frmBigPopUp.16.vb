@@ -72,10 +72,10 @@ Partial Public Class frmBigPopUp
 
     Private Sub RestoreMainWindowState(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Try
-            ' The window is raised only when the activity panel is already visible. Otherwise the
+            ' The window is raised only when it is already visible. Otherwise the
             ' other form is shown and the panels are switched without bringing this window
             ' forward.
-            If IsControlVisible(GetActivityPanel(ReadSupportEntry(GetSharedResourceValue()))) Then
+            If IsControlVisible(ReadSupportEntry(GetSharedResourceValue())) Then
                 If IsControlVisible(ReadSupportEntry(GetSharedResourceValue())) Then
                     ' A minimized window is restored first, because the TopMost toggle alone would
                     ' not bring it back on screen.
