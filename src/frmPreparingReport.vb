@@ -63,11 +63,15 @@ Public Class frmPreparingReport
             End If
 
         Else
-            ' Otherwise the notice closes during Load and is never seen.
-            Me.Close()
-            Me.Dispose()
+            ' Otherwise the notice closes right after Load and is never seen.
+            Me.BeginInvoke(New MethodInvoker(AddressOf CloseAndDispose))
         End If
 
+    End Sub
+
+    Private Sub CloseAndDispose()
+        Me.Close()
+        Me.Dispose()
     End Sub
 #End Region
 
