@@ -274,7 +274,7 @@ Partial Public Class frmWeldaLioMain
             ' For this box only the order rule is applied. There is no negative or zero check.
             If CompareStringsWithOption(GetTextBoxText(GetTextBoxMoreThanEmployeesExpenses(Me)), FloatToText(_lastSnoozeTime), False) <> 0 Then
                 If lessValue >= moreValue And IsCheckBoxChecked(GetCheckBoxLessThanEmployeesExpenses(Me)) And IsCheckBoxChecked(GetCheckBoxMoreThanEmployeesExpenses(Me)) Then
-                    SetTextBoxText(GetTextBoxLessThanEmployeesExpenses(Me), StringDecoder.DecodeText("MAA="))
+                    SetTextBoxText(GetTextBoxMoreThanEmployeesExpenses(Me), FloatToText(_lastSnoozeTime))
                     ShowMessageBox(StringDecoder.DecodeText("VABoAGUAIAAnAEIAaQBnAGcAZQByACAAdABoAGEAbgAnACAAdgBhAGwAdQBlACAAbQB1AHMAdAAgAGIAZQAgAGIAaQBnAGcAZQByACAAdABoAGEAbgAgAHQAaABlACAAJwBTAG0AYQBsAGwAZQByACAAdABoAGEAbgAnACAAdgBhAGwAdQBlAC4A"), StringDecoder.DecodeText("SQBuAGMAbwByAHIAZQBjAHQAIABWAGEAbAB1AGUA"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     valid = False
                     Exit Function
