@@ -73,7 +73,7 @@ Partial Public Class frmWeldaLioMain
 			
 			If CompareStringsWithOption(GetTextBoxText(GetTextBoxMoreThanProjectsExpenses(Me)), FloatToText(_biggerThanValue), False) <> 0 Then
 				If SmallerValue >= BiggerValue And IsCheckBoxChecked(GetCheckBoxLessThanProjectsExpenses(Me)) And IsCheckBoxChecked(GetCheckBoxMoreThanProjectsExpenses(Me)) Then
-					SetTextBoxText(GetTextBoxLessThanProjectsExpenses(Me), StringDecoder.DecodeText("MAA="))
+					SetTextBoxText(GetTextBoxMoreThanProjectsExpenses(Me), StringDecoder.DecodeText("MAA="))
 					ShowMessageBox(StringDecoder.DecodeText("VABoAGUAIAAnAEIAaQBnAGcAZQByACAAdABoAGEAbgAnACAAdgBhAGwAdQBlACAAbQB1AHMAdAAgAGIAZQAgAGIAaQBnAGcAZQByACAAdABoAGEAbgAgAHQAaABlACAAJwBTAG0AYQBsAGwAZQByACAAdABoAGEAbgAnACAAdgBhAGwAdQBlAC4A"), StringDecoder.DecodeText("SQBuAGMAbwByAHIAZQBjAHQAIABWAGEAbAB1AGUA"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 					ReturnValue = False
 					Exit Function
