@@ -121,7 +121,7 @@ Partial Public Class frmWeldaLioMain
         ' appears only when the settings flag is off and FlagValue11 is not yet set.
         If IsCheckBoxChecked(GetChkOneCurrencyModeExpenses(Me)) And Not GetSettingsFlag(GetResourceEntryB(GetSharedStateValue())) And Not CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue11 Then
             strMsg = NativeLoader.DecodeText("QwBoAGUAYwBrAGkAbgBnACAAdABoAGkAcwAgAGMAaABlAGMAawBiAG8AeAAgAGYAbwByAGMAZQBzACAAVABpAG0AZQBHAHUAYQByAGQAIAB0AG8AIABzAHUAbQAgAGUAeABwAGUAbgBzAGUAcwAgAG8AZgAgAG0AdQBsAHQAaQBwAGwAZQAgAHAAcgBvAGoAZQBjAHQAcwAsACAAcgBlAGcAYQByAGQAbABlAHMAcwAgAG8AZgAgAHQAaABlAGkAcgAgAGMAdQByAHIAZQBuAGMAeQAuAA0ACgBDAGgAZQBjAGsAIAB0AGgAaQBzACAAYwBoAGUAYwBrAGIAbwB4ACAATwBOAEwAWQAgAGkAZgAgAHkAbwB1ACAAdQBzAGUAIABvAG4AZQAgAGMAdQByAHIAZQBuAGMAeQAgAGkAbgAgAEEATABMACAAeQBvAHUAcgAgAHAAcgBvAGoAZQBjAHQAcwAuAA0ACgANAAoARABvACAAeQBvAHUAIAB1AHMAZQAgAG8AbgBlACAAYwB1AHIAcgBlAG4AYwB5ACAAbwBuAGwAeQA/AA==")
-            iStyle = MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question
+            iStyle = MsgBoxStyle.YesNo Or MsgBoxStyle.Question
             strTitle = NativeLoader.DecodeText("TwBuAGUAIABDAHUAcgByAGUAbgBjAHkAIABDAG8AbgBmAGkAcgBtAGEAdABpAG8AbgA=")
             iReply = ShowMessage(strMsg, iStyle, strTitle)
 
