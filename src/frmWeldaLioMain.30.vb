@@ -139,6 +139,8 @@ Partial Public Class frmWeldaLioMain
         If IsCheckBoxChecked(GetManagerProjectsCheckBox(Me)) And Not (CompareStringsWithOption(GetComboText(GetManagerProjectsComboBox(Me)), "", False) = 0) Then
             ReloadSettings(Me)
             FocusControl(GetDataGridViewProjects(Me))
+        Else
+            SetControlCursor(Me, DefaultCursor())
         End If
     End Sub
 
