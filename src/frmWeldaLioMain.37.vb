@@ -263,7 +263,7 @@ Partial Public Class frmWeldaLioMain
         bottomOffset = 67
         spacing = 10
 
-        If GetControlHeight(GetPanelHideExpenses(Me)) = GetControlHeight(GetPanelExpenses(Me)) - bottomOffset Then
+        If GetControlHeight(GetPanelProjectsMonthlyExpenses(Me)) = GetControlHeight(GetPanelExpenses(Me)) - bottomOffset Then
             SetControlVisible(GetGroupBoxExpensesReportsDefinition(Me), True)
             SetControlHeight(GetPanelProjectsMonthlyExpenses(Me), GetControlHeight(GetPanelExpenses(Me)) - (GetControlHeight(GetGroupBoxExpensesReportsDefinition(Me)) + GetControlTop(GetPanelProjectsMonthlyExpenses(Me)) + spacing))
             FocusControl(GetDataGridViewProjectsExpenses(Me))
