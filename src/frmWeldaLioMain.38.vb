@@ -56,6 +56,7 @@ Partial Public Class frmWeldaLioMain
                 SetClipboardData(GetGridClipboardContent(GetDataGridViewProjectsExpenses(Me)))
             End If
         Catch ex As Exception
+            ShowMessageBox(ex.Message, StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
@@ -70,6 +71,7 @@ Partial Public Class frmWeldaLioMain
                 SetClipboardData(GetGridClipboardContent(GetDataGridViewProjectsExpenses(Me)))
             End If
         Catch ex As Exception
+            ShowMessageBox(ex.Message, StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
