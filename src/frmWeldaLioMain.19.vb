@@ -198,11 +198,12 @@ Partial Public Class frmWeldaLioMain
     End Sub
     Private Sub CheckExpenseStatus(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
-        ' Nothing is filtered unless the box is ticked and a project is chosen. The wait cursor is
-        ' set even when nothing runs.
+        ' Nothing is filtered unless the box is ticked and a project is chosen.
         If IsCheckBoxChecked(GetChkByProjectsExpenses(Me)) And CompareStringsWithOption(GetComboText(GetCBoxProjectsExpenses(Me)), "", False) <> 0 Then
             RunStepAG(Me)
             FocusControl(GetDataGridViewExpenses(Me))
+        Else
+            SetControlCursor(Me, DefaultCursor())
         End If
     End Sub
     Private Sub HandleThirteenthButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -268,6 +269,8 @@ Partial Public Class frmWeldaLioMain
         If IsCheckBoxChecked(GetChkByClientExpenses(Me)) And CompareStringsWithOption(GetComboText(GetCBoxClientsListExpenses(Me)), "", False) <> 0 Then
             RunStepAG(Me)
             FocusControl(GetDataGridViewExpenses(Me))
+        Else
+            SetControlCursor(Me, DefaultCursor())
         End If
     End Sub
 #End Region
