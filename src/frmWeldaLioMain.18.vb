@@ -205,6 +205,7 @@ Partial Public Class frmWeldaLioMain
             Me.DataGridViewExpenses.ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableWithoutHeaderText
             Clipboard.SetDataObject(Me.DataGridViewExpenses.GetClipboardContent())
         Catch ex As Exception
+            MessageBox.Show(ex.Message, StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
@@ -213,6 +214,7 @@ Partial Public Class frmWeldaLioMain
             Me.DataGridViewExpenses.ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText
             Clipboard.SetDataObject(Me.DataGridViewExpenses.GetClipboardContent())
         Catch ex As Exception
+            MessageBox.Show(ex.Message, StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 

@@ -121,7 +121,7 @@ Partial Public Class frmWeldaLioMain
             End If
 
         Catch ex As Exception
-
+            ShowMessageBox(ex.Message, StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
     End Sub
@@ -144,7 +144,7 @@ Partial Public Class frmWeldaLioMain
             End If
 
         Catch ex As Exception
-
+            ShowMessageBox(ex.Message, StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
     End Sub

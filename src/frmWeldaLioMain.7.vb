@@ -16,6 +16,7 @@ Partial Public Class frmWeldaLioMain
 			SetClipboardCopyMode(GetDataGridViewActivity(Me), DataGridViewClipboardCopyMode.EnableWithoutHeaderText)
 			SetClipboardData(GetGridClipboardContent(GetDataGridViewActivity(Me)))
 		Catch ex As Exception
+			ShowMessageBox(ex.Message, StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 		End Try
 	End Sub
 
@@ -24,6 +25,7 @@ Partial Public Class frmWeldaLioMain
 			SetClipboardCopyMode(GetDataGridViewActivity(Me), DataGridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText)
 			SetClipboardData(GetGridClipboardContent(GetDataGridViewActivity(Me)))
 		Catch ex As Exception
+			ShowMessageBox(ex.Message, StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 		End Try
 	End Sub
 
