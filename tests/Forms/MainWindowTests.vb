@@ -233,6 +233,25 @@ Public Class MainWindowTests
         CloseNextMessageBox()
         Assert.False(frmWeldaLioMain.CanRunStepO(_form))
         Assert.NotEqual("10", _form.TextBoxLessThanEmployeesHours.Text)
+
+        ' The expenses thresholds, both boxes ticked: a bigger-than value not above the smaller-than
+        ' one is the entry put back, and the smaller-than value stays.
+        _form.CheckBoxLessThanEmployeesExpenses.Checked = True
+        _form.CheckBoxMoreThanEmployeesExpenses.Checked = True
+        _form.TextBoxLessThanEmployeesExpenses.Text = "5"
+        _form.TextBoxMoreThanEmployeesExpenses.Text = "3"
+        CloseNextMessageBox()
+        Assert.False(frmWeldaLioMain.CanRunStepX(_form))
+        Assert.Equal("5", _form.TextBoxLessThanEmployeesExpenses.Text)
+        Assert.NotEqual("3", _form.TextBoxMoreThanEmployeesExpenses.Text)
+        _form.CheckBoxLessThanProjectsExpenses.Checked = True
+        _form.CheckBoxMoreThanProjectsExpenses.Checked = True
+        _form.TextBoxLessThanProjectsExpenses.Text = "5"
+        _form.TextBoxMoreThanProjectsExpenses.Text = "3"
+        CloseNextMessageBox()
+        Assert.False(frmWeldaLioMain.CanRunStepZ(_form))
+        Assert.Equal("5", _form.TextBoxLessThanProjectsExpenses.Text)
+        Assert.NotEqual("3", _form.TextBoxMoreThanProjectsExpenses.Text)
     End Sub
 
     <Fact>

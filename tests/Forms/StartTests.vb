@@ -176,6 +176,26 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub PopUpActivityReportItemRestoresTheOpenMainWindowOnItsActivityPanel()
+        Call New WeldaLio.IOfunctions().ResetFormDefaults()
+        _main.ToolStripMenuItemExpensesReport.Enabled = True
+        _main.ToolStripMenuItemExpensesReport.PerformClick()
+        Dim mainWindow As frmWeldaLioMain = Global.MilaTra.My.MyProject.Forms.frmWeldaLioMain
+        WaitFor(Function() mainWindow.Visible)
+        mainWindow.WindowState = FormWindowState.Minimized
+        Dim popUpItem As ToolStripMenuItem = Global.MilaTra.My.MyProject.Forms.frmBigPopUp.ActivityReportToolStripMenuItem
+        popUpItem.Enabled = True
+        popUpItem.PerformClick()
+        ' The open window is raised itself; the loading notice is for a window that is not open.
+        Assert.Equal(FormWindowState.Normal, mainWindow.WindowState)
+        Assert.False(Global.MilaTra.My.MyProject.Forms.frmPleaseWait.Visible)
+        Assert.True(mainWindow.PanelActivity.Visible)
+        Assert.False(mainWindow.PanelExpenses.Visible)
+        Assert.Equal(0, _main.IntValue28)
+        mainWindow.Hide()
+    End Sub
+
+    <Fact>
     Public Sub TrayLeftClickOpensThePopUp()
         Dim handler = GetType(frmMain).GetMethod("NotifyIcon_MouseAction", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
         handler.Invoke(_main, New Object() {_main.NotifyIcon1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
