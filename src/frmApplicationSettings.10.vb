@@ -124,7 +124,7 @@ Partial Class frmApplicationSettings
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ReadProviderItem(forms As Object) As Object
-        Return DirectCast(forms, My.MyProject.MyForms).GetMainForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -162,7 +162,7 @@ Partial Class frmApplicationSettings
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ReadProviderRecord(forms As Object) As Object
-        Return DirectCast(forms, My.MyProject.MyForms).GetTimerMainForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmWeldaLioMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -182,7 +182,7 @@ Partial Class frmApplicationSettings
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ReadProviderEntry(forms As Object) As Object
-        Return DirectCast(forms, My.MyProject.MyForms).GetViewerForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmWeldaLioMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -609,7 +609,7 @@ Partial Class frmApplicationSettings
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ReadProviderTitle(forms As Object) As Object
-        Return DirectCast(forms, My.MyProject.MyForms).GetBigPopUpForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmBigPopUp
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -619,7 +619,7 @@ Partial Class frmApplicationSettings
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ReadProviderLabel(forms As Object) As Object
-        Return DirectCast(forms, My.MyProject.MyForms).GetDataForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -634,7 +634,7 @@ Partial Class frmApplicationSettings
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ReadProviderSummary(forms As Object) As Object
-        Return DirectCast(forms, My.MyProject.MyForms).GetPleaseWaitForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmPleaseWait
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -677,7 +677,7 @@ Partial Class frmApplicationSettings
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ReadProviderDetail(forms As Object) As Object
-        Return DirectCast(forms, My.MyProject.MyForms).GetProjectForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmProject
     End Function
 
     ''' <summary>

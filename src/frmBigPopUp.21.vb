@@ -60,7 +60,7 @@ Partial Class frmBigPopUp
     End Function
 
     Friend Shared Function ReadSupportValue(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetSwitchTaskForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmSwitchTask
     End Function
 
     Friend Shared Sub RefreshTrayIconText(iconText As Object)
@@ -68,7 +68,7 @@ Partial Class frmBigPopUp
     End Sub
 
     Friend Shared Function ReadSupportItem(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetTaskIsPausedReminderForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmPausedTaskReminder
     End Function
 
     Friend Shared Sub CloseForm(form As Object)
@@ -143,11 +143,11 @@ Partial Class frmBigPopUp
     End Function
 
     Friend Shared Function ReadSupportName(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetProjectForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmProject
     End Function
 
     Friend Shared Function ReadSupportEntry(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetTimerMainForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmWeldaLioMain
     End Function
 
     Friend Shared Function GetReportsFileWatcher(mainForm As Object) As Object
@@ -226,7 +226,7 @@ Partial Class frmBigPopUp
     End Function
 
     Friend Shared Function ReadSupportKey(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetConfirmSavingTaskForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmConfirmSavingTask
     End Function
 
     ''' <summary>
@@ -441,11 +441,11 @@ Partial Class frmBigPopUp
     End Function
 
     Friend Shared Function ReadSupportList(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetAskUserIfToEndTaskForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmAskUserIfToEndTask
     End Function
 
     Friend Shared Function ReadSupportSummary(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetAskIfToReduceMinutesForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmAskIfToReduceMinutes
     End Function
 
     ''' <summary>
@@ -464,7 +464,7 @@ Partial Class frmBigPopUp
     End Function
 
     Friend Shared Function ReadSupportTag(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetPcResumedFromSleepForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmPcResumedFromSleep
     End Function
 
     Friend Shared Function DoubleToText(value As Double) As Object
@@ -561,15 +561,15 @@ Partial Class frmBigPopUp
     End Sub
 
     Friend Shared Function ReadSupportLabel(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetVerifyDialogForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmVerifyDialog
     End Function
 
     Friend Shared Function ReadSupportTitle(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetSupportTitleForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmSupportTitle
     End Function
 
     Friend Shared Function ReadSupportData(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetAskToReportWhenTurnedOnForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmAskToReportWhenTurnedOn
     End Function
 
     Friend Shared Sub ShowResumeDetails(resumedForm As Object, sleepTime As Date, projectId As Object, taskType As Object, resumeTime As Date, employee As Object, remark As Object, status As Object, taskId As Object)
@@ -592,11 +592,11 @@ Partial Class frmBigPopUp
     End Function
 
     Friend Shared Function ReadSupportEntries(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetSupportEntriesForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmSwitchTask
     End Function
 
     Friend Shared Function ReadSupportDetail(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetTaskStoppedAtMidnightForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmMidnightTaskStop
     End Function
 
     ''' <summary>

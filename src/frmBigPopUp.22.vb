@@ -816,47 +816,47 @@ Partial Class frmBigPopUp
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function InvokeCnltnOppM5(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetMainForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function InvokeBM10naGVX(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetAboutForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmAbout
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ReadRCotugValue(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetDataForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ReadNestedTextValue(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetLoadingDataForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmLoadingData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ReadS2ahValue(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetVerifyPromptForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmVerifyPrompt
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ReadHjDtValue(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetPleaseWaitForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmPleaseWait
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ReadJnpValue(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetSupportEntriesForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmSwitchTask
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ReadCjntValue(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetAskIfToReduceMinutesForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmAskIfToReduceMinutes
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ReadDBrtValue(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetRegisterForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmRegister
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>

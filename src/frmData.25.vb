@@ -85,7 +85,7 @@ Partial Public Class frmData
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetCurrentItem(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetConfirmSavingItemForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmConfirmSavingItem
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -492,7 +492,7 @@ Partial Public Class frmData
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetEntryValue(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetProjectForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmProject
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>

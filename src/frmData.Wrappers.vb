@@ -1507,32 +1507,32 @@ Partial Public Class frmData
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetBoundDataSource(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetMainForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetResourceEntryValue(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetTimerMainForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmWeldaLioMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetProviderCurrent(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetBigPopUpForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmBigPopUp
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetProviderItems(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetLoadingDataForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmLoadingData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetProviderSelection(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetPreparingReportForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmPreparingReport
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ReadHelperValue(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetApplicationSettingsForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmApplicationSettings
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>

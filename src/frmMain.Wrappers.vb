@@ -4,7 +4,7 @@ Option Explicit On
 Imports System.Runtime.CompilerServices
 
 ' frmMain's missing wrappers (see frmMain.6.vb): one statement each, over the form's controls, the forms
-' (My.Forms under its App.Settings2.MyAccessors.WindowForms name), WeldaLio.IOfunctions and the licence check.
+' (My.Forms), WeldaLio.IOfunctions and the licence check.
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
@@ -50,72 +50,72 @@ Partial Public Class frmMain
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetRecordSourceDetails(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetBigPopUpForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmBigPopUp
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetRecordSourceKey(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetTimerMainForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmWeldaLioMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetRecordSourceLabel(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetDataForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetRecordSourceTotal(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetSwitchTaskForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmSwitchTask
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetRecordSourceFilter(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetProjectForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmProject
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetRecordSourceItems(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetVerifyDialogForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmVerifyDialog
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetRecordSourceStatus(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetVerifyPromptForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmVerifyPrompt
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetRecordSourceHistory(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetLoadingDataForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmLoadingData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetRecordSourceSettings(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetPleaseWaitForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmPleaseWait
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetRecordSourceElement(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetActivateWeldaLioForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmActivateWeldaLio
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetRecordSourceName(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetAskToReportWhenTurnedOnForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmAskToReportWhenTurnedOn
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetRecordSourceEntries(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetSupportEntriesForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmSwitchTask
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetRecordSourceSummary(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetSupportTitleForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmSupportTitle
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetRecordSourceOptions(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetApplicationSettingsForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmApplicationSettings
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>

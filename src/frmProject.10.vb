@@ -35,7 +35,7 @@ Partial Public Class frmProject
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function ReadProviderItem(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetPleaseWaitForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmPleaseWait
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>

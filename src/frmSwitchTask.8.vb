@@ -45,22 +45,22 @@ Partial Public Class frmSwitchTask
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetProviderText(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetPleaseWaitForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmPleaseWait
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetProviderRecord(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetConfirmSavingTaskForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmConfirmSavingTask
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetProviderSetting(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetAskUserIfToEndTaskForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmAskUserIfToEndTask
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetProviderCatalog(forms As Object) As Object
-        Return DirectCast(forms, Global.App.Settings2.MyAccessors.WindowForms).GetAskIfToReduceMinutesForm()
+        Return DirectCast(forms, My.MyProject.MyForms).frmAskIfToReduceMinutes
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
