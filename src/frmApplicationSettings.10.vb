@@ -167,17 +167,17 @@ Partial Class frmApplicationSettings
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub InvokeActivityRefresh(target As Object)
-        DirectCast(target, frmWeldaLioMain).RefreshActivityStatus()
+        DirectCast(target, frmWeldaLioMain).ApplyActivityClientMode()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub RefreshMainView(target As Object)
-        DirectCast(target, frmWeldaLioMain).ApplyExpenseSettings()
+        DirectCast(target, frmWeldaLioMain).ApplyExpensesClientMode()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub ApplyMainLayout(target As Object)
-        DirectCast(target, frmWeldaLioMain).ApplyStartupOptions()
+        DirectCast(target, frmWeldaLioMain).ApplyProjectsMinimizedView()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -229,7 +229,7 @@ Partial Class frmApplicationSettings
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub ReloadMainData(target As Object)
-        DirectCast(target, frmWeldaLioMain).LoadReports()
+        DirectCast(target, frmWeldaLioMain).RefreshFilterLists()
     End Sub
 
     ''' <summary>

@@ -246,7 +246,7 @@ Partial Class frmBigPopUp
     End Function
 
     Friend Shared Sub RefreshMainForm(mainForm As Object)
-        DirectCast(mainForm, frmWeldaLioMain).UpdateViewState()
+        DirectCast(mainForm, frmWeldaLioMain).ShowActivityReport()
     End Sub
 
     Friend Shared Function ShowMessageBox(text As Object, caption As Object, buttons As MessageBoxButtons) As DialogResult
@@ -541,7 +541,7 @@ Partial Class frmBigPopUp
     End Function
 
     Friend Shared Sub RefreshMainPanels(mainForm As Object)
-        DirectCast(mainForm, frmWeldaLioMain).RestoreWindowState()
+        DirectCast(mainForm, frmWeldaLioMain).ReloadExpensesReport()
     End Sub
 
     Friend Shared Function HasPopUpResult(popUp As Object) As Boolean

@@ -976,7 +976,7 @@ Partial Class frmBigPopUp
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub ReloadMonitoredTask(mainForm As Object, taskId As Object)
-        DirectCast(mainForm, frmWeldaLioMain).UpdateViewState()
+        DirectCast(mainForm, frmWeldaLioMain).ShowActivityReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>

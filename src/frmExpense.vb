@@ -127,7 +127,7 @@ Public Class frmExpense
         ExpenseRow(expenses.RemarksColumn) = RemarkExpenseTextBox.Text
         ProjectsExpensesTableAdapter.Update(expenses)
         If My.Forms.frmWeldaLioMain.Visible Then
-            My.Forms.frmWeldaLioMain.RestoreWindowState()
+            My.Forms.frmWeldaLioMain.ReloadExpensesReport()
         End If
         Me.Close()
     End Sub

@@ -458,27 +458,27 @@ Partial Public Class frmProject
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub InvokeMainFormStepOne(mainWindow As Object)
-        DirectCast(mainWindow, frmWeldaLioMain).SyncTextValues()
+        DirectCast(mainWindow, frmWeldaLioMain).LoadFilterLists()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub InvokeMainFormStepTwo(mainWindow As Object)
-        DirectCast(mainWindow, frmWeldaLioMain).RunStartupSequence()
+        DirectCast(mainWindow, frmWeldaLioMain).ReloadProjectsReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub InvokeMainPanelOne(mainWindow As Object)
-        DirectCast(mainWindow, frmWeldaLioMain).UpdateViewState()
+        DirectCast(mainWindow, frmWeldaLioMain).ShowActivityReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub InvokeMainPanelTwo(mainWindow As Object)
-        DirectCast(mainWindow, frmWeldaLioMain).RestoreWindowState()
+        DirectCast(mainWindow, frmWeldaLioMain).ReloadExpensesReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub InvokeMainPanelThree(mainWindow As Object)
-        DirectCast(mainWindow, frmWeldaLioMain).RefreshActivityStatus()
+        DirectCast(mainWindow, frmWeldaLioMain).ApplyActivityClientMode()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>

@@ -275,7 +275,7 @@ Partial Public Class frmSwitchTask
         TimerUpdatingActivityReport.Stop()
         TimerUpdatingActivityReport.Enabled = False
         If My.Forms.frmWeldaLioMain.Visible Then
-            My.Forms.frmWeldaLioMain.UpdateViewState()
+            My.Forms.frmWeldaLioMain.ShowActivityReport()
         End If
     End Sub
 

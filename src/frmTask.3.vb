@@ -87,7 +87,7 @@ Partial Public Class frmTask
         End If
         TasksListTableAdapter.Update(WeldaLioDbDataSet.TasksList)
         If My.Forms.frmWeldaLioMain.Visible Then
-            My.Forms.frmWeldaLioMain.UpdateViewState()
+            My.Forms.frmWeldaLioMain.ShowActivityReport()
         End If
         Me.Close()
     End Sub

@@ -15,7 +15,7 @@ Partial Public Class frmWeldaLioMain
     ''' options for it. Any early exit skips the closing update-icon timer and leaves Pending as it
     ''' was.
     ''' </summary>
-    Friend Sub RunWorkflow()
+    Friend Sub ShowExpensesReport()
         Dim bCanShowEmployeesReport As Boolean
         Dim bCanShowProjectsReport As Boolean
         Dim bCanShowSummaryReport As Boolean
@@ -48,7 +48,7 @@ Partial Public Class frmWeldaLioMain
             SetControlVisible(GetPanelOptionsProjectsExpensesByDates(Me), False)
             SetControlEnabled(GetControlExpensesListOptions(Me), True)
 
-            RunStepI(Me)
+            ShowExpensesList(Me)
 
             ' Focus moves to the grid only when the user is not in the expense type, remark or
             ' supplier field, so switching views does not interrupt typing.
@@ -57,7 +57,7 @@ Partial Public Class frmWeldaLioMain
             End If
 
             SetControlVisible(GetPanelHideExpenses(Me), False)
-            ' These panel states repeat the ones set before RunStepI, so this is the final state
+            ' These panel states repeat the ones set before ShowExpensesList, so this is the final state
             ' whatever the step leaves.
             SetControlVisible(GetPanelOptionsExpensesListByDates(Me), True)
             SetControlVisible(GetPanelOptionsEmployeesExpensesByDates(Me), False)
@@ -69,7 +69,7 @@ Partial Public Class frmWeldaLioMain
 
             ' If the check fails, the hide-orange timer starts and the method returns before any
             ' reset, so the old totals and panels remain.
-            bCanShowEmployeesReport = CanRunStepJ(Me)
+            bCanShowEmployeesReport = CheckSingleExpensesCurrency(Me)
 
             If Not bCanShowEmployeesReport Then
                 StartTimer(GetTimerHideOrangeInCombos(Me))
@@ -108,7 +108,7 @@ Partial Public Class frmWeldaLioMain
 
             ' Completed is set right before each step call, in every branch.
             Completed = True
-            RunStepK(Me)
+            BuildEmployeesExpensesGrid(Me)
 
             If Not IsComboBoxFocused(GetComboBoxExpensesTypes(Me)) And Not IsControlFocused(GetTextBoxRemarkExpenses(Me)) And Not IsControlFocused(GetTextBoxSupplierExpenses(Me)) Then
                 FocusControl(GetDataGridViewEmployeesExpenses(Me))
@@ -124,7 +124,7 @@ Partial Public Class frmWeldaLioMain
 
             ' Same check as the other grouped views: on failure the old figures stay and the
             ' closing steps do not run.
-            bCanShowProjectsReport = CanRunStepJ(Me)
+            bCanShowProjectsReport = CheckSingleExpensesCurrency(Me)
 
             If Not bCanShowProjectsReport Then
                 StartTimer(GetTimerHideOrangeInCombos(Me))
@@ -170,7 +170,7 @@ Partial Public Class frmWeldaLioMain
             SetControlLeft(GetPanelOptionsProjectsExpensesByDates(Me), GetControlLeft(GetPanelOptionsExpensesListByDates(Me)))
 
             Completed = True
-            RunStepL(Me)
+            BuildProjectsExpensesGrid(Me)
 
             If Not IsComboBoxFocused(GetComboBoxExpensesTypes(Me)) And Not IsControlFocused(GetTextBoxRemarkExpenses(Me)) And Not IsControlFocused(GetTextBoxSupplierExpenses(Me)) Then
                 FocusControl(GetDataGridViewProjectsExpenses(Me))
@@ -185,7 +185,7 @@ Partial Public Class frmWeldaLioMain
         ElseIf GetComboText(GetComboBoxReportTypeExpenses(Me)) = StringDecoder.DecodeText("RQB4AHAAZQBuAHMAZQBzACAAcwB1AG0AbQBhAHIAeQA=") Then
 
             ' Same check again: on failure the old figures stay and the closing steps do not run.
-            bCanShowSummaryReport = CanRunStepJ(Me)
+            bCanShowSummaryReport = CheckSingleExpensesCurrency(Me)
 
             If Not bCanShowSummaryReport Then
                 StartTimer(GetTimerHideOrangeInCombos(Me))
@@ -219,14 +219,14 @@ Partial Public Class frmWeldaLioMain
 
             SetControlVisible(GetPanelOptionsEmployeesExpensesByDates(Me), False)
 
-            ' The summary runs both grouped steps and RunStepM, and sets Completed again before
+            ' The summary runs both grouped steps and BuildExpensesSummaryGrid, and sets Completed again before
             ' each call.
             Completed = True
-            RunStepK(Me)
+            BuildEmployeesExpensesGrid(Me)
             Completed = True
-            RunStepL(Me)
+            BuildProjectsExpensesGrid(Me)
             Completed = True
-            RunStepM(Me)
+            BuildExpensesSummaryGrid(Me)
 
             ' The summary uses the employees monthly panel, and all option panels are hidden.
             SetControlVisible(GetPanelExpensesList(Me), False)

@@ -7,7 +7,7 @@ Partial Public Class frmWeldaLioMain
     ''' <summary>
     ''' Checks that all expense rows use the same currency and shows it on the currency labels.
     ''' </summary>
-    Private Function ValidateGridRows() As Boolean
+    Private Function CheckSingleExpensesCurrency() As Boolean
         Dim isValid As Boolean
         Dim currencyText As String
         Dim rowCount As Integer
@@ -88,8 +88,8 @@ Partial Public Class frmWeldaLioMain
                 SetControlVisible(GetPanelHideExpenses(Me), True)
                 BringControlToFront(GetPanelHideExpenses(Me))
                 SetControlVisible(GetLabelProcessingPleaseWaitExpenses(Me), False)
-                If Not IsControlVisible(ReadResourceValue(GetSharedStateValue())) Then
-                    SetControlVisible(ReadResourceValue(GetSharedStateValue()), True)
+                If Not IsControlVisible(GetPreparingReportWindow(GetMyForms())) Then
+                    SetControlVisible(GetPreparingReportWindow(GetMyForms()), True)
                 End If
                 Busy = True
             ElseIf isValid And CompareStringsWithOption(GetComboText(GetComboBoxCurrencyExpenses(Me)), "", False) = 0 Then
@@ -118,7 +118,7 @@ Partial Public Class frmWeldaLioMain
                         BringControlToFront(GetPanelHideExpenses(Me))
                         RefreshControlView(GetLabelProcessingPleaseWaitExpenses(Me))
                     End If
-                    RunStepN(Me)
+                    UpdateExpensesTotals(Me)
                     SetControlVisible(GetDataGridViewExpenses(Me), True)
                     RefreshControlView(GetDataGridViewExpenses(Me))
                     SetTextBoxText(GetTxtBoxNumberOfExpenses(Me), IntToText(GetGridRowCount(GetDataGridViewExpenses(Me))))

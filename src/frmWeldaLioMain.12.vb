@@ -3,7 +3,7 @@ Imports System.Globalization
 Partial Public Class frmWeldaLioMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub GenerateWeldaLioReport()
+    Private Sub BuildEmployeesExpensesGrid()
         Dim dGroupAverage As Double
         Dim sngDailyAverage As Single
         Dim dEmployeeAverage As Double
@@ -324,7 +324,7 @@ Partial Public Class frmWeldaLioMain
                     iDayOfMonth = 0
                     iMonthNumber = dCurrentMonth.Month
                     iYearNumber = dCurrentMonth.Year
-                    iWeekendOption = CType(GetStateEntryValue(GetSharedStateValue()), frmMain).WeekStartDay
+                    iWeekendOption = CType(GetMainForm(GetMyForms()), frmMain).WeekStartDay
                     For iDayOfMonth = 1 To 31
                         iWeekendRow = 0
                         Try

@@ -1,7 +1,7 @@
 Partial Public Class frmWeldaLioMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub GenerateTimesheetReport()
+    Private Sub BuildProjectsExpensesGrid()
         Dim expense_data_view As DataView
         Dim first_displayed_row As Integer
         Dim i, j, k, n, r As Integer
@@ -255,7 +255,7 @@ Partial Public Class frmWeldaLioMain
                     day_counter = 0
                     m_month = this_month_date.Month
                     m_year = this_month_date.Year
-                    weekend_option = CType(GetStateEntryValue(GetSharedStateValue()), frmMain).WeekStartDay
+                    weekend_option = CType(GetMainForm(GetMyForms()), frmMain).WeekStartDay
 
                     For day_counter = 1 To 31
                         project_counter = 0

@@ -2,11 +2,11 @@ Partial Public Class frmWeldaLioMain
     Inherits System.Windows.Forms.Form
 
     'variables
-    Private _savedFirstValue As Single
-    Private _minimumValue As Single
+    Private _lessThanEmployeesHours As Single
+    Private _moreThanEmployeesHours As Single
     Friend HasWarning As Boolean
-    Private _savedThirdValue As Single
-    Private _savedFourthValue As Single
+    Private _lessThanProjectsHours As Single
+    Private _moreThanProjectsHours As Single
     Friend ExportEnabled As Boolean
     Friend IsRecalculating As Boolean
     Friend IsCancelled As Boolean
@@ -14,7 +14,7 @@ Partial Public Class frmWeldaLioMain
     ''' <summary>
     ''' The restart only happens while _isActive is set, otherwise the tick changes nothing.
     ''' </summary>
-    Private Sub HandleTimerTick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxLessThanEmployeesHours_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _isActive Then
             IsDirty2 = True
             ' restart the update report timer
@@ -27,7 +27,7 @@ Partial Public Class frmWeldaLioMain
     ''' Reacts to a report setting change by flagging the report of the first selected panel,
     ''' provided both of its checks pass.
     ''' </summary>
-    Private Sub HandleSettingsChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TimerUpdateReport_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim canRunO As Boolean
         Dim canRunP As Boolean
@@ -54,8 +54,8 @@ Partial Public Class frmWeldaLioMain
             If CheckPanel(GetPanelEmployeesMonthlyActivity(Me)) Then
                 canRunO = False
                 canRunP = False
-                canRunO = CanRunStepO(Me)
-                canRunP = CanRunStepP(Me)
+                canRunO = ValidateLessThanEmployeesHours(Me)
+                canRunP = ValidateMoreThanEmployeesHours(Me)
                 ' VB's And does not short-circuit, but both checks have already been called above,
                 ' so each runs whether or not the other passes.
                 If canRunO And canRunP Then
@@ -63,61 +63,61 @@ Partial Public Class frmWeldaLioMain
                     IsDirty2 = True
                     ' Each activity sub-panel sets its own flag, along with IsDirty2, before the
                     ' shared refresh.
-                    RefreshSettings(Me)
+                    UpdateActivityReport(Me)
                 End If
             ElseIf CheckPanel(GetPanelProjectsMonthlyActivity(Me)) Then
                 canRunQ = False
                 canRunR = False
-                canRunQ = CanRunStepQ(Me)
-                canRunR = CanRunStepR(Me)
+                canRunQ = ValidateLessThanProjectsHours(Me)
+                canRunR = ValidateMoreThanProjectsHours(Me)
                 If canRunQ And canRunR Then
                     IsReady = True
                     IsDirty2 = True
-                    RefreshSettings(Me)
+                    UpdateActivityReport(Me)
                 End If
             ElseIf CheckPanel(GetPanelEmployeesMonthlyBilling(Me)) Then
                 canRunS = False
                 canRunT = False
-                canRunS = CanRunStepS(Me)
-                canRunT = CanRunStepT(Me)
+                canRunS = ValidateLessThanEmployeesBilling(Me)
+                canRunT = ValidateMoreThanEmployeesBilling(Me)
                 If canRunS And canRunT Then
                     HasWarning = True
                     IsDirty2 = True
-                    RefreshSettings(Me)
+                    UpdateActivityReport(Me)
                 End If
             ElseIf CheckPanel(GetPanelProjectsMonthlyBilling(Me)) Then
                 canRunU = False
                 canRunV = False
-                canRunU = CanRunStepU(Me)
-                canRunV = CanRunStepV(Me)
+                canRunU = ValidateLessThanProjectsBilling(Me)
+                canRunV = ValidateMoreThanProjectsBilling(Me)
                 If canRunU And canRunV Then
                     ExportEnabled = True
                     IsDirty2 = True
-                    RefreshSettings(Me)
+                    UpdateActivityReport(Me)
                 End If
             End If
         ElseIf CheckPanel(GetPanelExpenses(Me)) Then
-            ' The expenses sub-panels set Completed and call RunStepA instead of setting IsDirty2
-            ' and calling RefreshSettings.
+            ' The expenses sub-panels set Completed and call ShowExpensesReport instead of setting IsDirty2
+            ' and calling UpdateActivityReport.
             If CheckPanel(GetPanelEmployeesMonthlyExpenses(Me)) Then
                 canRunW = False
                 canRunX = False
-                canRunW = CanRunStepW(Me)
-                canRunX = CanRunStepX(Me)
+                canRunW = ValidateLessThanEmployeesExpenses(Me)
+                canRunX = ValidateMoreThanEmployeesExpenses(Me)
                 If canRunW And canRunX Then
                     IsRecalculating = True
                     Completed = True
-                    RunStepA(Me)
+                    ShowExpensesReport(Me)
                 End If
             ElseIf CheckPanel(GetPanelProjectsMonthlyExpenses(Me)) Then
                 canRunY = False
                 canRunZ = False
-                canRunY = CanRunStepY(Me)
-                canRunZ = CanRunStepZ(Me)
+                canRunY = ValidateLessThanProjectsExpenses(Me)
+                canRunZ = ValidateMoreThanProjectsExpenses(Me)
                 If canRunY And canRunZ Then
                     IsCancelled = True
                     Completed = True
-                    RunStepA(Me)
+                    ShowExpensesReport(Me)
                 End If
             End If
         End If
@@ -128,7 +128,7 @@ Partial Public Class frmWeldaLioMain
     ''' Validates the employees 'less than' hours box. It returns False and restores the saved value
     ''' when the entry is out of order, negative or does not convert.
     ''' </summary>
-    Private Function ValidateFirstRange() As Boolean
+    Private Function ValidateLessThanEmployeesHours() As Boolean
 
         ' declare single variables to hold the 'less than' and 'more than' values
         Dim moreThanValue As Single
@@ -140,7 +140,7 @@ Partial Public Class frmWeldaLioMain
         Try
             checkValue = ConvertToSingle2(GetTextBoxText(GetTextBoxLessThanEmployeesHours(Me)))
         Catch ex As Exception
-            _savedFirstValue = 0
+            _lessThanEmployeesHours = 0
         End Try
         Dim lessThanValue As Single
         Try
@@ -148,12 +148,12 @@ Partial Public Class frmWeldaLioMain
             moreThanValue = ConvertToSingle2(GetTextBoxText(GetTextBoxMoreThanEmployeesHours(Me)))
             ' Checks run only when the box text differs from the saved value as formatted by
             ' FloatToText, so unchanged text passes without any range test.
-            If CompareStringsWithOption(GetTextBoxText(GetTextBoxLessThanEmployeesHours(Me)), FloatToText(_savedFirstValue), False) <> 0 Then
+            If CompareStringsWithOption(GetTextBoxText(GetTextBoxLessThanEmployeesHours(Me)), FloatToText(_lessThanEmployeesHours), False) <> 0 Then
                 ' The ordering test applies only while the 'more than' box is enabled. When it is
                 ' disabled, only the negative check below can reject the value.
                 If lessThanValue >= moreThanValue And IsControlEnabled(GetTextBoxMoreThanEmployeesHours(Me)) Then
                     ' restore the previous value and warn the user
-                    SetTextBoxText(GetTextBoxLessThanEmployeesHours(Me), FloatToText(_savedFirstValue))
+                    SetTextBoxText(GetTextBoxLessThanEmployeesHours(Me), FloatToText(_lessThanEmployeesHours))
                     ShowMessageBox(StringDecoder.DecodeText("VABoAGUAIAAnAFMAbQBhAGwAbABlAHIAIAB0AGgAYQBuACcAIAB2AGEAbAB1AGUAIABtAHUAcwB0ACAAYgBlACAAcwBtAGEAbABsAGUAcgAgAHQAaABhAG4AIAB0AGgAZQAgACcAQgBpAGcAZwBlAHIAIAB0AGgAYQBuACcAIAB2AGEAbAB1AGUALgA="), StringDecoder.DecodeText("SQBuAGMAbwByAHIAZQBjAHQAIABWAGEAbAB1AGUA"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     isValid = False
                     ' Exit Function leaves the implicit return value unset, so the function
@@ -161,14 +161,14 @@ Partial Public Class frmWeldaLioMain
                     Exit Function
                 ElseIf lessThanValue < 0 Then
                     ' restore the previous value and warn the user
-                    SetTextBoxText(GetTextBoxLessThanEmployeesHours(Me), FloatToText(_savedFirstValue))
+                    SetTextBoxText(GetTextBoxLessThanEmployeesHours(Me), FloatToText(_lessThanEmployeesHours))
                     ShowMessageBox(StringDecoder.DecodeText("VABoAGUAIAAnAFMAbQBhAGwAbABlAHIAIAB0AGgAYQBuACcAIAB2AGEAbAB1AGUAIABjAGEAbgBuAG8AdAAgAGIAZQAgAHMAbQBhAGwAbABlAHIAIAB0AGgAYQBuACAAMAAuAA=="), StringDecoder.DecodeText("SQBuAGMAbwByAHIAZQBjAHQAIABWAGEAbAB1AGUA"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     isValid = False
                     Exit Function
                 End If
             End If
         Catch ex As Exception
-            SetTextBoxText(GetTextBoxLessThanEmployeesHours(Me), FloatToText(_savedFirstValue))
+            SetTextBoxText(GetTextBoxLessThanEmployeesHours(Me), FloatToText(_lessThanEmployeesHours))
             ShowMessageBox(StringDecoder.DecodeText("UABsAGUAYQBzAGUAIAB0AHkAcABlACAAYQAgAGwAZQBnAGkAdABpAG0AYQB0AGUAIABuAHUAbQBiAGUAcgAuAA=="), StringDecoder.DecodeText("SQBuAGMAbwByAHIAZQBjAHQAIABWAGEAbAB1AGUA"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             isValid = False
         End Try
@@ -181,7 +181,7 @@ Partial Public Class frmWeldaLioMain
     ''' Validates the employees 'more than' hours box. It rejects entries out of order, entries
     ''' above 24 and entries that do not convert, and resets both boxes when the value is zero.
     ''' </summary>
-    Private Function ValidateSecondRange() As Boolean
+    Private Function ValidateMoreThanEmployeesHours() As Boolean
 
         ' declare single variables to hold the 'less than' and 'more than' values
         Dim moreThanValue As Single
@@ -193,24 +193,24 @@ Partial Public Class frmWeldaLioMain
         Try
             checkValue = ConvertToSingle2(GetTextBoxText(GetTextBoxMoreThanEmployeesHours(Me)))
         Catch ex As Exception
-            _minimumValue = 0
+            _moreThanEmployeesHours = 0
         End Try
         Dim lessThanValue As Single
         Try
             lessThanValue = ConvertToSingle2(GetTextBoxText(GetTextBoxLessThanEmployeesHours(Me)))
             moreThanValue = ConvertToSingle2(GetTextBoxText(GetTextBoxMoreThanEmployeesHours(Me)))
-            If CompareStringsWithOption(GetTextBoxText(GetTextBoxMoreThanEmployeesHours(Me)), FloatToText(_minimumValue), False) <> 0 Then
+            If CompareStringsWithOption(GetTextBoxText(GetTextBoxMoreThanEmployeesHours(Me)), FloatToText(_moreThanEmployeesHours), False) <> 0 Then
                 ' The same ordering rule as the 'less than' check, but here the 'more than' box is
                 ' the one restored on failure.
                 If lessThanValue >= moreThanValue And IsControlEnabled(GetTextBoxMoreThanEmployeesHours(Me)) Then
                     ' restore the previous value and warn the user
-                    SetTextBoxText(GetTextBoxMoreThanEmployeesHours(Me), FloatToText(_minimumValue))
+                    SetTextBoxText(GetTextBoxMoreThanEmployeesHours(Me), FloatToText(_moreThanEmployeesHours))
                     ShowMessageBox(StringDecoder.DecodeText("VABoAGUAIAAnAEIAaQBnAGcAZQByACAAdABoAGEAbgAnACAAdgBhAGwAdQBlACAAbQB1AHMAdAAgAGIAZQAgAGIAaQBnAGcAZQByACAAdABoAGEAbgAgAHQAaABlACAAJwBTAG0AYQBsAGwAZQByACAAdABoAGEAbgAnACAAdgBhAGwAdQBlAC4A"), StringDecoder.DecodeText("SQBuAGMAbwByAHIAZQBjAHQAIABWAGEAbAB1AGUA"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     isValid = False
                     Exit Function
                 ElseIf moreThanValue > 24 Then
                     ' restore the previous value and warn the user
-                    SetTextBoxText(GetTextBoxMoreThanEmployeesHours(Me), FloatToText(_minimumValue))
+                    SetTextBoxText(GetTextBoxMoreThanEmployeesHours(Me), FloatToText(_moreThanEmployeesHours))
                     ShowMessageBox(StringDecoder.DecodeText("VABoAGUAIAAnAEIAaQBnAGcAZQByACAAdABoAGEAbgAnACAAdgBhAGwAdQBlACAAYwBhAG4AbgBvAHQAIABiAGUAIABiAGkAZwBnAGUAcgAgAHQAaABhAG4AIAAyADQALgA="), StringDecoder.DecodeText("SQBuAGMAbwByAHIAZQBjAHQAIABWAGEAbAB1AGUA"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     isValid = False
                     Exit Function
@@ -225,7 +225,7 @@ Partial Public Class frmWeldaLioMain
                 isValid = False
             End If
         Catch ex As Exception
-            SetTextBoxText(GetTextBoxMoreThanEmployeesHours(Me), FloatToText(_minimumValue))
+            SetTextBoxText(GetTextBoxMoreThanEmployeesHours(Me), FloatToText(_moreThanEmployeesHours))
             ShowMessageBox(StringDecoder.DecodeText("UABsAGUAYQBzAGUAIAB0AHkAcABlACAAYQAgAGwAZQBnAGkAdABpAG0AYQB0AGUAIABuAHUAbQBiAGUAcgAuAA=="), StringDecoder.DecodeText("SQBuAGMAbwByAHIAZQBjAHQAIABWAGEAbAB1AGUA"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             isValid = False
         End Try
@@ -237,7 +237,7 @@ Partial Public Class frmWeldaLioMain
     ''' <summary>
     ''' Validates the projects 'less than' hours box with the same rules as the employees one.
     ''' </summary>
-    Private Function ValidateThirdRange() As Boolean
+    Private Function ValidateLessThanProjectsHours() As Boolean
 
         ' declare single variables to hold the 'less than' and 'more than' values
         Dim moreThanValue As Single
@@ -249,29 +249,29 @@ Partial Public Class frmWeldaLioMain
         Try
             checkValue = ConvertToSingle2(GetTextBoxText(GetTextBoxLessThanProjectsHours(Me)))
         Catch ex As Exception
-            _savedThirdValue = 0
+            _lessThanProjectsHours = 0
         End Try
         Dim lessThanValue As Single
         Try
             lessThanValue = ConvertToSingle2(GetTextBoxText(GetTextBoxLessThanProjectsHours(Me)))
             moreThanValue = ConvertToSingle2(GetTextBoxText(GetTextBoxMoreThanProjectsHours(Me)))
-            If CompareStringsWithOption(GetTextBoxText(GetTextBoxLessThanProjectsHours(Me)), FloatToText(_savedThirdValue), False) <> 0 Then
+            If CompareStringsWithOption(GetTextBoxText(GetTextBoxLessThanProjectsHours(Me)), FloatToText(_lessThanProjectsHours), False) <> 0 Then
                 If lessThanValue >= moreThanValue And IsControlEnabled(GetTextBoxMoreThanProjectsHours(Me)) Then
                     ' restore the previous value and warn the user
-                    SetTextBoxText(GetTextBoxLessThanProjectsHours(Me), FloatToText(_savedThirdValue))
+                    SetTextBoxText(GetTextBoxLessThanProjectsHours(Me), FloatToText(_lessThanProjectsHours))
                     ShowMessageBox(StringDecoder.DecodeText("VABoAGUAIAAnAFMAbQBhAGwAbABlAHIAIAB0AGgAYQBuACcAIAB2AGEAbAB1AGUAIABtAHUAcwB0ACAAYgBlACAAcwBtAGEAbABsAGUAcgAgAHQAaABhAG4AIAB0AGgAZQAgACcAQgBpAGcAZwBlAHIAIAB0AGgAYQBuACcAIAB2AGEAbAB1AGUALgA="), StringDecoder.DecodeText("SQBuAGMAbwByAHIAZQBjAHQAIABWAGEAbAB1AGUA"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     isValid = False
                     Exit Function
                 ElseIf lessThanValue < 0 Then
                     ' restore the previous value and warn the user
-                    SetTextBoxText(GetTextBoxLessThanProjectsHours(Me), FloatToText(_savedThirdValue))
+                    SetTextBoxText(GetTextBoxLessThanProjectsHours(Me), FloatToText(_lessThanProjectsHours))
                     ShowMessageBox(StringDecoder.DecodeText("VABoAGUAIAAnAFMAbQBhAGwAbABlAHIAIAB0AGgAYQBuACcAIAB2AGEAbAB1AGUAIABjAGEAbgBuAG8AdAAgAGIAZQAgAHMAbQBhAGwAbABlAHIAIAB0AGgAYQBuACAAMAAuAA=="), StringDecoder.DecodeText("SQBuAGMAbwByAHIAZQBjAHQAIABWAGEAbAB1AGUA"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     isValid = False
                     Exit Function
                 End If
             End If
         Catch ex As Exception
-            SetTextBoxText(GetTextBoxLessThanProjectsHours(Me), FloatToText(_savedThirdValue))
+            SetTextBoxText(GetTextBoxLessThanProjectsHours(Me), FloatToText(_lessThanProjectsHours))
             SetTextBoxBaseBackColor(GetTextBoxLessThanProjectsHours(Me), GetWhiteColor())
             ShowMessageBox(StringDecoder.DecodeText("UABsAGUAYQBzAGUAIAB0AHkAcABlACAAYQAgAGwAZQBnAGkAdABpAG0AYQB0AGUAIABuAHUAbQBiAGUAcgAuAA=="), StringDecoder.DecodeText("SQBuAGMAbwByAHIAZQBjAHQAIABWAGEAbAB1AGUA"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             isValid = False
@@ -285,7 +285,7 @@ Partial Public Class frmWeldaLioMain
     ''' Validates the projects 'more than' hours box. Only ordering and conversion are checked, and
     ''' a zero value resets both boxes.
     ''' </summary>
-    Private Function ValidateFourthRange() As Boolean
+    Private Function ValidateMoreThanProjectsHours() As Boolean
 
         ' declare single variables to hold the 'less than' and 'more than' values
         Dim moreThanValue As Single
@@ -297,7 +297,7 @@ Partial Public Class frmWeldaLioMain
         Try
             checkValue = ConvertToSingle2(GetTextBoxText(GetTextBoxMoreThanProjectsHours(Me)))
         Catch ex As Exception
-            _savedFourthValue = 0
+            _moreThanProjectsHours = 0
         End Try
         Dim lessThanValue As Single
         Try
@@ -305,10 +305,10 @@ Partial Public Class frmWeldaLioMain
             moreThanValue = ConvertToSingle2(GetTextBoxText(GetTextBoxMoreThanProjectsHours(Me)))
             ' Only the ordering rule applies here; no negative or upper bound is checked for the
             ' projects 'more than' value.
-            If CompareStringsWithOption(GetTextBoxText(GetTextBoxMoreThanProjectsHours(Me)), FloatToText(_savedFourthValue), False) <> 0 Then
+            If CompareStringsWithOption(GetTextBoxText(GetTextBoxMoreThanProjectsHours(Me)), FloatToText(_moreThanProjectsHours), False) <> 0 Then
                 If lessThanValue >= moreThanValue And IsControlEnabled(GetTextBoxMoreThanProjectsHours(Me)) Then
                     ' restore the previous value and warn the user
-                    SetTextBoxText(GetTextBoxMoreThanProjectsHours(Me), FloatToText(_savedFourthValue))
+                    SetTextBoxText(GetTextBoxMoreThanProjectsHours(Me), FloatToText(_moreThanProjectsHours))
                     ShowMessageBox(StringDecoder.DecodeText("VABoAGUAIAAnAEIAaQBnAGcAZQByACAAdABoAGEAbgAnACAAdgBhAGwAdQBlACAAbQB1AHMAdAAgAGIAZQAgAGIAaQBnAGcAZQByACAAdABoAGEAbgAgAHQAaABlACAAJwBTAG0AYQBsAGwAZQByACAAdABoAGEAbgAnACAAdgBhAGwAdQBlAC4A"), StringDecoder.DecodeText("SQBuAGMAbwByAHIAZQBjAHQAIABWAGEAbAB1AGUA"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     isValid = False
                     Exit Function
@@ -323,7 +323,7 @@ Partial Public Class frmWeldaLioMain
                 isValid = False
             End If
         Catch ex As Exception
-            SetTextBoxText(GetTextBoxMoreThanProjectsHours(Me), FloatToText(_savedFourthValue))
+            SetTextBoxText(GetTextBoxMoreThanProjectsHours(Me), FloatToText(_moreThanProjectsHours))
             ShowMessageBox(StringDecoder.DecodeText("UABsAGUAYQBzAGUAIAB0AHkAcABlACAAYQAgAGwAZQBnAGkAdABpAG0AYQB0AGUAIABuAHUAbQBiAGUAcgAuAA=="), StringDecoder.DecodeText("SQBuAGMAbwByAHIAZQBjAHQAIABWAGEAbAB1AGUA"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             isValid = False
         End Try

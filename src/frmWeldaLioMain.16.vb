@@ -5,10 +5,10 @@ Partial Public Class frmWeldaLioMain
 	Inherits System.Windows.Forms.Form
 	
 	
-	Private _smallerThanValue As Single
-	Private _biggerThanValue As Single
+	Private _lessThanProjectsExpenses As Single
+	Private _moreThanProjectsExpenses As Single
 	
-	Private Function ValidateSmallerValue() As Boolean
+	Private Function ValidateLessThanProjectsExpenses() As Boolean
 		Dim ReturnValue As Boolean = True
 		Dim TempValue As Single
 		Dim SmallerValue As Single
@@ -17,7 +17,7 @@ Partial Public Class frmWeldaLioMain
 		Try
 			TempValue = ConvertToSingle2(GetTextBoxText(GetTextBoxLessThanProjectsExpenses(Me)))
 		Catch tempException As Exception
-			_smallerThanValue = 0
+			_lessThanProjectsExpenses = 0
 		End Try
 		
 		Try
@@ -26,7 +26,7 @@ Partial Public Class frmWeldaLioMain
 			
 			' Validation runs only when the box text differs from the stored value as FloatToText
 			' formats it, so an unchanged value is never re-checked or re-reported.
-			If CompareStringsWithOption(GetTextBoxText(GetTextBoxLessThanProjectsExpenses(Me)), FloatToText(_smallerThanValue), False) <> 0 Then
+			If CompareStringsWithOption(GetTextBoxText(GetTextBoxLessThanProjectsExpenses(Me)), FloatToText(_lessThanProjectsExpenses), False) <> 0 Then
 				' The order rule applies only while both limit checkboxes are ticked. Equal values
 				' are rejected too, because the test is >= rather than >. And does not
 				' short-circuit, so all three conditions are evaluated.
@@ -45,7 +45,7 @@ Partial Public Class frmWeldaLioMain
 		Catch tempException1 As Exception
 			' If the text will not convert, the last stored value is put back instead of clearing
 			' the box.
-			SetTextBoxText(GetTextBoxLessThanProjectsExpenses(Me), FloatToText(_smallerThanValue))
+			SetTextBoxText(GetTextBoxLessThanProjectsExpenses(Me), FloatToText(_lessThanProjectsExpenses))
 			ShowMessageBox(StringDecoder.DecodeText("UABsAGUAYQBzAGUAIAB0AHkAcABlACAAYQAgAGwAZQBnAGkAdABpAG0AYQB0AGUAIABuAHUAbQBiAGUAcgAuAA=="), StringDecoder.DecodeText("SQBuAGMAbwByAHIAZQBjAHQAIABWAGEAbAB1AGUA"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 			ReturnValue = False
 		End Try
@@ -53,25 +53,25 @@ Partial Public Class frmWeldaLioMain
 		Return ReturnValue
 	End Function
 	
-	Private Function ValidateBiggerValue() As Boolean
+	Private Function ValidateMoreThanProjectsExpenses() As Boolean
 		Dim ReturnValue As Boolean = True
 		Dim TempValue As Single
 		Dim SmallerValue As Single
 		Dim BiggerValue As Single
 		
-		' This has the same role as the first Try in ValidateSmallerValue, but for the upper
+		' This has the same role as the first Try in ValidateLessThanProjectsExpenses, but for the upper
 		' limit.
 		Try
 			TempValue = ConvertToSingle2(GetTextBoxText(GetTextBoxMoreThanProjectsExpenses(Me)))
 		Catch tempException As Exception
-			_biggerThanValue = 0
+			_moreThanProjectsExpenses = 0
 		End Try
 		
 		Try
 			SmallerValue = ConvertToSingle2(GetTextBoxText(GetTextBoxLessThanProjectsExpenses(Me)))
 			BiggerValue = ConvertToSingle2(GetTextBoxText(GetTextBoxMoreThanProjectsExpenses(Me)))
 			
-			If CompareStringsWithOption(GetTextBoxText(GetTextBoxMoreThanProjectsExpenses(Me)), FloatToText(_biggerThanValue), False) <> 0 Then
+			If CompareStringsWithOption(GetTextBoxText(GetTextBoxMoreThanProjectsExpenses(Me)), FloatToText(_moreThanProjectsExpenses), False) <> 0 Then
 				If SmallerValue >= BiggerValue And IsCheckBoxChecked(GetCheckBoxLessThanProjectsExpenses(Me)) And IsCheckBoxChecked(GetCheckBoxMoreThanProjectsExpenses(Me)) Then
 					SetTextBoxText(GetTextBoxMoreThanProjectsExpenses(Me), StringDecoder.DecodeText("MAA="))
 					ShowMessageBox(StringDecoder.DecodeText("VABoAGUAIAAnAEIAaQBnAGcAZQByACAAdABoAGEAbgAnACAAdgBhAGwAdQBlACAAbQB1AHMAdAAgAGIAZQAgAGIAaQBnAGcAZQByACAAdABoAGEAbgAgAHQAaABlACAAJwBTAG0AYQBsAGwAZQByACAAdABoAGEAbgAnACAAdgBhAGwAdQBlAC4A"), StringDecoder.DecodeText("SQBuAGMAbwByAHIAZQBjAHQAIABWAGEAbAB1AGUA"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -80,7 +80,7 @@ Partial Public Class frmWeldaLioMain
 				End If
 			End If
 		Catch tempException1 As Exception
-			SetTextBoxText(GetTextBoxMoreThanProjectsExpenses(Me), FloatToText(_biggerThanValue))
+			SetTextBoxText(GetTextBoxMoreThanProjectsExpenses(Me), FloatToText(_moreThanProjectsExpenses))
 			ShowMessageBox(StringDecoder.DecodeText("UABsAGUAYQBzAGUAIAB0AHkAcABlACAAYQAgAGwAZQBnAGkAdABpAG0AYQB0AGUAIABuAHUAbQBiAGUAcgAuAA=="), StringDecoder.DecodeText("SQBuAGMAbwByAHIAZQBjAHQAIABWAGEAbAB1AGUA"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 			ReturnValue = False
 		End Try
@@ -88,11 +88,11 @@ Partial Public Class frmWeldaLioMain
 		Return ReturnValue
 	End Function
 	
-	Private Sub UpdateMinimumValue(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		_minimumValue = ConvertToSingle2(GetTextBoxText(GetTextBoxMoreThanEmployeesHours(Me)))
+	Private Sub TextBoxMoreThanEmployeesHours_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		_moreThanEmployeesHours = ConvertToSingle2(GetTextBoxText(GetTextBoxMoreThanEmployeesHours(Me)))
 	End Sub
 	
-	Private Sub OnEnableCheckChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub TextBoxMoreThanEmployeesHours_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		
 		' Changes made while _isActive is False, such as during setup, do not mark the report
 		' dirty or start a refresh.
@@ -106,7 +106,7 @@ Partial Public Class frmWeldaLioMain
 		
 	End Sub
 	
-	Private Sub UpdateControlStates2(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub CheckBoxHighlightWorkDaysEmployeesHours_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		
 		IsDone = True
 		' While work-day highlighting is on, both hour limits and their checkboxes are locked.
@@ -129,11 +129,11 @@ Partial Public Class frmWeldaLioMain
 		End If
 		
 		IsDirty2 = True
-		InvokeMainFormStepO(Me)
+		ReloadActivityReport(Me)
 		
 	End Sub
 	
-	Private Sub AdjustLayout()
+	Private Sub ToggleEmployeesHoursPanelHeight()
 		Dim LeftPos As Integer
 		Dim RightPos As Integer
 		
@@ -158,14 +158,14 @@ Partial Public Class frmWeldaLioMain
 		
 	End Sub
 	
-	Private Sub ArrangeControlsLeft()
+	Private Sub ToggleProjectsListPanelHeight()
 		Dim LeftPos As Integer
 		Dim RightPos As Integer
 		
 		RightPos = 67
 		LeftPos = 25
 		
-		' This is the same toggle as AdjustLayout, with a 25-pixel margin below the projects
+		' This is the same toggle as ToggleEmployeesHoursPanelHeight, with a 25-pixel margin below the projects
 		' settings group.
 		If GetControlHeight(GetPanelProjectsList(Me)) = GetControlHeight(GetPanelProjects(Me)) - RightPos Then
 			SetControlVisible(GetGroupBoxProjectsReportDefinition(Me), True)
@@ -180,7 +180,7 @@ Partial Public Class frmWeldaLioMain
 		
 	End Sub
 	
-	Private Sub OnSizeBoundsChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub TimerHideOrangeInCombos_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		
 		StopTimer(GetTimerHideOrangeInCombos(Me))
 		
@@ -195,7 +195,7 @@ Partial Public Class frmWeldaLioMain
 		
 	End Sub
 	
-	Private Sub ArrangeRowsLayout()
+	Private Sub ToggleTasksListPanelHeight()
 		Dim LeftPos As Integer
 		Dim RightPos As Integer
 		
@@ -234,7 +234,7 @@ Partial Public Class frmWeldaLioMain
 		
 	End Sub
 	
-	Private Sub OnStatusChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub CheckBoxHighlightMoreThanEmployeesHours_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		
 		IsDone = True
 		' Both branches write the same text, so toggling always resets the upper limit. The back
@@ -253,7 +253,7 @@ Partial Public Class frmWeldaLioMain
 		
 	End Sub
 	
-	Private Sub CenterControlOnParent(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub DataGridViewActivity_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		' This centres the label over the grid. With grid left 10, width 400 and label width 100,
 		' left = 10 + 300 / 2 = 160. The / operator gives a floating result, which is rounded
 		' before CInt.
@@ -261,7 +261,7 @@ Partial Public Class frmWeldaLioMain
 		SetControlTop(GetLabelNoTaskTaskListGrid(Me), CInt(RoundValue(GetControlTop(GetDataGridViewActivity(Me)) + (GetControlHeight(GetDataGridViewActivity(Me)) - GetControlHeight(GetLabelNoTaskTaskListGrid(Me))) / 2)))
 	End Sub
 	
-	Private Sub OnPaintHeader(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.PaintEventArgs)
+	Private Sub DataGridViewEmployeesHours_Paint(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.PaintEventArgs)
 		
 		SetControlCursor(Me, DefaultCursor())
 		
@@ -276,8 +276,8 @@ Partial Public Class frmWeldaLioMain
 		
 	End Sub
 	
-	Private Sub CenterPanelInForm(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		' The centring arithmetic is the same as in CenterControlOnParent, applied to the
+	Private Sub DataGridViewEmployeesHours_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		' The centring arithmetic is the same as in DataGridViewActivity_Resize, applied to the
 		' employee-hours grid.
 		SetControlLeft(GetNoActivityEmployeeHoursLabel(Me), CInt(RoundValue(GetControlLeft(GetDataGridViewEmployeesHours(Me)) + (GetControlWidth(GetDataGridViewEmployeesHours(Me)) - GetControlWidth(GetNoActivityEmployeeHoursLabel(Me))) / 2)))
 		SetControlTop(GetNoActivityEmployeeHoursLabel(Me), CInt(RoundValue(GetControlTop(GetDataGridViewEmployeesHours(Me)) + (GetControlHeight(GetDataGridViewEmployeesHours(Me)) - GetControlHeight(GetNoActivityEmployeeHoursLabel(Me))) / 2)))
@@ -286,14 +286,14 @@ Partial Public Class frmWeldaLioMain
 	
 	Private Sub OnKeyDownDeleteItem(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
 		
-		' Only the Delete key deletes the selected task (RecalculateTotals). Other keys pass through untouched.
+		' Only the Delete key deletes the selected task (DeleteSelectedTask). Other keys pass through untouched.
 		If GetKeyCode(eventArgs) = System.Windows.Forms.Keys.Delete Then
-			RecalculateTotals(Me)
+			DeleteSelectedTask(Me)
 		End If
 		
 	End Sub
 	
-	Private Sub OnMouseDownDrag(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
+	Private Sub DataGridViewActivity_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs)
 		Dim LeftMarginPoint As Point
 		
 		' Only the right button opens the menu. It is placed at the position returned by

@@ -1,11 +1,11 @@
 Partial Public Class frmWeldaLioMain
 	Inherits System.Windows.Forms.Form
 
-	Friend Sub ApplyPeriodSchedule()
+	Friend Sub ApplyProjectsPeriod()
 		Dim weekStartDay As Integer
 		' CType throws if the shared state entry is not a frmMain. Only the values 1 and 2 shift
 		' the week ranges below; any other value leaves the offset at 0.
-		weekStartDay = CType(GetStateEntryValue(GetSharedStateValue()), frmMain).WeekStartDay
+		weekStartDay = CType(GetMainForm(GetMyForms()), frmMain).WeekStartDay
 
 		' The branches read the combo index afresh each time. Every branch except 6 clears
 		' SuppressRefresh before moving the pickers.
@@ -126,13 +126,13 @@ Partial Public Class frmWeldaLioMain
 		FillProjectsTable(GetProjectsTableAdapter(Me), GetProjectsTable(GetWeldaLioDbDataSet(Me)))
 	End Sub
 
-	Private Sub OnPeriodSelectionChanged(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub OnProjectsToDateChanged(ByVal sender As Object, ByVal e As EventArgs)
 		' If the end falls before the start, the start is pulled to the end, so the range never
 		' inverts.
 		If CompareDates(GetPickerValue(GetProjectsToPicker(Me)), GetPickerValue(GetProjectsFromPicker(Me))) < 0 Then
 			SetPickerValue(GetProjectsFromPicker(Me), GetPickerValue(GetProjectsToPicker(Me)))
 		End If
-		ReloadSettings(Me)
+		RefreshProjectsReport(Me)
 		SetComboText(GetPeriodProjectsComboBox(Me), StringDecoder.DecodeText("VQBzAGUAcgAgAGQAZQBmAGkAbgBlAGQAIABwAGUAcgBpAG8AZAA="))
 		SetLabelText(GetPeriodTitleProjectsLabel(Me), StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAHcAaQB0AGgAaQBuACAAdQBzAGUAcgAgAGQAZQBmAGkAbgBlAGQAIABwAGUAcgBpAG8AZAA="))
 	End Sub
@@ -144,7 +144,7 @@ Partial Public Class frmWeldaLioMain
 	Private Sub OnPreviousDayClicked(ByVal sender As Object, ByVal e As EventArgs)
 		SetControlCursor(Me, GetWaitCursor())
 		SetPickerValue(GetProjectsFromPicker(Me), GetPickerValue(GetProjectsFromPicker(Me)).AddDays(-1))
-		ReloadSettings(Me)
+		RefreshProjectsReport(Me)
 		SetComboSelectedIndex(GetPeriodProjectsComboBox(Me), 6)
 		SetLabelText(GetPeriodTitleProjectsLabel(Me), StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAHcAaQB0AGgAaQBuACAAdQBzAGUAcgAgAGQAZQBmAGkAbgBlAGQAIABwAGUAcgBpAG8AZAA="))
 	End Sub
@@ -152,15 +152,15 @@ Partial Public Class frmWeldaLioMain
 	Private Sub OnNextDayClicked(ByVal sender As Object, ByVal e As EventArgs)
 		SetControlCursor(Me, GetWaitCursor())
 		SetPickerValue(GetProjectsFromPicker(Me), GetPickerValue(GetProjectsFromPicker(Me)).AddDays(1))
-		ReloadSettings(Me)
+		RefreshProjectsReport(Me)
 		SetComboSelectedIndex(GetPeriodProjectsComboBox(Me), 6)
 		SetLabelText(GetPeriodTitleProjectsLabel(Me), StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAHcAaQB0AGgAaQBuACAAdQBzAGUAcgAgAGQAZQBmAGkAbgBlAGQAIABwAGUAcgBpAG8AZAA="))
 	End Sub
 
-	Private Sub OnEndDateStepBack(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub btnMinusDayToProjects_Click(ByVal sender As Object, ByVal e As EventArgs)
 		SetControlCursor(Me, GetWaitCursor())
 		SetPickerValue(GetProjectsToPicker(Me), GetPickerValue(GetProjectsToPicker(Me)).AddDays(-1))
-		ReloadSettings(Me)
+		RefreshProjectsReport(Me)
 		SetComboSelectedIndex(GetPeriodProjectsComboBox(Me), 6)
 		SetLabelText(GetPeriodTitleProjectsLabel(Me), StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAHcAaQB0AGgAaQBuACAAdQBzAGUAcgAgAGQAZQBmAGkAbgBlAGQAIABwAGUAcgBpAG8AZAA="))
 	End Sub
@@ -168,19 +168,19 @@ Partial Public Class frmWeldaLioMain
 	''' <summary>
 	''' This moves the end picker, not the start, forward by a day.
 	''' </summary>
-	Private Sub OnStartDateStepForward(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub btnPlusDayToProjects_Click(ByVal sender As Object, ByVal e As EventArgs)
 		SetControlCursor(Me, GetWaitCursor())
 		SetPickerValue(GetProjectsToPicker(Me), GetPickerValue(GetProjectsToPicker(Me)).AddDays(1))
-		ReloadSettings(Me)
+		RefreshProjectsReport(Me)
 		SetComboSelectedIndex(GetPeriodProjectsComboBox(Me), 6)
 		SetLabelText(GetPeriodTitleProjectsLabel(Me), StringDecoder.DecodeText("LQAgACAAUwB0AGEAcgB0AGUAZAAgAHcAaQB0AGgAaQBuACAAdQBzAGUAcgAgAGQAZQBmAGkAbgBlAGQAIABwAGUAcgBpAG8AZAA="))
 	End Sub
 
-	Friend Sub RunStartupSequence()
-		' The updating panel is shown before RunStepAD runs, so it is visible during that work.
+	Friend Sub ReloadProjectsReport()
+		' The updating panel is shown before LoadProjectsReport runs, so it is visible during that work.
 		SetControlVisible(GetPanelUpdatingReport(Me), True)
 		BringControlToFront(GetPanelUpdatingReport(Me))
-		RunStepAD(Me)
+		LoadProjectsReport(Me)
 		RefreshControlView(GetDataGridViewProjects(Me))
 		' The count is read after the grid refresh, so it matches the rows now shown.
 		SetTextBoxText(GetNumberOfProjectsTextBox(Me), IntToText(CountGridRows(GetGridRows(GetDataGridViewProjects(Me)))))
@@ -190,7 +190,7 @@ Partial Public Class frmWeldaLioMain
 
 	Private Sub OnClientNameFilterChanged(ByVal sender As Object, ByVal e As EventArgs)
 		If IsCheckBoxChecked(GetClientNameProjectsCheckBox(Me)) Then
-			InvokeMainFormStepA(Me)
+			ReloadFilterLists(Me)
 			SetControlVisible(GetClientsNameProjectsComboBox(Me), True)
 			SetControlEnabled(GetClientsNameProjectsComboBox(Me), True)
 			SetComboBoxBackColor(GetClientsNameProjectsComboBox(Me), GetWhiteColor())
@@ -199,7 +199,7 @@ Partial Public Class frmWeldaLioMain
 			' Settings are reloaded only when the combo has text, meaning a client was chosen that
 			' the unchecked box now drops.
 			If CompareStringsWithOption(GetComboText(GetClientsNameProjectsComboBox(Me)), "", False) <> 0 Then
-				ReloadSettings(Me)
+				RefreshProjectsReport(Me)
 			End If
 			SetControlVisible(GetClientsNameProjectsComboBox(Me), False)
 			SetControlEnabled(GetClientsNameProjectsComboBox(Me), False)

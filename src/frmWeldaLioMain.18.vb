@@ -5,9 +5,9 @@ Partial Public Class frmWeldaLioMain
     Inherits System.Windows.Forms.Form
 
 #Region "Project filters"
-    Private Sub OnSettingsClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkProjectsStatusProjects_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Me.ProjectsStatusProjectsCheckBox.Checked Then
-            InvokeMainFormStepA()
+            ReloadFilterLists()
             Me.ProjectsStatusProjectsComboBox.Visible = True
             Me.ProjectsStatusProjectsComboBox.Enabled = True
             Me.ProjectsStatusProjectsComboBox.BackColor = Color.White
@@ -15,7 +15,7 @@ Partial Public Class frmWeldaLioMain
         ElseIf Not Me.ProjectsStatusProjectsCheckBox.Checked Then
             'Reloads only when a filter was chosen
             If Me.ProjectsStatusProjectsComboBox.Text <> "" Then
-                ReloadSettings()
+                RefreshProjectsReport()
             End If
             Me.ProjectsStatusProjectsComboBox.Visible = False
             Me.ProjectsStatusProjectsComboBox.Enabled = False
@@ -25,31 +25,31 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub OnLoadCompleted(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cBoxClientsNameProjects_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
         If Me.ClientNameProjectsCheckBox.Checked And Not (Me.ClientsNameProjectsComboBox.Text = "") Then
-            ReloadSettings()
+            RefreshProjectsReport()
             Me.DataGridViewProjects.Focus()
         End If
     End Sub
 
-    Private Sub OnFormShown2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cBoxProjectsStatusProjects_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
         If Me.ProjectsStatusProjectsCheckBox.Checked And Not (Me.ProjectsStatusProjectsComboBox.Text = "") Then
-            ReloadSettings()
+            RefreshProjectsReport()
             Me.DataGridViewProjects.Focus()
         End If
     End Sub
 
-    Private Sub OnTimerElapsed2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cBoxBillingProjects_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Cursor = Cursors.WaitCursor
         If Me.ByBillingProjectsCheckBox.Checked And Not (Me.BillingProjectsComboBox.Text = "") Then
-            ReloadSettings()
+            RefreshProjectsReport()
             Me.DataGridViewProjects.Focus()
         End If
     End Sub
 
-    Private Sub OnSaveClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkByBillingProjects_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Me.ByBillingProjectsCheckBox.Checked Then
             Me.BillingProjectsComboBox.Visible = True
             Me.BillingProjectsComboBox.Enabled = True
@@ -58,7 +58,7 @@ Partial Public Class frmWeldaLioMain
         ElseIf Not Me.ByBillingProjectsCheckBox.Checked Then
             'Reloads only when a filter was chosen
             If Me.BillingProjectsComboBox.Text <> "" Then
-                ReloadSettings()
+                RefreshProjectsReport()
             End If
             Me.BillingProjectsComboBox.Visible = False
             Me.BillingProjectsComboBox.Enabled = False
@@ -70,7 +70,7 @@ Partial Public Class frmWeldaLioMain
 #End Region
 
 #Region "Panels and window"
-    Private Sub OnOpenLinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Me.PanelActivity.Visible = False
         Me.PanelProjects.Visible = False
         Me.PanelExpenses.Visible = True
@@ -90,12 +90,12 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
     Private Sub OnDeleteLinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        RunStepAE()
+        DeleteExpense()
     End Sub
 #End Region
 
 #Region "Expenses"
-    Friend Sub DeleteAllEntries()
+    Friend Sub DeleteSelectedExpense()
         Dim RowCount As Integer
         Dim RowIndex As Integer
         Dim i As Integer
@@ -143,7 +143,7 @@ Partial Public Class frmWeldaLioMain
                         Next
                         Me.TxtBoxTotalExpenses.Text = Math.Round(Total, 2).ToString()
                         Me.TxtBoxNumberOfExpenses.Text = Me.DataGridViewExpenses.Rows.Count.ToString()
-                        RunStepN()
+                        UpdateExpensesTotals()
                         Me.TimerHideUpdateIcon.Start()
                         Me.DataGridViewExpenses.Focus()
                     End If
@@ -165,7 +165,7 @@ Partial Public Class frmWeldaLioMain
 
     Private Sub OnListKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyCode = Keys.Delete Then
-            RunStepAE()
+            DeleteExpense()
         End If
     End Sub
 
@@ -180,19 +180,19 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub OnListMouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub DataGridViewExpenses_DoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If Me.DataGridViewExpenses.Rows.Count > 0 Then
-            RunStepAF()
+            EditSelectedExpense()
         End If
     End Sub
 
-    Private Sub OnRefreshLinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkEditExpense_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         If Me.DataGridViewExpenses.Rows.Count > 0 Then
-            RunStepAF()
+            EditSelectedExpense()
         End If
     End Sub
 
-    Private Sub OnAutoRunClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SelectAllToolStripMenuItemExpenses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             Me.DataGridViewExpenses.SelectAll()
         Catch ex As Exception
@@ -218,7 +218,7 @@ Partial Public Class frmWeldaLioMain
         End Try
     End Sub
 
-    Private Sub OnApplyClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxBySupplierExpenses_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             If Me.CheckBoxBySupplierExpenses.Checked Then
                 Me.TextBoxSupplierExpenses.Visible = True

@@ -3,7 +3,7 @@ Partial Public Class frmWeldaLioMain
 
     Private IsLoaded As Boolean
     ''' <summary>
-    ''' Set by CheckScopeAndNotify and cleared by ValidateWeldaLioInputs on every call.
+    ''' Set by ComboBoxExpensesTypes_SelectedIndexChanged and cleared by ComboBoxExpensesTypes_TextChanged on every call.
     ''' </summary>
     Private IsFiltered As Boolean
 
@@ -13,7 +13,7 @@ Partial Public Class frmWeldaLioMain
     ''' Both branches clear the remark text, so unticking discards anything typed. Any exception is
     ''' reported in a message box and not rethrown.
     ''' </summary>
-    Private Sub RunWeldaLioSequence(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxByRemarkExpenses_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             If IsCheckBoxChecked(GetCheckBoxByRemarkExpenses(Me)) Then
                 SetControlVisible(GetTextBoxRemarkExpenses(Me), True)
@@ -41,34 +41,34 @@ Partial Public Class frmWeldaLioMain
     ''' These click handlers each hide a field's hint label. None of them shows it again; only the
     ''' checkbox handlers do.
     ''' </summary>
-    Private Sub HandleFirstButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxExpensesTypes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetLabelTypeFreeTextExpeseExpenses(Me), False)
     End Sub
-    Private Sub HandleSecondButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxExpensesTypes_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetLabelTypeFreeTextExpeseExpenses(Me), False)
     End Sub
-    Private Sub HandleThirdButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxSupplierExpenses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetLabelTypeFreeTextSupplierExpenses(Me), False)
     End Sub
-    Private Sub HandleFourthButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxSupplierExpenses_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetLabelTypeFreeTextSupplierExpenses(Me), False)
     End Sub
-    Private Sub ReloadPeriodList(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxRemarkExpenses_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         StartTimer(GetTimerFreeTextSearch(Me))
     End Sub
-    Private Sub HandleCheckBoxOneClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxRemarkExpenses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetLabelTypeFreeTextRemarkExpenses(Me), False)
     End Sub
-    Private Sub HandleCheckBoxTwoClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxRemarkExpenses_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetLabelTypeFreeTextRemarkExpenses(Me), False)
     End Sub
-    Private Sub HandleCheckBoxThreeClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelTypeFreeTextRemarkExpenses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetLabelTypeFreeTextRemarkExpenses(Me), False)
     End Sub
-    Private Sub HandleCheckBoxFourClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GroupBoxByRemarkExpenses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetLabelTypeFreeTextRemarkExpenses(Me), False)
     End Sub
-    Private Sub RefreshExpensesState(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxRemarkTextActivity_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If IsCheckBoxChecked(GetRemarkTextActivityCheckBox(Me)) Then
             SetControlEnabled(GetRemarkActivityTextBox(Me), True)
             SetControlVisible(GetRemarkActivityTextBox(Me), True)
@@ -82,39 +82,39 @@ Partial Public Class frmWeldaLioMain
             SetControlVisible(GetRemarkActivityTextBox(Me), False)
             SetTextBoxText(GetRemarkActivityTextBox(Me), "")
             ' This check must run before the label is hidden below. Otherwise it would always pass
-            ' and every untick would set IsDirty2 and call RunStepB, not just those made while the
+            ' and every untick would set IsDirty2 and call ShowTasksList, not just those made while the
             ' label was already hidden.
             If Not IsControlVisible(GetTypeFreeTextRemarkActivityLabel(Me)) Then
                 IsDirty2 = True
-                RunStepB(Me)
+                ShowTasksList(Me)
             End If
             SetControlVisible(GetTypeFreeTextRemarkActivityLabel(Me), False)
         End If
     End Sub
-    Private Sub HandleFifthButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxRemarkActivity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetTypeFreeTextRemarkActivityLabel(Me), False)
     End Sub
-    Private Sub HandleSixthButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxRemarkActivity_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetTypeFreeTextRemarkActivityLabel(Me), False)
     End Sub
-    Private Sub RequestReportReload(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxRemarkActivity_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The dirty flag is set before the timer starts.
         IsDirty2 = True
         StartTimer(GetTimerFreeTextSearch(Me))
     End Sub
-    Private Sub HandleSeventhButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub labelTypeFreeTextRemarkActivity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetTypeFreeTextRemarkActivityLabel(Me), False)
     End Sub
-    Private Sub HandleEighthButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GroupBoxByRemarkActivity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetTypeFreeTextRemarkActivityLabel(Me), False)
     End Sub
-    Private Sub HandleNinthButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxTaskActivity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetSelectOrTypeTaskTypeActivityLabel(Me), False)
     End Sub
-    Private Sub HandleTenthButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxTaskActivity_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetSelectOrTypeTaskTypeActivityLabel(Me), False)
     End Sub
-    Private Sub ValidateWeldaLioInputs(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxExpensesTypes_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' IsFiltered suppresses only a single call, because it is cleared below whatever the
         ' outcome. The call after that starts the search timer again.
         If IsCheckBoxChecked(GetChkByExpenseExpenses(Me)) And Not IsFiltered Then
@@ -123,16 +123,16 @@ Partial Public Class frmWeldaLioMain
         End If
         IsFiltered = False
     End Sub
-    Private Sub RefreshPeriodView(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxSupplierExpenses_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         StartTimer(GetTimerFreeTextSearch(Me))
     End Sub
-    Private Sub HandleEleventhButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelTypeFreeTextSupplierExpenses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetLabelTypeFreeTextSupplierExpenses(Me), False)
     End Sub
-    Private Sub HandleTwelfthButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GroupBoxBySupplierExpenses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetLabelTypeFreeTextSupplierExpenses(Me), False)
     End Sub
-    Private Sub ValidatePeriodRange(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DateTimePickerExpensesFrom_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Completed = True
         ' A negative result means To is earlier than From. To is raised to From, so with From on
         ' 10 March and To on 5 March both end up on 10 March. Equal dates pass, giving a one-day
@@ -140,36 +140,36 @@ Partial Public Class frmWeldaLioMain
         If CompareDates(GetPickerValue(GetDateTimePickerExpensesTo(Me)), GetPickerValue(GetDateTimePickerExpensesFrom(Me))) < 0 Then
             SetPickerValue(GetDateTimePickerExpensesTo(Me), GetPickerValue(GetDateTimePickerExpensesFrom(Me)))
         End If
-        RunStepA(Me)
-        ' This fixed text is the one BuildReportPeriodMessage compares against before overwriting
+        ShowExpensesReport(Me)
+        ' This fixed text is the one ComboBoxPeriodExpenses_SelectedIndexChanged compares against before overwriting
         ' the pickers.
         SetComboText(GetComboBoxPeriodExpenses(Me), NativeLoader.DecodeText("VQBzAGUAcgAgAGQAZQBmAGkAbgBlAGQAIABwAGUAcgBpAG8AZAA="))
     End Sub
     Private Sub HandleNoOpClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub SaveAndRefreshReports(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DateTimePickerExpensesFrom_CloseUp(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         FocusControl(GetDataGridViewExpenses(Me))
     End Sub
-    Private Sub ApplyPeriodSelection(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DateTimePickerExpensesTo_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Completed = True
-        ' This is the mirror of ValidatePeriodRange. Here From is lowered to To, so with From on
+        ' This is the mirror of DateTimePickerExpensesFrom_ValueChanged. Here From is lowered to To, so with From on
         ' 10 March and To on 5 March both end up on 5 March.
         If CompareDates(GetPickerValue(GetDateTimePickerExpensesTo(Me)), GetPickerValue(GetDateTimePickerExpensesFrom(Me))) < 0 Then
             SetPickerValue(GetDateTimePickerExpensesFrom(Me), GetPickerValue(GetDateTimePickerExpensesTo(Me)))
         End If
-        RunStepA(Me)
+        ShowExpensesReport(Me)
         SetComboText(GetComboBoxPeriodExpenses(Me), NativeLoader.DecodeText("VQBzAGUAcgAgAGQAZQBmAGkAbgBlAGQAIABwAGUAcgBpAG8AZAA="))
     End Sub
-    Private Sub SaveAndRefreshSettings(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DateTimePickerExpensesTo_CloseUp(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         FocusControl(GetDataGridViewExpenses(Me))
     End Sub
-    Private Sub MarkMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ComboBoxPeriodExpenses_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         ' Only set here, never cleared in this file.
         IsRefreshPending = True
     End Sub
-    Private Sub BuildReportPeriodMessage(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxPeriodExpenses_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim arrReportPeriods As ArrayList
         Dim objReportPeriod As WeldaLio.clsReportPeriod
         Dim strReportPeriod As String
@@ -180,7 +180,7 @@ Partial Public Class frmWeldaLioMain
         strReportPeriod = DirectCast(GetReportPeriod(objReportPeriod, GetComboText(GetComboBoxPeriodExpenses(Me))), String)
         arrReportPeriods = DirectCast(FindReportPeriod(objReportPeriod, strReportPeriod), ArrayList)
         ' Entries starting with this prefix end the handler here, after the period lookup has run.
-        ' The pickers, the label and RunStepA are left untouched.
+        ' The pickers, the label and ShowExpensesReport are left untouched.
         If TextStartsWith(GetComboText(GetComboBoxPeriodExpenses(Me)), NativeLoader.DecodeText("LQA=")) Then
             Exit Sub
         End If
@@ -194,35 +194,35 @@ Partial Public Class frmWeldaLioMain
         ' The label is built from a prefix, the lower-cased report type, a separator and the
         ' lower-cased period text.
         SetLabelText(GetLabelReportPeriod(Me), ConcatFourStrings(NativeLoader.DecodeText("IAAtACAAIAA="), ToLowerText(GetComboText(GetComboBoxReportTypeExpenses(Me))), NativeLoader.DecodeText("LAAgACAA"), ToLowerText(GetComboText(GetComboBoxPeriodExpenses(Me)))))
-        RunStepA(Me)
+        ShowExpensesReport(Me)
     End Sub
-    Private Sub CheckExpenseStatus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cBoxProjectsExpenses_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         ' Nothing is filtered unless the box is ticked and a project is chosen.
         If IsCheckBoxChecked(GetChkByProjectsExpenses(Me)) And CompareStringsWithOption(GetComboText(GetCBoxProjectsExpenses(Me)), "", False) <> 0 Then
-            RunStepAG(Me)
+            ReloadExpensesReport(Me)
             FocusControl(GetDataGridViewExpenses(Me))
         Else
             SetControlCursor(Me, DefaultCursor())
         End If
     End Sub
-    Private Sub HandleThirteenthButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelTypeFreeTextExpeseExpenses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetLabelTypeFreeTextExpeseExpenses(Me), False)
     End Sub
-    Private Sub HandleFourteenthButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LabelTypeFreeTextExpeseExpenses_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(GetLabelTypeFreeTextExpeseExpenses(Me), False)
     End Sub
-    Private Sub CheckScopeAndNotify(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxExpensesTypes_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If IsCheckBoxChecked(GetChkByExpenseExpenses(Me)) And CompareStringsWithOption(GetComboText(GetComboBoxExpensesTypes(Me)), "", False) <> 0 Then
             SetControlCursor(Me, GetWaitCursor())
-            ' This is set before RunStepAG so the next ValidateWeldaLioInputs call does not start
+            ' This is set before ReloadExpensesReport so the next ComboBoxExpensesTypes_TextChanged call does not start
             ' the search timer for the same filter a second time.
             IsFiltered = True
-            RunStepAG(Me)
+            ReloadExpensesReport(Me)
             FocusControl(GetDataGridViewExpenses(Me))
         End If
     End Sub
-    Private Sub ConfirmExpenseScope(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cBoxEmployeeExpenses_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim strMessage As String
         Dim objResponse As MsgBoxResult
         Dim objStyle As MsgBoxStyle
@@ -234,7 +234,7 @@ Partial Public Class frmWeldaLioMain
             ' The scope question is asked only when the selected employee matches IntervalText of
             ' the shared popup state and that state's UserRole equals this fixed role. Every other
             ' case takes the Else branch without asking.
-            If CompareStringsWithOption(GetComboText(GetCBoxEmployeeExpenses(Me)), DirectCast(GetStateEntryItem(GetSharedStateValue()), frmBigPopUp).IntervalText, False) = 0 And CompareStringsWithOption(DirectCast(GetStateEntryItem(GetSharedStateValue()), frmBigPopUp).UserRole, NativeLoader.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
+            If CompareStringsWithOption(GetComboText(GetCBoxEmployeeExpenses(Me)), DirectCast(GetBigPopUpForm(GetMyForms()), frmBigPopUp).IntervalText, False) = 0 And CompareStringsWithOption(DirectCast(GetBigPopUpForm(GetMyForms()), frmBigPopUp).UserRole, NativeLoader.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
                 objStyle = MsgBoxStyle.YesNo
                 strMessage = NativeLoader.DecodeText("RABvACAAeQBvAHUAIAB3AGEAbgB0ACAAdABvACAAcwBlAGUAIABhAGwAcwBvACAAZQB4AHAAZQBuAHMAZQBzACAAbwBmACAAcAByAG8AagBlAGMAdABzACAAdABoAGEAdAAgAHkAbwB1ACAAZABvACAATgBPAFQAIABtAGEAbgBhAGcAZQA/AA==")
                 objStyle = MsgBoxStyle.YesNo
@@ -243,10 +243,10 @@ Partial Public Class frmWeldaLioMain
                 If objResponse = MsgBoxResult.Yes Then
                     ' IsLoaded records a Yes answer. A No, or no question at all, leaves it False.
                     IsLoaded = True
-                    ' The project text is read before InvokeMainFormStepL and written back after
+                    ' The project text is read before RefreshProjectList and written back after
                     ' it, so the user's project choice survives that call.
                     strSelectedProject = DirectCast(GetComboText(GetCBoxProjectsExpenses(Me)), String)
-                    InvokeMainFormStepL(Me)
+                    RefreshProjectList(Me)
                     SetComboText(GetCBoxProjectsExpenses(Me), strSelectedProject)
                 Else
                     IsLoaded = False
@@ -254,20 +254,20 @@ Partial Public Class frmWeldaLioMain
             Else
                 IsLoaded = False
                 strCurrentProject = DirectCast(GetComboText(GetCBoxProjectsExpenses(Me)), String)
-                InvokeMainFormStepL(Me)
+                RefreshProjectList(Me)
                 SetComboText(GetCBoxProjectsExpenses(Me), strCurrentProject)
             End If
             ' This runs in every branch, including after a No, so the grid is refreshed whichever
             ' answer is given.
-            RunStepAG(Me)
+            ReloadExpensesReport(Me)
             FocusControl(GetDataGridViewExpenses(Me))
         End If
     End Sub
-    Private Sub UpdateExpenseStatus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cBoxClientsListExpenses_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
-        ' This follows the same rule as CheckExpenseStatus, applied to the client box and list.
+        ' This follows the same rule as cBoxProjectsExpenses_SelectedIndexChanged, applied to the client box and list.
         If IsCheckBoxChecked(GetChkByClientExpenses(Me)) And CompareStringsWithOption(GetComboText(GetCBoxClientsListExpenses(Me)), "", False) <> 0 Then
-            RunStepAG(Me)
+            ReloadExpensesReport(Me)
             FocusControl(GetDataGridViewExpenses(Me))
         Else
             SetControlCursor(Me, DefaultCursor())

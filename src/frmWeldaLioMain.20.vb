@@ -4,9 +4,9 @@ Option Explicit On
 Partial Public Class frmWeldaLioMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub ApplyWeldaLioSettings(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkByProjectsExpenses_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If IsCheckBoxChecked(GetChkByProjectsExpenses(Me)) Then
-            InvokeMainFormStepA(Me)
+            ReloadFilterLists(Me)
             SetControlVisible(GetCBoxProjectsExpenses(Me), True)
             SetControlEnabled(GetCBoxProjectsExpenses(Me), True)
             SetComboBoxBackColor(GetCBoxProjectsExpenses(Me), GetWhiteColor())
@@ -15,7 +15,7 @@ Partial Public Class frmWeldaLioMain
             ' The list is refreshed only if the combo held text. Otherwise the filter had no
             ' effect on the list.
             If CompareStringsWithOption(GetComboText(GetCBoxProjectsExpenses(Me)), "", False) <> 0 Then
-                RunStepAG(Me)
+                ReloadExpensesReport(Me)
             End If
             SetControlVisible(GetCBoxProjectsExpenses(Me), False)
             SetControlEnabled(GetCBoxProjectsExpenses(Me), False)
@@ -25,9 +25,9 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub ResetComboBoxStyles(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkByExpenseExpenses_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If IsCheckBoxChecked(GetChkByExpenseExpenses(Me)) Then
-            InvokeMainFormStepA(Me)
+            ReloadFilterLists(Me)
             SetComboText(GetComboBoxExpensesTypes(Me), "")
             SetComboBoxBackColor(GetComboBoxExpensesTypes(Me), GetWhiteColor())
             SetControlVisible(GetComboBoxExpensesTypes(Me), True)
@@ -50,14 +50,14 @@ Partial Public Class frmWeldaLioMain
             SetControlVisible(GetLabelTypeFreeTextExpeseExpenses(Me), False)
             ' Unlike the other filters, turning this one off always refreshes, whether or not text
             ' was entered.
-            RunStepAG(Me)
+            ReloadExpensesReport(Me)
             FocusControl(GetDataGridViewExpenses(Me))
         End If
     End Sub
 
-    Private Sub HandlePopUpState(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkByEmployeeExpenses_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If IsCheckBoxChecked(GetChkByEmployeeExpenses(Me)) Then
-            InvokeMainFormStepA(Me)
+            ReloadFilterLists(Me)
             SetControlVisible(GetCBoxEmployeeExpenses(Me), True)
             SetControlEnabled(GetCBoxEmployeeExpenses(Me), True)
             SetComboBoxBackColor(GetCBoxEmployeeExpenses(Me), GetWhiteColor())
@@ -68,15 +68,15 @@ Partial Public Class frmWeldaLioMain
             If IsLoaded Then
                 IsLoaded = False
                 SetCheckBoxChecked(GetChkByProjectsExpenses(Me), False)
-                InvokeMainFormStepL(Me)
-                CType(GetStateEntryItem(GetSharedStateValue()), frmBigPopUp)._isManager = False
+                RefreshProjectList(Me)
+                CType(GetBigPopUpForm(GetMyForms()), frmBigPopUp)._isManager = False
             End If
             ' Whichever branch runs above, IsLoaded is False from here on.
             IsLoaded = False
             ' The list is refreshed only if the combo held text. An empty combo never narrowed the
             ' list.
             If CompareStringsWithOption(GetComboText(GetCBoxEmployeeExpenses(Me)), "", False) <> 0 Then
-                RunStepAG(Me)
+                ReloadExpensesReport(Me)
             End If
             SetControlVisible(GetCBoxEmployeeExpenses(Me), False)
             SetControlEnabled(GetCBoxEmployeeExpenses(Me), False)
@@ -86,9 +86,9 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub RefreshControlStates2(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkByClientExpenses_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If IsCheckBoxChecked(GetChkByClientExpenses(Me)) Then
-            InvokeMainFormStepA(Me)
+            ReloadFilterLists(Me)
             SetControlVisible(GetCBoxClientsListExpenses(Me), True)
             SetControlEnabled(GetCBoxClientsListExpenses(Me), True)
             SetComboBoxBackColor(GetCBoxClientsListExpenses(Me), GetWhiteColor())
@@ -97,7 +97,7 @@ Partial Public Class frmWeldaLioMain
             ' The list is refreshed only if the combo held text. Otherwise the filter had no
             ' effect on the list.
             If CompareStringsWithOption(GetComboText(GetCBoxClientsListExpenses(Me)), "", False) <> 0 Then
-                RunStepAG(Me)
+                ReloadExpensesReport(Me)
             End If
             SetControlVisible(GetCBoxClientsListExpenses(Me), False)
             SetControlEnabled(GetCBoxClientsListExpenses(Me), False)
@@ -107,7 +107,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub ShowConfirmation(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkOneCurrencyModeExpenses_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim strMsg As String
         Dim iReply As MsgBoxResult
         Dim iStyle As MsgBoxStyle
@@ -119,7 +119,7 @@ Partial Public Class frmWeldaLioMain
         ' VB And does not short-circuit, so every operand is evaluated even when the box is
         ' unchecked. The shared state entry must cast to frmMain or this line throws. The prompt
         ' appears only when the settings flag is off and FlagValue11 is not yet set.
-        If IsCheckBoxChecked(GetChkOneCurrencyModeExpenses(Me)) And Not GetSettingsFlag(GetResourceEntryB(GetSharedStateValue())) And Not CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue11 Then
+        If IsCheckBoxChecked(GetChkOneCurrencyModeExpenses(Me)) And Not GetSettingsFlag(GetApplicationSettingsForm(GetMyForms())) And Not CType(GetMainForm(GetMyForms()), frmMain).FlagValue11 Then
             strMsg = NativeLoader.DecodeText("QwBoAGUAYwBrAGkAbgBnACAAdABoAGkAcwAgAGMAaABlAGMAawBiAG8AeAAgAGYAbwByAGMAZQBzACAAVABpAG0AZQBHAHUAYQByAGQAIAB0AG8AIABzAHUAbQAgAGUAeABwAGUAbgBzAGUAcwAgAG8AZgAgAG0AdQBsAHQAaQBwAGwAZQAgAHAAcgBvAGoAZQBjAHQAcwAsACAAcgBlAGcAYQByAGQAbABlAHMAcwAgAG8AZgAgAHQAaABlAGkAcgAgAGMAdQByAHIAZQBuAGMAeQAuAA0ACgBDAGgAZQBjAGsAIAB0AGgAaQBzACAAYwBoAGUAYwBrAGIAbwB4ACAATwBOAEwAWQAgAGkAZgAgAHkAbwB1ACAAdQBzAGUAIABvAG4AZQAgAGMAdQByAHIAZQBuAGMAeQAgAGkAbgAgAEEATABMACAAeQBvAHUAcgAgAHAAcgBvAGoAZQBjAHQAcwAuAA0ACgANAAoARABvACAAeQBvAHUAIAB1AHMAZQAgAG8AbgBlACAAYwB1AHIAcgBlAG4AYwB5ACAAbwBuAGwAeQA/AA==")
             iStyle = MsgBoxStyle.YesNo Or MsgBoxStyle.Question
             strTitle = NativeLoader.DecodeText("TwBuAGUAIABDAHUAcgByAGUAbgBjAHkAIABDAG8AbgBmAGkAcgBtAGEAdABpAG8AbgA=")
@@ -130,29 +130,29 @@ Partial Public Class frmWeldaLioMain
                 SetControlVisible(GetLblTotalExpenses(Me), True)
                 SetControlVisible(GetLblCurrencyExpenses(Me), True)
                 ' Setting FlagValue11 stops the question from being asked again on later checks.
-                CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue11 = True
-                RunStepAG(Me)
+                CType(GetMainForm(GetMyForms()), frmMain).FlagValue11 = True
+                ReloadExpensesReport(Me)
             ElseIf iReply = MsgBoxResult.No Then
                 SetControlVisible(GetTxtBoxTotalExpenses(Me), False)
                 SetControlVisible(GetLblTotalExpenses(Me), False)
                 SetControlVisible(GetLblCurrencyExpenses(Me), False)
                 ' A No answer unchecks the box, so the checkbox matches the stored flag.
                 SetCheckBoxChecked(GetChkOneCurrencyModeExpenses(Me), False)
-                CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue11 = False
-                RunStepAG(Me)
+                CType(GetMainForm(GetMyForms()), frmMain).FlagValue11 = False
+                ReloadExpensesReport(Me)
             End If
         ElseIf Not IsCheckBoxChecked(GetChkOneCurrencyModeExpenses(Me)) Then
             SetControlVisible(GetTxtBoxTotalExpenses(Me), False)
             SetControlVisible(GetLblTotalExpenses(Me), False)
             SetControlVisible(GetLblCurrencyExpenses(Me), False)
             SetCheckBoxChecked(GetChkOneCurrencyModeExpenses(Me), False)
-            CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue11 = False
+            CType(GetMainForm(GetMyForms()), frmMain).FlagValue11 = False
         End If
 
         ' With the settings flag on, no prompt is shown. The currency-mode checkbox on the
         ' settings entry decides the answer instead.
-        If IsCheckBoxChecked(GetChkOneCurrencyModeExpenses(Me)) And GetSettingsFlag(GetResourceEntryB(GetSharedStateValue())) Then
-            If IsCheckBoxChecked(GetCurrencyModeCheckBox(GetResourceEntryB(GetSharedStateValue()))) Then
+        If IsCheckBoxChecked(GetChkOneCurrencyModeExpenses(Me)) And GetSettingsFlag(GetApplicationSettingsForm(GetMyForms())) Then
+            If IsCheckBoxChecked(GetCurrencyModeCheckBox(GetApplicationSettingsForm(GetMyForms()))) Then
                 iRe = MsgBoxResult.Yes
             Else
                 iRe = MsgBoxResult.No
@@ -162,12 +162,12 @@ Partial Public Class frmWeldaLioMain
                 SetControlVisible(GetTxtBoxTotalExpenses(Me), True)
                 SetControlVisible(GetLblTotalExpenses(Me), True)
                 SetControlVisible(GetLblCurrencyExpenses(Me), True)
-                RunStepAG(Me)
+                ReloadExpensesReport(Me)
             ElseIf iRe = MsgBoxResult.No Then
                 SetControlVisible(GetTxtBoxTotalExpenses(Me), False)
                 SetControlVisible(GetLblTotalExpenses(Me), False)
                 SetControlVisible(GetLblCurrencyExpenses(Me), False)
-                RunStepAG(Me)
+                ReloadExpensesReport(Me)
             End If
         ElseIf Not IsCheckBoxChecked(GetChkOneCurrencyModeExpenses(Me)) And GetComboSelectedItem(GetCBoxProjectsExpenses(Me)) Is Nothing Then
             SetControlVisible(GetTxtBoxTotalExpenses(Me), False)
@@ -179,7 +179,7 @@ Partial Public Class frmWeldaLioMain
         FocusControl(GetDataGridViewExpenses(Me))
     End Sub
 
-    Private Sub DecrementCount(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPeriodExpensesMinus_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         ' Index 0 is the lower bound. At 0, the click only sets the wait cursor.
         If GetComboSelectedIndex(GetComboBoxPeriodExpenses(Me)) > 0 Then
@@ -187,7 +187,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub IncrementCount(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPeriodExpensesPlus_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         ' Index 19 is the upper bound. At 19, the click only sets the wait cursor.
         If GetComboSelectedIndex(GetComboBoxPeriodExpenses(Me)) < 19 Then
@@ -195,12 +195,12 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub DecrementDateAndRefresh(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnMinusDayFromExpenses_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         ' The from date moves by exactly one day in either direction. Any month or year rollover
         ' follows from DateTime.AddDays.
         SetPickerValue(GetDateTimePickerExpensesFrom(Me), GetPickerValue(GetDateTimePickerExpensesFrom(Me)).AddDays(-1))
-        RunStepAG(Me)
+        ReloadExpensesReport(Me)
         ' The period is forced to index 6 after the refresh. The caption below reads the period
         ' text only after this change, so it shows the new period.
         SetComboSelectedIndex(GetComboBoxPeriodExpenses(Me), 6)
@@ -209,19 +209,19 @@ Partial Public Class frmWeldaLioMain
         SetControlText(GetReportCaptionLabel(Me), ConcatFourStrings(NativeLoader.DecodeText("IAAtACAAIAA="), ToLowerText(GetComboText(GetComboBoxReportTypeExpenses(Me))), NativeLoader.DecodeText("LAAgACAA"), ToLowerText(GetComboText(GetComboBoxPeriodExpenses(Me)))))
     End Sub
 
-    Private Sub IncrementDateAndRefresh(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPlusDayFromExpenses_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         SetPickerValue(GetDateTimePickerExpensesFrom(Me), GetPickerValue(GetDateTimePickerExpensesFrom(Me)).AddDays(1))
-        RunStepAG(Me)
+        ReloadExpensesReport(Me)
         SetComboSelectedIndex(GetComboBoxPeriodExpenses(Me), 6)
         SetControlText(GetReportCaptionLabel(Me), ConcatFourStrings(NativeLoader.DecodeText("IAAtACAAIAA="), ToLowerText(GetComboText(GetComboBoxReportTypeExpenses(Me))), NativeLoader.DecodeText("LAAgACAA"), ToLowerText(GetComboText(GetComboBoxPeriodExpenses(Me)))))
     End Sub
 
-    Private Sub DecrementDateAndUpdateLabel(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnMinusDayToExpenses_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         ' Only the to date moves here. The from date is left unchanged.
         SetPickerValue(GetDateTimePickerExpensesTo(Me), GetPickerValue(GetDateTimePickerExpensesTo(Me)).AddDays(-1))
-        RunStepAG(Me)
+        ReloadExpensesReport(Me)
         SetComboSelectedIndex(GetComboBoxPeriodExpenses(Me), 6)
         SetControlText(GetReportCaptionLabel(Me), ConcatFourStrings(NativeLoader.DecodeText("IAAtACAAIAA="), ToLowerText(GetComboText(GetComboBoxReportTypeExpenses(Me))), NativeLoader.DecodeText("LAAgACAA"), ToLowerText(GetComboText(GetComboBoxPeriodExpenses(Me)))))
     End Sub

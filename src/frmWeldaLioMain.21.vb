@@ -1,7 +1,7 @@
 Partial Public Class frmWeldaLioMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub HandleFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPlusDayToExpenses_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim toPicker As Object
 
@@ -10,7 +10,7 @@ Partial Public Class frmWeldaLioMain
         toPicker = GetDateTimePickerExpensesTo(Me)
         SetPickerValue(toPicker, GetPickerValue(GetDateTimePickerExpensesTo(Me)).AddDays(1))
 
-        RunStepAG(Me)
+        ReloadExpensesReport(Me)
 
         SetComboSelectedIndex(GetComboBoxPeriodExpenses(Me), 6)
 
@@ -18,7 +18,7 @@ Partial Public Class frmWeldaLioMain
 
     End Sub
 
-    Friend Sub RefreshReportRange()
+    Friend Sub ApplyExpensesPeriod()
 
         Dim weekStartDay As Integer
 
@@ -51,7 +51,7 @@ Partial Public Class frmWeldaLioMain
         Dim fixedFrom As Date
         Dim fixedTo As Date
 
-        weekStartDay = CType(GetStateEntryValue(GetSharedStateValue()), frmMain).WeekStartDay
+        weekStartDay = CType(GetMainForm(GetMyForms()), frmMain).WeekStartDay
 
         Select Case GetComboSelectedIndex(GetComboBoxPeriodExpenses(Me))
 
@@ -182,7 +182,7 @@ Partial Public Class frmWeldaLioMain
 
     End Sub
 
-    Friend Sub RestoreWindowState()
+    Friend Sub ReloadExpensesReport()
 
         If IsFormVisible(Me) And (GetWindowState(Me) = FormWindowState.Normal Or GetWindowState(Me) = FormWindowState.Maximized) Then
 
@@ -194,7 +194,7 @@ Partial Public Class frmWeldaLioMain
         SetControlVisible(GetPanelUpdatingReport(Me), True)
         BringControlToFront(GetPanelUpdatingReport(Me))
 
-        RunStepA(Me)
+        ShowExpensesReport(Me)
 
     End Sub
 
@@ -203,9 +203,9 @@ Partial Public Class frmWeldaLioMain
         SetControlVisible(GetPanelUpdatingReport(Me), True)
         BringControlToFront(GetPanelUpdatingReport(Me))
 
-        RunStepAH(Me)
+        ApplyExpensesPeriod(Me)
 
-        InvokeMainFormStepP(Me)
+        RefreshExpensesReport(Me)
 
     End Sub
 
@@ -265,8 +265,8 @@ Partial Public Class frmWeldaLioMain
 
             intervalFilter = ""
 
-            If CompareStringsWithOption(CType(GetStateEntryItem(GetSharedStateValue()), frmBigPopUp).UserRole, StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
-                intervalFilter = CStr(CType(GetStateEntryItem(GetSharedStateValue()), frmBigPopUp).IntervalText)
+            If CompareStringsWithOption(CType(GetBigPopUpForm(GetMyForms()), frmBigPopUp).UserRole, StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
+                intervalFilter = CStr(CType(GetBigPopUpForm(GetMyForms()), frmBigPopUp).IntervalText)
             Else
                 intervalFilter = StringDecoder.DecodeText("JQA=")
             End If
@@ -301,7 +301,7 @@ Partial Public Class frmWeldaLioMain
 
             CType(GetProjectExpensesDisplayTableAdapter(Me), MilaTra.WeldaLioDbDataSetTableAdapters.ProjectExpensesDisplayTableAdapter).FillByExpensesByMultipleConditionsProNetwork(CType(GetProjectExpensesDisplayTable(GetWeldaLioDbDataSet(Me)), MilaTra.WeldaLioDbDataSet.ProjectExpensesDisplayDataTable), fromDate, toDate, expenseTypeFilter, supplierFilter, remarkFilter, projectFilter, employeeFilter, intervalFilter, currencyFilter, clientFilter)
 
-            RunStepN(Me)
+            UpdateExpensesTotals(Me)
 
         Catch ex As Exception
 

@@ -33,7 +33,7 @@ Imports System.Runtime
 Partial Public Class frmWeldaLioMain
     Inherits System.Windows.Forms.Form
 
-    Friend Sub LoadExpenseRates()
+    Friend Sub CalculateExpensesTotals()
 
         Try
 
@@ -112,7 +112,7 @@ Partial Public Class frmWeldaLioMain
                             RunFixMissingCurrency(objFixMissingCurrencyInExpenses)
 
                             blnMultipleCurrencies = False
-                            RunStepA(Me)
+                            ShowExpensesReport(Me)
 
                             Exit Sub
 
@@ -202,7 +202,7 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub HandleLinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel4_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 
         SetControlVisible(GetPanelActivity(Me), False)
         SetControlVisible(GetPanelReports(Me), False)
@@ -229,14 +229,14 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub OnRefreshRequested(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         CloseForm(Me)
 
     End Sub
 
 
-    Private Sub OnReportItemClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ActivityViewItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         SetControlVisible(GetPanelActivity(Me), True)
         SetControlVisible(GetPanelReports(Me), False)
@@ -245,7 +245,7 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub OnExportItemClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ProjectsViewItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         SetControlVisible(GetPanelActivity(Me), False)
         SetControlVisible(GetPanelReports(Me), True)
@@ -254,7 +254,7 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub OnPrintItemClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButtonManagement_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         SetControlVisible(GetPanelActivity(Me), False)
         SetControlVisible(GetPanelReports(Me), False)
@@ -272,104 +272,104 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub OnProjectItemClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AutoRemarksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        If Not IsControlVisible(ReadReportLabel(GetSharedStateValue())) Then
-            SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
+        If Not IsControlVisible(GetDataForm(GetMyForms())) Then
+            SetControlVisible(GetDataForm(GetMyForms()), True)
         End If
 
-        ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText(""))
+        ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText(""))
 
     End Sub
 
 
-    Private Sub OnProjectSelected(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NewProjectItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        CType(GetResourceEntryA(GetSharedStateValue()), frmProject).IsActive = True
-        SetControlVisible(GetResourceEntryA(GetSharedStateValue()), True)
-
-    End Sub
-
-
-    Private Sub EnableSecondaryItem(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
-        SetControlVisible(GetResourceEntryB(GetSharedStateValue()), True)
+        CType(GetProjectForm(GetMyForms()), frmProject).IsActive = True
+        SetControlVisible(GetProjectForm(GetMyForms()), True)
 
     End Sub
 
 
-    Private Sub EnableTertiaryItem(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SettingsMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        SetControlVisible(GetResourceEntryC(GetSharedStateValue()), True)
+        SetControlVisible(GetApplicationSettingsForm(GetMyForms()), True)
 
     End Sub
 
 
-    Private Sub OnWindowStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        SelectTabPage(GetTabControl(GetStateEntryItem(GetSharedStateValue())), 1)
-        SetControlVisible(GetStateEntryItem(GetSharedStateValue()), True)
-        SetWindowState(GetStateEntryItem(GetSharedStateValue()), System.Windows.Forms.FormWindowState.Normal)
-        SetTopMost(GetStateEntryItem(GetSharedStateValue()), True)
-        SetTopMost(GetStateEntryItem(GetSharedStateValue()), False)
+        SetControlVisible(GetAboutForm(GetMyForms()), True)
+
+    End Sub
+
+
+    Private Sub NewAwayTaskItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        SelectTabPage(GetTabControl(GetBigPopUpForm(GetMyForms())), 1)
+        SetControlVisible(GetBigPopUpForm(GetMyForms()), True)
+        SetWindowState(GetBigPopUpForm(GetMyForms()), System.Windows.Forms.FormWindowState.Normal)
+        SetTopMost(GetBigPopUpForm(GetMyForms()), True)
+        SetTopMost(GetBigPopUpForm(GetMyForms()), False)
 
     End Sub
 
 
     Private Sub OnRestoreWindowClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        SelectTabPage(GetTabControl(GetStateEntryItem(GetSharedStateValue())), 0)
-        SetControlVisible(GetStateEntryItem(GetSharedStateValue()), True)
-        SetWindowState(GetStateEntryItem(GetSharedStateValue()), System.Windows.Forms.FormWindowState.Normal)
-        SetTopMost(GetStateEntryItem(GetSharedStateValue()), True)
-        SetTopMost(GetStateEntryItem(GetSharedStateValue()), False)
+        SelectTabPage(GetTabControl(GetBigPopUpForm(GetMyForms())), 0)
+        SetControlVisible(GetBigPopUpForm(GetMyForms()), True)
+        SetWindowState(GetBigPopUpForm(GetMyForms()), System.Windows.Forms.FormWindowState.Normal)
+        SetTopMost(GetBigPopUpForm(GetMyForms()), True)
+        SetTopMost(GetBigPopUpForm(GetMyForms()), False)
 
     End Sub
 
 
-    Private Sub OnPanelsRefreshed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrivateTasksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        SetControlText(GetMessageLabel(ReadReportTitle(GetSharedStateValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), False)
-        RefreshControlView(ReadReportTitle(GetSharedStateValue()))
+        SetControlText(GetMessageLabel(GetLoadingDataForm(GetMyForms())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), False)
+        RefreshControlView(GetLoadingDataForm(GetMyForms()))
 
-        SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-        SetControlVisible(GetTasksTypesPanel(ReadReportLabel(GetSharedStateValue())), False)
-        ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"))
-
-    End Sub
-
-
-    Private Sub OnViewStateUpdated(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
-        SetControlText(GetMessageLabel(ReadReportTitle(GetSharedStateValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), False)
-        RefreshControlView(ReadReportTitle(GetSharedStateValue()))
-
-        SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-        ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText(""))
+        SetControlVisible(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), True)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetMyForms())), False)
+        ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"))
 
     End Sub
 
 
-    Private Sub OnSecondaryPanelsRefreshed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PublicTasksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        SetControlText(GetMessageLabel(ReadReportTitle(GetSharedStateValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), False)
-        RefreshControlView(ReadReportTitle(GetSharedStateValue()))
+        SetControlText(GetMessageLabel(GetLoadingDataForm(GetMyForms())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), False)
+        RefreshControlView(GetLoadingDataForm(GetMyForms()))
 
-        SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-        SetControlVisible(GetTasksTypesPanel(ReadReportLabel(GetSharedStateValue())), False)
-        ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
+        SetControlVisible(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), True)
+        ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText(""))
+
+    End Sub
+
+
+    Private Sub CurrenciesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        SetControlText(GetMessageLabel(GetLoadingDataForm(GetMyForms())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), False)
+        RefreshControlView(GetLoadingDataForm(GetMyForms()))
+
+        SetControlVisible(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), True)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetMyForms())), False)
+        ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
 
     End Sub
 

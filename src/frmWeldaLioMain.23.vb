@@ -1,74 +1,74 @@
 Partial Public Class frmWeldaLioMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub ApplyCurrencyPanelState(ByVal sender As Object, ByVal e As System.EventArgs)
-        SetControlText(GetMessageLabel(ReadReportTitle(GetSharedStateValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), False)
-        RefreshControlView(ReadReportTitle(GetSharedStateValue()))
+    Private Sub ExpensesTypesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        SetControlText(GetMessageLabel(GetLoadingDataForm(GetMyForms())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), False)
+        RefreshControlView(GetLoadingDataForm(GetMyForms()))
 
-        SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-        SetControlVisible(GetTasksTypesPanel(ReadReportLabel(GetSharedStateValue())), False)
-        ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
+        SetControlVisible(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), True)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetMyForms())), False)
+        ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
     End Sub
 
-    Private Sub ApplyExpensesPanelState(ByVal sender As Object, ByVal e As System.EventArgs)
-        SetControlText(GetMessageLabel(ReadReportTitle(GetSharedStateValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), False)
-        RefreshControlView(ReadReportTitle(GetSharedStateValue()))
+    Private Sub EmployeesListToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        SetControlText(GetMessageLabel(GetLoadingDataForm(GetMyForms())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), False)
+        RefreshControlView(GetLoadingDataForm(GetMyForms()))
 
-        SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-        SetControlVisible(GetTasksTypesPanel(ReadReportLabel(GetSharedStateValue())), False)
-        ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAeABwAGUAbgBzAGUAcwA="))
+        SetControlVisible(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), True)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetMyForms())), False)
+        ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAeABwAGUAbgBzAGUAcwA="))
     End Sub
 
     Private Sub SyncProjectWindowState(ByVal sender As Object, ByVal e As System.EventArgs)
         If IsControlVisible(GetPanelActivity(Me)) Then
-            SelectTabPage(GetTabControl(GetStateEntryItem(GetSharedStateValue())), 1)
-            SetControlVisible(GetStateEntryItem(GetSharedStateValue()), True)
-            SetWindowState(GetStateEntryItem(GetSharedStateValue()), FormWindowState.Normal)
-            SetTopMost(GetStateEntryItem(GetSharedStateValue()), True)
-            SetTopMost(GetStateEntryItem(GetSharedStateValue()), False)
+            SelectTabPage(GetTabControl(GetBigPopUpForm(GetMyForms())), 1)
+            SetControlVisible(GetBigPopUpForm(GetMyForms()), True)
+            SetWindowState(GetBigPopUpForm(GetMyForms()), FormWindowState.Normal)
+            SetTopMost(GetBigPopUpForm(GetMyForms()), True)
+            SetTopMost(GetBigPopUpForm(GetMyForms()), False)
         ElseIf IsControlVisible(GetPanelExpenses(Me)) Then
-            SelectTabPage(GetTabControl(GetStateEntryItem(GetSharedStateValue())), 2)
-            SetControlVisible(GetStateEntryItem(GetSharedStateValue()), True)
-            SetWindowState(GetStateEntryItem(GetSharedStateValue()), FormWindowState.Normal)
-            SetTopMost(GetStateEntryItem(GetSharedStateValue()), True)
-            SetTopMost(GetStateEntryItem(GetSharedStateValue()), False)
+            SelectTabPage(GetTabControl(GetBigPopUpForm(GetMyForms())), 2)
+            SetControlVisible(GetBigPopUpForm(GetMyForms()), True)
+            SetWindowState(GetBigPopUpForm(GetMyForms()), FormWindowState.Normal)
+            SetTopMost(GetBigPopUpForm(GetMyForms()), True)
+            SetTopMost(GetBigPopUpForm(GetMyForms()), False)
         ElseIf IsControlVisible(GetPanelResources(Me)) Then
-            CType(GetResourceEntryA(GetSharedStateValue()), frmProject).IsActive = True
-            SetControlVisible(GetResourceEntryA(GetSharedStateValue()), True)
-            SetTopMost(GetResourceEntryA(GetSharedStateValue()), True)
-            SetTopMost(GetResourceEntryA(GetSharedStateValue()), False)
+            CType(GetProjectForm(GetMyForms()), frmProject).IsActive = True
+            SetControlVisible(GetProjectForm(GetMyForms()), True)
+            SetTopMost(GetProjectForm(GetMyForms()), True)
+            SetTopMost(GetProjectForm(GetMyForms()), False)
         End If
     End Sub
 
-    Private Sub ShowStateEntryTab(ByVal sender As Object, ByVal e As System.EventArgs)
-        SelectTabPage(GetTabControl(GetStateEntryItem(GetSharedStateValue())), 2)
-        SetControlVisible(GetStateEntryItem(GetSharedStateValue()), True)
-        SetWindowState(GetStateEntryItem(GetSharedStateValue()), FormWindowState.Normal)
-        SetTopMost(GetStateEntryItem(GetSharedStateValue()), True)
-        SetTopMost(GetStateEntryItem(GetSharedStateValue()), False)
+    Private Sub NewExpenseItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        SelectTabPage(GetTabControl(GetBigPopUpForm(GetMyForms())), 2)
+        SetControlVisible(GetBigPopUpForm(GetMyForms()), True)
+        SetWindowState(GetBigPopUpForm(GetMyForms()), FormWindowState.Normal)
+        SetTopMost(GetBigPopUpForm(GetMyForms()), True)
+        SetTopMost(GetBigPopUpForm(GetMyForms()), False)
     End Sub
 
-    Private Sub CompleteWeldaLioUpdate(ByVal sender As Object, ByVal e As System.EventArgs)
-        SetControlText(GetMessageLabel(ReadReportTitle(GetSharedStateValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), False)
-        RefreshControlView(ReadReportTitle(GetSharedStateValue()))
+    Private Sub EditClientsListToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        SetControlText(GetMessageLabel(GetLoadingDataForm(GetMyForms())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), False)
+        RefreshControlView(GetLoadingDataForm(GetMyForms()))
 
-        SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-        ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText(""))
+        SetControlVisible(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), True)
+        ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText(""))
     End Sub
 
-    Friend Sub CalculateWeldaLioSummary()
+    Friend Sub CalculateActivityTotals()
 
         Dim totalReducedMinutes As Integer
         Dim sumActivity As Single, tasksTimeSum As Single
@@ -159,7 +159,7 @@ Partial Public Class frmWeldaLioMain
 
         Next i
 
-        If CompareStringsWithOption(CType(GetStateEntryItem(GetSharedStateValue()), frmBigPopUp).UserRole, StringDecoder.DecodeText(""), False) = 0 Then
+        If CompareStringsWithOption(CType(GetBigPopUpForm(GetMyForms()), frmBigPopUp).UserRole, StringDecoder.DecodeText(""), False) = 0 Then
             SetControlVisible(GetPanelTotalActivity(Me), False)
             SetControlVisible(GetLabelNoTotalActivity(Me), False)
         ElseIf sameKey Then
@@ -178,7 +178,7 @@ Partial Public Class frmWeldaLioMain
             SetControlText(GetReducedTimeLabel(Me), DoubleToText(RoundValue(totalReducedMinutes / 60, 2)))
             SetTextBoxText(GetTasksTimeSumTextBox(Me), DoubleToText(RoundValue(tasksTimeSum, 3)))
 
-            If CompareStringsWithOption(CType(GetStateEntryItem(GetSharedStateValue()), frmBigPopUp).UserRole, StringDecoder.DecodeText(""), False) <> 0 Then
+            If CompareStringsWithOption(CType(GetBigPopUpForm(GetMyForms()), frmBigPopUp).UserRole, StringDecoder.DecodeText(""), False) <> 0 Then
                 SetControlText(GetCurrencyActivityLabel(Me), ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewActivity(Me), CurrencyActivity.Name, 0))))
                 SetControlVisible(GetBillingTitleActivityLabel(Me), True)
                 SetControlVisible(GetSumActivityTextBox(Me), True)
@@ -203,8 +203,8 @@ Partial Public Class frmWeldaLioMain
 
         End If
 
-        SetControlVisible(ReadReportTitle(GetSharedStateValue()), False)
-        DisposeComponent(ReadReportTitle(GetSharedStateValue()))
+        SetControlVisible(GetLoadingDataForm(GetMyForms()), False)
+        DisposeComponent(GetLoadingDataForm(GetMyForms()))
         StartTimer(GetTimerHideUpdateIcon(Me))
 
     End Sub

@@ -146,7 +146,7 @@ Partial Public Class frmWeldaLioMain
         End Try
     End Sub
 
-    Private Sub ProcessProjectSelection()
+    Private Sub EditProject()
         Dim isSingleRow As Boolean
         Dim projectId As String
         Dim rowIndex As Integer

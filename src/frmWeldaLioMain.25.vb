@@ -2,7 +2,7 @@ Partial Public Class frmWeldaLioMain
 
     Inherits System.Windows.Forms.Form
 
-    Friend Sub ExportTimeReport()
+    Friend Sub LoadProjectsReport()
         Dim clientFilter As String
         Dim toDate As Date
         Dim billingFilter As String
@@ -56,8 +56,8 @@ Partial Public Class frmWeldaLioMain
 
             ' This role check replaces the manager filter with the shared form's IntervalText,
             ' whatever the manager combo or checkbox shows.
-            If DirectCast(GetStateEntryItem(GetSharedStateValue()), frmBigPopUp).UserRole = StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA") Then
-                managerFilter = CStr(DirectCast(GetStateEntryItem(GetSharedStateValue()), frmBigPopUp).IntervalText)
+            If DirectCast(GetBigPopUpForm(GetMyForms()), frmBigPopUp).UserRole = StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA") Then
+                managerFilter = CStr(DirectCast(GetBigPopUpForm(GetMyForms()), frmBigPopUp).IntervalText)
             End If
 
             extraFilter = ""
@@ -78,16 +78,16 @@ Partial Public Class frmWeldaLioMain
             SetControlVisible(GetPanelUpdatingReport(Me), True)
             BringControlToFront(GetPanelUpdatingReport(Me))
 
-            RunStepAI(Me)
+            ApplyActivityPeriod(Me)
 
-            InvokeMainFormStepO(Me)
+            ReloadActivityReport(Me)
 
         Catch ex As Exception
             MessageBox.Show(StringDecoder.DecodeText("RQByAHIAbwByACAAKAA4ADAAMgAzADIANwAxADAAMQApAC4A"), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
-    Friend Sub UpdateGuardStatus()
+    Friend Sub ReloadTablesAfterDelete()
         Try
 
             ' Today's tasks, the project list and the expenses are reloaded before the combo
@@ -98,19 +98,19 @@ Partial Public Class frmWeldaLioMain
 
             SetComboSelectedItem(GetCBoxProjects(Me), Nothing)
 
-            RefreshControlView(ReadReportTitle(GetSharedStateValue()))
+            RefreshControlView(GetLoadingDataForm(GetMyForms()))
 
-            ' IsGuardActive is set before RunStepAH and IsRefreshPending before RunStepAG.
+            ' IsGuardActive is set before ApplyExpensesPeriod and IsRefreshPending before ReloadExpensesReport.
             ' Keep each flag ahead of its step.
             IsGuardActive = True
 
-            RunStepAH(Me)
+            ApplyExpensesPeriod(Me)
 
             SetComboSelectedItem(GetCBoxProjectsExpenses(Me), Nothing)
 
             IsRefreshPending = True
 
-            RunStepAG(Me)
+            ReloadExpensesReport(Me)
 
             ResetBindingSourceState(GetProjectsListBindingSource1(Me), True)
             ResetBindingSourceState(GetProjectsListBindingSource2(Me), True)
@@ -130,7 +130,7 @@ Partial Public Class frmWeldaLioMain
         End Try
     End Sub
 
-    Friend Sub CalculateWeekRange()
+    Friend Sub ApplyActivityPeriod()
         Dim todayDate As Date
         Dim todayWeekday As Integer
         Dim daysBack As Integer
@@ -161,7 +161,7 @@ Partial Public Class frmWeldaLioMain
 
             ' The cast throws if the shared state does not hold a frmMain. The handler below
             ' catches that and no range is set.
-            firstDay = DirectCast(GetStateEntryValue(GetSharedStateValue()), frmMain).WeekStartDay
+            firstDay = DirectCast(GetMainForm(GetMyForms()), frmMain).WeekStartDay
 
             ' Each branch clears IsGuardActive before writing the pickers. An index outside 0
             ' to 5 leaves the pickers and the flag unchanged.

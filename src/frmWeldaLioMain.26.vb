@@ -13,7 +13,7 @@ Partial Public Class frmWeldaLioMain
 	'
 	' Returns:      None.
 	'******************************************************************************
-	Friend Sub RefreshWeekSchedule()
+	Friend Sub ApplyManagementPeriod()
 		Dim FirstWeekDay As Integer
 		Dim TodaysDate As Date
 		Dim TodaysWeekday As Integer
@@ -41,7 +41,7 @@ Partial Public Class frmWeldaLioMain
 		Dim EndDate As Date
 		
 		Try
-			FirstWeekDay = CType(GetStateEntryValue(GetSharedStateValue()), frmMain).WeekStartDay
+			FirstWeekDay = CType(GetMainForm(GetMyForms()), frmMain).WeekStartDay
 			
 			If GetComboSelectedIndex(GetCBoxPeriodManagement(Me)) = 0 Then
 				'   Today...
@@ -152,10 +152,10 @@ Partial Public Class frmWeldaLioMain
 	'******************************************************************************
 	Private Sub OnMainFormClosed(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
 		Try
-			CloseForm(GetResourceEntryD(GetSharedStateValue()))
-			DisposeComponent(GetResourceEntryD(GetSharedStateValue()))
-			CloseForm(ReadReportItems(GetSharedStateValue()))
-			DisposeComponent(ReadReportItems(GetSharedStateValue()))
+			CloseForm(GetExpenseForm(GetMyForms()))
+			DisposeComponent(GetExpenseForm(GetMyForms()))
+			CloseForm(GetTaskForm(GetMyForms()))
+			DisposeComponent(GetTaskForm(GetMyForms()))
 			DisposeComponent(Me)
 			
 		Catch ex As System.Exception
@@ -171,8 +171,8 @@ Partial Public Class frmWeldaLioMain
 	'
 	' Returns:      None.
 	'******************************************************************************
-	Private Sub OnProgressTick(ByVal Sender As System.Object, ByVal e As System.EventArgs)
-		If Not CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FadeEnabled Then
+	Private Sub TimerOpacityReports_Tick(ByVal Sender As System.Object, ByVal e As System.EventArgs)
+		If Not CType(GetMainForm(GetMyForms()), frmMain).FadeEnabled Then
 			Progress = 1
 		End If
 		
@@ -188,65 +188,65 @@ Partial Public Class frmWeldaLioMain
 		End If
 	End Sub
 	
-	Private Sub OnStepUp(ByVal Sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnPeriodProjectsPlus_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs)
 		SetControlCursor(Me, GetWaitCursor())
 		If GetComboSelectedIndex(GetPeriodProjectsComboBox(Me)) < 19 Then
 			SetComboSelectedIndex(GetPeriodProjectsComboBox(Me), GetComboSelectedIndex(GetPeriodProjectsComboBox(Me)) + 1)
 		End If
 	End Sub
 	
-	Private Sub OnStepDown(ByVal Sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnPeriodProjectsMinus_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs)
 		SetControlCursor(Me, GetWaitCursor())
 		If GetComboSelectedIndex(GetPeriodProjectsComboBox(Me)) > 0 Then
 			SetComboSelectedIndex(GetPeriodProjectsComboBox(Me), GetComboSelectedIndex(GetPeriodProjectsComboBox(Me)) - 1)
 		End If
 	End Sub
 	
-	Private Sub OnFirstLinkClicked(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-		SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-		SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-		SetTopMost(ReadReportLabel(GetSharedStateValue()), False)
-		ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText(""))
+	Private Sub lnkEditMinimizedViewActivity_LinkClicked(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+		SetControlVisible(GetDataForm(GetMyForms()), True)
+		SetTopMost(GetDataForm(GetMyForms()), True)
+		SetTopMost(GetDataForm(GetMyForms()), False)
+		ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText(""))
 	End Sub
 	
-	Private Sub OnSecondLinkClicked(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-		SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-		SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-		SetTopMost(ReadReportLabel(GetSharedStateValue()), False)
-		SetControlVisible(GetTasksTypesPanel(ReadReportLabel(GetSharedStateValue())), False)
-		ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
+	Private Sub lnkEditMinimizedViewExpenses_LinkClicked(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+		SetControlVisible(GetDataForm(GetMyForms()), True)
+		SetTopMost(GetDataForm(GetMyForms()), True)
+		SetTopMost(GetDataForm(GetMyForms()), False)
+		SetControlVisible(GetTasksTypesPanel(GetDataForm(GetMyForms())), False)
+		ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
 	End Sub
 	
-	Private Sub OnThirdLinkClicked(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-		SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-		SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-		SetTopMost(ReadReportLabel(GetSharedStateValue()), False)
-		SetControlVisible(GetTasksTypesPanel(ReadReportLabel(GetSharedStateValue())), False)
-		ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
+	Private Sub lnkEditMinimizedViewProjects_LinkClicked(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+		SetControlVisible(GetDataForm(GetMyForms()), True)
+		SetTopMost(GetDataForm(GetMyForms()), True)
+		SetTopMost(GetDataForm(GetMyForms()), False)
+		SetControlVisible(GetTasksTypesPanel(GetDataForm(GetMyForms())), False)
+		ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
 	End Sub
 	
-	Private Sub OnRefreshClicked(ByVal Sender As System.Object, ByVal e As System.EventArgs)
-		SetControlText(GetMessageLabel(ReadReportTitle(GetSharedStateValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-		SetControlVisible(ReadReportTitle(GetSharedStateValue()), True)
-		SetTopMost(ReadReportTitle(GetSharedStateValue()), True)
-		SetTopMost(ReadReportTitle(GetSharedStateValue()), False)
-		RefreshControlView(ReadReportTitle(GetSharedStateValue()))
-		SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-		SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-		SetControlVisible(GetTasksTypesPanel(ReadReportLabel(GetSharedStateValue())), False)
-		ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
+	Private Sub PublicTasksTypesToolStripMenuItem_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs)
+		SetControlText(GetMessageLabel(GetLoadingDataForm(GetMyForms())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+		SetControlVisible(GetLoadingDataForm(GetMyForms()), True)
+		SetTopMost(GetLoadingDataForm(GetMyForms()), True)
+		SetTopMost(GetLoadingDataForm(GetMyForms()), False)
+		RefreshControlView(GetLoadingDataForm(GetMyForms()))
+		SetControlVisible(GetDataForm(GetMyForms()), True)
+		SetTopMost(GetDataForm(GetMyForms()), True)
+		SetControlVisible(GetTasksTypesPanel(GetDataForm(GetMyForms())), False)
+		ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
 	End Sub
 	
 	Private Sub OnHomeLinkClicked(ByVal Sender As System.Object, ByVal e As System.EventArgs)
 		StartProcess2(StringDecoder.DecodeText("aAB0AHQAcAA6AC8ALwB3AHcAdwAuAHQAZQByAGkAbAB5AG8AbgAuAGMAbwBtAA=="))
 	End Sub
 	
-	Private Sub OnSecondaryLinkClicked(ByVal Sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckForUpdatesToolStripMenuItem_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs)
 		StartProcess2(StringDecoder.DecodeText("aAB0AHQAcAA6AC8ALwB3AHcAdwAuAHQAZQByAGkAbAB5AG8AbgAuAGMAbwBtAC8AYgB1AHkALgBoAHQAbQBsAA=="))
 	End Sub
 	
 	Private Sub OnOpenUrlClicked(ByVal Sender As System.Object, ByVal e As System.EventArgs)
-		StartProcess2(ConcatStrings(GetAssemblyDirectoryPath(GetApplicationInfo(GetSharedResource())), StringDecoder.DecodeText("")))
+		StartProcess2(ConcatStrings(GetAssemblyDirectoryPath(GetApplicationInfo(GetMyApplication())), StringDecoder.DecodeText("")))
 	End Sub
 	
 	Private Sub OnSupportLinkClicked(ByVal Sender As System.Object, ByVal e As System.EventArgs)

@@ -4,7 +4,7 @@ Option Explicit On
 Partial Public Class frmWeldaLioMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub CheckTimeRemaining(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DateTimePickerActivityTasksFrom_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         ResetRequested = True
         If CompareDates(GetPickerValue(GetTasksToDateTimePicker(Me)), GetPickerValue(GetTasksFromDateTimePicker(Me))) < 0 Then
@@ -12,7 +12,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub SyncTasksFromDate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DateTimePickerActivityTasksTo_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         ResetRequested = True
         If CompareDates(GetPickerValue(GetTasksToDateTimePicker(Me)), GetPickerValue(GetTasksFromDateTimePicker(Me))) < 0 Then
@@ -20,17 +20,17 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub UpdateAppState(ByVal sender As Object, ByVal e As System.EventArgs)
-        RunStepAJ(Me)
+    Private Sub chkClientReportModeActivity_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        ApplyActivityClientMode(Me)
         FocusControl(GetDataGridViewActivity(Me))
         If Not IsCheckBoxChecked(GetClientReportModeActivityCheckBox(Me)) Then
-            CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue16 = 0
+            CType(GetMainForm(GetMyForms()), frmMain).IntValue16 = 0
             SetControlVisible(GetPictureBoxClientReportActivity(Me), False)
         ElseIf IsCheckBoxChecked(GetClientReportModeActivityCheckBox(Me)) Then
-            CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue16 = 1
+            CType(GetMainForm(GetMyForms()), frmMain).IntValue16 = 1
             SetControlVisible(GetPictureBoxClientReportActivity(Me), True)
         End If
-        If CompareStringsWithOption(CType(GetStateEntryItem(GetSharedStateValue()), frmBigPopUp).UserRole, StringDecoder.DecodeText(""), False) = 0 Then
+        If CompareStringsWithOption(CType(GetBigPopUpForm(GetMyForms()), frmBigPopUp).UserRole, StringDecoder.DecodeText(""), False) = 0 Then
             SetColumnVisible(GetColumnByName(GetGridColumns(GetDataGridViewActivity(Me)), StringDecoder.DecodeText("")), False)
             SetColumnVisible(GetColumnByName(GetGridColumns(GetDataGridViewActivity(Me)), StringDecoder.DecodeText("VABhAHMAawBSAGEAdABlAEEAYwB0AGkAdgBpAHQAeQAyAA==")), False)
             SetColumnVisible(GetColumnByName(GetGridColumns(GetDataGridViewActivity(Me)), StringDecoder.DecodeText("")), False)
@@ -38,45 +38,45 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Friend Sub RefreshActivityStatus()
+    Friend Sub ApplyActivityClientMode()
         If IsCheckBoxChecked(GetClientReportModeActivityCheckBox(Me)) Then
-            ForwardTextToMain(Me, StringDecoder.DecodeText("QQBjAHQAaQB2AGkAdAB5AEMAbABpAGUAbgB0AA=="))
+            ApplyActivityColumns(Me, StringDecoder.DecodeText("QQBjAHQAaQB2AGkAdAB5AEMAbABpAGUAbgB0AA=="))
         Else
-            ForwardTextToMain(Me, StringDecoder.DecodeText("QQBjAHQAaQB2AGkAdAB5AE4AbwByAG0AYQBsAA=="))
+            ApplyActivityColumns(Me, StringDecoder.DecodeText("QQBjAHQAaQB2AGkAdAB5AE4AbwByAG0AYQBsAA=="))
         End If
     End Sub
 
-    Private Sub HandleStatusChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        RunMainAction(Me)
+    Private Sub chkClientReportModeExpenses_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        ApplyExpensesClientMode(Me)
         FocusControl(GetDataGridViewExpenses(Me))
         If Not IsCheckBoxChecked(GetChkClientReportModeExpenses(Me)) Then
-            CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue17 = 0
+            CType(GetMainForm(GetMyForms()), frmMain).IntValue17 = 0
         ElseIf IsCheckBoxChecked(GetChkClientReportModeExpenses(Me)) Then
-            CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue17 = 1
+            CType(GetMainForm(GetMyForms()), frmMain).IntValue17 = 1
         End If
     End Sub
 
-    Friend Sub ApplyExpenseSettings()
+    Friend Sub ApplyExpensesClientMode()
         If IsCheckBoxChecked(GetChkClientReportModeExpenses(Me)) Then
             SetControlVisible(GetPictureBoxExpensesClient(Me), True)
-            ForwardStatusToMain(Me, StringDecoder.DecodeText("RQB4AHAAZQBuAHMAZQBzAEMAbABpAGUAbgB0AA=="))
+            ApplyExpensesColumns(Me, StringDecoder.DecodeText("RQB4AHAAZQBuAHMAZQBzAEMAbABpAGUAbgB0AA=="))
         Else
             SetControlVisible(GetPictureBoxExpensesClient(Me), False)
-            ForwardStatusToMain(Me, StringDecoder.DecodeText("RQB4AHAAZQBuAHMAZQBzAE4AbwByAG0AYQBsAA=="))
+            ApplyExpensesColumns(Me, StringDecoder.DecodeText("RQB4AHAAZQBuAHMAZQBzAE4AbwByAG0AYQBsAA=="))
         End If
     End Sub
 
-    Friend Sub ApplyStartupOptions()
+    Friend Sub ApplyProjectsMinimizedView()
         If IsCheckBoxChecked(GetMinimizedViewModeProjectsCheckBox(Me)) Then
             SetControlVisible(GetPictureBoxProjectsMinimized(Me), True)
-            ForwardDetailToMain(Me, StringDecoder.DecodeText(""))
+            ApplyProjectsColumns(Me, StringDecoder.DecodeText(""))
         Else
             SetControlVisible(GetPictureBoxProjectsMinimized(Me), False)
-            ForwardDetailToMain(Me, StringDecoder.DecodeText("UAByAG8AagBlAGMAdABzAE4AbwByAG0AYQBsAA=="))
+            ApplyProjectsColumns(Me, StringDecoder.DecodeText("UAByAG8AagBlAGMAdABzAE4AbwByAG0AYQBsAA=="))
         End If
     End Sub
 
-    Private Sub ApplyActivityColumnVisibility(ByVal viewMode As String)
+    Private Sub ApplyColumnVisibility(ByVal viewMode As String)
         Dim settings As ArrayList
         Dim io As WeldaLio.IOfunctions
         Try

@@ -73,7 +73,7 @@ Partial Public Class frmWeldaLioMain
             ReDim Preserve lines(activityLine + 1)
             lines(activityLine) = activityPeriod
             activityLine += 1
-            If CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue10 Then
+            If CType(GetMainForm(GetMyForms()), frmMain).FlagValue10 Then
                 ReDim Preserve lines(activityLine + 1)
                 lines(activityLine) = activityPrintLine & StringDecoder.DecodeText("CQA=")
                 activityLine += 1

@@ -13,40 +13,40 @@ Partial Public Class frmWeldaLioMain
 
 #Region " Refresh Events "
 
-    Private Sub OnRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        RunMainTaskOne(Me)
-        ReloadSettings(Me)
+    Private Sub cBoxPeriodProjects_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ReapplyProjectsPeriod(Me)
+        RefreshProjectsReport(Me)
     End Sub
 
     Private Sub OnReloadClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        RunMainTaskOne(Me)
+        ReapplyProjectsPeriod(Me)
     End Sub
 
-    Private Sub OnLoadSettings(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DateTimePickerProjectsFrom_CloseUp(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         FocusControl(GetDataGridViewProjects(Me))
     End Sub
 
-    Private Sub OnApplySettings(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DateTimePickerProjectsTo_CloseUp(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         FocusControl(GetDataGridViewProjects(Me))
     End Sub
 
-    Private Sub UpdateTrackingState(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        RunMainTaskTwo(Me)
+    Private Sub chkMinimizedViewModeProjects_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ApplyProjectsMinimizedView(Me)
         FocusControl(GetDataGridViewProjects(Me))
 
         If IsCheckBoxChecked(GetMinimizedViewModeProjectsCheckBox(Me)) Then
-            DirectCast(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue18 = 1
+            DirectCast(GetMainForm(GetMyForms()), frmMain).IntValue18 = 1
         Else
-            DirectCast(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue18 = 0
+            DirectCast(GetMainForm(GetMyForms()), frmMain).IntValue18 = 0
         End If
     End Sub
 #End Region
 
 #Region " Context Menu "
 
-    Private Sub OnMouseDragMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PanelActivity_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Dim position As Point
 
         ' Show the general context menu just above the cursor on a right click.
@@ -58,7 +58,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub OnMouseRightDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PanelExpenses_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Dim position As Point
 
         If GetMouseButton(e) = MouseButtons.Right Then
@@ -69,7 +69,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub OnMouseMoveDrag(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PanelProjects_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Dim position As Point
 
         If GetMouseButton(e) = MouseButtons.Right Then
@@ -86,118 +86,118 @@ Partial Public Class frmWeldaLioMain
 
 #Region " Window Events "
 
-    Private Sub OnWindowStateChange(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CloseForm(GetStateEntryItem(GetSharedStateValue()))
-        DisposeComponent(GetStateEntryItem(GetSharedStateValue()))
-        DisposeComponent(GetMainNotifyIcon(GetStateEntryValue(GetSharedStateValue())))
+    Private Sub ToolStripMenuItemExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        CloseForm(GetBigPopUpForm(GetMyForms()))
+        DisposeComponent(GetBigPopUpForm(GetMyForms()))
+        DisposeComponent(GetMainNotifyIcon(GetMainForm(GetMyForms())))
         EndApplication()
     End Sub
 
-    Private Sub OnEnableControls(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItemApplicationSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Show the window and bring it to the front without keeping it on top.
-        SetControlVisible(GetResourceEntryB(GetSharedStateValue()), True)
-        SetTopMost(GetResourceEntryB(GetSharedStateValue()), True)
-        SetTopMost(GetResourceEntryB(GetSharedStateValue()), False)
+        SetControlVisible(GetApplicationSettingsForm(GetMyForms()), True)
+        SetTopMost(GetApplicationSettingsForm(GetMyForms()), True)
+        SetTopMost(GetApplicationSettingsForm(GetMyForms()), False)
     End Sub
 
-    Private Sub OnRestoreWindow(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetControlVisible(GetStateEntryItem(GetSharedStateValue()), True)
-        SetWindowState(GetStateEntryItem(GetSharedStateValue()), FormWindowState.Normal)
-        SetTopMost(GetStateEntryItem(GetSharedStateValue()), True)
-        SetTopMost(GetStateEntryItem(GetSharedStateValue()), False)
+    Private Sub ToolStripMenuItemRealTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetControlVisible(GetBigPopUpForm(GetMyForms()), True)
+        SetWindowState(GetBigPopUpForm(GetMyForms()), FormWindowState.Normal)
+        SetTopMost(GetBigPopUpForm(GetMyForms()), True)
+        SetTopMost(GetBigPopUpForm(GetMyForms()), False)
     End Sub
 
-    Private Sub OnProjectLoaded(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        DirectCast(GetResourceEntryA(GetSharedStateValue()), frmProject).IsActive = True
-        SetControlVisible(GetResourceEntryA(GetSharedStateValue()), True)
-        SetTopMost(GetResourceEntryA(GetSharedStateValue()), True)
-        SetTopMost(GetResourceEntryA(GetSharedStateValue()), False)
+    Private Sub ToolStripMenuItemNewProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        DirectCast(GetProjectForm(GetMyForms()), frmProject).IsActive = True
+        SetControlVisible(GetProjectForm(GetMyForms()), True)
+        SetTopMost(GetProjectForm(GetMyForms()), True)
+        SetTopMost(GetProjectForm(GetMyForms()), False)
     End Sub
 #End Region
 
 #Region " Report Events "
 
-    Private Sub OnErrorMessage(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetControlText(GetMessageLabel(ReadReportTitle(GetSharedStateValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), False)
-        RefreshControlView(ReadReportTitle(GetSharedStateValue()))
+    Private Sub ToolStripMenuItemPrivateTasks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetControlText(GetMessageLabel(GetLoadingDataForm(GetMyForms())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), False)
+        RefreshControlView(GetLoadingDataForm(GetMyForms()))
 
-        SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), False)
-        ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText(""))
+        SetControlVisible(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), False)
+        ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText(""))
     End Sub
 
-    Private Sub OnStatusUpdate(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetControlText(GetMessageLabel(ReadReportTitle(GetSharedStateValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), False)
-        RefreshControlView(ReadReportTitle(GetSharedStateValue()))
+    Private Sub ToolStripMenuItemPublicTasks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetControlText(GetMessageLabel(GetLoadingDataForm(GetMyForms())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), False)
+        RefreshControlView(GetLoadingDataForm(GetMyForms()))
 
-        SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), False)
-        SetControlVisible(GetTasksTypesPanel(ReadReportLabel(GetSharedStateValue())), False)
-        ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
+        SetControlVisible(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetMyForms())), False)
+        ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
     End Sub
 
-    Private Sub OnAutoRunChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetControlText(GetMessageLabel(ReadReportTitle(GetSharedStateValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), False)
-        RefreshControlView(ReadReportTitle(GetSharedStateValue()))
+    Private Sub ToolStripMenuItemCurrencies_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetControlText(GetMessageLabel(GetLoadingDataForm(GetMyForms())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), False)
+        RefreshControlView(GetLoadingDataForm(GetMyForms()))
 
-        SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), False)
-        SetControlVisible(GetTasksTypesPanel(ReadReportLabel(GetSharedStateValue())), False)
-        ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEEAdQB0AG8AUgBlAG0AYQByAGsAcwA="))
+        SetControlVisible(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetMyForms())), False)
+        ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText("UABhAG4AZQBsAEEAdQB0AG8AUgBlAG0AYQByAGsAcwA="))
     End Sub
 
-    Private Sub OnRefreshState(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetControlText(GetMessageLabel(ReadReportTitle(GetSharedStateValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), False)
-        RefreshControlView(ReadReportTitle(GetSharedStateValue()))
+    Private Sub ToolStripMenuItemClients_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetControlText(GetMessageLabel(GetLoadingDataForm(GetMyForms())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), False)
+        RefreshControlView(GetLoadingDataForm(GetMyForms()))
 
-        SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), False)
-        SetControlVisible(GetTasksTypesPanel(ReadReportLabel(GetSharedStateValue())), False)
-        ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
+        SetControlVisible(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetMyForms())), False)
+        ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
     End Sub
 
-    Private Sub OnControlsUpdate(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetControlText(GetMessageLabel(ReadReportTitle(GetSharedStateValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), False)
-        RefreshControlView(ReadReportTitle(GetSharedStateValue()))
+    Private Sub ToolStripMenuItemEmployees_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetControlText(GetMessageLabel(GetLoadingDataForm(GetMyForms())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), False)
+        RefreshControlView(GetLoadingDataForm(GetMyForms()))
 
-        SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), False)
-        SetControlVisible(GetTasksTypesPanel(ReadReportLabel(GetSharedStateValue())), False)
-        ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"))
+        SetControlVisible(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetMyForms())), False)
+        ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"))
     End Sub
 
-    Private Sub OnFieldsUpdate(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetControlText(GetMessageLabel(ReadReportTitle(GetSharedStateValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), False)
-        RefreshControlView(ReadReportTitle(GetSharedStateValue()))
+    Private Sub ToolStripMenuItemAutoRemarks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetControlText(GetMessageLabel(GetLoadingDataForm(GetMyForms())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), False)
+        RefreshControlView(GetLoadingDataForm(GetMyForms()))
 
-        SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), False)
-        SetControlVisible(GetTasksTypesPanel(ReadReportLabel(GetSharedStateValue())), False)
-        ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText(""))
+        SetControlVisible(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetMyForms())), False)
+        ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText(""))
     End Sub
 
 #End Region

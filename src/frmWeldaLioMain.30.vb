@@ -115,7 +115,7 @@ Partial Public Class frmWeldaLioMain
     End Function
 
     Private Sub WriteReportFile(ByVal filePath As String)
-        Dim lines As String() = CType(GetMainLookup(Me, StringDecoder.DecodeText("RQB4AGMAZQBsACAAYwBvAG0AcABhAHQAaQBiAGwAZQAgAHQAZQB4AHQA")), String())
+        Dim lines As String() = CType(BuildExportLines(Me, StringDecoder.DecodeText("RQB4AGMAZQBsACAAYwBvAG0AcABhAHQAaQBiAGwAZQAgAHQAZQB4AHQA")), String())
         Dim writer As New StreamWriter(filePath)
         Dim lineCount As Integer = lines.Length
         Dim i As Integer
@@ -132,23 +132,23 @@ Partial Public Class frmWeldaLioMain
         Dim result As MsgBoxResult = ShowMessage(msg, style, title)
     End Sub
 
-    Private Sub HandleFormLoad4(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cBoxManagerProjects_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         ' Reloads only when the filter is on and a project name is in the combo. An empty
         ' combo leaves the data as it is.
         If IsCheckBoxChecked(GetManagerProjectsCheckBox(Me)) And Not (CompareStringsWithOption(GetComboText(GetManagerProjectsComboBox(Me)), "", False) = 0) Then
-            ReloadSettings(Me)
+            RefreshProjectsReport(Me)
             FocusControl(GetDataGridViewProjects(Me))
         Else
             SetControlCursor(Me, DefaultCursor())
         End If
     End Sub
 
-    Private Sub UpdateControlStates(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkByManagerProjects_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Checking the box shows an empty, enabled combo. No reload happens until a project is
         ' chosen.
         If IsCheckBoxChecked(GetManagerProjectsCheckBox(Me)) Then
-            InvokeMainFormStepA(Me)
+            ReloadFilterLists(Me)
             SetControlVisible(GetManagerProjectsComboBox(Me), True)
             SetControlEnabled(GetManagerProjectsComboBox(Me), True)
             SetComboBoxBackColor(GetManagerProjectsComboBox(Me), GetWhiteColor())
@@ -157,7 +157,7 @@ Partial Public Class frmWeldaLioMain
             ' This must run before the selection is cleared below; clearing first would make
             ' the text empty and skip the reload that drops the filter.
             If CompareStringsWithOption(GetComboText(GetManagerProjectsComboBox(Me)), "", False) <> 0 Then
-                ReloadSettings(Me)
+                RefreshProjectsReport(Me)
             End If
             SetControlVisible(GetManagerProjectsComboBox(Me), False)
             SetControlEnabled(GetManagerProjectsComboBox(Me), False)
@@ -167,7 +167,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub HandleButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub AssignEmployeesToProjectsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             FillEmployeesByStatus(GetEmployeesTableAdapter1(Me), GetEmployeesTable(GetWeldaLioDbDataSet(Me)))
         Catch ex As Exception

@@ -16,7 +16,7 @@ Partial Public Class frmWeldaLioMain
 
 #Region "dgView"
 
-    Private Sub OnPaintPanel(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub DataGridViewProjects_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         Me.Cursor = Cursors.Default
         If DataGridViewProjects.Rows.Count > 0 Then
             NoProjectsListGridLabel.Visible = False
@@ -38,12 +38,12 @@ Partial Public Class frmWeldaLioMain
 #Region "WeldaLio Form Events"
 
     Private Sub OnFormShown(ByVal sender As Object, ByVal e As System.EventArgs)
-        RunMainTaskFive(Me)
-        RunMainTaskSix(Me)
+        WarnUnmanagedTasks(Me)
+        DoNothing(Me)
     End Sub
 
     Private Sub OnActivatedRefresh(ByVal sender As Object, ByVal e As System.EventArgs)
-        RunMainTaskFive(Me)
+        WarnUnmanagedTasks(Me)
     End Sub
 
 #End Region

@@ -1,37 +1,37 @@
 Partial Public Class frmWeldaLioMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub RefreshWeldaLioStatus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EmployeesRatesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        SetControlText(GetMessageLabel(ReadReportTitle(GetSharedStateValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), False)
-        RefreshControlView(ReadReportTitle(GetSharedStateValue()))
+        SetControlText(GetMessageLabel(GetLoadingDataForm(GetMyForms())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), False)
+        RefreshControlView(GetLoadingDataForm(GetMyForms()))
 
-        SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-        SetControlVisible(GetTasksTypesPanel(ReadReportLabel(GetSharedStateValue())), False)
-        ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), "")
-
-    End Sub
-
-    Private Sub RefreshProjectStatus(ByVal sender As Object, ByVal e As System.EventArgs)
-
-        SetControlText(GetMessageLabel(ReadReportTitle(GetSharedStateValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), True)
-        SetTopMost(ReadReportTitle(GetSharedStateValue()), False)
-        RefreshControlView(ReadReportTitle(GetSharedStateValue()))
-
-        SetControlVisible(ReadReportLabel(GetSharedStateValue()), True)
-        SetTopMost(ReadReportLabel(GetSharedStateValue()), True)
-        SetControlVisible(GetTasksTypesPanel(ReadReportLabel(GetSharedStateValue())), False)
-        ApplyDataFilter(ReadReportLabel(GetSharedStateValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
+        SetControlVisible(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), True)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetMyForms())), False)
+        ShowDataPanel(GetDataForm(GetMyForms()), "")
 
     End Sub
 
-    Private Sub FocusVisibleGrid(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EmployeesTasksToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        SetControlText(GetMessageLabel(GetLoadingDataForm(GetMyForms())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), True)
+        SetTopMost(GetLoadingDataForm(GetMyForms()), False)
+        RefreshControlView(GetLoadingDataForm(GetMyForms()))
+
+        SetControlVisible(GetDataForm(GetMyForms()), True)
+        SetTopMost(GetDataForm(GetMyForms()), True)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetMyForms())), False)
+        ShowDataPanel(GetDataForm(GetMyForms()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
+
+    End Sub
+
+    Private Sub MenuStrip1_MenuDeactivate(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Try
             If IsControlVisible(GetPanelActivity(Me)) Then
@@ -72,19 +72,19 @@ Partial Public Class frmWeldaLioMain
 
     End Sub
 
-    Private Sub ProcessPendingTasks(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TimerFreeTextSearch_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
 
         StopTimer(GetTimerFreeTextSearch(Me))
 
         If IsControlVisible(GetPanelActivity(Me)) Then
-            RunStepAC(Me)
+            ShowActivityReport(Me)
         ElseIf IsControlVisible(GetPanelExpenses(Me)) Then
-            RunStepAG(Me)
+            ReloadExpensesReport(Me)
         End If
 
     End Sub
 
-    Private Sub RefreshTaskGrid(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItemSelectAllEmployeesHours_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Try
             If IsControlVisible(GetDataGridViewEmployeesHours(Me)) Then
@@ -103,7 +103,7 @@ Partial Public Class frmWeldaLioMain
 
     End Sub
 
-    Private Sub CopyGridSelectionToClipboard2(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItemCopyCellsEmployeesHours_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Try
             If IsControlVisible(GetDataGridViewEmployeesHours(Me)) Then
@@ -126,7 +126,7 @@ Partial Public Class frmWeldaLioMain
 
     End Sub
 
-    Private Sub CopyGridWithHeaders(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItemCopyWithHeadersEmployeesHours_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Try
             If IsControlVisible(GetDataGridViewEmployeesHours(Me)) Then
@@ -149,58 +149,58 @@ Partial Public Class frmWeldaLioMain
 
     End Sub
 
-    Private Sub RestoreProjectWindows(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NewItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
         If IsControlVisible(GetPanelActivity(Me)) Then
-            SelectTabPage(GetTabControl(GetStateEntryItem(GetSharedStateValue())), 1)
-            SetControlVisible(GetStateEntryItem(GetSharedStateValue()), True)
-            SetWindowState(GetStateEntryItem(GetSharedStateValue()), FormWindowState.Normal)
-            SetTopMost(GetStateEntryItem(GetSharedStateValue()), True)
-            SetTopMost(GetStateEntryItem(GetSharedStateValue()), False)
+            SelectTabPage(GetTabControl(GetBigPopUpForm(GetMyForms())), 1)
+            SetControlVisible(GetBigPopUpForm(GetMyForms()), True)
+            SetWindowState(GetBigPopUpForm(GetMyForms()), FormWindowState.Normal)
+            SetTopMost(GetBigPopUpForm(GetMyForms()), True)
+            SetTopMost(GetBigPopUpForm(GetMyForms()), False)
         ElseIf IsControlVisible(GetPanelExpenses(Me)) Then
-            SelectTabPage(GetTabControl(GetStateEntryItem(GetSharedStateValue())), 2)
-            SetControlVisible(GetStateEntryItem(GetSharedStateValue()), True)
-            SetWindowState(GetStateEntryItem(GetSharedStateValue()), FormWindowState.Normal)
-            SetTopMost(GetStateEntryItem(GetSharedStateValue()), True)
-            SetTopMost(GetStateEntryItem(GetSharedStateValue()), False)
+            SelectTabPage(GetTabControl(GetBigPopUpForm(GetMyForms())), 2)
+            SetControlVisible(GetBigPopUpForm(GetMyForms()), True)
+            SetWindowState(GetBigPopUpForm(GetMyForms()), FormWindowState.Normal)
+            SetTopMost(GetBigPopUpForm(GetMyForms()), True)
+            SetTopMost(GetBigPopUpForm(GetMyForms()), False)
         ElseIf IsControlVisible(GetPanelProjects(Me)) Then
-            CType(GetResourceEntryA(GetSharedStateValue()), frmProject).IsActive = True
-            SetControlVisible(GetResourceEntryA(GetSharedStateValue()), True)
-            SetTopMost(GetResourceEntryA(GetSharedStateValue()), True)
-            SetTopMost(GetResourceEntryA(GetSharedStateValue()), False)
+            CType(GetProjectForm(GetMyForms()), frmProject).IsActive = True
+            SetControlVisible(GetProjectForm(GetMyForms()), True)
+            SetTopMost(GetProjectForm(GetMyForms()), True)
+            SetTopMost(GetProjectForm(GetMyForms()), False)
         End If
 
     End Sub
 
-    Private Sub UpdateTaskVisibility(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EditItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
         If IsControlVisible(GetPanelActivity(Me)) And IsControlVisible(GetPanelTasksList(Me)) Then
             If CountGridRows(GetGridRows(GetDataGridViewActivity(Me))) > 0 Then
-                LoadGridState(Me)
-                CType(ReadReportItems(GetSharedStateValue()), frmTask)._isLoaded = False
+                EditSelectedTask(Me)
+                CType(GetTaskForm(GetMyForms()), frmTask)._isLoaded = False
             End If
         ElseIf IsControlVisible(GetPanelActivity(Me)) And IsControlVisible(GetPanelEmployeesMonthlyActivity(Me)) Then
         ElseIf IsControlVisible(GetPanelExpenses(Me)) And IsControlVisible(GetPanelExpensesList(Me)) Then
             If GetGridRowCount(GetDataGridViewExpenses(Me)) > 0 Then
-                RunStepAF(Me)
+                EditSelectedExpense(Me)
             End If
         ElseIf IsControlVisible(GetPanelProjects(Me)) Then
             If CountGridRows(GetGridRows(GetDataGridViewProjects(Me))) > 0 Then
-                RunStepAA(Me)
+                EditSelectedProject(Me)
             End If
         End If
 
     End Sub
 
-    Private Sub UpdateTimerState(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DeleteItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
         If IsControlVisible(GetPanelActivity(Me)) And IsControlVisible(GetPanelTasksList(Me)) Then
-            RecalculateTotals(Me)
+            DeleteSelectedTask(Me)
         ElseIf IsControlVisible(GetPanelActivity(Me)) And IsControlVisible(GetPanelEmployeesMonthlyActivity(Me)) Then
         ElseIf IsControlVisible(GetPanelExpenses(Me)) And IsControlVisible(GetPanelExpensesList(Me)) Then
-            RunStepAE(Me)
+            DeleteExpense(Me)
         ElseIf IsControlVisible(GetPanelProjects(Me)) Then
-            RunStepAB(Me)
+            DeleteSelectedProject(Me)
         End If
 
     End Sub

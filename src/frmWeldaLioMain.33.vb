@@ -13,7 +13,7 @@ Partial Public Class frmWeldaLioMain
 #Region "  Shortcuts Section  "
 
 
-    Private Sub RunStepSequenceOnClick(ByVal a As Object, ByVal e As System.EventArgs)
+    Private Sub SelectAllItem_Click(ByVal a As Object, ByVal e As System.EventArgs)
 
 
         If IsControlVisible(GetPanelActivity(Me)) And IsControlVisible(GetPanelTasksList(Me)) Then

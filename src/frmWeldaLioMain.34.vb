@@ -134,7 +134,7 @@ Partial Public Class frmWeldaLioMain
 
 	End Sub
 
-	Private Sub PopulatePeriodItems()
+	Private Sub PopulateExpensesPeriods()
 
 		'------------------------------------------------------------------------
 		' Fill the Expenses Period list
@@ -152,7 +152,7 @@ Partial Public Class frmWeldaLioMain
 
 	End Sub
 
-	Private Sub ReloadPeriodEntries()
+	Private Sub PopulateProjectsPeriods()
 
 		'------------------------------------------------------------------------
 		' Fill the Projects Period list
@@ -173,7 +173,7 @@ Partial Public Class frmWeldaLioMain
 
 #Region " Centre the No Expenses label "
 
-	Private Sub CenterPanelOnForm(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub DataGridViewExpenses_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
 
 		' The label is centred on the expenses grid, not the form. For example, a grid at Left
 		' 10 and Width 500 with a label of Width 100 gives 10 + (500 - 100) / 2 = 210. The
@@ -187,13 +187,13 @@ Partial Public Class frmWeldaLioMain
 
 #Region " Show / Hide the Projects Hours columns "
 
-	Private Sub ApplyGuardSettings(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub CheckBoxHideShowColumnsProjectsHours_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
 		IsReady = True
 		IsDirty2 = True
 
 		' The flags are set before this call runs, and the columns change only after it.
-		InvokeMainFormStepO(Me)
+		ReloadActivityReport(Me)
 
 		' Only columns 1 to 3 are toggled; column 0 and any later columns keep their
 		' visibility. The grid needs at least four columns.
@@ -214,19 +214,19 @@ Partial Public Class frmWeldaLioMain
 
 #Region " Set the state flags "
 
-	Private Sub ResolveGuardState(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub CheckBoxHighlightWeekendsProjectsHours_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
 		IsReady = True
 		IsDirty2 = True
 
-		InvokeMainFormStepO(Me)
+		ReloadActivityReport(Me)
 
 	End Sub
 #End Region
 
 #Region " Enable / Disable the Highlight controls "
 
-	Private Sub UpdateControlStates3(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub CheckBoxHighlightWorkDaysProjectsHours_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
 		IsReady = True
 		IsDirty2 = True
@@ -238,7 +238,7 @@ Partial Public Class frmWeldaLioMain
 			SetControlEnabled(GetTextBoxMoreThanProjectsHours(Me), False)
 			SetControlEnabled(GetCheckBoxHighlightLessThanProjectsHours(Me), False)
 			SetControlEnabled(GetCheckBoxHighlightMoreThanProjectsHours(Me), False)
-			InvokeMainFormStepO(Me)
+			ReloadActivityReport(Me)
 		Else
 			' A threshold text box is re-enabled only if its check box is checked. An
 			' unchecked box leaves its text box's enabled state as it was.
@@ -250,7 +250,7 @@ Partial Public Class frmWeldaLioMain
 			End If
 			SetControlEnabled(GetCheckBoxHighlightLessThanProjectsHours(Me), True)
 			SetControlEnabled(GetCheckBoxHighlightMoreThanProjectsHours(Me), True)
-			InvokeMainFormStepO(Me)
+			ReloadActivityReport(Me)
 		End If
 
 	End Sub
@@ -258,7 +258,7 @@ Partial Public Class frmWeldaLioMain
 
 #Region " Reset the Less Than Hours value "
 
-	Private Sub ResetDisplayValues(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub CheckBoxHighlightLessThanProjectsHours_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
 		IsReady = True
 

@@ -4,7 +4,7 @@ Partial Public Class frmWeldaLioMain
     Private _mouseHeld As Boolean
     Private _selectedCurrencyActivity As Object
 
-    Private Sub UpdateGuardState(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBoxHighlightMoreThanProjectsHours_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
         ' Set before any branch, so the flag is raised even when the refresh below is skipped.
         IsReady = True
         ' Both branches write the same text, so toggling the checkbox always resets the
@@ -43,7 +43,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub CenterOnParent(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DataGridViewProjectsHours_Resize(ByVal sender As Object, ByVal e As EventArgs)
         ' Centres the notice over the grid. Example: grid left 10, width 500, label width 120
         ' gives 10 + (500 - 120) / 2 = 200.
         SetControlLeft(GetNoActivityProjectsHoursLabel(Me), CInt(RoundValue(GetControlLeft(GetDataGridViewProjectsHours(Me)) + (GetControlWidth(GetDataGridViewProjectsHours(Me)) - GetControlWidth(GetNoActivityProjectsHoursLabel(Me))) / 2)))
@@ -55,7 +55,7 @@ Partial Public Class frmWeldaLioMain
     ''' 600, group box 150, panel top 40 gives 600 - (150 + 40 + 10) = 400 normal and 600 - 67 =
     ''' 533 expanded.
     ''' </summary>
-    Private Sub LayoutLeftPanel()
+    Private Sub ToggleProjectsHoursPanelHeight()
         Dim margin As Integer
         Dim offset As Integer
 
@@ -78,10 +78,10 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
     ''' <summary>
-    ''' Same toggle as LayoutLeftPanel for the hide-activity panel, but focus is left where it
+    ''' Same toggle as ToggleProjectsHoursPanelHeight for the hide-activity panel, but focus is left where it
     ''' is.
     ''' </summary>
-    Private Sub LayoutRightPanel()
+    Private Sub ToggleHideActivityPanelHeight()
         Dim margin As Integer
         Dim offset As Integer
 
@@ -98,12 +98,12 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub CaptureScaleX(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TextBoxLessThanProjectsHours_Enter(ByVal sender As Object, ByVal e As EventArgs)
         ' Stores the parsed threshold so it can be used after the text box changes.
-        _savedThirdValue = ConvertToSingle2(GetTextBoxText(GetTextBoxLessThanProjectsHours(Me)))
+        _lessThanProjectsHours = ConvertToSingle2(GetTextBoxText(GetTextBoxLessThanProjectsHours(Me)))
     End Sub
 
-    Private Sub ApplyGuardRule(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TextBoxLessThanProjectsHours_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
         If _isActive Then
             IsDirty2 = True
             StopTimer(GetTimerUpdateReport(Me))
@@ -111,11 +111,11 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub CaptureScaleY(ByVal sender As Object, ByVal e As EventArgs)
-        _savedFourthValue = ConvertToSingle2(GetTextBoxText(GetTextBoxMoreThanProjectsHours(Me)))
+    Private Sub TextBoxMoreThanProjectsHours_Enter(ByVal sender As Object, ByVal e As EventArgs)
+        _moreThanProjectsHours = ConvertToSingle2(GetTextBoxText(GetTextBoxMoreThanProjectsHours(Me)))
     End Sub
 
-    Private Sub ResetGuardTimer(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TextBoxMoreThanProjectsHours_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
         If _isActive Then
             IsDirty2 = True
             StopTimer(GetTimerUpdateReport(Me))
@@ -127,9 +127,9 @@ Partial Public Class frmWeldaLioMain
     ''' Shows and enables the currency filter when its checkbox is on; otherwise hides and
     ''' disables it.
     ''' </summary>
-    Private Sub ConfirmAction(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBoxByCurrencyActivity_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
         If IsCheckBoxChecked(GetByCurrencyActivityCheckBox(Me)) Then
-            InvokeMainFormStepA(Me)
+            ReloadFilterLists(Me)
             SetControlVisible(GetCurrencyActivityComboBox(Me), True)
             SetControlEnabled(GetCurrencyActivityComboBox(Me), True)
             SetComboBoxBackColor(GetCurrencyActivityComboBox(Me), GetWhiteColor())
@@ -148,11 +148,11 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub OnMouseDownPanel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ComboBoxCurrencyActivity_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         _mouseHeld = True
     End Sub
 
-    Private Sub OnConfigChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ComboBoxCurrencyActivity_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
         ' The wait cursor and notice stay up until a paint handler restores the default
         ' cursor.
         SetControlCursor(Me, GetWaitCursor())
@@ -186,7 +186,7 @@ Partial Public Class frmWeldaLioMain
         _mouseHeld = False
     End Sub
 
-    Private Sub PaintWarningIcon(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub DataGridViewEmployeesBilling_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         If CountGridRows(GetGridRows(GetDataGridViewEmployeesBilling(Me))) <> 0 Then
             SetControlVisible(GetNoActivityEmployeesBillingLabel(Me), False)
         Else
@@ -194,12 +194,12 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub CenterOnParentPanel(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DataGridViewEmployeesBilling_Resize(ByVal sender As Object, ByVal e As EventArgs)
         SetControlLeft(GetNoActivityEmployeesBillingLabel(Me), CInt(RoundValue(GetControlLeft(GetDataGridViewEmployeesBilling(Me)) + (GetControlWidth(GetDataGridViewEmployeesBilling(Me)) - GetControlWidth(GetNoActivityEmployeesBillingLabel(Me))) / 2)))
         SetControlTop(GetNoActivityEmployeesBillingLabel(Me), CInt(RoundValue(GetControlTop(GetDataGridViewEmployeesBilling(Me)) + (GetControlHeight(GetDataGridViewEmployeesBilling(Me)) - GetControlHeight(GetNoActivityEmployeesBillingLabel(Me))) / 2)))
     End Sub
 
-    Private Sub PaintStatusBar(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub DataGridViewProjectsBilling_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         SetControlCursor(Me, DefaultCursor())
         If CountGridRows(GetGridRows(GetDataGridViewProjectsBilling(Me))) > 0 Then
             SetControlVisible(GetNoActivityProjectsBillingLabel(Me), False)
@@ -208,7 +208,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub CenterStatusLabel(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DataGridViewProjectsBilling_Resize(ByVal sender As Object, ByVal e As EventArgs)
         SetControlLeft(GetNoActivityProjectsBillingLabel(Me), CInt(RoundValue(GetControlLeft(GetDataGridViewProjectsBilling(Me)) + (GetControlWidth(GetDataGridViewProjectsBilling(Me)) - GetControlWidth(GetNoActivityProjectsBillingLabel(Me))) / 2)))
         SetControlTop(GetNoActivityProjectsBillingLabel(Me), CInt(RoundValue(GetControlTop(GetDataGridViewProjectsBilling(Me)) + (GetControlHeight(GetDataGridViewProjectsBilling(Me)) - GetControlHeight(GetNoActivityProjectsBillingLabel(Me))) / 2)))
     End Sub
@@ -217,9 +217,9 @@ Partial Public Class frmWeldaLioMain
     ''' Shows and enables the billing-type filter when its checkbox is on; otherwise hides and
     ''' disables it.
     ''' </summary>
-    Private Sub OnTimerElapsed(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBoxBillingTypeActivity_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
         If IsCheckBoxChecked(GetBillingTypeActivityCheckBox(Me)) Then
-            InvokeMainFormStepA(Me)
+            ReloadFilterLists(Me)
             SetControlVisible(GetBillingTypeActivityComboBox(Me), True)
             SetControlEnabled(GetBillingTypeActivityComboBox(Me), True)
             SetComboBoxBackColor(GetBillingTypeActivityComboBox(Me), GetWhiteColor())
@@ -237,7 +237,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub OnShutdownCheck(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ComboBoxBillingTypeActivity_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
         ' The refresh runs only while the billing-type combo is enabled, which is when its
         ' checkbox is on.
         If IsControlEnabled(GetBillingTypeActivityComboBox(Me)) Then
@@ -252,9 +252,9 @@ Partial Public Class frmWeldaLioMain
     ''' Shows and enables the expense currency filter when its checkbox is on; otherwise hides
     ''' it and refreshes the expenses when a currency was chosen.
     ''' </summary>
-    Private Sub OnSettingsSaved(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBoxByCurrencyExpenses_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
         If IsCheckBoxChecked(GetByCurrencyExpensesCheckBox(Me)) Then
-            InvokeMainFormStepA(Me)
+            ReloadFilterLists(Me)
             SetControlVisible(GetComboBoxCurrencyExpenses(Me), True)
             SetControlEnabled(GetComboBoxCurrencyExpenses(Me), True)
             SetComboBoxBackColor(GetComboBoxCurrencyExpenses(Me), GetWhiteColor())
@@ -263,7 +263,7 @@ Partial Public Class frmWeldaLioMain
             ' Checked before the selection is cleared below, so the expense refresh runs only
             ' when a currency was still shown.
             If CompareStringsWithOption(GetComboText(GetComboBoxCurrencyExpenses(Me)), "", False) <> 0 Then
-                RunStepAG(Me)
+                ReloadExpensesReport(Me)
             End If
             SetControlVisible(GetComboBoxCurrencyExpenses(Me), False)
             SetControlEnabled(GetComboBoxCurrencyExpenses(Me), False)
@@ -276,7 +276,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub OnMouseUpPanel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ComboBoxCurrencyExpenses_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         _hasPendingEdit = True
     End Sub
 End Class

@@ -6,7 +6,7 @@ Partial Public Class frmWeldaLioMain
 
 #Region "Form Event Handlers"
 
-    Private Sub OnRefreshTick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxCurrencyExpenses_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         _hasPendingEdit = True
         Completed = True
@@ -23,7 +23,7 @@ Partial Public Class frmWeldaLioMain
             SetLabelText(GetLabelMoreThanProjectsExpenses(Me), GetLabelText(GetLabelCurrencyTotalExpensesProjects(Me)))
         End If
 
-        RunStepA(Me)
+        ShowExpensesReport(Me)
 
         If IsCheckBoxChecked(GetCheckBoxCurrency(Me)) Then
             SetComboBoxBackColor(GetComboBoxCurrencyExpenses(Me), GetWhiteColor())
@@ -40,10 +40,10 @@ Partial Public Class frmWeldaLioMain
         _hasPendingEdit = False
     End Sub
 
-    Private Sub OnModeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxHideShowColumnsEmployeesExpenses_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         IsRecalculating = True
         Completed = True
-        InvokeMainFormStepP(Me)
+        RefreshExpensesReport(Me)
 
         If IsCheckBoxChecked(GetCheckBoxHideShowColumnsEmployeesExpenses(Me)) Then
             SetColumnVisible(GetGridColumn(GetGridColumns(GetDataGridViewEmployeesExpenses(Me)), 1), False)
@@ -58,13 +58,13 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub OnLoadCompleted2(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxHighlightWeekendsEmployeesExpenses_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         IsRecalculating = True
         Completed = True
-        InvokeMainFormStepP(Me)
+        RefreshExpensesReport(Me)
     End Sub
 
-    Private Sub ReportStatus()
+    Private Sub PopulateExpensesReportTypes()
         If GetComboItemCount(GetComboBoxItems(GetComboBoxReportTypeExpenses(Me))) = 0 Then
             AddComboItem(GetComboBoxItems(GetComboBoxReportTypeExpenses(Me)), StringDecoder.DecodeText("RQB4AHAAZQBuAHMAZQBzACAAbABpAHMAdAA="))
             AddComboItem(GetComboBoxItems(GetComboBoxReportTypeExpenses(Me)), StringDecoder.DecodeText("LQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0A"))
@@ -74,7 +74,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub ReportStatusDetails()
+    Private Sub PopulateActivityReportTypes()
         If GetComboItemCount(GetComboBoxItems(GetReportTypeActivityComboBox(Me))) = 0 Then
             AddComboItem(GetComboBoxItems(GetReportTypeActivityComboBox(Me)), StringDecoder.DecodeText("VABhAHMAawBzACAAbABpAHMAdAA="))
             AddComboItem(GetComboBoxItems(GetReportTypeActivityComboBox(Me)), StringDecoder.DecodeText("LQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0ALQAtAC0A"))
@@ -88,7 +88,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub UpdateControlStates4(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxLessThanEmployeesExpenses_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         IsRecalculating = True
 
         If IsCheckBoxChecked(GetCheckBoxLessThanEmployeesExpenses(Me)) Then
@@ -104,7 +104,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub OnPeriodicCheck(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxMoreThanEmployeesExpenses_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         IsRecalculating = True
 
         If IsCheckBoxChecked(GetCheckBoxMoreThanEmployeesExpenses(Me)) Then
@@ -126,7 +126,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub OnStateChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxHighlightExpensesEmployeesExpenses_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         IsRecalculating = True
 
         If IsCheckBoxChecked(GetCheckBoxHighlightExpensesEmployeesExpenses(Me)) Then
@@ -135,7 +135,7 @@ Partial Public Class frmWeldaLioMain
             SetControlEnabled(GetCheckBoxLessThanEmployeesExpenses(Me), False)
             SetControlEnabled(GetCheckBoxMoreThanEmployeesExpenses(Me), False)
             Completed = True
-            InvokeMainFormStepP(Me)
+            RefreshExpensesReport(Me)
         Else
             If IsCheckBoxChecked(GetCheckBoxLessThanEmployeesExpenses(Me)) Then
                 SetControlEnabled(GetTextBoxLessThanEmployeesExpenses(Me), True)
@@ -146,15 +146,15 @@ Partial Public Class frmWeldaLioMain
             SetControlEnabled(GetCheckBoxLessThanEmployeesExpenses(Me), True)
             SetControlEnabled(GetCheckBoxMoreThanEmployeesExpenses(Me), True)
             Completed = True
-            InvokeMainFormStepP(Me)
+            RefreshExpensesReport(Me)
         End If
     End Sub
 
-    Private Sub CaptureFirstValue(ByVal sender As Object, ByVal e As System.EventArgs)
-        _firstReading = ConvertToSingle2(GetTextBoxText(GetTextBoxLessThanEmployeesExpenses(Me)))
+    Private Sub TextBoxLessThanEmployeesExpenses_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+        _lessThanEmployeesExpenses = ConvertToSingle2(GetTextBoxText(GetTextBoxLessThanEmployeesExpenses(Me)))
     End Sub
 
-    Private Sub OnLoggingPoll(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxLessThanEmployeesExpenses_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _isActive Then
             Completed = True
             StopTimer(GetTimerUpdateReport(Me))
@@ -162,11 +162,11 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub CaptureSecondValue(ByVal sender As Object, ByVal e As System.EventArgs)
-        _lastSnoozeTime = ConvertToSingle2(GetTextBoxText(GetTextBoxMoreThanEmployeesExpenses(Me)))
+    Private Sub TextBoxMoreThanEmployeesExpenses_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+        _moreThanEmployeesExpenses = ConvertToSingle2(GetTextBoxText(GetTextBoxMoreThanEmployeesExpenses(Me)))
     End Sub
 
-    Private Sub OnSessionCheck(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxMoreThanEmployeesExpenses_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _isActive Then
             Completed = True
             StopTimer(GetTimerUpdateReport(Me))
@@ -174,11 +174,11 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub OnDeviceStateUpdate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxHideShowColumnsProjectsExpenses_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         IsCancelled = True
         Completed = True
-        InvokeMainFormStepP(Me)
+        RefreshExpensesReport(Me)
 
         If IsCheckBoxChecked(GetCheckBoxHideShowColumnsProjectsExpenses(Me)) Then
             SetColumnVisible(GetGridColumn(GetGridColumns(GetDataGridViewProjectsExpenses(Me)), 1), False)

@@ -1,7 +1,7 @@
 Partial Public Class frmWeldaLioMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub OnFormStateUpdate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxHighlightExpensesProjectsExpenses_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         IsCancelled = True
 
         ' While highlighting is on, both threshold check boxes and text boxes are disabled. When
@@ -25,18 +25,18 @@ Partial Public Class frmWeldaLioMain
 
         ' Both flags are set before the call, so anything the call reads sees them already set.
         Completed = True
-        InvokeMainFormStepP(Me)
+        RefreshExpensesReport(Me)
     End Sub
 
 
-    Private Sub OnLayoutSettled(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxHighlightWeekendsProjectsExpenses_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         IsCancelled = True
         Completed = True
-        InvokeMainFormStepP(Me)
+        RefreshExpensesReport(Me)
     End Sub
 
 
-    Private Sub OnPageNavigate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxLessThanProjectsExpenses_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         IsCancelled = True
 
         ' Both branches reset the text to the same default; the enabled state and back colour show
@@ -55,7 +55,7 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub OnSyncTick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxMoreThanProjectsExpenses_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         IsCancelled = True
 
         ' The checked and unchecked branches set different default texts.
@@ -82,7 +82,7 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub OnRetryCheck(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxLessThanProjectsExpenses_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Same rescheduling as the threshold change, but marks Completed rather than IsDirty2.
         If _isActive Then
             Completed = True
@@ -92,7 +92,7 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub OnStatusRefresh(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxMoreThanProjectsExpenses_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _isActive Then
             Completed = True
             StopTimer(GetTimerUpdateReport(Me))
@@ -101,7 +101,7 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub PaintGuardBorder(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub DataGridViewProjectsExpenses_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         ' Runs on every paint, so the cursor is reset and the notice follows the current row count
         ' without a separate notification. Zero rows shows the notice.
         SetControlCursor(Me, DefaultCursor())
@@ -114,7 +114,7 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub CenterGuardOnMain(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DataGridViewProjectsExpenses_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
         ' The notice is centred over the grid, e.g. grid Left 10, Width 400 and label Width 100
         ' give Left = 10 + (400 - 100) / 2 = 160. A label wider than the grid gets a negative
         ' offset and starts left of the grid.
@@ -123,7 +123,7 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub PaintGuardOverlay(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub DataGridViewEmployeesExpenses_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         SetControlCursor(Me, DefaultCursor())
 
         ' Same rule as the projects grid: the notice is shown only when the employees grid has no
@@ -136,13 +136,13 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub CenterOverlayOnMain(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DataGridViewEmployeesExpenses_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Same centring as for the projects notice, here over the employees grid.
         SetControlLeft(GetLabelNoExpensesToDisplayEmployees(Me), CInt(RoundValue(GetControlLeft(GetDataGridViewEmployeesExpenses(Me)) + (GetControlWidth(GetDataGridViewEmployeesExpenses(Me)) - GetControlWidth(GetLabelNoExpensesToDisplayEmployees(Me))) / 2)))
         SetControlTop(GetLabelNoExpensesToDisplayEmployees(Me), CInt(RoundValue(GetControlTop(GetDataGridViewEmployeesExpenses(Me)) + (GetControlHeight(GetDataGridViewEmployeesExpenses(Me)) - GetControlHeight(GetLabelNoExpensesToDisplayEmployees(Me))) / 2)))
     End Sub
 
-    Private Sub UpdateGuardPosition()
+    Private Sub ToggleProjectsBillingPanelHeight()
         Dim spacing As Integer
         Dim bottomOffset As Integer
 
@@ -170,7 +170,7 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub UpdateOverlayPosition()
+    Private Sub ToggleEmployeesBillingPanelHeight()
         Dim spacing As Integer
         Dim bottomOffset As Integer
 
@@ -192,7 +192,7 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub ApplyGuardLayout()
+    Private Sub ToggleEmployeesExpensesPanelHeight()
         Dim spacing As Integer
         Dim bottomOffset As Integer
 
@@ -214,7 +214,7 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub ApplyOverlayLayout()
+    Private Sub ToggleExpensesListPanelHeight()
         Dim spacing As Integer
         Dim bottomOffset As Integer
 
@@ -235,7 +235,7 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub RefreshGuardState()
+    Private Sub ResizeProjectsExpensesPanel()
         Dim spacing As Integer
         Dim bottomOffset As Integer
 
@@ -256,7 +256,7 @@ Partial Public Class frmWeldaLioMain
     End Sub
 
 
-    Private Sub RefreshOverlayState()
+    Private Sub ToggleProjectsExpensesPanelHeight()
         Dim spacing As Integer
         Dim bottomOffset As Integer
 

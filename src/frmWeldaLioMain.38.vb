@@ -15,7 +15,7 @@ Partial Public Class frmWeldaLioMain
 
 #End Region
 
-    Private Sub RunGuardCycle(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TimerFocusExpenses_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
         ' The timer is stopped before focusing and disposed at the end, so this handler runs once
         ' per timer.
         StopTimer(GetTimerFocusExpenses(Me))
@@ -31,7 +31,7 @@ Partial Public Class frmWeldaLioMain
         DisposeComponent(GetTimerFocusExpenses(Me))
     End Sub
 
-    Private Sub ProcessTimeSheet(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItemSelectAllExpensesDisabled_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             ' Only one grid is selected, and the employees grid is checked first.
             If IsControlVisible(GetDataGridViewEmployeesExpenses(Me)) Then
@@ -44,7 +44,7 @@ Partial Public Class frmWeldaLioMain
         End Try
     End Sub
 
-    Private Sub CopyTimeSheetToClipboard(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItemCopyCellsExpensesDisabled_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             If IsControlVisible(GetDataGridViewEmployeesExpenses(Me)) Then
                 ' The copy mode is set before reading the clipboard content because that content
@@ -60,7 +60,7 @@ Partial Public Class frmWeldaLioMain
         End Try
     End Sub
 
-    Private Sub CopyRowsWithHeaders(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItemCopyHeadersExpensesDisabled_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             If IsControlVisible(GetDataGridViewEmployeesExpenses(Me)) Then
                 ' Unlike the plain copy, this one always includes the header text.
@@ -75,7 +75,7 @@ Partial Public Class frmWeldaLioMain
         End Try
     End Sub
 
-    Private Sub CenterFormOnParent(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PanelEmptyPanelActivity_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Centres the label on the panel as panel left + (panel width - label width) / 2. For
         ' example, a panel at 10 that is 400 wide and a label 120 wide give 10 + 140 = 150. The
         ' top is worked out the same way from the heights.
@@ -84,24 +84,24 @@ Partial Public Class frmWeldaLioMain
         RefreshControlView(GetProcessingPleaseWaitActivityLabel(Me))
     End Sub
 
-    Private Sub CenterPanelInParent(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PanelEmptyPanelExpenses_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Same centring as the activity label, applied to the expenses label and panel.
         SetControlLeft(GetLabelProcessingPleaseWaitExpenses(Me), CInt(RoundValue(GetControlLeft(GetPanelEmptyPanelExpenses(Me)) + (GetControlWidth(GetPanelEmptyPanelExpenses(Me)) - GetControlWidth(GetLabelProcessingPleaseWaitExpenses(Me))) / 2)))
         SetControlTop(GetLabelProcessingPleaseWaitExpenses(Me), CInt(RoundValue(GetControlTop(GetPanelEmptyPanelExpenses(Me)) + (GetControlHeight(GetPanelEmptyPanelExpenses(Me)) - GetControlHeight(GetLabelProcessingPleaseWaitExpenses(Me))) / 2)))
         RefreshControlView(GetLabelProcessingPleaseWaitExpenses(Me))
     End Sub
 
-    Private Sub ToggleEnabledStates(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TimerHideMessages_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
         StopTimer(GetTimerHideMessages(Me))
         ' Both message controls are hidden together once their timer stops.
         SetControlVisible(GetFirstMessageControl(Me), False)
         SetControlVisible(GetSecondMessageControl(Me), False)
     End Sub
 
-    Private Sub UpdateCheckStates(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxHideShowColumnsEmployeesBilling_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         HasWarning = True
         IsDirty2 = True
-        InvokeMainFormStepO(Me)
+        ReloadActivityReport(Me)
         ' Column indexes are zero-based, so this hides or shows the second to fourth columns.
         ' Focus returns to the grid in both branches.
         If IsCheckBoxChecked(GetCheckBoxHideShowColumnsEmployeesBilling(Me)) Then
@@ -117,7 +117,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub SyncMenuCheckmarks(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxHighlightBillingDaysEmployees_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         HasWarning = True
         ' While billing-day highlighting is on, the less-than and more-than controls are disabled.
         If IsCheckBoxChecked(GetCheckBoxHighlightBillingDaysEmployees(Me)) Then
@@ -126,7 +126,7 @@ Partial Public Class frmWeldaLioMain
             SetControlEnabled(GetCheckBoxHilightBillingLessEmployees(Me), False)
             SetControlEnabled(GetCheckBoxHilightBillingMoreEmployees(Me), False)
             IsDirty2 = True
-            InvokeMainFormStepO(Me)
+            ReloadActivityReport(Me)
         Else
             ' Each threshold text box is re-enabled only if its own check box is checked. An
             ' unchecked one keeps its current enabled state.
@@ -139,36 +139,36 @@ Partial Public Class frmWeldaLioMain
             SetControlEnabled(GetCheckBoxHilightBillingLessEmployees(Me), True)
             SetControlEnabled(GetCheckBoxHilightBillingMoreEmployees(Me), True)
             IsDirty2 = True
-            InvokeMainFormStepO(Me)
+            ReloadActivityReport(Me)
         End If
     End Sub
 
-    Private Sub ResetTimerFlags(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxHighlightBillingWeekendsEmployees_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         HasWarning = True
         IsDirty2 = True
-        InvokeMainFormStepO(Me)
+        ReloadActivityReport(Me)
     End Sub
 
-    Private Sub RefreshGuardControls(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonChangeHeightActivityPanel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Only the first visible panel in this order is refreshed.
         If IsControlVisible(GetPanelEmployeesMonthlyActivity(Me)) Then
-            RunMainTaskNine(Me)
+            ToggleEmployeesHoursPanelHeight(Me)
         ElseIf IsControlVisible(GetPanelTasksList(Me)) Then
-            RunMainTaskTen(Me)
+            ToggleTasksListPanelHeight(Me)
         ElseIf IsControlVisible(GetPanelProjectsMonthlyBilling(Me)) Then
-            RunMainTaskEleven(Me)
+            ToggleProjectsBillingPanelHeight(Me)
         ElseIf IsControlVisible(GetPanelEmployeesMonthlyBilling(Me)) Then
-            RunMainTaskTwelve(Me)
+            ToggleEmployeesBillingPanelHeight(Me)
         ElseIf IsControlVisible(GetPanelProjectsMonthlyActivity(Me)) Then
-            RunMainTaskThirteen(Me)
+            ToggleProjectsHoursPanelHeight(Me)
         ElseIf IsControlVisible(GetPanelHideActivity(Me)) Then
-            RunMainTaskFourteen(Me)
+            ToggleHideActivityPanelHeight(Me)
         End If
         ' The button is brought to the front after the refresh so that it stays above the panels.
         BringControlToFront(GetChangeHeightActivityPanelButton(Me))
     End Sub
 
-    Private Sub RebuildTimeEntries(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxHilightBillingLessEmployees_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         HasWarning = True
         If IsCheckBoxChecked(GetCheckBoxHilightBillingLessEmployees(Me)) Then
             SetControlEnabled(GetTextBoxLessThanEmployeesBilling(Me), True)
@@ -188,7 +188,7 @@ Partial Public Class frmWeldaLioMain
         FocusControl(GetDataGridViewEmployeesBilling(Me))
     End Sub
 
-    Private Sub ValidateGuardInput(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxHilightBillingMoreEmployees_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         HasWarning = True
         If IsCheckBoxChecked(GetCheckBoxHilightBillingMoreEmployees(Me)) Then
             SetControlEnabled(GetTextBoxMoreThanEmployeesBilling(Me), True)
@@ -215,7 +215,7 @@ Partial Public Class frmWeldaLioMain
         FocusControl(GetDataGridViewEmployeesBilling(Me))
     End Sub
 
-    Private Sub ApplyDefaultGuard(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxLessThanEmployeesBilling_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _isActive Then
             IsDirty2 = True
             StopTimer(GetTimerUpdateReport(Me))
@@ -223,7 +223,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub ToggleRecordingMode(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxMoreThanEmployeesBilling_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _isActive Then
             IsDirty2 = True
             StopTimer(GetTimerUpdateReport(Me))

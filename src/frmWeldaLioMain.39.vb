@@ -20,10 +20,10 @@ Partial Public Class frmWeldaLioMain
     ''' projects billing grid to match the hide/show check box. Column 0 is never touched, so it
     ''' stays visible either way.
     ''' </summary>
-    Private Sub RefreshTaskMenus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxHideShowColumnsProjectsBilling_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         ExportEnabled = True
         IsDirty2 = True
-        InvokeMainFormStepO(Me)
+        ReloadActivityReport(Me)
         If IsCheckBoxChecked(GetHideShowColumnsProjectsBillingCheckBox(Me)) Then
             SetColumnVisible(GetGridColumn(GetGridColumns(GetDataGridViewProjectsBilling(Me)), 1), False)
             SetColumnVisible(GetGridColumn(GetGridColumns(GetDataGridViewProjectsBilling(Me)), 2), False)
@@ -40,7 +40,7 @@ Partial Public Class frmWeldaLioMain
     ''' Turning on day highlighting disables both limit boxes and both less/more check boxes, so
     ''' only one highlighting mode can be edited at a time.
     ''' </summary>
-    Private Sub RefreshFileMenus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxHighlightBillingDaysProjects_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         ExportEnabled = True
         If IsCheckBoxChecked(GetHighlightBillingDaysProjectsCheckBox(Me)) Then
             SetControlEnabled(GetLessThanProjectsBillingTextBox(Me), False)
@@ -62,20 +62,20 @@ Partial Public Class frmWeldaLioMain
             SetControlEnabled(GetHighlightBillingMoreProjectsCheckBox(Me), True)
         End If
         IsDirty2 = True
-        InvokeMainFormStepO(Me)
+        ReloadActivityReport(Me)
     End Sub
 
-    Private Sub UpdateSaveMenus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxHighlightWeekendsProjectsBilling_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         ExportEnabled = True
         IsDirty2 = True
-        InvokeMainFormStepO(Me)
+        ReloadActivityReport(Me)
     End Sub
 
     ''' <summary>
     ''' Both branches write the same default into the less-than box. Any limit the user typed is
     ''' therefore discarded whenever this check box is toggled.
     ''' </summary>
-    Private Sub RefreshReportMenus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxHilightBillingLessProjects_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         ExportEnabled = True
         If IsCheckBoxChecked(GetHighlightBillingLessProjectsCheckBox(Me)) Then
             SetControlEnabled(GetLessThanProjectsBillingTextBox(Me), True)
@@ -93,10 +93,10 @@ Partial Public Class frmWeldaLioMain
         FocusControl(GetDataGridViewProjectsBilling(Me))
     End Sub
 
-    Private Sub CalculateWeeklyTotal(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' _lastMinTime is replaced on every call. It always reflects the current text of the
+    Private Sub TextBoxLessThanProjectsBilling_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' _lessThanProjectsBilling is replaced on every call. It always reflects the current text of the
         ' less-than box, including the default written when the check box is toggled.
-        _lastMinTime = ConvertToSingle2(GetTextBoxText(GetLessThanProjectsBillingTextBox(Me)))
+        _lessThanProjectsBilling = ConvertToSingle2(GetTextBoxText(GetLessThanProjectsBillingTextBox(Me)))
     End Sub
 
     ''' <summary>
@@ -104,7 +104,7 @@ Partial Public Class frmWeldaLioMain
     ''' therefore leads to one report update after the last change. Before _isActive is set, changes
     ''' neither mark the report dirty nor start the timer.
     ''' </summary>
-    Private Sub RefreshBackupMenus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxLessThanProjectsBilling_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _isActive Then
             IsDirty2 = True
             StopTimer(GetTimerUpdateReport(Me))
@@ -116,7 +116,7 @@ Partial Public Class frmWeldaLioMain
     ''' This works like the less-than handler, but for the more-than limit, with a pale green back
     ''' colour. It also restarts the report timer so the new limit is applied to the report.
     ''' </summary>
-    Private Sub RefreshExportMenus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxHilightBillingMoreProjects_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         ExportEnabled = True
         If IsCheckBoxChecked(GetHighlightBillingMoreProjectsCheckBox(Me)) Then
             SetControlEnabled(GetMoreThanProjectsBillingTextBox(Me), True)
@@ -137,12 +137,12 @@ Partial Public Class frmWeldaLioMain
         FocusControl(GetDataGridViewProjectsBilling(Me))
     End Sub
 
-    Private Sub CalculateMonthlyTotal(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' _lastMaxTime is replaced on every call from the current text of the more-than box.
-        _lastMaxTime = ConvertToSingle2(GetTextBoxText(GetMoreThanProjectsBillingTextBox(Me)))
+    Private Sub TextBoxMoreThanProjectsBilling_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' _moreThanProjectsBilling is replaced on every call from the current text of the more-than box.
+        _moreThanProjectsBilling = ConvertToSingle2(GetTextBoxText(GetMoreThanProjectsBillingTextBox(Me)))
     End Sub
 
-    Private Sub RefreshRecoveryMenus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxMoreThanProjectsBilling_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _isActive Then
             IsDirty2 = True
             StopTimer(GetTimerUpdateReport(Me))
@@ -154,23 +154,23 @@ Partial Public Class frmWeldaLioMain
     ''' The panels are tested in this order and only the first visible one is refreshed. If several
     ''' were visible, the later ones would be skipped.
     ''' </summary>
-    Private Sub RefreshPrintMenus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonResizeExpensesReports_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         If IsControlVisible(GetPanelHideExpenses(Me)) Then
-            RunHideExpensesTask(Me)
+            ToggleProjectsExpensesPanelHeight(Me)
         ElseIf IsControlVisible(GetPanelExpensesList(Me)) Then
-            RunMainTaskSixteen(Me)
+            ToggleExpensesListPanelHeight(Me)
         ElseIf IsControlVisible(GetPanelEmployeesMonthlyExpenses(Me)) Then
-            RunMainTaskSeventeen(Me)
+            ToggleEmployeesExpensesPanelHeight(Me)
         ElseIf IsControlVisible(GetPanelProjectsMonthlyExpenses(Me)) Then
-            RunMainTaskEighteen(Me)
+            ResizeProjectsExpensesPanel(Me)
         End If
         ' The resize button is brought to the front after the refresh so it is not left behind the
         ' refreshed panel.
         BringControlToFront(GetButtonResizeExpensesReports(Me))
     End Sub
 
-    Private Sub ReloadDatabaseView(ByVal sender As Object, ByVal e As System.EventArgs)
-        RunMainTaskNineteen(Me)
+    Private Sub ButtonChangeHeightProjectsPanel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ToggleProjectsListPanelHeight(Me)
         ' The height button is raised after the reload so the refreshed view does not cover it.
         BringControlToFront(GetChangeHeightProjectsButton(Me))
     End Sub
@@ -180,27 +180,27 @@ Partial Public Class frmWeldaLioMain
         ThresholdIndex = GetGridRowIndex(GetDataGridViewActivity(Me))
     End Sub
 
-    Private Sub ResizeTaskPanels(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LabelProjectsTotalBilling_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         SetLabelText(GetHighlightBillingLessProjectsLabel(Me), GetLabelText(GetProjectsTotalBillingLabel(Me)))
         SetLabelText(GetHighlightBillingMoreProjectsLabel(Me), GetLabelText(GetProjectsTotalBillingLabel(Me)))
     End Sub
 
-    Private Sub ResizeReportPanels(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LabelEmployeesTotalBilling_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         SetLabelText(GetLabelHighlightBillingLessEmployees(Me), GetLabelText(GetEmployeesTotalBillingLabel(Me)))
         SetLabelText(GetLabelHighlightBillingMoreEmployees(Me), GetLabelText(GetEmployeesTotalBillingLabel(Me)))
     End Sub
 
-    Private Sub ResizeExpensePanels(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LabelCurrencyTotalExpensesEmployees_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         SetLabelText(GetLabelLessThanEmployeesExpenses(Me), GetLabelText(GetLabelCurrencyTotalExpensesEmployees(Me)))
         SetLabelText(GetLabelMoreThanEmployeesExpenses(Me), GetLabelText(GetLabelCurrencyTotalExpensesEmployees(Me)))
     End Sub
 
-    Private Sub ResizeBackupPanels(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub LabelCurrencyTotalExpensesProjects_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         SetLabelText(GetLabelLessThanProjectsExpenses(Me), GetLabelText(GetLabelCurrencyTotalExpensesProjects(Me)))
         SetLabelText(GetLabelMoreThanProjectsExpenses(Me), GetLabelText(GetLabelCurrencyTotalExpensesProjects(Me)))
     End Sub
 
-    Private Sub CenterPanelsInForm(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DataGridViewProjects_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Centres the label over the projects grid, not the form. For example, a grid with Left 10
         ' and Width 400 and a label 100 wide gives 10 + (400 - 100) / 2 = 160. Dividing by 2.0R
         ' keeps the half pixel from an odd difference for RoundValue to handle.
@@ -212,7 +212,7 @@ Partial Public Class frmWeldaLioMain
     ''' Moves the activity report type one step forward. Index 8 is the upper stop, so pressing
     ''' again at 8 does nothing.
     ''' </summary>
-    Private Sub IncrementAttemptCount(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonReportActivityRight_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             SetControlCursor(Me, GetWaitCursor())
             If GetComboSelectedIndex(GetReportTypeActivityComboBox(Me)) < 8 Then
@@ -225,7 +225,7 @@ Partial Public Class frmWeldaLioMain
     ''' <summary>
     ''' Moves the activity report type one step back and stops at index 0.
     ''' </summary>
-    Private Sub DecrementAttemptCount(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonReportActivityLeft_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             SetControlCursor(Me, GetWaitCursor())
             If GetComboSelectedIndex(GetReportTypeActivityComboBox(Me)) > 0 Then
@@ -238,7 +238,7 @@ Partial Public Class frmWeldaLioMain
     ''' <summary>
     ''' Moves the expenses report type one step forward, with index 4 as the upper stop.
     ''' </summary>
-    Private Sub IncrementRetryCount(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonReportExepnsesRight_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             SetControlCursor(Me, GetWaitCursor())
             If GetComboSelectedIndex(GetComboBoxReportTypeExpenses(Me)) < 4 Then
@@ -251,7 +251,7 @@ Partial Public Class frmWeldaLioMain
     ''' <summary>
     ''' Moves the expenses report type one step back and stops at index 0.
     ''' </summary>
-    Private Sub DecrementRetryCount(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonReportExpensesLeft_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             SetControlCursor(Me, GetWaitCursor())
             If GetComboSelectedIndex(GetComboBoxReportTypeExpenses(Me)) > 0 Then

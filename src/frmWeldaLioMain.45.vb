@@ -11,16 +11,16 @@ Partial Public Class frmWeldaLioMain
 
 #Region "Activity period"
 
-    ' Twin of BuildReportPeriodMessage (expenses): the period moves the pickers, then the view
+    ' Twin of ComboBoxPeriodExpenses_SelectedIndexChanged (expenses): the period moves the pickers, then the view
     ' is reloaded.
     Private Sub OnActivityPeriodSelected(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
-        CalculateWeekRange()
+        ApplyActivityPeriod()
         IsDirty2 = True
         RefreshActivityData(Me)
     End Sub
 
-    ' Twins of DecrementCount / IncrementCount (expenses period).
+    ' Twins of btnPeriodExpensesMinus_Click / btnPeriodExpensesPlus_Click (expenses period).
     Private Sub OnActivityPeriodStepBack(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         If GetComboSelectedIndex(GetPeriodActivityComboBox(Me)) > 0 Then
@@ -35,7 +35,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    ' Twins of StepDateBack / StepDateForward for the To picker.
+    ' Twins of btnMinusDayFromActivity_Click / btnPlusDayFromActivity_Click for the To picker.
     Private Sub OnActivityToDateStepBack(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         SetPickerValue(GetTasksToDateTimePicker(Me), GetPickerValue(GetTasksToDateTimePicker(Me)).AddDays(-1))
@@ -52,7 +52,7 @@ Partial Public Class frmWeldaLioMain
         SetComboText(GetPeriodActivityComboBox(Me), StringDecoder.DecodeText("VQBzAGUAcgAgAGQAZQBmAGkAbgBlAGQAIABwAGUAcgBpAG8AZAA="))
     End Sub
 
-    ' The To date picked by hand: the activity reload that ValidateDateRange2 does for From.
+    ' The To date picked by hand: the activity reload that DateTimePickerActivityTasksFrom_CloseUp does for From.
     Private Sub OnActivityToDateCloseUp(ByVal sender As Object, ByVal e As System.EventArgs)
         IsDirty2 = True
         RefreshActivityData(Me)
@@ -63,12 +63,12 @@ Partial Public Class frmWeldaLioMain
 
 #Region "Activity filters"
 
-    ' Twin of ApplyWeldaLioSettings (expenses project filter): the check box shows and clears
+    ' Twin of chkByProjectsExpenses_CheckedChanged (expenses project filter): the check box shows and clears
     ' its combo, or hides it and reloads when the combo held a value.
     Private Sub OnActivityFilterChecked(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim combo As Object = ActivityFilterCombo(sender)
         If IsCheckBoxChecked(sender) Then
-            InvokeMainFormStepA(Me)
+            ReloadFilterLists(Me)
             SetControlVisible(combo, True)
             SetControlEnabled(combo, True)
             SetComboBoxBackColor(combo, GetWhiteColor())
@@ -85,7 +85,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    ' Twin of CheckExpenseStatus: a value picked in a checked filter reloads the view.
+    ' Twin of cBoxProjectsExpenses_SelectedIndexChanged: a value picked in a checked filter reloads the view.
     Private Sub OnActivityFilterSelected(ByVal sender As Object, ByVal e As System.EventArgs)
         If IsCheckBoxChecked(ActivityFilterCheckBox(sender)) And CompareStringsWithOption(GetComboText(sender), "", False) <> 0 Then
             SetControlCursor(Me, GetWaitCursor())
@@ -110,7 +110,7 @@ Partial Public Class frmWeldaLioMain
 
     ' Only open projects: the setting the window loads into this check box (frmMain.FlagValue6).
     Private Sub OnShowOnlyOpenProjectsChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue6 = IsCheckBoxChecked(GetShowOnlyOpenProjectsTasksCheckBox(Me))
+        CType(GetMainForm(GetMyForms()), frmMain).FlagValue6 = IsCheckBoxChecked(GetShowOnlyOpenProjectsTasksCheckBox(Me))
         IsDirty2 = True
         RefreshActivityData(Me)
     End Sub

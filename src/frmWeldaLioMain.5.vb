@@ -21,7 +21,7 @@ Partial Public Class frmWeldaLioMain
     Friend Completed As Boolean
     Private Aborted As Boolean
 
-    Private Sub HandleFormLoad2(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub frmWeldaLioMain_Load(ByVal sender As Object, ByVal e As EventArgs)
         Dim spacing As Integer
         Dim activityColumn As DataGridViewColumn
         Dim projectsColumn As DataGridViewColumn
@@ -30,10 +30,10 @@ Partial Public Class frmWeldaLioMain
 
         FillProjectsDisplay(GetProjectsDisplayTableAdapter(Me), GetProjectsDisplayTable(GetWeldaLioDbDataSet(Me)))
         FillAssignEmployees(GetAssignEmployeesTableAdapter(Me), GetAssignEmployeesTable(GetWeldaLioDbDataSet(Me)))
-        If CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue1 Then
+        If CType(GetMainForm(GetMyForms()), frmMain).FlagValue1 Then
             Exit Sub
         End If
-        CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue1 = True
+        CType(GetMainForm(GetMyForms()), frmMain).FlagValue1 = True
         FillCurrency(GetCurrencyTableAdapter(Me), GetCurrencyTable(GetWeldaLioDbDataSet(Me)))
 
         Try
@@ -43,26 +43,26 @@ Partial Public Class frmWeldaLioMain
             Catch ex As Exception
                 ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAdwBoAGkAbABlACAAbABvAGEAZABpAG4AZwAgAHQAYQBiAGwAZQBzACAAKAAwADEAMQApAC4A"), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
             End Try
-            InvokeMainFormStepA(Me)
-            InvokeMainFormStepB(Me)
-            InvokeMainFormStepC(Me)
-            InvokeMainFormStepD(Me)
-            InvokeMainFormStepE(Me)
+            ReloadFilterLists(Me)
+            PopulateActivityPeriods(Me)
+            PopulateExpensesPeriods(Me)
+            PopulateExpensesReportTypes(Me)
+            PopulateActivityReportTypes(Me)
             BoundDataSource = New DataView(CType(GetTableByName(GetTablesCollection(GetWeldaLioDbDataSet(Me)), StringDecoder.DecodeText("")), DataTable))
             SetGridDataSource(GetDataGridViewActivity(Me), BoundDataSource)
             RefreshControlView(GetDataGridViewActivity(Me))
             SetControlVisible(GetPanelUpdatingReport(Me), True)
             BringControlToFront(GetPanelUpdatingReport(Me))
-            If CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue7 Then
-                SetControlHeight(Me, GetScreenWorkingArea(GetComputerScreen(GetSharedStateOther())).Height - 30)
-                SetControlWidth(Me, GetScreenWorkingArea(GetComputerScreen(GetSharedStateOther())).Width - CInt(RoundValue(GetScreenWorkingArea(GetComputerScreen(GetSharedStateOther())).Width / 20)))
-                SetControlTop(Me, CInt(RoundValue((GetScreenWorkingArea(GetComputerScreen(GetSharedStateOther())).Height - GetControlHeight(Me)) / 2)))
-                SetControlLeft(Me, CInt(RoundValue(GetScreenWorkingArea(GetComputerScreen(GetSharedStateOther())).Width / 50)))
+            If CType(GetMainForm(GetMyForms()), frmMain).FlagValue7 Then
+                SetControlHeight(Me, GetScreenWorkingArea(GetComputerScreen(GetMyComputer())).Height - 30)
+                SetControlWidth(Me, GetScreenWorkingArea(GetComputerScreen(GetMyComputer())).Width - CInt(RoundValue(GetScreenWorkingArea(GetComputerScreen(GetMyComputer())).Width / 20)))
+                SetControlTop(Me, CInt(RoundValue((GetScreenWorkingArea(GetComputerScreen(GetMyComputer())).Height - GetControlHeight(Me)) / 2)))
+                SetControlLeft(Me, CInt(RoundValue(GetScreenWorkingArea(GetComputerScreen(GetMyComputer())).Width / 50)))
             Else
-                SetControlLeft(Me, CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue10)
-                SetControlTop(Me, CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue11)
-                SetControlWidth(Me, CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue8)
-                SetControlHeight(Me, CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue9)
+                SetControlLeft(Me, CType(GetMainForm(GetMyForms()), frmMain).IntValue10)
+                SetControlTop(Me, CType(GetMainForm(GetMyForms()), frmMain).IntValue11)
+                SetControlWidth(Me, CType(GetMainForm(GetMyForms()), frmMain).IntValue8)
+                SetControlHeight(Me, CType(GetMainForm(GetMyForms()), frmMain).IntValue9)
             End If
             spacing = 10
             SetControlHeight(GetPanelExpensesList(Me), GetControlHeight(GetPanelActivity(Me)) - (GetControlHeight(GetGroupBoxActivityReportDefinition(Me)) + GetControlTop(GetPanelExpensesList(Me)) + spacing))
@@ -98,39 +98,39 @@ Partial Public Class frmWeldaLioMain
             SetComboSelectedItem(GetCBoxEmployeeExpenses(Me), Nothing)
             SetComboSelectedItem(GetComboBoxCurrencyExpenses(Me), Nothing)
             SetComboSelectedItem(GetComboBoxReportTypeExpenses(Me), StringDecoder.DecodeText("RQB4AHAAZQBuAHMAZQBzACAAbABpAHMAdAA="))
-            InvokeMainFormStepF(Me)
+            PopulateProjectsPeriods(Me)
             SetComboSelectedItem(GetPeriodProjectsComboBox(Me), StringDecoder.DecodeText(""))
             SetComboSelectedItem(GetClientsNameProjectsComboBox(Me), Nothing)
             SetComboSelectedItem(GetProjectsStatusProjectsComboBox(Me), Nothing)
             SetComboSelectedItem(GetBillingProjectsComboBox(Me), Nothing)
             SetComboSelectedItem(GetManagerProjectsComboBox(Me), Nothing)
             IsGuardActive = True
-            InvokeMainFormStepG(Me)
+            ReapplyActivityPeriod(Me)
             IsRefreshPending = True
-            InvokeMainFormStepH(Me)
+            ReapplyExpensesPeriod(Me)
             SuppressRefresh = True
-            InvokeMainFormStepI(Me)
+            ApplyProjectsPeriod(Me)
             IsTracking = True
-            InvokeMainFormStepJ(Me)
-            SetChecked(GetShowOnlyOpenProjectsTasksCheckBox(Me), CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue6)
-            SetChecked(GetChkOneCurrencyModeExpenses(Me), CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue11)
-            If CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue16 = 0 Then
+            ApplyManagementPeriod(Me)
+            SetChecked(GetShowOnlyOpenProjectsTasksCheckBox(Me), CType(GetMainForm(GetMyForms()), frmMain).FlagValue6)
+            SetChecked(GetChkOneCurrencyModeExpenses(Me), CType(GetMainForm(GetMyForms()), frmMain).FlagValue11)
+            If CType(GetMainForm(GetMyForms()), frmMain).IntValue16 = 0 Then
                 SetChecked(GetClientReportModeActivityCheckBox(Me), False)
-            ElseIf CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue16 = 1 Then
+            ElseIf CType(GetMainForm(GetMyForms()), frmMain).IntValue16 = 1 Then
                 SetChecked(GetClientReportModeActivityCheckBox(Me), True)
             End If
             SetComboSelectedItem(GetCurrencyActivityComboBox(Me), Nothing)
-            If CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue17 = 0 Then
+            If CType(GetMainForm(GetMyForms()), frmMain).IntValue17 = 0 Then
                 SetChecked(GetChkClientReportModeExpenses(Me), False)
-            ElseIf CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue17 = 1 Then
+            ElseIf CType(GetMainForm(GetMyForms()), frmMain).IntValue17 = 1 Then
                 SetChecked(GetChkClientReportModeExpenses(Me), True)
             End If
-            If CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue18 = 0 Then
+            If CType(GetMainForm(GetMyForms()), frmMain).IntValue18 = 0 Then
                 SetChecked(GetMinimizedViewModeProjectsCheckBox(Me), False)
-            ElseIf CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue18 = 1 Then
+            ElseIf CType(GetMainForm(GetMyForms()), frmMain).IntValue18 = 1 Then
                 SetChecked(GetMinimizedViewModeProjectsCheckBox(Me), True)
             End If
-            If CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue28 = 0 Then
+            If CType(GetMainForm(GetMyForms()), frmMain).IntValue28 = 0 Then
                 SetControlVisible(GetPanelActivity(Me), True)
                 SetControlVisible(GetPanelExpenses(Me), False)
                 SetControlVisible(GetPanelProjects(Me), False)
@@ -138,18 +138,18 @@ Partial Public Class frmWeldaLioMain
                 SetControlVisible(GetPanelEmployeesMonthlyActivity(Me), False)
                 BringControlToFront(GetPanelTasksList(Me))
                 SetComboSelectedIndex(GetReportTypeActivityComboBox(Me), 0)
-            ElseIf CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue28 = 1 Then
+            ElseIf CType(GetMainForm(GetMyForms()), frmMain).IntValue28 = 1 Then
                 SetControlVisible(GetPanelActivity(Me), False)
                 SetControlVisible(GetPanelExpenses(Me), True)
                 SetControlVisible(GetPanelProjects(Me), False)
-            ElseIf CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue28 = 2 Then
+            ElseIf CType(GetMainForm(GetMyForms()), frmMain).IntValue28 = 2 Then
                 SetControlVisible(GetPanelActivity(Me), False)
                 SetControlVisible(GetPanelExpenses(Me), False)
                 SetControlVisible(GetPanelProjects(Me), True)
             End If
-            If CompareStringsWithOption(CType(GetStateEntryValue(GetSharedStateValue()), frmMain).LicenseKind, StringDecoder.DecodeText("UABlAHIAbQBhAG4AZQBuAHQA"), False) = 0 Then
-                SetControlVisible(GetBigPopUpBuyLink(GetStateEntryItem(GetSharedStateValue())), False)
-                SetControlLeft(GetBigPopUpBottomPanel(GetStateEntryItem(GetSharedStateValue())), CInt(RoundValue((GetControlWidth(GetStateEntryItem(GetSharedStateValue())) - GetControlWidth(GetBigPopUpBottomPanel(GetStateEntryItem(GetSharedStateValue())))) / 2)))
+            If CompareStringsWithOption(CType(GetMainForm(GetMyForms()), frmMain).LicenseKind, StringDecoder.DecodeText("UABlAHIAbQBhAG4AZQBuAHQA"), False) = 0 Then
+                SetControlVisible(GetBigPopUpBuyLink(GetBigPopUpForm(GetMyForms())), False)
+                SetControlLeft(GetBigPopUpBottomPanel(GetBigPopUpForm(GetMyForms())), CInt(RoundValue((GetControlWidth(GetBigPopUpForm(GetMyForms())) - GetControlWidth(GetBigPopUpBottomPanel(GetBigPopUpForm(GetMyForms())))) / 2)))
                 SetItemVisible(GetRegisterWeldaLioMenuItem(Me), False)
                 SetItemVisible(GetActivateWeldaLioMenuItem(Me), False)
                 SetItemVisible(GetBuyWeldaLioMenuItem(Me), False)
@@ -161,12 +161,12 @@ Partial Public Class frmWeldaLioMain
             SetComboSelectedItem(GetTaskActivityComboBox(Me), Nothing)
             SetComboSelectedItem(GetEmployeeActivityComboBox(Me), Nothing)
             SetComboSelectedItem(GetCBoxPeriodManagement(Me), StringDecoder.DecodeText("QwB1AHIAcgBlAG4AdAAgAG0AbwBuAHQAaAA="))
-            InvokeMainFormStepK(Me)
-            InvokeMainFormStepL(Me)
+            LoadProjectNames(Me)
+            RefreshProjectList(Me)
             StartTimer(GetTimerOpacityReports(Me))
-            InvokeMainFormStepM(Me)
-            InvokeMainFormStepN(Me)
-            If CompareStringsWithOption(CType(GetStateEntryValue(GetSharedStateValue()), frmMain).Edition, StringDecoder.DecodeText(""), False) = 0 Then
+            RefreshControlStates(Me)
+            ApplyLayoutState(Me)
+            If CompareStringsWithOption(CType(GetMainForm(GetMyForms()), frmMain).Edition, StringDecoder.DecodeText(""), False) = 0 Then
                 heightOffset = GetControlTop(GetPanelPeriodActivity(Me)) - GetControlTop(GetPanelActivityReportsList(Me))
                 SetControlVisible(GetPanelActivityReportsList(Me), False)
                 SetControlTop(GetPanelPeriodActivity(Me), GetControlTop(GetPanelPeriodActivity(Me)) - heightOffset)
@@ -175,14 +175,14 @@ Partial Public Class frmWeldaLioMain
                 SetControlTop(GetPanelPeriodExpenses(Me), GetControlTop(GetPanelPeriodExpenses(Me)) - heightOffset)
                 SetControlTop(GetPanelOptionsExpenses(Me), GetControlTop(GetPanelOptionsExpenses(Me)) - heightOffset)
             End If
-            SetControlVisible(GetStateEntryOther(GetSharedStateValue()), False)
-            CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue1 = True
+            SetControlVisible(GetPleaseWaitForm(GetMyForms()), False)
+            CType(GetMainForm(GetMyForms()), frmMain).FlagValue1 = True
             IsDirty2 = True
-            InvokeMainFormStepO(Me)
+            ReloadActivityReport(Me)
             Completed = True
-            InvokeMainFormStepP(Me)
+            RefreshExpensesReport(Me)
             StartTimer(GetTimerFocusExpenses(Me))
-            If CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue7 Then
+            If CType(GetMainForm(GetMyForms()), frmMain).FlagValue7 Then
                 SetComboSelectedIndex(GetPeriodActivityComboBox(Me), 17)
                 SetComboSelectedIndex(GetComboBoxPeriodExpenses(Me), 17)
                 SetComboSelectedIndex(GetPeriodProjectsComboBox(Me), 17)
@@ -198,7 +198,7 @@ Partial Public Class frmWeldaLioMain
     Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
         Dim ioFunctions As WeldaLio.IOfunctions
 
-        CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue1 = False
+        CType(GetMainForm(GetMyForms()), frmMain).FlagValue1 = False
         Aborted = True
         If Not _isActive Then
             Exit Sub
@@ -220,7 +220,7 @@ Partial Public Class frmWeldaLioMain
             CloseOleDbConnection(GetTasksBetweenDatesAdapterSource(GetTasksListBetweenDatesTableAdapter1(Me)))
             CloseOleDbConnection(GetAssignEmployeesAdapterSource(GetAssignEmployeesTableAdapter(Me)))
             CloseOleDbConnection(ReadCurrencyValue(GetCurrencyTableAdapter(Me)))
-            CloseForm(ReadReportValue(GetSharedStateValue()))
+            CloseForm(GetPreparingReportForm(GetMyForms()))
             DisposeComponent(GetDataGridViewActivity(Me))
             DisposeComponent(GetDataGridViewEmployeesBilling(Me))
             DisposeComponent(GetDataGridViewProjectsHours(Me))
@@ -228,30 +228,30 @@ Partial Public Class frmWeldaLioMain
             DisposeComponent(GetDataGridViewExpenses(Me))
             DisposeComponent(GetDataGridViewProjects(Me))
             If GetWindowState(Me) = FormWindowState.Normal Then
-                CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue10 = GetControlLeft(Me)
-                CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue11 = GetControlTop(Me)
-                CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue8 = GetControlWidth(Me)
-                CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue9 = GetControlHeight(Me)
+                CType(GetMainForm(GetMyForms()), frmMain).IntValue10 = GetControlLeft(Me)
+                CType(GetMainForm(GetMyForms()), frmMain).IntValue11 = GetControlTop(Me)
+                CType(GetMainForm(GetMyForms()), frmMain).IntValue8 = GetControlWidth(Me)
+                CType(GetMainForm(GetMyForms()), frmMain).IntValue9 = GetControlHeight(Me)
             End If
             If GetWindowState(Me) = FormWindowState.Maximized Then
-                CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue8 = True
+                CType(GetMainForm(GetMyForms()), frmMain).FlagValue8 = True
             End If
             ioFunctions = New WeldaLio.IOfunctions()
             ExecuteFunctions(ioFunctions)
-            If IsTopMost(GetStateEntryItem(GetSharedStateValue())) Then
-                SetTopMost(GetStateEntryItem(GetSharedStateValue()), True)
-                SetTopMost(GetStateEntryItem(GetSharedStateValue()), False)
+            If IsTopMost(GetBigPopUpForm(GetMyForms())) Then
+                SetTopMost(GetBigPopUpForm(GetMyForms()), True)
+                SetTopMost(GetBigPopUpForm(GetMyForms()), False)
             End If
-            SetControlVisible(ReadReportTitle(GetSharedStateValue()), False)
-            DisposeComponent(ReadReportTitle(GetSharedStateValue()))
-            SetControlVisible(GetStateEntryOther(GetSharedStateValue()), False)
-            DisposeComponent(GetStateEntryOther(GetSharedStateValue()))
-            If IsControlEnabled(ReadReportValue(GetSharedStateValue())) Then
-                CloseForm(ReadReportValue(GetSharedStateValue()))
+            SetControlVisible(GetLoadingDataForm(GetMyForms()), False)
+            DisposeComponent(GetLoadingDataForm(GetMyForms()))
+            SetControlVisible(GetPleaseWaitForm(GetMyForms()), False)
+            DisposeComponent(GetPleaseWaitForm(GetMyForms()))
+            If IsControlEnabled(GetPreparingReportForm(GetMyForms())) Then
+                CloseForm(GetPreparingReportForm(GetMyForms()))
             End If
             DisposeComponent(GetFileSystemWatcherMdbReports(Me))
-            CType(GetStateEntryValue(GetSharedStateValue()), frmMain).FlagValue1 = False
-            CType(GetStateEntryValue(GetSharedStateValue()), frmMain).IntValue28 = 0
+            CType(GetMainForm(GetMyForms()), frmMain).FlagValue1 = False
+            CType(GetMainForm(GetMyForms()), frmMain).IntValue28 = 0
         Catch ex As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAbwBjAGMAdQByAHIAZQBkACAAdwBoAGkAbABlACAAYwBsAG8AcwBpAG4AZwAgAFQAaQBtAGUARwB1AGEAcgBkACAAUgBlAHAAbwByAHQAcwAgAHcAaQBuAGQAbwB3ACAAIAAoADIAMwA3ADQANgA5ADIAKQAuAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try

@@ -3,7 +3,7 @@ Partial Public Class frmWeldaLioMain
     Friend IsDirty As Boolean
 
     Private Sub RefreshControlStates()
-        If CompareStringsWithOption(DirectCast(GetStateEntryValue(GetSharedStateValue()), frmMain).ObjectValue3, StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="), False) = 0 Then
+        If CompareStringsWithOption(DirectCast(GetMainForm(GetMyForms()), frmMain).ObjectValue3, StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="), False) = 0 Then
             SetControlVisible(GetManagerProjectsCheckBox(Me), True)
             SetControlEnabled(GetManagerProjectsCheckBox(Me), True)
             SetCheckBoxChecked(GetManagerProjectsCheckBox(Me), False)
@@ -17,7 +17,7 @@ Partial Public Class frmWeldaLioMain
             SetItemVisible(GetExportReportDataToolStripMenuItem(Me), True)
         End If
 
-        If CompareStringsWithOption(DirectCast(GetStateEntryValue(GetSharedStateValue()), frmMain).ObjectValue3, StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
+        If CompareStringsWithOption(DirectCast(GetMainForm(GetMyForms()), frmMain).ObjectValue3, StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
             SetItemVisible(GetToolStripMenuItemBackupDatabase(Me), False)
             SetItemVisible(GetToolStripMenuItemDatabaseRecovery(Me), False)
             SetItemVisible(GetToolStripSeparator19(Me), False)
@@ -32,13 +32,13 @@ Partial Public Class frmWeldaLioMain
             SetCheckBoxChecked(GetManagerProjectsCheckBox(Me), True)
             SetControlEnabled(GetManagerProjectsCheckBox(Me), False)
             SetControlEnabled(GetManagerProjectsComboBox(Me), False)
-            SetComboText(GetManagerProjectsComboBox(Me), DirectCast(GetStateEntryItem(GetSharedStateValue()), frmBigPopUp).IntervalText)
-            ReloadSettings(Me)
+            SetComboText(GetManagerProjectsComboBox(Me), DirectCast(GetBigPopUpForm(GetMyForms()), frmBigPopUp).IntervalText)
+            RefreshProjectsReport(Me)
             SetControlEnabled(GetDeleteProjectLink(Me), False)
             SetMenuItemEnabled(GetDeleteProjectsTableMenuItem(Me), False)
         End If
 
-        If CompareStringsWithOption(DirectCast(GetStateEntryValue(GetSharedStateValue()), frmMain).ObjectValue3, StringDecoder.DecodeText(""), False) = 0 Then
+        If CompareStringsWithOption(DirectCast(GetMainForm(GetMyForms()), frmMain).ObjectValue3, StringDecoder.DecodeText(""), False) = 0 Then
             SetItemVisible(GetToolStripMenuItemNewProjectFile(Me), False)
             SetItemVisible(GetToolStripSeparator18(Me), False)
             SetItemVisible(GetToolStripMenuItemBackupDatabase(Me), False)
@@ -59,7 +59,7 @@ Partial Public Class frmWeldaLioMain
             SetItemVisible(GetToolStripButtonProjects(Me), False)
             SetCheckBoxChecked(GetByEmployeeActivityCheckBox(Me), True)
             SetControlEnabled(GetByEmployeeActivityCheckBox(Me), False)
-            SetComboText(GetEmployeeActivityComboBox(Me), DirectCast(GetStateEntryItem(GetSharedStateValue()), frmBigPopUp).IntervalText)
+            SetComboText(GetEmployeeActivityComboBox(Me), DirectCast(GetBigPopUpForm(GetMyForms()), frmBigPopUp).IntervalText)
             SetControlEnabled(GetEmployeeActivityComboBox(Me), False)
             SetColumnVisible(GetColumnByName(GetGridColumns(GetDataGridViewActivity(Me)), StringDecoder.DecodeText("")), False)
             SetColumnVisible(GetColumnByName(GetGridColumns(GetDataGridViewActivity(Me)), StringDecoder.DecodeText("VABhAHMAawBSAGEAdABlAEEAYwB0AGkAdgBpAHQAeQAyAA==")), False)
@@ -69,7 +69,7 @@ Partial Public Class frmWeldaLioMain
             SetCheckBoxChecked(GetChkByEmployeeExpenses(Me), True)
             SetControlEnabled(GetChkByEmployeeExpenses(Me), False)
             SetControlVisible(GetCBoxEmployeeExpenses(Me), True)
-            SetComboText(GetCBoxEmployeeExpenses(Me), DirectCast(GetStateEntryItem(GetSharedStateValue()), frmBigPopUp).IntervalText)
+            SetComboText(GetCBoxEmployeeExpenses(Me), DirectCast(GetBigPopUpForm(GetMyForms()), frmBigPopUp).IntervalText)
             SetControlEnabled(GetCBoxEmployeeExpenses(Me), False)
             SetControlTop(GetPanelPeriodExpenses(Me), GetControlTop(GetPanelExpensesReportsList(Me)))
             SetControlVisible(GetPanelHideFromEmployeeActivity(Me), False)
@@ -77,7 +77,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Friend Sub SyncTextValues()
+    Friend Sub LoadFilterLists()
         If IsDirty Then
             Return
         End If
@@ -96,8 +96,8 @@ Partial Public Class frmWeldaLioMain
 
         FillClientsTable(GetClientsTableAdapter(Me), GetClientsTable(GetWeldaLioDbDataSet(Me)))
         FillProjectsListTable(GetProjectsListTableAdapter(Me), GetProjectsListTable(GetWeldaLioDbDataSet(Me)))
-        InvokeMainFormStepK(Me)
-        InvokeMainFormStepL(Me)
+        LoadProjectNames(Me)
+        RefreshProjectList(Me)
         FillTasksTypesTable(GetTasksTypesTableAdapter1(Me), GetTasksTypesTable(GetWeldaLioDbDataSet(Me)))
         FillEmployeesTable(GetEmployeesTableAdapter1(Me), GetEmployeesTable(GetWeldaLioDbDataSet(Me)))
         FillExpensesTypesTable(GetExpensesTypesTableAdapter(Me), GetExpensesTypesTable(GetWeldaLioDbDataSet(Me)))
@@ -163,7 +163,7 @@ Partial Public Class frmWeldaLioMain
         End If
     End Sub
 
-    Private Sub HandleLinkClick2(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel2_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         SetControlVisible(GetPanelActivity(Me), True)
         SetControlVisible(GetPanelProjects(Me), False)
         SetControlVisible(GetPanelExpenses(Me), False)
@@ -172,7 +172,7 @@ Partial Public Class frmWeldaLioMain
         SetToolTipText(GetToolStripButtonNew(Me), StringDecoder.DecodeText(""))
     End Sub
 
-    Private Sub ValidateDateRange2(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DateTimePickerActivityTasksFrom_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs)
         If CompareDates(GetPickerValue(GetTasksToDateTimePicker(Me)), GetPickerValue(GetTasksFromDateTimePicker(Me))) < 0 Then
             SetPickerValue(GetTasksToDateTimePicker(Me), GetPickerValue(GetTasksFromDateTimePicker(Me)))
         End If
@@ -181,7 +181,7 @@ Partial Public Class frmWeldaLioMain
         SetComboText(GetPeriodActivityComboBox(Me), StringDecoder.DecodeText("VQBzAGUAcgAgAGQAZQBmAGkAbgBlAGQAIABwAGUAcgBpAG8AZAA="))
     End Sub
 
-    Private Sub StepDateBack(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnMinusDayFromActivity_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         Dim picker As Object = GetTasksFromDateTimePicker(Me)
         Dim currentDate As DateTime = GetPickerValue(GetTasksFromDateTimePicker(Me))
@@ -191,7 +191,7 @@ Partial Public Class frmWeldaLioMain
         SetComboSelectedIndex(GetPeriodActivityComboBox(Me), 19)
     End Sub
 
-    Private Sub StepDateForward(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPlusDayFromActivity_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlCursor(Me, GetWaitCursor())
         Dim picker As Object = GetTasksFromDateTimePicker(Me)
         Dim currentDate As DateTime = GetPickerValue(GetTasksFromDateTimePicker(Me))
@@ -201,18 +201,18 @@ Partial Public Class frmWeldaLioMain
         SetComboSelectedIndex(GetPeriodActivityComboBox(Me), 19)
     End Sub
 
-    Private Sub RestoreWindowLink(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        SelectTabPage(GetTabControl(GetStateEntryItem(GetSharedStateValue())), 1)
-        SetControlVisible(GetStateEntryItem(GetSharedStateValue()), True)
-        SetWindowState(GetStateEntryItem(GetSharedStateValue()), FormWindowState.Normal)
-        SetTopMost(GetStateEntryItem(GetSharedStateValue()), True)
-        SetTopMost(GetStateEntryItem(GetSharedStateValue()), False)
+    Private Sub LinkLabelAddTaskDayView_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        SelectTabPage(GetTabControl(GetBigPopUpForm(GetMyForms())), 1)
+        SetControlVisible(GetBigPopUpForm(GetMyForms()), True)
+        SetWindowState(GetBigPopUpForm(GetMyForms()), FormWindowState.Normal)
+        SetTopMost(GetBigPopUpForm(GetMyForms()), True)
+        SetTopMost(GetBigPopUpForm(GetMyForms()), False)
     End Sub
 
-    Private Sub ClearTaskFlag(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabelEditTaskDayView_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         If CountGridRows(GetGridRows(GetDataGridViewActivity(Me))) > 0 Then
-            LoadGridState(Me)
-            DirectCast(ReadReportItems(GetSharedStateValue()), frmTask)._isLoaded = False
+            EditSelectedTask(Me)
+            DirectCast(GetTaskForm(GetMyForms()), frmTask)._isLoaded = False
         End If
     End Sub
 

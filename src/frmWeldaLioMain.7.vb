@@ -29,7 +29,7 @@ Partial Public Class frmWeldaLioMain
 		End Try
 	End Sub
 
-	Private Sub ProcessTimerTick(ByVal a As System.Object, ByVal e As System.EventArgs)
+	Private Sub ComboBoxReportTypeActivity_SelectedIndexChanged(ByVal a As System.Object, ByVal e As System.EventArgs)
 		IsDirty2 = True
 		If TextStartsWith(GetComboText(GetReportTypeActivityComboBox(Me)), StringDecoder.DecodeText("LQAtAC0ALQA=")) Then
 			SetLabelText(GetPeriodTitleActivityLabel(Me), "")
@@ -90,7 +90,7 @@ Partial Public Class frmWeldaLioMain
 						StartTimer(GetTimerHideOrangeInCombos(Me))
 						SuppressAlert = False
 					End If
-					RefreshGridView(Me)
+					CalculateActivityTotals(Me)
 					SetControlVisible(GetDataGridViewActivity(Me), True)
 					RefreshControlView(GetDataGridViewActivity(Me))
 				Else
@@ -100,7 +100,7 @@ Partial Public Class frmWeldaLioMain
 					SetTextBoxText(GetSumActivityTextBox(Me), StringDecoder.DecodeText("MAA="))
 					SetTextBoxBaseReadOnly(GetSumActivityTextBox(Me), True)
 					SetLabelText(GetCurrencyActivityLabel(Me), "")
-					If CType(GetStateEntryItem(GetSharedStateValue()), frmBigPopUp).UserRole <> StringDecoder.DecodeText("") Then
+					If CType(GetBigPopUpForm(GetMyForms()), frmBigPopUp).UserRole <> StringDecoder.DecodeText("") Then
 						SetControlVisible(GetPanelTotalActivity(Me), True)
 					Else
 						SetControlVisible(GetPanelTotalActivity(Me), False)

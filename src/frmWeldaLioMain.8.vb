@@ -5,7 +5,7 @@ Partial Public Class frmWeldaLioMain
 
     Private _lastResultCode As Integer
 
-    Private Sub OnWeldaLioClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxReportTypeExpenses_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Me.Completed = True
 
@@ -36,7 +36,7 @@ Partial Public Class frmWeldaLioMain
 
         End If
 
-        ' The wait cursor and updating panel are set before RunStepA so they show while the update
+        ' The wait cursor and updating panel are set before ShowExpensesReport so they show while the update
         ' runs.
         SetControlCursor(Me, GetWaitCursor())
 
@@ -45,7 +45,7 @@ Partial Public Class frmWeldaLioMain
         SetControlVisible(GetPanelUpdatingReport(Me), True)
         BringControlToFront(GetPanelUpdatingReport(Me))
 
-        RunStepA(Me)
+        ShowExpensesReport(Me)
 
         StartTimer(GetTimerHideUpdateIcon(Me))
 

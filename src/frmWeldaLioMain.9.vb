@@ -1,7 +1,7 @@
 Partial Public Class frmWeldaLioMain
     Inherits Form
 
-    Friend Sub UpdateViewState()
+    Friend Sub ShowActivityReport()
         Try
             If Not Aborted Then
                 SetControlCursor(Me, GetWaitCursor())
@@ -17,7 +17,7 @@ Partial Public Class frmWeldaLioMain
                     SetTextBoxText(GetTasksTimeSumTextBox(Me), StringDecoder.DecodeText("MAA="))
                     SetTextBoxText(GetSumActivityTextBox(Me), StringDecoder.DecodeText("MAA="))
                     SetControlEnabled(GetByCurrencyActivityCheckBox(Me), True)
-                    RunStepB(Me)
+                    ShowTasksList(Me)
                     If Not IsComboBoxFocused(GetTaskActivityComboBox(Me)) And Not IsControlFocused(GetRemarkActivityTextBox(Me)) Then
                         FocusControl(GetDataGridViewActivity(Me))
                     End If
@@ -59,7 +59,7 @@ Partial Public Class frmWeldaLioMain
                     SetControlEnabled(GetByCurrencyActivityCheckBox(Me), True)
                     SetControlLeft(GetPanelOptionsEmployeesHoursByDates(Me), GetControlLeft(GetPanelOptionsTasksList(Me)))
                     BringControlToFront(GetChangeHeightActivityPanelButton(Me))
-                    RunStepC(Me)
+                    BuildEmployeesHoursGrid(Me)
                     If Not IsComboBoxFocused(GetTaskActivityComboBox(Me)) And Not IsControlFocused(GetRemarkActivityTextBox(Me)) Then
                         FocusControl(GetDataGridViewEmployeesHours(Me))
                     End If
@@ -100,7 +100,7 @@ Partial Public Class frmWeldaLioMain
                     SetControlLeft(GetPanelOptionsProjectsHoursByDates(Me), GetControlLeft(GetPanelOptionsTasksList(Me)))
                     SetControlEnabled(GetByCurrencyActivityCheckBox(Me), True)
                     BringControlToFront(GetChangeHeightActivityPanelButton(Me))
-                    RunStepD(Me)
+                    BuildProjectsHoursGrid(Me)
                     If Not IsComboBoxFocused(GetTaskActivityComboBox(Me)) And Not IsControlFocused(GetRemarkActivityTextBox(Me)) Then
                         FocusControl(GetDataGridViewProjectsHours(Me))
                     End If
@@ -151,12 +151,12 @@ Partial Public Class frmWeldaLioMain
                     End Try
                     SetControlVisible(GetPanelOptionsEmployeesHoursByDates(Me), False)
                     IsDirty2 = True
-                    RunStepC(Me)
+                    BuildEmployeesHoursGrid(Me)
                     IsDirty2 = True
-                    RunStepD(Me)
+                    BuildProjectsHoursGrid(Me)
                     IsDirty2 = True
                     BringControlToFront(GetChangeHeightActivityPanelButton(Me))
-                    RunStepE(Me)
+                    BuildHoursSummaryGrid(Me)
                     SetControlVisible(GetPanelHideActivity(Me), False)
                     SetControlVisible(GetPanelOptionsEmployeesHoursByDates(Me), False)
                     SetControlVisible(GetPanelOptionsProjectsHoursByDates(Me), False)
@@ -177,7 +177,7 @@ Partial Public Class frmWeldaLioMain
                     SetControlVisible(GetDaysEmployeesBillingLabel(Me), True)
                     SetControlVisible(GetDaysEmployeesBillingTextBox(Me), True)
                     If Not _mouseHeld Then
-                        RunStepB(Me)
+                        ShowTasksList(Me)
                         Dim rowCount As Integer = CountGridRows(GetGridRows(GetDataGridViewActivity(Me)))
                         Dim index As Integer = 0
                         Dim sameCurrency As Boolean = True
@@ -220,8 +220,8 @@ Partial Public Class frmWeldaLioMain
                             BringControlToFront(GetPanelHideActivity(Me))
                             SetControlVisible(GetProcessingPleaseWaitActivityLabel(Me), False)
                             BringControlToFront(GetChangeHeightActivityPanelButton(Me))
-                            If Not IsControlVisible(ReadResourceValue(GetSharedStateValue())) Then
-                                SetControlVisible(ReadResourceValue(GetSharedStateValue()), True)
+                            If Not IsControlVisible(GetPreparingReportWindow(GetMyForms())) Then
+                                SetControlVisible(GetPreparingReportWindow(GetMyForms()), True)
                             End If
                             SuppressAlert = True
                             StartTimer(GetTimerHideMessages(Me))
@@ -236,7 +236,7 @@ Partial Public Class frmWeldaLioMain
                         End If
                     End If
                     If _mouseHeld Then
-                        RunStepB(Me)
+                        ShowTasksList(Me)
                         Dim rowCount As Integer = CountGridRows(GetGridRows(GetDataGridViewActivity(Me)))
                         Dim index As Integer = 0
                         Dim sameCurrency As Boolean = True
@@ -288,7 +288,7 @@ Partial Public Class frmWeldaLioMain
                     End Try
                     IsDirty2 = True
                     BringControlToFront(GetChangeHeightActivityPanelButton(Me))
-                    RunStepF(Me)
+                    BuildEmployeesBillingGrid(Me)
                     SetControlVisible(GetPanelHideActivity(Me), False)
                     SetControlVisible(GetPanelOptionsEmployeesHoursByDates(Me), False)
                     SetControlVisible(GetPanelOptionsProjectsHoursByDates(Me), False)
@@ -304,7 +304,7 @@ Partial Public Class frmWeldaLioMain
                     SetTextBoxText(GetDailyAverageProjectsBillingTextBox(Me), StringDecoder.DecodeText("MAA="))
                     SetTextBoxText(GetDaysProjectsBillingTextBox(Me), StringDecoder.DecodeText("MAA="))
                     If Not _mouseHeld Then
-                        RunStepB(Me)
+                        ShowTasksList(Me)
                         Dim rowCount As Integer = CountGridRows(GetGridRows(GetDataGridViewActivity(Me)))
                         Dim index As Integer = 0
                         Dim sameCurrency As Boolean = True
@@ -346,8 +346,8 @@ Partial Public Class frmWeldaLioMain
                             SetControlEnabled(GetCurrencyActivityComboBox(Me), True)
                             SetComboBoxBackColor(GetCurrencyActivityComboBox(Me), GetOrangeColor())
                             ClearGridRows(GetGridRows(GetDataGridViewProjectsBilling(Me)))
-                            If Not IsControlVisible(ReadResourceValue(GetSharedStateValue())) Then
-                                SetControlVisible(ReadResourceValue(GetSharedStateValue()), True)
+                            If Not IsControlVisible(GetPreparingReportWindow(GetMyForms())) Then
+                                SetControlVisible(GetPreparingReportWindow(GetMyForms()), True)
                             End If
                             SuppressAlert = True
                             StartTimer(GetTimerHideMessages(Me))
@@ -362,7 +362,7 @@ Partial Public Class frmWeldaLioMain
                         End If
                     End If
                     If _mouseHeld Then
-                        RunStepB(Me)
+                        ShowTasksList(Me)
                         Dim rowCount As Integer = CountGridRows(GetGridRows(GetDataGridViewActivity(Me)))
                         Dim index As Integer = 0
                         Dim sameCurrency As Boolean = True
@@ -413,7 +413,7 @@ Partial Public Class frmWeldaLioMain
                         ShowMessageBox(StringDecoder.DecodeText("UgBlAHAAbwByAHQAIABFAHIAcgBvAHIAIAAoADMANAA3ADYAMgAzADYAMgApAC4A"), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     End Try
                     IsDirty2 = True
-                    RunStepG(Me)
+                    BuildProjectsBillingGrid(Me)
                     SetControlVisible(GetPanelHideActivity(Me), False)
                     SetControlVisible(GetPanelOptionsEmployeesHoursByDates(Me), False)
                     SetControlVisible(GetPanelOptionsProjectsHoursByDates(Me), False)
@@ -428,7 +428,7 @@ Partial Public Class frmWeldaLioMain
                     SetTextBoxText(GetTotalHoursProjectTextBox(Me), StringDecoder.DecodeText("MAA="))
                     SetControlVisible(GetDataGridViewProjectsHours(Me), True)
                     If Not _mouseHeld Then
-                        RunStepB(Me)
+                        ShowTasksList(Me)
                         Dim rowCount As Integer = CountGridRows(GetGridRows(GetDataGridViewActivity(Me)))
                         Dim index As Integer = 0
                         Dim sameCurrency As Boolean = True
@@ -466,8 +466,8 @@ Partial Public Class frmWeldaLioMain
                             SetControlEnabled(GetCurrencyActivityComboBox(Me), True)
                             SetComboBoxBackColor(GetCurrencyActivityComboBox(Me), GetOrangeColor())
                             ClearGridRows(GetGridRows(GetDataGridViewProjectsBilling(Me)))
-                            If Not IsControlVisible(ReadResourceValue(GetSharedStateValue())) Then
-                                SetControlVisible(ReadResourceValue(GetSharedStateValue()), True)
+                            If Not IsControlVisible(GetPreparingReportWindow(GetMyForms())) Then
+                                SetControlVisible(GetPreparingReportWindow(GetMyForms()), True)
                             End If
                             SuppressAlert = True
                             Return
@@ -493,11 +493,11 @@ Partial Public Class frmWeldaLioMain
                         ShowMessageBox(StringDecoder.DecodeText("UgBlAHAAbwByAHQAIABFAHIAcgBvAHIAIAAoADIAMwA2ADkAOQA0ADQAMwAyACkALgA="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     End Try
                     IsDirty2 = True
-                    RunStepF(Me)
+                    BuildEmployeesBillingGrid(Me)
                     IsDirty2 = True
-                    RunStepG(Me)
+                    BuildProjectsBillingGrid(Me)
                     IsDirty2 = True
-                    RunStepH(Me)
+                    BuildBillingSummaryGrid(Me)
                     SetControlVisible(GetDailyAverageEmployeesBillingLabel(Me), False)
                     SetControlVisible(GetDailyAverageEmployeesBillingTextBox(Me), False)
                     SetControlVisible(GetCurrencyEmployeesAverageDailyBillingLabel(Me), False)

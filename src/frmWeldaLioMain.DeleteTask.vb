@@ -1,9 +1,9 @@
 Partial Public Class frmWeldaLioMain
     Inherits System.Windows.Forms.Form
 
-    ' Twin of DeleteAllEntries for the activity list: asks, deletes the selected task's TasksList
+    ' Twin of DeleteSelectedExpense for the activity list: asks, deletes the selected task's TasksList
     ' row, removes it from the grid (through its DataRowView: the grid is bound to BoundDataSource)
-    ' and recomputes the count and the hours (CalculateWeldaLioSummary).
+    ' and recomputes the count and the hours (CalculateActivityTotals).
     ' No question text for it survives: the delete link's caption asks.
     Friend Sub DeleteTask()
         Try
@@ -16,7 +16,7 @@ Partial Public Class frmWeldaLioMain
             If MsgBox(Me.LinkLabelDeleteTaskDayView.Text, MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.DefaultButton2) = MsgBoxResult.Yes Then
                 Me.TasksListTableAdapter1.DeleteTaskById(TaskID)
                 CType(Me.DataGridViewActivity.Rows(RowIndex).DataBoundItem, DataRowView).Delete()
-                CalculateWeldaLioSummary()
+                CalculateActivityTotals()
                 Me.TimerHideUpdateIcon.Start()
                 Me.DataGridViewActivity.Focus()
             End If

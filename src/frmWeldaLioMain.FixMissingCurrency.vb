@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-' clsFixMissingCurrencyInExpenses (called by frmWeldaLioMain.LoadExpenseRates): kept in a
+' clsFixMissingCurrencyInExpenses (called by frmWeldaLioMain.CalculateExpensesTotals): kept in a
 ' frmWeldaLioMain file because it needs the data layer, which the default build leaves out.
 
 ''' <summary>

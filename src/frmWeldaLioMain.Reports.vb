@@ -1,16 +1,16 @@
 Partial Public Class frmWeldaLioMain
     Inherits System.Windows.Forms.Form
 
-    ' The monthly activity grids of the activity view's report types (RunStepC, D, F, G), shaped as the expenses
-    ' twins GenerateWeldaLioReport and GenerateTimesheetReport shape theirs: per month a header row (month, then
+    ' The monthly activity grids of the activity view's report types (BuildEmployeesHoursGrid, D, F, G), shaped as the expenses
+    ' twins BuildEmployeesExpensesGrid and BuildProjectsExpensesGrid shape theirs: per month a header row (month, then
     ' the month's total, daily average and days) and one row per employee or project (column 0) with its hours or
     ' billing per day of the month (columns 4 to 34 = days 1 to 31) and its total, daily average and days with
     ' activity (columns 1 to 3); then the grand-total row and, below it, the totals per employee or project. The
-    ' rows are the tasks of the activity list's query and filters (RunStepB), whose hours and billing it computes.
+    ' rows are the tasks of the activity list's query and filters (ShowTasksList), whose hours and billing it computes.
     Private Sub BuildMonthlyActivityGrid(grid As DataGridView, keyColumn As String, valueColumn As String, totalBox As TextBox, averageBox As TextBox, daysBox As TextBox, lessCheck As CheckBox, lessBox As TextBox, moreCheck As CheckBox, moreBox As TextBox, allDaysCheck As CheckBox, weekendsCheck As CheckBox, ByRef keepScroll As Boolean)
         If Not IsDirty2 Or Aborted Then Exit Sub
         Dim firstDisplayedRow As Integer = grid.FirstDisplayedScrollingRowIndex
-        RunStepB(Me)
+        ShowTasksList(Me)
         IsDirty2 = False
         ShowActivityPanel(grid)
         Dim keys As New List(Of String)
@@ -35,7 +35,7 @@ Partial Public Class frmWeldaLioMain
         Dim totalRow As Integer = months * (keys.Count + 1)
         grid.RowCount = totalRow + 4 + keys.Count
         Dim bold As New Font(grid.Font, FontStyle.Bold)
-        Dim weekStart As Integer = CType(GetStateEntryValue(GetSharedStateValue()), frmMain).WeekStartDay
+        Dim weekStart As Integer = CType(GetMainForm(GetMyForms()), frmMain).WeekStartDay
         Dim keyTotals(keys.Count - 1) As Double
         Dim keyDays(keys.Count - 1) As Integer
         For m As Integer = 0 To months - 1
@@ -117,7 +117,7 @@ Partial Public Class frmWeldaLioMain
         Next
     End Sub
 
-    ' The summary report types (RunStepE, H, M) show the employees grid with the projects grid's rows below it.
+    ' The summary report types (BuildHoursSummaryGrid, H, M) show the employees grid with the projects grid's rows below it.
     Private Shared Sub AppendGridRows(target As DataGridView, source As DataGridView)
         If source.RowCount = 0 Then Exit Sub
         Dim first As Integer = target.RowCount + 1

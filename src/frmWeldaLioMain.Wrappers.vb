@@ -1818,7 +1818,7 @@ Partial Public Class frmWeldaLioMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetMainLookup(form As Object, separator As Object) As Object
+    Friend Shared Function BuildExportLines(form As Object, separator As Object) As Object
         Return DirectCast(form, frmWeldaLioMain).BuildExportLines(DirectCast(separator, String))
     End Function
 
@@ -1898,17 +1898,17 @@ Partial Public Class frmWeldaLioMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetSharedResource() As Object
+    Friend Shared Function GetMyApplication() As Object
         Return My.Application
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetSharedStateOther() As Object
+    Friend Shared Function GetMyComputer() As Object
         Return My.Computer
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetSharedStateValue() As Object
+    Friend Shared Function GetMyForms() As Object
         Return My.Forms
     End Function
 
@@ -2353,67 +2353,67 @@ Partial Public Class frmWeldaLioMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetStateEntryValue(forms As Object) As Object
+    Friend Shared Function GetMainForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetStateEntryItem(forms As Object) As Object
+    Friend Shared Function GetBigPopUpForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmBigPopUp
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadReportLabel(forms As Object) As Object
+    Friend Shared Function GetDataForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadReportTitle(forms As Object) As Object
+    Friend Shared Function GetLoadingDataForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmLoadingData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadReportItems(forms As Object) As Object
+    Friend Shared Function GetTaskForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmTask
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadReportValue(forms As Object) As Object
+    Friend Shared Function GetPreparingReportForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmPreparingReport
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadResourceValue(forms As Object) As Object
+    Friend Shared Function GetPreparingReportWindow(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmPreparingReport
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetResourceEntryA(forms As Object) As Object
+    Friend Shared Function GetProjectForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmProject
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetResourceEntryB(forms As Object) As Object
+    Friend Shared Function GetApplicationSettingsForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmApplicationSettings
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetResourceEntryC(forms As Object) As Object
+    Friend Shared Function GetAboutForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmAbout
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetResourceEntryD(forms As Object) As Object
+    Friend Shared Function GetExpenseForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmExpense
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetStateEntryOther(forms As Object) As Object
+    Friend Shared Function GetPleaseWaitForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmPleaseWait
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ApplyDataFilter(dataForm As Object, panelName As Object)
+    Friend Shared Sub ShowDataPanel(dataForm As Object, panelName As Object)
         DirectCast(dataForm, frmData).ShowPanel(DirectCast(panelName, String))
     End Sub
 
@@ -2643,347 +2643,347 @@ Partial Public Class frmWeldaLioMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStepA(form As Object)
-        DirectCast(form, frmWeldaLioMain).RunWorkflow()
+    Friend Shared Sub ShowExpensesReport(form As Object)
+        DirectCast(form, frmWeldaLioMain).ShowExpensesReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepP(form As Object)
-        DirectCast(form, frmWeldaLioMain).RunWorkflow()
+    Friend Shared Sub RefreshExpensesReport(form As Object)
+        DirectCast(form, frmWeldaLioMain).ShowExpensesReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function CanRunStepJ(form As Object) As Boolean
-        Return DirectCast(form, frmWeldaLioMain).ValidateGridRows()
+    Friend Shared Function CheckSingleExpensesCurrency(form As Object) As Boolean
+        Return DirectCast(form, frmWeldaLioMain).CheckSingleExpensesCurrency()
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStepK(form As Object)
-        DirectCast(form, frmWeldaLioMain).GenerateWeldaLioReport()
+    Friend Shared Sub BuildEmployeesExpensesGrid(form As Object)
+        DirectCast(form, frmWeldaLioMain).BuildEmployeesExpensesGrid()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStepL(form As Object)
-        DirectCast(form, frmWeldaLioMain).GenerateTimesheetReport()
+    Friend Shared Sub BuildProjectsExpensesGrid(form As Object)
+        DirectCast(form, frmWeldaLioMain).BuildProjectsExpensesGrid()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function CanRunStepO(form As Object) As Boolean
-        Return DirectCast(form, frmWeldaLioMain).ValidateFirstRange()
+    Friend Shared Function ValidateLessThanEmployeesHours(form As Object) As Boolean
+        Return DirectCast(form, frmWeldaLioMain).ValidateLessThanEmployeesHours()
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function CanRunStepP(form As Object) As Boolean
-        Return DirectCast(form, frmWeldaLioMain).ValidateSecondRange()
+    Friend Shared Function ValidateMoreThanEmployeesHours(form As Object) As Boolean
+        Return DirectCast(form, frmWeldaLioMain).ValidateMoreThanEmployeesHours()
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function CanRunStepQ(form As Object) As Boolean
-        Return DirectCast(form, frmWeldaLioMain).ValidateThirdRange()
+    Friend Shared Function ValidateLessThanProjectsHours(form As Object) As Boolean
+        Return DirectCast(form, frmWeldaLioMain).ValidateLessThanProjectsHours()
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function CanRunStepR(form As Object) As Boolean
-        Return DirectCast(form, frmWeldaLioMain).ValidateFourthRange()
+    Friend Shared Function ValidateMoreThanProjectsHours(form As Object) As Boolean
+        Return DirectCast(form, frmWeldaLioMain).ValidateMoreThanProjectsHours()
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function CanRunStepS(form As Object) As Boolean
-        Return DirectCast(form, frmWeldaLioMain).ValidateStartTime()
+    Friend Shared Function ValidateLessThanEmployeesBilling(form As Object) As Boolean
+        Return DirectCast(form, frmWeldaLioMain).ValidateLessThanEmployeesBilling()
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function CanRunStepT(form As Object) As Boolean
-        Return DirectCast(form, frmWeldaLioMain).ValidateEndTime()
+    Friend Shared Function ValidateMoreThanEmployeesBilling(form As Object) As Boolean
+        Return DirectCast(form, frmWeldaLioMain).ValidateMoreThanEmployeesBilling()
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function CanRunStepU(form As Object) As Boolean
-        Return DirectCast(form, frmWeldaLioMain).ValidateMinTime()
+    Friend Shared Function ValidateLessThanProjectsBilling(form As Object) As Boolean
+        Return DirectCast(form, frmWeldaLioMain).ValidateLessThanProjectsBilling()
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function CanRunStepV(form As Object) As Boolean
-        Return DirectCast(form, frmWeldaLioMain).ValidateMaxTime()
+    Friend Shared Function ValidateMoreThanProjectsBilling(form As Object) As Boolean
+        Return DirectCast(form, frmWeldaLioMain).ValidateMoreThanProjectsBilling()
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function CanRunStepW(form As Object) As Boolean
-        Return DirectCast(form, frmWeldaLioMain).ValidateAlarmTime()
+    Friend Shared Function ValidateLessThanEmployeesExpenses(form As Object) As Boolean
+        Return DirectCast(form, frmWeldaLioMain).ValidateLessThanEmployeesExpenses()
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function CanRunStepX(form As Object) As Boolean
-        Return DirectCast(form, frmWeldaLioMain).ValidateSnoozeTime()
+    Friend Shared Function ValidateMoreThanEmployeesExpenses(form As Object) As Boolean
+        Return DirectCast(form, frmWeldaLioMain).ValidateMoreThanEmployeesExpenses()
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function CanRunStepY(form As Object) As Boolean
-        Return DirectCast(form, frmWeldaLioMain).ValidateSmallerValue()
+    Friend Shared Function ValidateLessThanProjectsExpenses(form As Object) As Boolean
+        Return DirectCast(form, frmWeldaLioMain).ValidateLessThanProjectsExpenses()
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function CanRunStepZ(form As Object) As Boolean
-        Return DirectCast(form, frmWeldaLioMain).ValidateBiggerValue()
+    Friend Shared Function ValidateMoreThanProjectsExpenses(form As Object) As Boolean
+        Return DirectCast(form, frmWeldaLioMain).ValidateMoreThanProjectsExpenses()
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStepN(form As Object)
-        DirectCast(form, frmWeldaLioMain).LoadExpenseRates()
+    Friend Shared Sub UpdateExpensesTotals(form As Object)
+        DirectCast(form, frmWeldaLioMain).CalculateExpensesTotals()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStepAA(form As Object)
-        DirectCast(form, frmWeldaLioMain).ProcessProjectSelection()
+    Friend Shared Sub EditSelectedProject(form As Object)
+        DirectCast(form, frmWeldaLioMain).EditProject()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStepAB(form As Object)
+    Friend Shared Sub DeleteSelectedProject(form As Object)
         DirectCast(form, frmWeldaLioMain).DeleteProject()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStepAE(form As Object)
-        DirectCast(form, frmWeldaLioMain).DeleteAllEntries()
+    Friend Shared Sub DeleteExpense(form As Object)
+        DirectCast(form, frmWeldaLioMain).DeleteSelectedExpense()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStepAF(form As Object)
+    Friend Shared Sub EditSelectedExpense(form As Object)
         DirectCast(form, frmWeldaLioMain).EditExpense()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub LoadGridState(form As Object)
+    Friend Shared Sub EditSelectedTask(form As Object)
         DirectCast(form, frmWeldaLioMain).EditTask()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStepAD(form As Object)
-        DirectCast(form, frmWeldaLioMain).ExportTimeReport()
+    Friend Shared Sub LoadProjectsReport(form As Object)
+        DirectCast(form, frmWeldaLioMain).LoadProjectsReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunMainTaskOne(form As Object)
-        DirectCast(form, frmWeldaLioMain).ApplyPeriodSchedule()
+    Friend Shared Sub ReapplyProjectsPeriod(form As Object)
+        DirectCast(form, frmWeldaLioMain).ApplyProjectsPeriod()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ReloadSettings(form As Object)
-        DirectCast(form, frmWeldaLioMain).RunStartupSequence()
+    Friend Shared Sub RefreshProjectsReport(form As Object)
+        DirectCast(form, frmWeldaLioMain).ReloadProjectsReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStepAG(form As Object)
-        DirectCast(form, frmWeldaLioMain).RestoreWindowState()
+    Friend Shared Sub ReloadExpensesReport(form As Object)
+        DirectCast(form, frmWeldaLioMain).ReloadExpensesReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStepAC(form As Object)
-        DirectCast(form, frmWeldaLioMain).UpdateViewState()
+    Friend Shared Sub ShowActivityReport(form As Object)
+        DirectCast(form, frmWeldaLioMain).ShowActivityReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStepAH(form As Object)
-        DirectCast(form, frmWeldaLioMain).RefreshReportRange()
+    Friend Shared Sub ApplyExpensesPeriod(form As Object)
+        DirectCast(form, frmWeldaLioMain).ApplyExpensesPeriod()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStepAI(form As Object)
-        DirectCast(form, frmWeldaLioMain).CalculateWeekRange()
+    Friend Shared Sub ApplyActivityPeriod(form As Object)
+        DirectCast(form, frmWeldaLioMain).ApplyActivityPeriod()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStepAJ(form As Object)
-        DirectCast(form, frmWeldaLioMain).RefreshActivityStatus()
+    Friend Shared Sub ApplyActivityClientMode(form As Object)
+        DirectCast(form, frmWeldaLioMain).ApplyActivityClientMode()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunMainAction(form As Object)
-        DirectCast(form, frmWeldaLioMain).ApplyExpenseSettings()
+    Friend Shared Sub ApplyExpensesClientMode(form As Object)
+        DirectCast(form, frmWeldaLioMain).ApplyExpensesClientMode()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunMainTaskTwo(form As Object)
-        DirectCast(form, frmWeldaLioMain).ApplyStartupOptions()
+    Friend Shared Sub ApplyProjectsMinimizedView(form As Object)
+        DirectCast(form, frmWeldaLioMain).ApplyProjectsMinimizedView()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ForwardTextToMain(form As Object, viewMode As Object)
-        DirectCast(form, frmWeldaLioMain).ApplyActivityColumnVisibility(DirectCast(viewMode, String))
+    Friend Shared Sub ApplyActivityColumns(form As Object, viewMode As Object)
+        DirectCast(form, frmWeldaLioMain).ApplyColumnVisibility(DirectCast(viewMode, String))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ForwardStatusToMain(form As Object, viewMode As Object)
-        DirectCast(form, frmWeldaLioMain).ApplyActivityColumnVisibility(DirectCast(viewMode, String))
+    Friend Shared Sub ApplyExpensesColumns(form As Object, viewMode As Object)
+        DirectCast(form, frmWeldaLioMain).ApplyColumnVisibility(DirectCast(viewMode, String))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ForwardDetailToMain(form As Object, viewMode As Object)
-        DirectCast(form, frmWeldaLioMain).ApplyActivityColumnVisibility(DirectCast(viewMode, String))
+    Friend Shared Sub ApplyProjectsColumns(form As Object, viewMode As Object)
+        DirectCast(form, frmWeldaLioMain).ApplyColumnVisibility(DirectCast(viewMode, String))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepA(form As Object)
-        DirectCast(form, frmWeldaLioMain).SyncTextValues()
+    Friend Shared Sub ReloadFilterLists(form As Object)
+        DirectCast(form, frmWeldaLioMain).LoadFilterLists()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepB(form As Object)
+    Friend Shared Sub PopulateActivityPeriods(form As Object)
         DirectCast(form, frmWeldaLioMain).PopulateActivityPeriods()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepC(form As Object)
-        DirectCast(form, frmWeldaLioMain).PopulatePeriodItems()
+    Friend Shared Sub PopulateExpensesPeriods(form As Object)
+        DirectCast(form, frmWeldaLioMain).PopulateExpensesPeriods()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepD(form As Object)
-        DirectCast(form, frmWeldaLioMain).ReportStatus()
+    Friend Shared Sub PopulateExpensesReportTypes(form As Object)
+        DirectCast(form, frmWeldaLioMain).PopulateExpensesReportTypes()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepE(form As Object)
-        DirectCast(form, frmWeldaLioMain).ReportStatusDetails()
+    Friend Shared Sub PopulateActivityReportTypes(form As Object)
+        DirectCast(form, frmWeldaLioMain).PopulateActivityReportTypes()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepF(form As Object)
-        DirectCast(form, frmWeldaLioMain).ReloadPeriodEntries()
+    Friend Shared Sub PopulateProjectsPeriods(form As Object)
+        DirectCast(form, frmWeldaLioMain).PopulateProjectsPeriods()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepG(form As Object)
-        DirectCast(form, frmWeldaLioMain).CalculateWeekRange()
+    Friend Shared Sub ReapplyActivityPeriod(form As Object)
+        DirectCast(form, frmWeldaLioMain).ApplyActivityPeriod()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepH(form As Object)
-        DirectCast(form, frmWeldaLioMain).RefreshReportRange()
+    Friend Shared Sub ReapplyExpensesPeriod(form As Object)
+        DirectCast(form, frmWeldaLioMain).ApplyExpensesPeriod()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepI(form As Object)
-        DirectCast(form, frmWeldaLioMain).ApplyPeriodSchedule()
+    Friend Shared Sub ApplyProjectsPeriod(form As Object)
+        DirectCast(form, frmWeldaLioMain).ApplyProjectsPeriod()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepJ(form As Object)
-        DirectCast(form, frmWeldaLioMain).RefreshWeekSchedule()
+    Friend Shared Sub ApplyManagementPeriod(form As Object)
+        DirectCast(form, frmWeldaLioMain).ApplyManagementPeriod()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepK(form As Object)
+    Friend Shared Sub LoadProjectNames(form As Object)
         DirectCast(form, frmWeldaLioMain).LoadProjectNames()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepL(form As Object)
+    Friend Shared Sub RefreshProjectList(form As Object)
         DirectCast(form, frmWeldaLioMain).RefreshProjectList()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepM(form As Object)
+    Friend Shared Sub RefreshControlStates(form As Object)
         DirectCast(form, frmWeldaLioMain).RefreshControlStates()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepN(form As Object)
+    Friend Shared Sub ApplyLayoutState(form As Object)
         DirectCast(form, frmWeldaLioMain).ApplyLayoutState()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepO(form As Object)
-        DirectCast(form, frmWeldaLioMain).UpdateViewState()
+    Friend Shared Sub ReloadActivityReport(form As Object)
+        DirectCast(form, frmWeldaLioMain).ShowActivityReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub LoadActivityReport(form As Object)
-        DirectCast(form, frmWeldaLioMain).UpdateViewState()
+        DirectCast(form, frmWeldaLioMain).ShowActivityReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub RefreshActivityData(form As Object)
-        DirectCast(form, frmWeldaLioMain).UpdateViewState()
+        DirectCast(form, frmWeldaLioMain).ShowActivityReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub RefreshActivityReport(form As Object)
-        DirectCast(form, frmWeldaLioMain).UpdateViewState()
+        DirectCast(form, frmWeldaLioMain).ShowActivityReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshSettings(form As Object)
-        DirectCast(form, frmWeldaLioMain).UpdateViewState()
+    Friend Shared Sub UpdateActivityReport(form As Object)
+        DirectCast(form, frmWeldaLioMain).ShowActivityReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshGridView(form As Object)
-        DirectCast(form, frmWeldaLioMain).CalculateWeldaLioSummary()
+    Friend Shared Sub CalculateActivityTotals(form As Object)
+        DirectCast(form, frmWeldaLioMain).CalculateActivityTotals()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunMainTaskNine(form As Object)
-        DirectCast(form, frmWeldaLioMain).AdjustLayout()
+    Friend Shared Sub ToggleEmployeesHoursPanelHeight(form As Object)
+        DirectCast(form, frmWeldaLioMain).ToggleEmployeesHoursPanelHeight()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunMainTaskTen(form As Object)
-        DirectCast(form, frmWeldaLioMain).ArrangeRowsLayout()
+    Friend Shared Sub ToggleTasksListPanelHeight(form As Object)
+        DirectCast(form, frmWeldaLioMain).ToggleTasksListPanelHeight()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunMainTaskEleven(form As Object)
-        DirectCast(form, frmWeldaLioMain).UpdateGuardPosition()
+    Friend Shared Sub ToggleProjectsBillingPanelHeight(form As Object)
+        DirectCast(form, frmWeldaLioMain).ToggleProjectsBillingPanelHeight()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunMainTaskTwelve(form As Object)
-        DirectCast(form, frmWeldaLioMain).UpdateOverlayPosition()
+    Friend Shared Sub ToggleEmployeesBillingPanelHeight(form As Object)
+        DirectCast(form, frmWeldaLioMain).ToggleEmployeesBillingPanelHeight()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunMainTaskThirteen(form As Object)
-        DirectCast(form, frmWeldaLioMain).LayoutLeftPanel()
+    Friend Shared Sub ToggleProjectsHoursPanelHeight(form As Object)
+        DirectCast(form, frmWeldaLioMain).ToggleProjectsHoursPanelHeight()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunMainTaskFourteen(form As Object)
-        DirectCast(form, frmWeldaLioMain).LayoutRightPanel()
+    Friend Shared Sub ToggleHideActivityPanelHeight(form As Object)
+        DirectCast(form, frmWeldaLioMain).ToggleHideActivityPanelHeight()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunHideExpensesTask(form As Object)
-        DirectCast(form, frmWeldaLioMain).RefreshOverlayState()
+    Friend Shared Sub ToggleProjectsExpensesPanelHeight(form As Object)
+        DirectCast(form, frmWeldaLioMain).ToggleProjectsExpensesPanelHeight()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunMainTaskSixteen(form As Object)
-        DirectCast(form, frmWeldaLioMain).ApplyOverlayLayout()
+    Friend Shared Sub ToggleExpensesListPanelHeight(form As Object)
+        DirectCast(form, frmWeldaLioMain).ToggleExpensesListPanelHeight()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunMainTaskSeventeen(form As Object)
-        DirectCast(form, frmWeldaLioMain).ApplyGuardLayout()
+    Friend Shared Sub ToggleEmployeesExpensesPanelHeight(form As Object)
+        DirectCast(form, frmWeldaLioMain).ToggleEmployeesExpensesPanelHeight()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunMainTaskEighteen(form As Object)
-        DirectCast(form, frmWeldaLioMain).RefreshGuardState()
+    Friend Shared Sub ResizeProjectsExpensesPanel(form As Object)
+        DirectCast(form, frmWeldaLioMain).ResizeProjectsExpensesPanel()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunMainTaskNineteen(form As Object)
-        DirectCast(form, frmWeldaLioMain).ArrangeControlsLeft()
+    Friend Shared Sub ToggleProjectsListPanelHeight(form As Object)
+        DirectCast(form, frmWeldaLioMain).ToggleProjectsListPanelHeight()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunMainTaskFive(form As Object)
+    Friend Shared Sub WarnUnmanagedTasks(form As Object)
         DirectCast(form, frmWeldaLioMain).WarnUnmanagedTasks()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunMainTaskSix(form As Object)
+    Friend Shared Sub DoNothing(form As Object)
         DirectCast(form, frmWeldaLioMain).DoNothing()
     End Sub
 

@@ -42,7 +42,7 @@ Public Class MainWindowTests
     End Sub
 
     Private Shared Function MainForm() As frmMain
-        Return CType(frmWeldaLioMain.GetStateEntryValue(frmWeldaLioMain.GetSharedStateValue()), frmMain)
+        Return CType(frmWeldaLioMain.GetMainForm(frmWeldaLioMain.GetMyForms()), frmMain)
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -74,7 +74,7 @@ Public Class MainWindowTests
     Private Sub ShowActivityFor(ByVal fromDate As Date, ByVal toDate As Date)
         _form.DateTimePickerActivityTasksFrom.Value = fromDate
         _form.DateTimePickerActivityTasksTo.Value = toDate
-        frmWeldaLioMain.RunStepB(_form)
+        frmWeldaLioMain.ShowTasksList(_form)
     End Sub
 
     <Fact>
@@ -113,7 +113,7 @@ Public Class MainWindowTests
     Public Sub ExpensesShowTheirRowsSupplierRemarkAndTotal()
         _form.DateTimePickerExpensesFrom.Value = _weekStart
         _form.DateTimePickerExpensesTo.Value = _weekStart.AddDays(6)
-        frmWeldaLioMain.RunStepI(_form)
+        frmWeldaLioMain.ShowExpensesList(_form)
         Assert.Equal(2, _form.DataGridViewExpenses.Rows.Count)
         Assert.Equal("55.5", _form.txtBoxTotalExpenses.Text)
         Assert.Equal("2", _form.txtBoxNumberOfExpenses.Text)
@@ -127,11 +127,11 @@ Public Class MainWindowTests
         _form.DataGridViewActivity.CurrentCell = _form.DataGridViewActivity.Rows(1).Cells(1)
         Dim deleted As String = CStr(_form.DataGridViewActivity.CurrentRow.Cells(_form.TaskIDActivity2.Index).Value)
         Dim answering As Timer = CloseNextMessageBox(DialogResult.No)
-        frmWeldaLioMain.RecalculateTotals(_form)
+        frmWeldaLioMain.DeleteSelectedTask(_form)
         answering.Stop()
         Assert.Equal(3, _form.DataGridViewActivity.Rows.Count)
         answering = CloseNextMessageBox(DialogResult.Yes)
-        frmWeldaLioMain.RecalculateTotals(_form)
+        frmWeldaLioMain.DeleteSelectedTask(_form)
         answering.Stop()
         Assert.Equal(2, _form.DataGridViewActivity.Rows.Count)
         Assert.Equal("2", _form.txtBoxNumberOfTasks.Text)
@@ -164,11 +164,11 @@ Public Class MainWindowTests
     Public Sub DeletingAnExpenseRecountsTheTotal()
         _form.DateTimePickerExpensesFrom.Value = _weekStart
         _form.DateTimePickerExpensesTo.Value = _weekStart.AddDays(6)
-        frmWeldaLioMain.RunStepI(_form)
+        frmWeldaLioMain.ShowExpensesList(_form)
         _form.DataGridViewExpenses.CurrentCell = _form.DataGridViewExpenses.Rows(0).Cells(1)
         Dim deleted As Single = CSng(_form.DataGridViewExpenses.CurrentRow.Cells(_form.TotalPriceExpenses2.Index).Value)
         Dim answering As Timer = CloseNextMessageBox(DialogResult.Yes)
-        frmWeldaLioMain.RunStepAE(_form)
+        frmWeldaLioMain.DeleteExpense(_form)
         answering.Stop()
         Assert.Equal("1", _form.txtBoxNumberOfExpenses.Text)
         Assert.Equal(CStr(55.5F - deleted), _form.txtBoxTotalExpenses.Text)
@@ -189,10 +189,10 @@ Public Class MainWindowTests
     Public Sub DeletingAProjectRemovesItsTasksTaskTypesAndExpenses()
         _form.DateTimePickerProjectsFrom.Value = _weekStart.AddDays(-1)
         _form.DateTimePickerProjectsTo.Value = _weekStart.AddDays(6)
-        frmWeldaLioMain.RunStepAD(_form)
+        frmWeldaLioMain.LoadProjectsReport(_form)
         _form.DataGridViewProjects.CurrentCell = _form.DataGridViewProjects.Rows(0).Cells(1)
         Dim deleted As String = CStr(_form.DataGridViewProjects.CurrentRow.Cells(_form.ProjectIDProjects2.Index).Value)
-        frmWeldaLioMain.RunStepAB(_form)
+        frmWeldaLioMain.DeleteSelectedProject(_form)
         Assert.Equal(1, _form.DataGridViewProjects.Rows.Count)
         Dim ds As New WeldaLioDbDataSet()
         Call New TasksListTableAdapter().Fill(ds.TasksList)
@@ -228,10 +228,10 @@ Public Class MainWindowTests
         _form.TextBoxMoreThanEmployeesHours.Enabled = True
         _form.TextBoxMoreThanEmployeesHours.Text = "5"
         _form.TextBoxLessThanEmployeesHours.Text = "3"
-        Assert.True(frmWeldaLioMain.CanRunStepO(_form))
+        Assert.True(frmWeldaLioMain.ValidateLessThanEmployeesHours(_form))
         _form.TextBoxLessThanEmployeesHours.Text = "10"
         CloseNextMessageBox()
-        Assert.False(frmWeldaLioMain.CanRunStepO(_form))
+        Assert.False(frmWeldaLioMain.ValidateLessThanEmployeesHours(_form))
         Assert.NotEqual("10", _form.TextBoxLessThanEmployeesHours.Text)
 
         ' The expenses thresholds, both boxes ticked: a bigger-than value not above the smaller-than
@@ -241,7 +241,7 @@ Public Class MainWindowTests
         _form.TextBoxLessThanEmployeesExpenses.Text = "5"
         _form.TextBoxMoreThanEmployeesExpenses.Text = "3"
         CloseNextMessageBox()
-        Assert.False(frmWeldaLioMain.CanRunStepX(_form))
+        Assert.False(frmWeldaLioMain.ValidateMoreThanEmployeesExpenses(_form))
         Assert.Equal("5", _form.TextBoxLessThanEmployeesExpenses.Text)
         Assert.NotEqual("3", _form.TextBoxMoreThanEmployeesExpenses.Text)
         _form.CheckBoxLessThanProjectsExpenses.Checked = True
@@ -249,7 +249,7 @@ Public Class MainWindowTests
         _form.TextBoxLessThanProjectsExpenses.Text = "5"
         _form.TextBoxMoreThanProjectsExpenses.Text = "3"
         CloseNextMessageBox()
-        Assert.False(frmWeldaLioMain.CanRunStepZ(_form))
+        Assert.False(frmWeldaLioMain.ValidateMoreThanProjectsExpenses(_form))
         Assert.Equal("5", _form.TextBoxLessThanProjectsExpenses.Text)
         Assert.NotEqual("3", _form.TextBoxMoreThanProjectsExpenses.Text)
     End Sub
@@ -257,7 +257,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ProjectManagerLosesDatabaseMenusAndProjectDelete()
         MainForm().ObjectValue3 = StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA")
-        frmWeldaLioMain.InvokeMainFormStepM(_form)
+        frmWeldaLioMain.RefreshControlStates(_form)
         Assert.False(_form.ToolStripMenuItemBackupDatabase.Visible)
         Assert.False(_form.ToolStripMenuItemDatabaseRecovery.Visible)
         Assert.False(_form.LinkDeleteProject.Enabled)
