@@ -106,7 +106,7 @@ Partial Public Class frmApplicationSettings
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub ReloadPopUpData(ByVal popUp As Object)
-        DirectCast(popUp, frmBigPopUp).LoadPopUpRows()
+        DirectCast(popUp, frmBigPopUp).LoadProjectTabProjects()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -116,7 +116,7 @@ Partial Public Class frmApplicationSettings
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub RefreshPopUpState(ByVal popUp As Object)
-        DirectCast(popUp, frmBigPopUp).LoadAlternateRows()
+        DirectCast(popUp, frmBigPopUp).LoadAwayTabProjects()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -126,7 +126,7 @@ Partial Public Class frmApplicationSettings
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub ShowPopUpDialog(ByVal popUp As Object)
-        DirectCast(popUp, frmBigPopUp).CheckRowMatches()
+        DirectCast(popUp, frmBigPopUp).LoadExpensesTabProjects()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>

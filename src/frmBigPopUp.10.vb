@@ -28,7 +28,7 @@ Partial Public Class frmBigPopUp
     Private Sub TimerOpenForm_Tick(sender As Object, e As EventArgs)
         Try
             If IsEnabled And IsControlEnabled(GetExpensesListExpensesTabComboBox(Me)) Then
-                InvokeElvhYSLWlh(Me)
+                ReloadPopUpTables(Me)
             End If
         Catch ex As Exception
             MessageBox.Show(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADUANwApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -45,7 +45,7 @@ Partial Public Class frmBigPopUp
 
     Private Sub ResetForm(sender As Object, e As EventArgs)
         Try
-            UpdatePopUpView(Me)
+            PopulateExpenseFields(Me)
         Catch ex As Exception
             MessageBox.Show(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADUAOQApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -234,7 +234,7 @@ Partial Public Class frmBigPopUp
                 supplier = ""
             End Try
             remark = CStr(GetRichText(GetUserRemarkExpensesRichTextBox(Me)))
-            ShowPopUpInfo(Me, projectId, expenseId, _cachedValue, expenseName, expenseDate, units, total, supplier, remark, _selectedStatus, currency)
+            SavePopUpExpense(Me, projectId, expenseId, _cachedValue, expenseName, expenseDate, units, total, supplier, remark, _selectedStatus, currency)
             _hasPendingInput = False
             SetComboText(GetExpensesListExpensesTabComboBox(Me), "")
             SetTextBoxText(GetPriceExpenseTextBox(Me), "")
@@ -263,14 +263,14 @@ Partial Public Class frmBigPopUp
             SetLabelText(GetCurrencyExpenseTotalLabel(Me), "")
             SetControlEnabled(GetSaveExpensesButton(Me), False)
             SetControlEnabled(GetExpensesDateTimePicker(Me), False)
-            SetLabelText(GetTaskSavedLabel(ReadSupportKey(GetSharedResourceValue())), StringDecoder.DecodeText("RQB4AHAAZQBuAHMAZQAgAHMAYQB2AGUAZAAgACEA"))
-            SetControlVisible(ReadSupportKey(GetSharedResourceValue()), True)
-            SetControlLeft(ReadSupportKey(GetSharedResourceValue()), GetControlLeft(Me) + CInt((GetControlWidth(Me) - GetControlWidth(ReadSupportKey(GetSharedResourceValue()))) / 2))
-            SetControlTop(ReadSupportKey(GetSharedResourceValue()), GetControlTop(Me) + (GetControlHeight(Me) - GetControlLocation(GetTaskStartAgoComboBox(Me)).Y) - 30)
-            If IsControlVisible(ReadSupportEntry(GetSharedResourceValue())) Then
-                CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).MonitoringActive = True
-                CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).IsDone = True
-                CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).IsReady = True
+            SetLabelText(GetTaskSavedLabel(GetConfirmSavingTaskForm(GetSharedResourceValue())), StringDecoder.DecodeText("RQB4AHAAZQBuAHMAZQAgAHMAYQB2AGUAZAAgACEA"))
+            SetControlVisible(GetConfirmSavingTaskForm(GetSharedResourceValue()), True)
+            SetControlLeft(GetConfirmSavingTaskForm(GetSharedResourceValue()), GetControlLeft(Me) + CInt((GetControlWidth(Me) - GetControlWidth(GetConfirmSavingTaskForm(GetSharedResourceValue()))) / 2))
+            SetControlTop(GetConfirmSavingTaskForm(GetSharedResourceValue()), GetControlTop(Me) + (GetControlHeight(Me) - GetControlLocation(GetTaskStartAgoComboBox(Me)).Y) - 30)
+            If IsControlVisible(GetWeldaLioMainForm(GetSharedResourceValue())) Then
+                CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).MonitoringActive = True
+                CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).IsDone = True
+                CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).IsReady = True
                 SetTimerEnabled(GetDelayUpdatingDBTimer(Me), True)
                 StartTimer(GetDelayUpdatingDBTimer(Me))
             End If

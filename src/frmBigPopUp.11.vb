@@ -12,8 +12,8 @@ Partial Public Class frmBigPopUp
 
 	Private Sub ShowProjectForm(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 		Try
-			CType(ReadSupportName(GetSharedResourceValue()), frmProject).IsActive = True
-			SetControlVisible(ReadSupportName(GetSharedResourceValue()), True)
+			CType(GetProjectForm(GetSharedResourceValue()), frmProject).IsActive = True
+			SetControlVisible(GetProjectForm(GetSharedResourceValue()), True)
 		Catch ex As Exception
 			MessageBox.Show(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOAA5ADYAMgApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Error)
 		End Try
@@ -21,10 +21,10 @@ Partial Public Class frmBigPopUp
 
 	Private Sub ApplyTaskVisibility(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 		Try
-			SetControlVisible(ReadRCotugValue(GetSharedResourceValue()), True)
-			SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), True)
-			SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), False)
-			InvokeP2VmyntTg(ReadRCotugValue(GetSharedResourceValue()), NativeLoader.DecodeText("UABhAG4AZQBsAEUAeABwAGUAbgBzAGUAcwA="))
+			SetControlVisible(GetDataForm(GetSharedResourceValue()), True)
+			SetFormTopMost(GetDataForm(GetSharedResourceValue()), True)
+			SetFormTopMost(GetDataForm(GetSharedResourceValue()), False)
+			ShowDataFormPanel(GetDataForm(GetSharedResourceValue()), NativeLoader.DecodeText("UABhAG4AZQBsAEUAeABwAGUAbgBzAGUAcwA="))
 		Catch ex As Exception
 			MessageBox.Show(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADYAMwApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Error)
 		End Try
@@ -32,12 +32,12 @@ Partial Public Class frmBigPopUp
 
 	Private Sub RefreshPanelState(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 		Try
-			If Not IsControlVisible(ReadRCotugValue(GetSharedResourceValue())) Then
-				SetControlVisible(ReadRCotugValue(GetSharedResourceValue()), True)
-				SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), True)
-				SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), False)
+			If Not IsControlVisible(GetDataForm(GetSharedResourceValue())) Then
+				SetControlVisible(GetDataForm(GetSharedResourceValue()), True)
+				SetFormTopMost(GetDataForm(GetSharedResourceValue()), True)
+				SetFormTopMost(GetDataForm(GetSharedResourceValue()), False)
 			End If
-			InvokeP2VmyntTg(ReadRCotugValue(GetSharedResourceValue()), NativeLoader.DecodeText(""))
+			ShowDataFormPanel(GetDataForm(GetSharedResourceValue()), NativeLoader.DecodeText(""))
 		Catch ex As Exception
 			MessageBox.Show(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOAA5ADYAMQApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Error)
 		End Try
@@ -46,7 +46,7 @@ Partial Public Class frmBigPopUp
 	Private Sub HandleLinkRightClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 		Try
 			If GetLinkClickedButton(e) = MouseButtons.Right Then
-				InvokeJj1hmEiAhV(Me)
+				FillAutoRemarksMenu(Me)
 			End If
 			SetControlEnabled(GetUserRemarkExpensesRichTextBox(Me), True)
 			SetControlVisible(GetAddNoteExpensesLinkLabel(Me), False)
@@ -61,9 +61,9 @@ Partial Public Class frmBigPopUp
 
 	Private Sub RestoreProjectState(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 		Try
-			CType(ReadSupportName(GetSharedResourceValue()), frmProject).ProjectData = Me.SavedProjectState
-			CType(ReadSupportName(GetSharedResourceValue()), frmProject).IsActive = False
-			SetControlVisible(ReadSupportName(GetSharedResourceValue()), True)
+			CType(GetProjectForm(GetSharedResourceValue()), frmProject).ProjectData = Me.SavedProjectState
+			CType(GetProjectForm(GetSharedResourceValue()), frmProject).IsActive = False
+			SetControlVisible(GetProjectForm(GetSharedResourceValue()), True)
 		Catch ex As Exception
 			MessageBox.Show(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOAA5ADYANQApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Error)
 		End Try
@@ -164,7 +164,7 @@ Partial Public Class frmBigPopUp
 
 	Private Sub ShowMainWindow(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 		Try
-			SetControlVisible(ReadSupportEntry(GetSharedResourceValue()), True)
+			SetControlVisible(GetWeldaLioMainForm(GetSharedResourceValue()), True)
 		Catch ex As Exception
 			MessageBox.Show(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOAA5ADYAOQApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Error)
 		End Try
@@ -172,19 +172,19 @@ Partial Public Class frmBigPopUp
 
 	Private Sub ToggleWindowState(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 		Try
-			If Not IsControlVisible(ReadSupportEntry(GetSharedResourceValue())) Then
-				SetControlVisible(ReadHjDtValue(GetSharedResourceValue()), True)
-				RefreshControl(ReadHjDtValue(GetSharedResourceValue()))
-				SetControlVisible(GetActivityPanel(ReadSupportEntry(GetSharedResourceValue())), True)
-				SetControlVisible(GetExpensesPanel(ReadSupportEntry(GetSharedResourceValue())), False)
-				SetControlVisible(GetProjectsPanel(ReadSupportEntry(GetSharedResourceValue())), False)
-				SetControlVisible(GetAwayPanel(ReadSupportEntry(GetSharedResourceValue())), False)
+			If Not IsControlVisible(GetWeldaLioMainForm(GetSharedResourceValue())) Then
+				SetControlVisible(GetPleaseWaitForm(GetSharedResourceValue()), True)
+				RefreshControl(GetPleaseWaitForm(GetSharedResourceValue()))
+				SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetSharedResourceValue())), True)
+				SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
+				SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
+				SetControlVisible(GetAwayPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
 			Else
-				SetFormTopMost(ReadSupportEntry(GetSharedResourceValue()), True)
-				SetFormTopMost(ReadSupportEntry(GetSharedResourceValue()), False)
+				SetFormTopMost(GetWeldaLioMainForm(GetSharedResourceValue()), True)
+				SetFormTopMost(GetWeldaLioMainForm(GetSharedResourceValue()), False)
 			End If
-			If GetWindowState(ReadSupportEntry(GetSharedResourceValue())) = FormWindowState.Minimized Then
-				SetWindowState(ReadSupportEntry(GetSharedResourceValue()), FormWindowState.Normal)
+			If GetWindowState(GetWeldaLioMainForm(GetSharedResourceValue())) = FormWindowState.Minimized Then
+				SetWindowState(GetWeldaLioMainForm(GetSharedResourceValue()), FormWindowState.Normal)
 			End If
 		Catch ex As Exception
 			MessageBox.Show(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADYANQApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Error)

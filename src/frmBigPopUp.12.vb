@@ -49,7 +49,7 @@ Partial Public Class frmBigPopUp
             Dim projectStatus As String = CStr(GetRowValue(projectRow, StringDecoder.DecodeText("UwB0AGEAdAB1AHMA")))
 
             Dim projectComputations As New MilaTra.WeldaLio.clsProjectComputations
-            IsInitialized = CheckProjectCompute(projectComputations, projectKey)
+            IsInitialized = ValidateProjectComputations(projectComputations, projectKey)
 
             Dim actionTitle As String = ""
             If projectStatus = "" Then
@@ -104,7 +104,7 @@ Partial Public Class frmBigPopUp
                 Exit Sub
             End If
 
-            If IsControlVisible(ReadSupportValue(GetSharedResourceValue())) Then
+            If IsControlVisible(GetSwitchTaskForm(GetSharedResourceValue())) Then
                 Dim message As String = ""
 
                 Dim style As MsgBoxStyle
@@ -115,12 +115,12 @@ Partial Public Class frmBigPopUp
                 Dim result As MsgBoxResult = MsgBox(message, style, title)
 
                 If result = MsgBoxResult.Yes Then
-                    If IsTimerEnabled(GetSwitchTaskTimer(ReadSupportValue(GetSharedResourceValue()))) Then
+                    If IsTimerEnabled(GetSwitchTaskTimer(GetSwitchTaskForm(GetSharedResourceValue()))) Then
                         'set the date
-                        ApplySwitchTaskDate(ReadSupportValue(GetSharedResourceValue()), Now)
+                        StopSwitchTaskAndSave(GetSwitchTaskForm(GetSharedResourceValue()), Now)
                     End If
 
-                    CloseForm(ReadSupportValue(GetSharedResourceValue()))
+                    CloseForm(GetSwitchTaskForm(GetSharedResourceValue()))
                 ElseIf result = MsgBoxResult.No Then
                     Exit Sub
                 End If
@@ -244,9 +244,9 @@ Partial Public Class frmBigPopUp
                 startMinute = 0
                 startSecond = 0
 
-                If IsControlVisible(GetActivityPanel(ReadSupportEntry(GetSharedResourceValue()))) Then
-                    SetComboSelectedIndex(GetPeriodActivityCombo(ReadSupportEntry(GetSharedResourceValue())), 1)
-                    SetComboSelectedIndex(GetPeriodActivityCombo(ReadSupportEntry(GetSharedResourceValue())), 0)
+                If IsControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetSharedResourceValue()))) Then
+                    SetComboSelectedIndex(GetPeriodActivityCombo(GetWeldaLioMainForm(GetSharedResourceValue())), 1)
+                    SetComboSelectedIndex(GetPeriodActivityCombo(GetWeldaLioMainForm(GetSharedResourceValue())), 0)
                 End If
             End If
 
@@ -278,17 +278,17 @@ Partial Public Class frmBigPopUp
                 SetControlVisible(GetAddNoteProjectLinkLabel(Me), True)
             End If
 
-            ShowTaskPopUp(Me, _inputValue, taskType, price, projectKey, ExpectedKey, today, startTime, endTime, remark, pausedMinutes, _notes)
+            AddPopUpTaskRow(Me, _inputValue, taskType, price, projectKey, ExpectedKey, today, startTime, endTime, remark, pausedMinutes, _notes)
             IsInitialized2 = False
 
             SetControlVisible(ReadS2ahValue(GetSharedResourceValue()), False)
             DirectCast(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).AttemptCount = 0
 
-            If IsControlVisible(ReadSupportEntry(GetSharedResourceValue())) Then
-                DirectCast(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).MonitoringActive = True
-                DirectCast(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).IsDone = True
-                DirectCast(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).IsReady = True
-                DirectCast(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).IsDirty2 = True
+            If IsControlVisible(GetWeldaLioMainForm(GetSharedResourceValue())) Then
+                DirectCast(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).MonitoringActive = True
+                DirectCast(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).IsDone = True
+                DirectCast(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).IsReady = True
+                DirectCast(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).IsDirty2 = True
 
                 SetTimerEnabled(GetDelayUpdatingDBTimer(Me), True)
                 StartTimer(GetDelayUpdatingDBTimer(Me))

@@ -12,10 +12,10 @@ Partial Public Class frmBigPopUp
         Dim e As Integer = 0
         Try
             SetWatcherRaisingEvents(GetMdbFileSystemWatcher(Me), False)
-            CloseForm(ReadSupportList(GetSharedResourceValue()))
-            CloseForm(ReadSupportSummary(GetSharedResourceValue()))
+            CloseForm(GetAskUserIfToEndTaskForm(GetSharedResourceValue()))
+            CloseForm(GetAskIfToReduceMinutesForm(GetSharedResourceValue()))
             e += 1
-            If Not IsControlEnabled(ReadSupportValue(GetSharedResourceValue())) Or CompareStrings(CType(ReadSupportValue(GetSharedResourceValue()), frmSwitchTask).CurrentTaskId, "", False) = 0 Then
+            If Not IsControlEnabled(GetSwitchTaskForm(GetSharedResourceValue())) Or CompareStrings(CType(GetSwitchTaskForm(GetSharedResourceValue()), frmSwitchTask).CurrentTaskId, "", False) = 0 Then
                 StopTimer(GetCheckHibernationDateIdleTimer(Me))
                 Me.CurrentTime = GetVbNow()
                 Me.LastPromptTime = Me.CurrentTime
@@ -93,7 +93,7 @@ Partial Public Class frmBigPopUp
             Dim THediff As Double = (endTime.Ticks - taskStart.Ticks) / 600000000.0#
 
             ' check if the tasks are longer than the minimum length (default is '0')
-            If TruncateDouble(THediff) < CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue14 And CompareDates(endTime.Date, GetVbNow().Date) = 0 And Not IsControlVisible(ReadSupportTag(GetSharedResourceValue())) And Me.ElapsedMinutes <= CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue15 / 60.0# Then
+            If TruncateDouble(THediff) < CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue14 And CompareDates(endTime.Date, GetVbNow().Date) = 0 And Not IsControlVisible(GetPcResumedFromSleepForm(GetSharedResourceValue())) And Me.ElapsedMinutes <= CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue15 / 60.0# Then
 
                 Dim Answer As MsgBoxResult = ShowMessageBox(CStr(ConcatThree(NativeLoader.DecodeText("VABoAGUAIAB0AGEAcwBrACAAbABlAG4AZwB0AGgAIABpAHMAIAA="), DoubleToText(TruncateDouble(THediff)), NativeLoader.DecodeText("IABtAGkAbgB1AHQAZQBzAC4ADQAKAEQAbwAgAHkAbwB1ACAAdwBhAG4AdAAgAHQAbwAgAHMAYQB2AGUAIAB0AGgAaQBzACAAdABhAHMAawA/AA=="))), _
                         MsgBoxStyle.YesNo Or MsgBoxStyle.Question, _
@@ -106,22 +106,22 @@ Partial Public Class frmBigPopUp
                     Me._inputValue = Nothing
                     DeleteRow(FindDataRow(GetRows(GetTasksList(GetWeldaLioDbDataSet1(Me))), taskId))
                     UpdateTasksList(Me.ConfigSource, GetTasksList(GetWeldaLioDbDataSet1(Me)))
-                    If IsControlVisible(ReadSupportEntry(GetSharedResourceValue())) Then
-                        CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).MonitoringActive = True
-                        CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).IsDone = True
-                        CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).IsReady = True
-                        ReloadMonitoredTask(ReadSupportEntry(GetSharedResourceValue()), taskId)
+                    If IsControlVisible(GetWeldaLioMainForm(GetSharedResourceValue())) Then
+                        CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).MonitoringActive = True
+                        CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).IsDone = True
+                        CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).IsReady = True
+                        ReloadMonitoredTask(GetWeldaLioMainForm(GetSharedResourceValue()), taskId)
                     End If
                     CloseConnection(GetTasksListConnection(Me.ConfigSource))
 
-                    InvokeNb(Me, False)
+                    InitializePopUpForm(Me, False)
                     SetWatcherRaisingEvents(GetMdbFileSystemWatcher(Me), True)
                     SetWatcherIncludeSubdirectories(GetMdbFileSystemWatcher(Me), False)
                 ElseIf Answer = MsgBoxResult.Yes Then
                     SetWatcherRaisingEvents(GetMdbFileSystemWatcher(Me), False)
                     UpdateTasksList(Me.ConfigSource, GetTasksList(GetWeldaLioDbDataSet1(Me)))
                     CloseConnection(GetTasksListConnection(Me.ConfigSource))
-                    InvokeNb(Me, True)
+                    InitializePopUpForm(Me, True)
                     Me._inputValue = Nothing
                 End If
             Else
@@ -129,7 +129,7 @@ Partial Public Class frmBigPopUp
                 UpdateTasksList(Me.ConfigSource, GetTasksList(GetWeldaLioDbDataSet1(Me)))
                 CloseConnection(GetTasksListConnection(Me.ConfigSource))
                 SetFormTopMost(Me, True)
-                InvokeNb(Me, True)
+                InitializePopUpForm(Me, True)
                 If CompareDates(endTime.Date, GetVbNow().Date) = 0 Then
                     Me.PendingNote = ""
                 End If
@@ -145,7 +145,7 @@ Partial Public Class frmBigPopUp
             SetControlEnabled(GetSaveTaskButton(Me), False)
 
             Dim SelectionIndex As Integer = GetComboSelectedIndex(GetProjectListProjectTabComboBox(Me))
-            InvokeW0YtpfxKHG(Me)
+            FillProjectTabProjects(Me)
             Try
                 SetComboSelectedIndex(GetProjectListProjectTabComboBox(Me), SelectionIndex)
             Catch xE1 As Exception
@@ -153,7 +153,7 @@ Partial Public Class frmBigPopUp
             End Try
             e += 1
 
-            InvokeU9xtHYDXmx(Me)
+            FillProjectTabTaskTypes(Me)
             SetComboText(GetTasksTypesProjectTabComboBox(Me), "")
             e += 1
 
@@ -164,7 +164,7 @@ Partial Public Class frmBigPopUp
             ShowMessageBox(CStr(ConcatThree(NativeLoader.DecodeText("RQByAHIAbwByACAAdwBoAGkAbABlACAAcwBhAHYAaQBuAGcAIAB0AGgAZQAgAHQAYQBzAGsAIAAoADMAMgAzADcANQAyADIAMQApAC4AIABCAHUAZwAgAGMAbwB1AG4AdABlAHIAIAA9ACAA"), IntegerToString(e), NativeLoader.DecodeText("LgANAAoASQBmACAAeQBvAHUAIAB1AHMAZQAgAGEAIABuAGUAdAB3AG8AcgBrACAAdgBlAHIAcwBpAG8AbgAgAHQAaABhAG4AIABpAHQAIABtAGkAZwBoAHQAIABoAGEAdgBlACAAYgBlAGUAbgAgAGQAZQBsAGUAdABlAGQAIABmAHIAbwBtACAAdABoAGUAIABkAGEAdABhAGIAYQBzAGUAIABiAHkAIABhAG4AbwB0AGgAZQByACAAdQBzAGUAcgAuAA=="))), _
                     MsgBoxStyle.Exclamation, _
                     NativeLoader.DecodeText("UwBhAHYAZQAgAFQAYQBzAGsAIABFAHIAcgBvAHIA"))
-            InvokeNb(Me, True)
+            InitializePopUpForm(Me, True)
             SetWatcherRaisingEvents(GetMdbFileSystemWatcher(Me), True)
             SetWatcherIncludeSubdirectories(GetMdbFileSystemWatcher(Me), False)
         End Try

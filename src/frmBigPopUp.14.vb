@@ -93,11 +93,11 @@ Partial Public Class frmBigPopUp
                 If showSupportForm And GetWindowState(Me) = FormWindowState.Normal Then
 
                     'show the support form centered above the task start box
-                    SetControlVisible(ReadSupportKey(GetSharedResourceValue()), True)
+                    SetControlVisible(GetConfirmSavingTaskForm(GetSharedResourceValue()), True)
 
-                    SetControlLeft(ReadSupportKey(GetSharedResourceValue()), GetControlLeft(Me) + CInt(RoundValue((GetControlWidth(Me) - GetControlWidth(ReadSupportKey(GetSharedResourceValue()))) / 2)))
+                    SetControlLeft(GetConfirmSavingTaskForm(GetSharedResourceValue()), GetControlLeft(Me) + CInt(RoundValue((GetControlWidth(Me) - GetControlWidth(GetConfirmSavingTaskForm(GetSharedResourceValue()))) / 2)))
 
-                    SetControlTop(ReadSupportKey(GetSharedResourceValue()), GetControlTop(Me) + (GetControlHeight(Me) - GetControlLocation(GetTaskStartAgoComboBox(Me)).Y) - 30)
+                    SetControlTop(GetConfirmSavingTaskForm(GetSharedResourceValue()), GetControlTop(Me) + (GetControlHeight(Me) - GetControlLocation(GetTaskStartAgoComboBox(Me)).Y) - 30)
 
                 End If
 
@@ -320,7 +320,7 @@ Partial Public Class frmBigPopUp
 
                 LastTick = 0
 
-                StopPopUpTimer(Me)
+                SavePopUpActivityRecord(Me)
 
             End If
 

@@ -15,12 +15,12 @@ Partial Public Class frmBigPopUp
     Friend Sub CheckAlarm()
         Try
             If CompareStrings(_inputValue, "", False) <> 0 Then
-                ShowDateTime(Me, AlertTime)
+                SavePopUpTaskEndTime(Me, AlertTime)
                 IsAlarmActive = True
                 CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).DateValue3 = GetVbNow()
                 CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).AttemptCount = 0
                 CloseForm(ReadS2ahValue(GetSharedResourceValue()))
-                CloseForm(ReadSupportLabel(GetSharedResourceValue()))
+                CloseForm(GetVerifyDialogForm(GetSharedResourceValue()))
             End If
         Catch ex As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOAA5ADkAMAApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
@@ -34,7 +34,7 @@ Partial Public Class frmBigPopUp
             CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).DateValue3 = GetVbNow()
             CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).AttemptCount = 0
             CloseForm(ReadS2ahValue(GetSharedResourceValue()))
-            CloseForm(ReadSupportLabel(GetSharedResourceValue()))
+            CloseForm(GetVerifyDialogForm(GetSharedResourceValue()))
             IsAlarmActive = True
         Catch ex As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOAA5ADgANgApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
@@ -47,7 +47,7 @@ Partial Public Class frmBigPopUp
             If Not IsInitialized Then
                 IsInitialized = True
                 computations = New WeldaLio.clsProjectComputations()
-                IsInitialized = CheckProjectCompute(computations, ComputationSource)
+                IsInitialized = ValidateProjectComputations(computations, ComputationSource)
             End If
             LastCheckTime2 = GetVbNow()
             IsSkipRequested = False
@@ -84,19 +84,19 @@ Partial Public Class frmBigPopUp
 
     Private Sub RestoreWindowState()
         Try
-            If Not IsControlVisible(ReadSupportEntry(GetSharedResourceValue())) Then
-                SetControlVisible(ReadHjDtValue(GetSharedResourceValue()), True)
-                SetControlVisible(GetActivityPanel(ReadSupportEntry(GetSharedResourceValue())), False)
-                SetControlVisible(GetExpensesPanel(ReadSupportEntry(GetSharedResourceValue())), False)
-                SetControlVisible(GetProjectsPanel(ReadSupportEntry(GetSharedResourceValue())), True)
+            If Not IsControlVisible(GetWeldaLioMainForm(GetSharedResourceValue())) Then
+                SetControlVisible(GetPleaseWaitForm(GetSharedResourceValue()), True)
+                SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
+                SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
+                SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetSharedResourceValue())), True)
                 CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue28 = 2
-            ElseIf IsControlVisible(ReadSupportEntry(GetSharedResourceValue())) Then
-                SetWindowState(ReadSupportEntry(GetSharedResourceValue()), FormWindowState.Normal)
-                SetFormTopMost(ReadSupportEntry(GetSharedResourceValue()), True)
-                SetFormTopMost(ReadSupportEntry(GetSharedResourceValue()), False)
-                SetControlVisible(GetActivityPanel(ReadSupportEntry(GetSharedResourceValue())), False)
-                SetControlVisible(GetExpensesPanel(ReadSupportEntry(GetSharedResourceValue())), False)
-                SetControlVisible(GetProjectsPanel(ReadSupportEntry(GetSharedResourceValue())), True)
+            ElseIf IsControlVisible(GetWeldaLioMainForm(GetSharedResourceValue())) Then
+                SetWindowState(GetWeldaLioMainForm(GetSharedResourceValue()), FormWindowState.Normal)
+                SetFormTopMost(GetWeldaLioMainForm(GetSharedResourceValue()), True)
+                SetFormTopMost(GetWeldaLioMainForm(GetSharedResourceValue()), False)
+                SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
+                SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
+                SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetSharedResourceValue())), True)
                 CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue28 = 2
             End If
         Catch ex As Exception
@@ -106,7 +106,7 @@ Partial Public Class frmBigPopUp
 
     Private Sub SnoozeLinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
         Try
-            InvokeLZIhV9IML3(Me)
+            OpenMainWindowProjects(Me)
         Catch ex As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADcAMwApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
@@ -114,7 +114,7 @@ Partial Public Class frmBigPopUp
 
     Private Sub ShowDetailsLinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
         Try
-            InvokeLZIhV9IML3(Me)
+            OpenMainWindowProjects(Me)
         Catch ex As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADcANAApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
@@ -122,10 +122,10 @@ Partial Public Class frmBigPopUp
 
     Private Sub UpdateControlVisibility()
         Try
-            SetControlVisible(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), False)
-            InvokeP2VmyntTg(ReadRCotugValue(GetSharedResourceValue()), StringDecoder.DecodeText(""))
+            SetControlVisible(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), False)
+            ShowDataFormPanel(GetDataForm(GetSharedResourceValue()), StringDecoder.DecodeText(""))
         Catch ex As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOAA5ADgAMwApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
@@ -172,9 +172,9 @@ Partial Public Class frmBigPopUp
 
     Private Sub UpdateButtonState(sender As Object, e As EventArgs)
         Try
-            SetControlVisible(ReadJnpValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadJnpValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadJnpValue(GetSharedResourceValue()), False)
+            SetControlVisible(GetSwitchTaskForm2(GetSharedResourceValue()), True)
+            SetFormTopMost(GetSwitchTaskForm2(GetSharedResourceValue()), True)
+            SetFormTopMost(GetSwitchTaskForm2(GetSharedResourceValue()), False)
         Catch ex As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADcAOQApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
@@ -182,20 +182,20 @@ Partial Public Class frmBigPopUp
 
     Private Sub UpdateStatusDisplay(sender As Object, e As EventArgs)
         Try
-            SetLabelText(GetMessageTextLabel(ReadNestedTextValue(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-            SetControlVisible(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), False)
-            RefreshControl(ReadNestedTextValue(GetSharedResourceValue()))
-            SetControlVisible(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), False)
+            SetLabelText(GetMessageTextLabel(GetLoadingDataForm(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+            SetControlVisible(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), False)
+            RefreshControl(GetLoadingDataForm(GetSharedResourceValue()))
+            SetControlVisible(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), False)
             If GetSelectedTabIndex(GetTabControl(Me)) = 0 Then
-                SetComboSelectedItem(GetComboBox(ReadRCotugValue(GetSharedResourceValue())), PendingNote)
+                SetComboSelectedItem(GetComboBox(GetDataForm(GetSharedResourceValue())), PendingNote)
             ElseIf GetSelectedTabIndex(GetTabControl(Me)) = 1 Then
-                SetComboSelectedItem(GetComboBox(ReadRCotugValue(GetSharedResourceValue())), DefaultValue)
+                SetComboSelectedItem(GetComboBox(GetDataForm(GetSharedResourceValue())), DefaultValue)
             End If
-            InvokeP2VmyntTg(ReadRCotugValue(GetSharedResourceValue()), StringDecoder.DecodeText(""))
+            ShowDataFormPanel(GetDataForm(GetSharedResourceValue()), StringDecoder.DecodeText(""))
         Catch ex As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADgAMAApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
@@ -203,16 +203,16 @@ Partial Public Class frmBigPopUp
 
     Private Sub ApplyPanelState(sender As Object, e As EventArgs)
         Try
-            SetLabelText(GetMessageTextLabel(ReadNestedTextValue(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-            SetControlVisible(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), False)
-            RefreshControl(ReadNestedTextValue(GetSharedResourceValue()))
-            SetControlVisible(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), False)
-            SetControlVisible(GetPanelTasksTypes(ReadRCotugValue(GetSharedResourceValue())), False)
-            InvokeP2VmyntTg(ReadRCotugValue(GetSharedResourceValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
+            SetLabelText(GetMessageTextLabel(GetLoadingDataForm(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+            SetControlVisible(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), False)
+            RefreshControl(GetLoadingDataForm(GetSharedResourceValue()))
+            SetControlVisible(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), False)
+            SetControlVisible(GetPanelTasksTypes(GetDataForm(GetSharedResourceValue())), False)
+            ShowDataFormPanel(GetDataForm(GetSharedResourceValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
         Catch ex As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADgAMQApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
@@ -220,16 +220,16 @@ Partial Public Class frmBigPopUp
 
     Private Sub UpdatePanelLayout(sender As Object, e As EventArgs)
         Try
-            SetLabelText(GetMessageTextLabel(ReadNestedTextValue(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-            SetControlVisible(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), False)
-            RefreshControl(ReadNestedTextValue(GetSharedResourceValue()))
-            SetControlVisible(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), False)
-            SetControlVisible(GetPanelTasksTypes(ReadRCotugValue(GetSharedResourceValue())), False)
-            InvokeP2VmyntTg(ReadRCotugValue(GetSharedResourceValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEEAdQB0AG8AUgBlAG0AYQByAGsAcwA="))
+            SetLabelText(GetMessageTextLabel(GetLoadingDataForm(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+            SetControlVisible(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), False)
+            RefreshControl(GetLoadingDataForm(GetSharedResourceValue()))
+            SetControlVisible(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), False)
+            SetControlVisible(GetPanelTasksTypes(GetDataForm(GetSharedResourceValue())), False)
+            ShowDataFormPanel(GetDataForm(GetSharedResourceValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEEAdQB0AG8AUgBlAG0AYQByAGsAcwA="))
         Catch ex As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADgAMgApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try

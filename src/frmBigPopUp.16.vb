@@ -9,23 +9,23 @@ Partial Public Class frmBigPopUp
             ' The three handlers below run the same steps and differ only in the panel name passed
             ' at the end and in the error text, so a change to the sequence has to be made in all
             ' three.
-            SetLabelText(GetMessageTextLabel(ReadNestedTextValue(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-            SetControlVisible(ReadNestedTextValue(GetSharedResourceValue()), True)
+            SetLabelText(GetMessageTextLabel(GetLoadingDataForm(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+            SetControlVisible(GetLoadingDataForm(GetSharedResourceValue()), True)
             ' Setting TopMost to True and then back to False brings the form to the front without
             ' leaving it pinned above other windows.
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), False)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), False)
             ' The notice is shown and refreshed before the panel call below runs, so it can appear
             ' while that work happens in this handler.
-            RefreshControl(ReadNestedTextValue(GetSharedResourceValue()))
+            RefreshControl(GetLoadingDataForm(GetSharedResourceValue()))
 
-            SetControlVisible(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), False)
+            SetControlVisible(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), False)
             ' This panel is hidden every time, whatever state it was left in, before the named
             ' panel is opened.
-            SetControlVisible(GetPanelTasksTypes(ReadRCotugValue(GetSharedResourceValue())), False)
-            InvokeP2VmyntTg(ReadRCotugValue(GetSharedResourceValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
+            SetControlVisible(GetPanelTasksTypes(GetDataForm(GetSharedResourceValue())), False)
+            ShowDataFormPanel(GetDataForm(GetSharedResourceValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
         Catch excep As Exception
             ' Any exception only shows this fixed message, and the exception is discarded. Each
             ' handler has its own error text, so a report can be traced to the handler that
@@ -36,17 +36,17 @@ Partial Public Class frmBigPopUp
 
     Private Sub RunPopUpRefresh(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Try
-            SetLabelText(GetMessageTextLabel(ReadNestedTextValue(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-            SetControlVisible(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), False)
-            RefreshControl(ReadNestedTextValue(GetSharedResourceValue()))
+            SetLabelText(GetMessageTextLabel(GetLoadingDataForm(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+            SetControlVisible(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), False)
+            RefreshControl(GetLoadingDataForm(GetSharedResourceValue()))
 
-            SetControlVisible(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), False)
-            SetControlVisible(GetPanelTasksTypes(ReadRCotugValue(GetSharedResourceValue())), False)
-            InvokeP2VmyntTg(ReadRCotugValue(GetSharedResourceValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAeABwAGUAbgBzAGUAcwA="))
+            SetControlVisible(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), False)
+            SetControlVisible(GetPanelTasksTypes(GetDataForm(GetSharedResourceValue())), False)
+            ShowDataFormPanel(GetDataForm(GetSharedResourceValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAeABwAGUAbgBzAGUAcwA="))
         Catch excep As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADgANAApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -54,17 +54,17 @@ Partial Public Class frmBigPopUp
 
     Private Sub RunPopUpCleanup(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Try
-            SetLabelText(GetMessageTextLabel(ReadNestedTextValue(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-            SetControlVisible(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), False)
-            RefreshControl(ReadNestedTextValue(GetSharedResourceValue()))
+            SetLabelText(GetMessageTextLabel(GetLoadingDataForm(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+            SetControlVisible(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), False)
+            RefreshControl(GetLoadingDataForm(GetSharedResourceValue()))
 
-            SetControlVisible(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), False)
-            SetControlVisible(GetPanelTasksTypes(ReadRCotugValue(GetSharedResourceValue())), False)
-            InvokeP2VmyntTg(ReadRCotugValue(GetSharedResourceValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"))
+            SetControlVisible(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), False)
+            SetControlVisible(GetPanelTasksTypes(GetDataForm(GetSharedResourceValue())), False)
+            ShowDataFormPanel(GetDataForm(GetSharedResourceValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"))
         Catch excep As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADgANQApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -75,18 +75,18 @@ Partial Public Class frmBigPopUp
             ' The window is raised only when it is already visible. Otherwise the
             ' other form is shown and the panels are switched without bringing this window
             ' forward.
-            If IsControlVisible(ReadSupportEntry(GetSharedResourceValue())) Then
-                If IsControlVisible(ReadSupportEntry(GetSharedResourceValue())) Then
+            If IsControlVisible(GetWeldaLioMainForm(GetSharedResourceValue())) Then
+                If IsControlVisible(GetWeldaLioMainForm(GetSharedResourceValue())) Then
                     ' A minimized window is restored first, because the TopMost toggle alone would
                     ' not bring it back on screen.
-                    If GetWindowState(ReadSupportEntry(GetSharedResourceValue())) = FormWindowState.Minimized Then
-                        SetWindowState(ReadSupportEntry(GetSharedResourceValue()), FormWindowState.Normal)
+                    If GetWindowState(GetWeldaLioMainForm(GetSharedResourceValue())) = FormWindowState.Minimized Then
+                        SetWindowState(GetWeldaLioMainForm(GetSharedResourceValue()), FormWindowState.Normal)
                     End If
-                    SetFormTopMost(ReadSupportEntry(GetSharedResourceValue()), True)
-                    SetFormTopMost(ReadSupportEntry(GetSharedResourceValue()), False)
-                    SetControlVisible(GetActivityPanel(ReadSupportEntry(GetSharedResourceValue())), True)
-                    SetControlVisible(GetExpensesPanel(ReadSupportEntry(GetSharedResourceValue())), False)
-                    SetControlVisible(GetProjectsPanel(ReadSupportEntry(GetSharedResourceValue())), False)
+                    SetFormTopMost(GetWeldaLioMainForm(GetSharedResourceValue()), True)
+                    SetFormTopMost(GetWeldaLioMainForm(GetSharedResourceValue()), False)
+                    SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetSharedResourceValue())), True)
+                    SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
+                    SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
                     ' 0 goes with the activity panel being the visible one and 1 with the expenses
                     ' panel, so this value and the panel visibility must be set together.
                     ' DirectCast throws if the shared value is not a frmMain, and the catch below
@@ -94,10 +94,10 @@ Partial Public Class frmBigPopUp
                     DirectCast(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue28 = 0
                 End If
             Else
-                SetControlVisible(ReadHjDtValue(GetSharedResourceValue()), True)
-                SetControlVisible(GetActivityPanel(ReadSupportEntry(GetSharedResourceValue())), True)
-                SetControlVisible(GetExpensesPanel(ReadSupportEntry(GetSharedResourceValue())), False)
-                SetControlVisible(GetProjectsPanel(ReadSupportEntry(GetSharedResourceValue())), False)
+                SetControlVisible(GetPleaseWaitForm(GetSharedResourceValue()), True)
+                SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetSharedResourceValue())), True)
+                SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
+                SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
                 DirectCast(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue28 = 0
             End If
         Catch excep As Exception
@@ -107,25 +107,25 @@ Partial Public Class frmBigPopUp
 
     Private Sub ActivateMainWindow(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Try
-            If IsControlVisible(ReadSupportEntry(GetSharedResourceValue())) Then
-                If IsControlVisible(ReadSupportEntry(GetSharedResourceValue())) Then
-                    If GetWindowState(ReadSupportEntry(GetSharedResourceValue())) = FormWindowState.Minimized Then
-                        SetWindowState(ReadSupportEntry(GetSharedResourceValue()), FormWindowState.Normal)
+            If IsControlVisible(GetWeldaLioMainForm(GetSharedResourceValue())) Then
+                If IsControlVisible(GetWeldaLioMainForm(GetSharedResourceValue())) Then
+                    If GetWindowState(GetWeldaLioMainForm(GetSharedResourceValue())) = FormWindowState.Minimized Then
+                        SetWindowState(GetWeldaLioMainForm(GetSharedResourceValue()), FormWindowState.Normal)
                     End If
-                    SetFormTopMost(ReadSupportEntry(GetSharedResourceValue()), True)
-                    SetFormTopMost(ReadSupportEntry(GetSharedResourceValue()), False)
+                    SetFormTopMost(GetWeldaLioMainForm(GetSharedResourceValue()), True)
+                    SetFormTopMost(GetWeldaLioMainForm(GetSharedResourceValue()), False)
                     ' This mirrors RestoreMainWindowState with the activity and expenses panels
                     ' swapped and the value 1 instead of 0.
-                    SetControlVisible(GetActivityPanel(ReadSupportEntry(GetSharedResourceValue())), False)
-                    SetControlVisible(GetExpensesPanel(ReadSupportEntry(GetSharedResourceValue())), True)
-                    SetControlVisible(GetProjectsPanel(ReadSupportEntry(GetSharedResourceValue())), False)
+                    SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
+                    SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetSharedResourceValue())), True)
+                    SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
                     DirectCast(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue28 = 1
                 End If
             Else
-                SetControlVisible(ReadHjDtValue(GetSharedResourceValue()), True)
-                SetControlVisible(GetActivityPanel(ReadSupportEntry(GetSharedResourceValue())), False)
-                SetControlVisible(GetExpensesPanel(ReadSupportEntry(GetSharedResourceValue())), True)
-                SetControlVisible(GetProjectsPanel(ReadSupportEntry(GetSharedResourceValue())), False)
+                SetControlVisible(GetPleaseWaitForm(GetSharedResourceValue()), True)
+                SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
+                SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetSharedResourceValue())), True)
+                SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
                 DirectCast(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue28 = 1
             End If
         Catch excep As Exception
@@ -138,10 +138,10 @@ Partial Public Class frmBigPopUp
             ' The flag is set before the form is shown, so it stays True even if a later call
             ' throws. DirectCast fails here if the value is not a frmMain-free frmProject, and
             ' that lands in the catch.
-            DirectCast(ReadSupportName(GetSharedResourceValue()), frmProject).IsActive = True
-            SetControlVisible(ReadSupportName(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadSupportName(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadSupportName(GetSharedResourceValue()), False)
+            DirectCast(GetProjectForm(GetSharedResourceValue()), frmProject).IsActive = True
+            SetControlVisible(GetProjectForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetProjectForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetProjectForm(GetSharedResourceValue()), False)
         Catch excep As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADgANgApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

@@ -14,7 +14,7 @@ Partial Public Class frmBigPopUp
         Try
             StopTimer(GetCheckHibernationDateIdleTimer(Me))
             If IsControlEnabled(GetResumeButton(Me)) Then
-                SavePopUpState(Me)
+                RunPopUpTimerTick(Me)
             End If
 
             mousePos = GetMousePosition()
@@ -29,20 +29,20 @@ Partial Public Class frmBigPopUp
                 CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).AttemptCount = 0
                 StopTimer(GetTimerCountForVerifyPopup(InvokeCnltnOppM5(GetSharedResourceValue())))
                 CloseForm(ReadS2ahValue(GetSharedResourceValue()))
-                CloseForm(ReadSupportLabel(GetSharedResourceValue()))
+                CloseForm(GetVerifyDialogForm(GetSharedResourceValue()))
             End If
 
             hasResult = False
-            hasResult = HasPopUpResult(Me)
+            hasResult = IsPopUpDue(Me)
             ' IsActive stays set once a pop-up result is seen, until a branch below clears it.
             If hasResult Then
                 IsActive = True
             End If
 
             ' A confirmed result clears the idle state and records when the prompt was answered.
-            If hasResult And Not IsControlVisible(ReadSupportTag(GetSharedResourceValue())) And IsActive Then
+            If hasResult And Not IsControlVisible(GetPcResumedFromSleepForm(GetSharedResourceValue())) And IsActive Then
                 If Not IsCancelled And CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).FlagValue2 Then
-                    SetControlVisible(ReadSupportData(GetSharedResourceValue()), True)
+                    SetControlVisible(GetAskToReportWhenTurnedOnForm(GetSharedResourceValue()), True)
                 End If
                 hasResult = False
                 IsActive = False
@@ -51,12 +51,12 @@ Partial Public Class frmBigPopUp
                 _lastCursorY = y
                 CurrentTime = GetVbNow()
                 LastPromptTime = CurrentTime
-            ElseIf Not hasResult And ErrorCount > CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue23 * 60 And Not (CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue23 = 1441) And Not IsControlVisible(ReadSupportTag(GetSharedResourceValue())) And (Not (_lastCursorX = x) Or Not (_lastCursorY = y)) And IsActive And Not IsControlEnabled(GetResumeButton(Me)) Then
+            ElseIf Not hasResult And ErrorCount > CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue23 * 60 And Not (CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue23 = 1441) And Not IsControlVisible(GetPcResumedFromSleepForm(GetSharedResourceValue())) And (Not (_lastCursorX = x) Or Not (_lastCursorY = y)) And IsActive And Not IsControlEnabled(GetResumeButton(Me)) Then
                 ErrorCount = 0
                 IsActive = False
                 CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).AttemptCount = 0
                 StartTimer(GetTimerCountForVerifyPopup(InvokeCnltnOppM5(GetSharedResourceValue())))
-                SetControlVisible(ReadSupportTitle(GetSharedResourceValue()), True)
+                SetControlVisible(GetSupportTitleForm(GetSharedResourceValue()), True)
                 CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).DateValue3 = GetVbNow()
                 _lastCursorX = x
                 _lastCursorY = y
@@ -71,14 +71,14 @@ Partial Public Class frmBigPopUp
                 StartTimer(GetTimerCountForVerifyPopup(InvokeCnltnOppM5(GetSharedResourceValue())))
                 ' VB And binds tighter than Or, so this reads as (resume enabled And value hidden
                 ' And start hidden) Or (value enabled And its stop button disabled).
-                If IsControlEnabled(GetResumeButton(Me)) And Not IsControlVisible(ReadSupportValue(GetSharedResourceValue())) And Not IsControlVisible(GetStartButton(Me)) Or IsControlEnabled(ReadSupportValue(GetSharedResourceValue())) And Not IsControlEnabled(GetStopButton2(ReadSupportValue(GetSharedResourceValue()))) Then
-                    SetControlVisible(ReadSupportItem(GetSharedResourceValue()), True)
+                If IsControlEnabled(GetResumeButton(Me)) And Not IsControlVisible(GetSwitchTaskForm(GetSharedResourceValue())) And Not IsControlVisible(GetStartButton(Me)) Or IsControlEnabled(GetSwitchTaskForm(GetSharedResourceValue())) And Not IsControlEnabled(GetStopButton2(GetSwitchTaskForm(GetSharedResourceValue()))) Then
+                    SetControlVisible(GetPausedTaskReminderForm(GetSharedResourceValue()), True)
                 End If
                 CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).DateValue3 = GetVbNow()
                 CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).AttemptCount = 0
                 _lastCursorX = x
                 _lastCursorY = y
-            ElseIf Not hasResult And ErrorCount > CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue23 * 60 And (Not (_lastCursorX = x) Or Not (_lastCursorY = y)) And IsActive And IsControlEnabled(GetStopButton2(ReadSupportValue(GetSharedResourceValue()))) Then
+            ElseIf Not hasResult And ErrorCount > CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue23 * 60 And (Not (_lastCursorX = x) Or Not (_lastCursorY = y)) And IsActive And IsControlEnabled(GetStopButton2(GetSwitchTaskForm(GetSharedResourceValue()))) Then
                 IsActive = False
                 ErrorCount = 0
                 CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).AttemptCount = 0
@@ -128,23 +128,23 @@ Partial Public Class frmBigPopUp
         Try
             ' Both branches show only the projects panel and set IntValue28 to 2. The other form
             ' is shown only when the entry window is hidden.
-            If Not IsControlVisible(ReadSupportEntry(GetSharedResourceValue())) Then
-                SetControlVisible(ReadHjDtValue(GetSharedResourceValue()), True)
-                SetControlVisible(GetActivityPanel(ReadSupportEntry(GetSharedResourceValue())), False)
-                SetControlVisible(GetExpensesPanel(ReadSupportEntry(GetSharedResourceValue())), False)
-                SetControlVisible(GetProjectsPanel(ReadSupportEntry(GetSharedResourceValue())), True)
+            If Not IsControlVisible(GetWeldaLioMainForm(GetSharedResourceValue())) Then
+                SetControlVisible(GetPleaseWaitForm(GetSharedResourceValue()), True)
+                SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
+                SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
+                SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetSharedResourceValue())), True)
                 CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue28 = 2
-            ElseIf IsControlVisible(ReadSupportEntry(GetSharedResourceValue())) Then
-                If GetWindowState(ReadSupportEntry(GetSharedResourceValue())) = FormWindowState.Minimized Then
-                    SetWindowState(ReadSupportEntry(GetSharedResourceValue()), FormWindowState.Normal)
+            ElseIf IsControlVisible(GetWeldaLioMainForm(GetSharedResourceValue())) Then
+                If GetWindowState(GetWeldaLioMainForm(GetSharedResourceValue())) = FormWindowState.Minimized Then
+                    SetWindowState(GetWeldaLioMainForm(GetSharedResourceValue()), FormWindowState.Normal)
                 End If
                 ' Turning TopMost on and then off brings the window to the front without leaving
                 ' it pinned above other windows.
-                SetFormTopMost(ReadSupportEntry(GetSharedResourceValue()), True)
-                SetFormTopMost(ReadSupportEntry(GetSharedResourceValue()), False)
-                SetControlVisible(GetActivityPanel(ReadSupportEntry(GetSharedResourceValue())), False)
-                SetControlVisible(GetExpensesPanel(ReadSupportEntry(GetSharedResourceValue())), False)
-                SetControlVisible(GetProjectsPanel(ReadSupportEntry(GetSharedResourceValue())), True)
+                SetFormTopMost(GetWeldaLioMainForm(GetSharedResourceValue()), True)
+                SetFormTopMost(GetWeldaLioMainForm(GetSharedResourceValue()), False)
+                SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
+                SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetSharedResourceValue())), False)
+                SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetSharedResourceValue())), True)
                 CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).IntValue28 = 2
             End If
         Catch ex As Exception
@@ -155,7 +155,7 @@ Partial Public Class frmBigPopUp
     Private Sub OnRightClickMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Try
             If GetMouseButton(e) = MouseButtons.Right Then
-                InvokeJj1hmEiAhV(Me)
+                FillAutoRemarksMenu(Me)
             End If
         Catch ex As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADkAMAApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
@@ -167,7 +167,7 @@ Partial Public Class frmBigPopUp
             ' A change is flagged only after the form has been shown and while the start button is
             ' hidden. Text set before the form is shown is not treated as an edit.
             If _isLoaded And Not IsControlVisible(GetStartButton(Me)) And Not (CompareStrings(_lastSnapshot, GetRichText(GetUserRemarkProjectRichTextBox(Me)), False) = 0) Then
-                StopPopUpTimer(Me)
+                SavePopUpActivityRecord(Me)
                 BackupPending = True
             End If
         Catch ex As Exception
@@ -183,7 +183,7 @@ Partial Public Class frmBigPopUp
     Private Sub SaveRemarkOnLeave(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             If _isLoaded And Not IsControlVisible(GetStartButton(Me)) And Not (CompareStrings(_lastSnapshot, GetRichText(GetUserRemarkProjectRichTextBox(Me)), False) = 0) Then
-                StopPopUpTimer(Me)
+                SavePopUpActivityRecord(Me)
                 BackupPending = True
             End If
         Catch ex As Exception

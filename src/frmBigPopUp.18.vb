@@ -35,7 +35,7 @@ Partial Public Class frmBigPopUp
     Private Sub HandleEnterKey(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Try
             If GetKeyCodeFromArgs(e) = Keys.Enter Then
-                RunPopUpClose(Me)
+                LogInPopUpEmployee(Me)
             End If
         Catch ex As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADkAOAApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
@@ -47,7 +47,7 @@ Partial Public Class frmBigPopUp
     Private Sub OnFormLoad2(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             If CompareStrings(GetComboText(GetEmployeesProjectComboBox(Me)), StringDecoder.DecodeText("LQAtAC0ALQAtAC0ALQBMAG8AZwAgAE8AdQB0AC0ALQAtAC0ALQAtAC0A"), False) = 0 Then
-                InvokeMGtKYFSqA(Me)
+                LogOutPopUpEmployee(Me)
                 SetLabelText(GetEmployeeNameProjectsLabel(Me), StringDecoder.DecodeText("UwBFAEwARQBDAFQAIABlAG0AcABsAG8AeQBlAGUAIAB0AG8AIABzAHQAYQByAHQAIAAhAA=="))
                 SetControlForeColor(GetEmployeeNameProjectsLabel(Me), GetBrownColor())
                 SetControlFont(GetEmployeeNameProjectsLabel(Me), New Font(StringDecoder.DecodeText("TQBpAGMAcgBvAHMAbwBmAHQAIABTAGEAbgBzACAAUwBlAHIAaQBmAA=="), 8.0F, FontStyle.Regular))
@@ -72,7 +72,7 @@ Partial Public Class frmBigPopUp
     Private Sub OnFormClosed(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             StopTimer(GetSystemWatcherTimer(Me))
-            InvokeElvhYSLWlh(Me)
+            ReloadPopUpTables(Me)
         Catch ex As Exception
             StopTimer(GetSystemWatcherTimer(Me))
             ShowMessageBox("", MsgBoxStyle.Exclamation, "")
@@ -81,7 +81,7 @@ Partial Public Class frmBigPopUp
 #End Region
 
 #Region "Save Settings"
-    Private Sub SaveSettings()
+    Private Sub ReloadData()
         Try
             IsEnabled = False
             '
@@ -143,19 +143,19 @@ Partial Public Class frmBigPopUp
             FillAssignEmployeesToProjects(GetAssignEmployeesToProjectsTableAdapter(Me), GetAssignEmployeesToProjects(GetWeldaLioDbDataSet1(Me)))
             '
             If IsControlEnabled(GetProjectListProjectTabComboBox(Me)) Then
-                InvokeW0YtpfxKHG(Me)
+                FillProjectTabProjects(Me)
                 Try
                     SetComboSelectedItem(GetProjectListProjectTabComboBox(Me), ProjectListProjectText)
                 Catch ex As Exception
                 End Try
             End If
             If IsControlEnabled(GetTasksTypesProjectTabComboBox(Me)) Then
-                InvokeU9xtHYDXmx(Me)
+                FillProjectTabTaskTypes(Me)
             End If
             '
             Try
                 Dim SelectionText As String = GetComboText(GetSelectionComboBox(Me))
-                InvokeW9Xt8Id1Vm(Me)
+                FillAwayTabProjects(Me)
                 Try
                     SetComboText(GetSelectionComboBox(Me), SelectionText)
                 Catch ex As Exception
@@ -166,7 +166,7 @@ Partial Public Class frmBigPopUp
             '
             Try
                 Dim ProjectListExpensesText As String = GetComboText(GetProjectListExpensesTabComboBox(Me))
-                InvokeMy(Me)
+                FillExpensesTabProjects(Me)
                 Try
                     SetComboText(GetProjectListExpensesTabComboBox(Me), ProjectListExpensesText)
                 Catch ex As Exception
@@ -186,7 +186,7 @@ Partial Public Class frmBigPopUp
                 Catch ex As Exception
                     SetComboSelectedIndex(GetProjectListProjectTabComboBox(Me), 0)
                     ShowMessageBox(StringDecoder.DecodeText("VABoAGUAIABzAGUAbABlAGMAdABlAGQAIABwAHIAbwBqAGUAYwB0ACAAdwBhAHMAIABkAGUAbABlAHQAZQBkACAAZgByAG8AbQAgAHQAaABlACAAZABhAHQAYQBiAGEAcwBlACAAbwByACAAaQB0AHMAIABuAGEAbQBlACAAdwBhAHMAIABjAGgAYQBuAGcAZQBkAC4ADQAKAFQAaABlACAAdABhAHMAawAgAHcAaQBsAGwAIABuAG8AdwAgAGIAZQAgAHMAdABvAHAAcABlAGQALgA="), MsgBoxStyle.Exclamation, StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE4AYQBtAGUAIABEAG8AZQBzACAATgBvAHQAIABFAHgAaQBzAHQA"))
-                    ShowDateTime(Me, GetVbNow())
+                    SavePopUpTaskEndTime(Me, GetVbNow())
                 End Try
             End If
             '
@@ -240,7 +240,7 @@ Partial Public Class frmBigPopUp
     Private Sub HandleMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Try
             If IsEnabled Then
-                InvokeElvhYSLWlh(Me)
+                ReloadPopUpTables(Me)
             End If
         Catch ex As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAxADAAMQApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
@@ -254,7 +254,7 @@ Partial Public Class frmBigPopUp
         '
         Try
             If CompareStrings(_inputValue, "", False) = 0 Then
-                PendingFlag = HasPopUpPendingFlag(Me)
+                PendingFlag = IsBackupPending(Me)
                 If PendingFlag Then
                     StartProcessFromPath("")
                 End If

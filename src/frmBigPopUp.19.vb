@@ -10,7 +10,7 @@ Partial Public Class frmBigPopUp
     Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
         Try
 
-            InvokeJj1hmEiAhV(Me)
+            FillAutoRemarksMenu(Me)
 
         Catch ex As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAxADAANAApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -20,18 +20,18 @@ Partial Public Class frmBigPopUp
     Private Sub UpdateControlVisibility(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
 
-            SetLabelText(GetMessageTextLabel(ReadNestedTextValue(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+            SetLabelText(GetMessageTextLabel(GetLoadingDataForm(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
 
-            SetControlVisible(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), False)
-            RefreshControl(ReadNestedTextValue(GetSharedResourceValue()))
+            SetControlVisible(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), False)
+            RefreshControl(GetLoadingDataForm(GetSharedResourceValue()))
 
-            SetControlVisible(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), False)
-            SetControlVisible(GetPanelTasksTypes(ReadRCotugValue(GetSharedResourceValue())), False)
-            InvokeP2VmyntTg(ReadRCotugValue(GetSharedResourceValue()), StringDecoder.DecodeText(""))
+            SetControlVisible(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), False)
+            SetControlVisible(GetPanelTasksTypes(GetDataForm(GetSharedResourceValue())), False)
+            ShowDataFormPanel(GetDataForm(GetSharedResourceValue()), StringDecoder.DecodeText(""))
 
         Catch ex As Exception
             ShowMessageBox(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAxADAAOQApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -40,7 +40,7 @@ Partial Public Class frmBigPopUp
 
     End Sub
 
-    Friend Sub RefreshRowDisplay()
+    Friend Sub LoadAutoRemarksMenu()
         Try
             Dim i, NoRows As Integer
             Dim drow As System.Data.DataRow
@@ -175,7 +175,7 @@ Partial Public Class frmBigPopUp
     Private Sub OnRefreshClick(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
 
-            InvokeFAZX34NbO(Me)
+            ClearAwayTab(Me)
             StopTimer(GetCheckIfToCompactDbTimer(Me))
 
         Catch ex As Exception
@@ -183,7 +183,7 @@ Partial Public Class frmBigPopUp
         End Try
     End Sub
 
-    Private Sub ApplyControlStates()
+    Private Sub ResetAwayTab()
         Try
 
             SetComboText(GetTasksTypesAwayComboBox(Me), "")
@@ -215,11 +215,11 @@ Partial Public Class frmBigPopUp
             SetControlVisible(GetAddNoteAwayLinkLabel(Me), False)
 
             If CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).FlagValue1 Then
-                CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).MonitoringActive = True
-                CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).IsDone = True
-                CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).IsReady = True
-                CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).IsGuardActive = True
-                RefreshMainView(ReadSupportEntry(GetSharedResourceValue()))
+                CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).MonitoringActive = True
+                CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).IsDone = True
+                CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).IsReady = True
+                CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).IsGuardActive = True
+                ResetMainTimerState(GetWeldaLioMainForm(GetSharedResourceValue()))
             End If
 
             CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).DateValue3 = GetVbNow()
@@ -257,18 +257,18 @@ Partial Public Class frmBigPopUp
     Private Sub ShowWaitState(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
 
-            SetLabelText(GetMessageTextLabel(ReadNestedTextValue(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+            SetLabelText(GetMessageTextLabel(GetLoadingDataForm(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
 
-            SetControlVisible(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), False)
-            RefreshControl(ReadNestedTextValue(GetSharedResourceValue()))
+            SetControlVisible(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), False)
+            RefreshControl(GetLoadingDataForm(GetSharedResourceValue()))
 
-            SetControlVisible(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), False)
-            SetControlVisible(GetPanelTasksTypes(ReadRCotugValue(GetSharedResourceValue())), False)
-            InvokeP2VmyntTg(ReadRCotugValue(GetSharedResourceValue()), StringDecoder.DecodeText(""))
+            SetControlVisible(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), False)
+            SetControlVisible(GetPanelTasksTypes(GetDataForm(GetSharedResourceValue())), False)
+            ShowDataFormPanel(GetDataForm(GetSharedResourceValue()), StringDecoder.DecodeText(""))
 
 
         Catch ex As Exception
@@ -280,18 +280,18 @@ Partial Public Class frmBigPopUp
         Try
 
 
-            SetLabelText(GetMessageTextLabel(ReadNestedTextValue(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+            SetLabelText(GetMessageTextLabel(GetLoadingDataForm(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
 
-            SetControlVisible(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), False)
-            RefreshControl(ReadNestedTextValue(GetSharedResourceValue()))
+            SetControlVisible(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), False)
+            RefreshControl(GetLoadingDataForm(GetSharedResourceValue()))
 
-            SetControlVisible(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), False)
-            SetControlVisible(GetPanelTasksTypes(ReadRCotugValue(GetSharedResourceValue())), False)
-            InvokeP2VmyntTg(ReadRCotugValue(GetSharedResourceValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
+            SetControlVisible(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), False)
+            SetControlVisible(GetPanelTasksTypes(GetDataForm(GetSharedResourceValue())), False)
+            ShowDataFormPanel(GetDataForm(GetSharedResourceValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
 
 
         Catch ex As Exception
@@ -304,18 +304,18 @@ Partial Public Class frmBigPopUp
         Try
 
 
-            SetLabelText(GetMessageTextLabel(ReadNestedTextValue(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+            SetLabelText(GetMessageTextLabel(GetLoadingDataForm(GetSharedResourceValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
 
-            SetControlVisible(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadNestedTextValue(GetSharedResourceValue()), False)
-            RefreshControl(ReadNestedTextValue(GetSharedResourceValue()))
+            SetControlVisible(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetLoadingDataForm(GetSharedResourceValue()), False)
+            RefreshControl(GetLoadingDataForm(GetSharedResourceValue()))
 
-            SetControlVisible(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), False)
-            SetControlVisible(GetPanelTasksTypes(ReadRCotugValue(GetSharedResourceValue())), False)
-            InvokeP2VmyntTg(ReadRCotugValue(GetSharedResourceValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
+            SetControlVisible(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), False)
+            SetControlVisible(GetPanelTasksTypes(GetDataForm(GetSharedResourceValue())), False)
+            ShowDataFormPanel(GetDataForm(GetSharedResourceValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
 
 
         Catch ex As Exception

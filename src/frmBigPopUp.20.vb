@@ -7,14 +7,14 @@ Partial Public Class frmBigPopUp
     ' 
     ' Inputs: ByVal sender As System.Object, ByVal e As System.EventArgs
     '
-    ' Calls:  RunPopUpFinalize(), StopTimer()
+    ' Calls:  BackupPopUpDatabase(), StopTimer()
     ' *******************************************************************************************
     Private Sub HandleLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
 
-            Call RunPopUpFinalize(Me)
+            Call BackupPopUpDatabase(Me)
 
-            ' This line runs only if RunPopUpFinalize returns without throwing; otherwise the
+            ' This line runs only if BackupPopUpDatabase returns without throwing; otherwise the
             ' catch below is reached and the backup-check timer keeps running.
             Call StopTimer(GetBackupCheckTimer(Me))
 
@@ -65,7 +65,7 @@ Partial Public Class frmBigPopUp
             ' Left, middle and other buttons fall through and do nothing.
             If e.Button = Windows.Forms.MouseButtons.Right Then
 
-                InvokeJj1hmEiAhV(Me)
+                FillAutoRemarksMenu(Me)
 
             End If
 

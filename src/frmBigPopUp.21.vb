@@ -21,7 +21,7 @@ Partial Class frmBigPopUp
         DirectCast(fileSystem, MyServices.FileSystemProxy).CopyFile(DirectCast(sourcePath, String), DirectCast(destinationPath, String), overwrite)
     End Sub
 
-    Friend Shared Sub RunIoFunctionOnPath(ioFunctions As Object, path As Object)
+    Friend Shared Sub EnsureIoFolderStructure(ioFunctions As Object, path As Object)
         DirectCast(ioFunctions, WeldaLio.IOfunctions).EnsureFolderStructure(DirectCast(path, String))
     End Sub
 
@@ -33,11 +33,11 @@ Partial Class frmBigPopUp
         Return Date.Compare(first, second)
     End Function
 
-    Friend Shared Sub ApplyIoFunctionToPath(ioFunctions As Object, path As Object)
+    Friend Shared Sub RepairIoDatabase(ioFunctions As Object, path As Object)
         DirectCast(ioFunctions, WeldaLio.IOfunctions).RepairDatabase(DirectCast(path, String))
     End Sub
 
-    Friend Shared Sub ApplyIoOperation(ioFunctions As Object, path As Object)
+    Friend Shared Sub RecreateIoDatabase(ioFunctions As Object, path As Object)
         DirectCast(ioFunctions, WeldaLio.IOfunctions).RecreateDatabase(DirectCast(path, String))
     End Sub
 
@@ -59,7 +59,7 @@ Partial Class frmBigPopUp
         Return DirectCast(checkBox, CheckBox).Checked
     End Function
 
-    Friend Shared Function ReadSupportValue(forms As Object) As Object
+    Friend Shared Function GetSwitchTaskForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmSwitchTask
     End Function
 
@@ -67,7 +67,7 @@ Partial Class frmBigPopUp
         DirectCast(iconText, WeldaLio.clsChangeNotifyIconText).UpdateTooltip()
     End Sub
 
-    Friend Shared Function ReadSupportItem(forms As Object) As Object
+    Friend Shared Function GetPausedTaskReminderForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmPausedTaskReminder
     End Function
 
@@ -131,8 +131,8 @@ Partial Class frmBigPopUp
         Return DirectCast(popUp, frmBigPopUp).ValidateTimeInputs()
     End Function
 
-    Friend Shared Sub RunPopUpAction(popUp As Object)
-        DirectCast(popUp, frmBigPopUp).LoadProjects()
+    Friend Shared Sub FillAwayTabTaskTypes(popUp As Object)
+        DirectCast(popUp, frmBigPopUp).LoadAwayTabTaskTypes()
     End Sub
 
     ''' <summary>
@@ -142,11 +142,11 @@ Partial Class frmBigPopUp
         Return DirectCast(comboBox, ComboBox).SelectedItem
     End Function
 
-    Friend Shared Function ReadSupportName(forms As Object) As Object
+    Friend Shared Function GetProjectForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmProject
     End Function
 
-    Friend Shared Function ReadSupportEntry(forms As Object) As Object
+    Friend Shared Function GetWeldaLioMainForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmWeldaLioMain
     End Function
 
@@ -217,15 +217,15 @@ Partial Class frmBigPopUp
         Return CInt(value)
     End Function
 
-    Friend Shared Sub ShowTaskPopUp(popUp As Object, taskId As Object, projectId As Object, hours As Single, taskType As Object, employee As Object, taskDate As Date, startTime As Date, endTime As Date, remark As Object, minutes As Integer, status As Object)
+    Friend Shared Sub AddPopUpTaskRow(popUp As Object, taskId As Object, projectId As Object, hours As Single, taskType As Object, employee As Object, taskDate As Date, startTime As Date, endTime As Date, remark As Object, minutes As Integer, status As Object)
         DirectCast(popUp, frmBigPopUp).AddTaskRow(DirectCast(taskId, String), DirectCast(projectId, String), hours, DirectCast(taskType, String), DirectCast(employee, String), taskDate, startTime, endTime, DirectCast(remark, String), minutes, DirectCast(status, String))
     End Sub
 
-    Friend Shared Function CheckProjectCompute(computations As Object, projectId As Object) As Boolean
+    Friend Shared Function ValidateProjectComputations(computations As Object, projectId As Object) As Boolean
         Return DirectCast(computations, WeldaLio.clsProjectComputations).ValidateProject(DirectCast(projectId, String))
     End Function
 
-    Friend Shared Function ReadSupportKey(forms As Object) As Object
+    Friend Shared Function GetConfirmSavingTaskForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmConfirmSavingTask
     End Function
 
@@ -253,15 +253,15 @@ Partial Class frmBigPopUp
         Return MessageBox.Show(DirectCast(text, String), DirectCast(caption, String), buttons)
     End Function
 
-    Friend Shared Sub ResetPopUpState(popUp As Object)
-        DirectCast(popUp, frmBigPopUp).LoadProjectList()
+    Friend Shared Sub FillExpenseTypes(popUp As Object)
+        DirectCast(popUp, frmBigPopUp).LoadExpenseTypes()
     End Sub
 
-    Friend Shared Sub UpdatePopUpView(popUp As Object)
+    Friend Shared Sub PopulateExpenseFields(popUp As Object)
         DirectCast(popUp, frmBigPopUp).PopulateFields()
     End Sub
 
-    Friend Shared Sub ShowPopUpInfo(popUp As Object, expenseId As Object, projectId As Object, expenseType As Object, employee As Object, expenseDate As Date, quantity As Single, amount As Single, currency As Object, remark As Object, supplier As Object, status As Object)
+    Friend Shared Sub SavePopUpExpense(popUp As Object, expenseId As Object, projectId As Object, expenseType As Object, employee As Object, expenseDate As Date, quantity As Single, amount As Single, currency As Object, remark As Object, supplier As Object, status As Object)
         DirectCast(popUp, frmBigPopUp).SaveExpense(DirectCast(expenseId, String), DirectCast(projectId, String), DirectCast(expenseType, String), DirectCast(employee, String), expenseDate, quantity, amount, DirectCast(currency, String), DirectCast(remark, String), DirectCast(supplier, String), DirectCast(status, String))
     End Sub
 
@@ -432,7 +432,7 @@ Partial Class frmBigPopUp
         Return DirectCast(adapter, WeldaLioDbDataSetTableAdapters.ProjectsExpensesTableAdapter).Update(DirectCast(table, WeldaLioDbDataSet.ProjectsExpensesDataTable))
     End Function
 
-    Friend Shared Sub ApplySwitchTaskDate(switchTask As Object, stopTime As Date)
+    Friend Shared Sub StopSwitchTaskAndSave(switchTask As Object, stopTime As Date)
         DirectCast(switchTask, frmSwitchTask).StopTaskAndSave(stopTime)
     End Sub
 
@@ -440,11 +440,11 @@ Partial Class frmBigPopUp
         Return DirectCast(mainForm, frmWeldaLioMain).ComboBoxPeriodActivity
     End Function
 
-    Friend Shared Function ReadSupportList(forms As Object) As Object
+    Friend Shared Function GetAskUserIfToEndTaskForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmAskUserIfToEndTask
     End Function
 
-    Friend Shared Function ReadSupportSummary(forms As Object) As Object
+    Friend Shared Function GetAskIfToReduceMinutesForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmAskIfToReduceMinutes
     End Function
 
@@ -463,7 +463,7 @@ Partial Class frmBigPopUp
         Return Int(value)
     End Function
 
-    Friend Shared Function ReadSupportTag(forms As Object) As Object
+    Friend Shared Function GetPcResumedFromSleepForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmPcResumedFromSleep
     End Function
 
@@ -510,7 +510,7 @@ Partial Class frmBigPopUp
         Return DirectCast(timer, System.Windows.Forms.Timer).Interval
     End Function
 
-    Friend Shared Sub StopPopUpTimer(popUp As Object)
+    Friend Shared Sub SavePopUpActivityRecord(popUp As Object)
         DirectCast(popUp, frmBigPopUp).SaveActivityRecord()
     End Sub
 
@@ -529,7 +529,7 @@ Partial Class frmBigPopUp
         Return DirectCast(text, String).TrimEnd(trimChars)
     End Function
 
-    Friend Shared Sub RefreshMainView(mainForm As Object)
+    Friend Shared Sub ResetMainTimerState(mainForm As Object)
         DirectCast(mainForm, frmWeldaLioMain).ResetTimerState()
     End Sub
 
@@ -540,35 +540,35 @@ Partial Class frmBigPopUp
         Return DirectCast(tabControl, TabControl).SelectedIndex
     End Function
 
-    Friend Shared Sub RefreshMainPanels(mainForm As Object)
+    Friend Shared Sub RestoreMainWindowPanels(mainForm As Object)
         DirectCast(mainForm, frmWeldaLioMain).ReloadExpensesReport()
     End Sub
 
-    Friend Shared Function HasPopUpResult(popUp As Object) As Boolean
+    Friend Shared Function IsPopUpDue(popUp As Object) As Boolean
         Return DirectCast(popUp, frmBigPopUp).CheckPopUpDue()
     End Function
 
-    Friend Shared Sub SavePopUpState(popUp As Object)
+    Friend Shared Sub RunPopUpTimerTick(popUp As Object)
         DirectCast(popUp, frmBigPopUp).TimerTick()
     End Sub
 
-    Friend Shared Sub HidePopUp(popUp As Object)
+    Friend Shared Sub TrackPopUpCursorActivity(popUp As Object)
         DirectCast(popUp, frmBigPopUp).TrackCursorActivity()
     End Sub
 
-    Friend Shared Sub ShowPopUpForm(popUp As Object)
+    Friend Shared Sub InitializePopUpComputations(popUp As Object)
         DirectCast(popUp, frmBigPopUp).InitializeComputations()
     End Sub
 
-    Friend Shared Function ReadSupportLabel(forms As Object) As Object
+    Friend Shared Function GetVerifyDialogForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmVerifyDialog
     End Function
 
-    Friend Shared Function ReadSupportTitle(forms As Object) As Object
+    Friend Shared Function GetSupportTitleForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmSupportTitle
     End Function
 
-    Friend Shared Function ReadSupportData(forms As Object) As Object
+    Friend Shared Function GetAskToReportWhenTurnedOnForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmAskToReportWhenTurnedOn
     End Function
 
@@ -591,11 +591,11 @@ Partial Class frmBigPopUp
         Return Math.Abs(value)
     End Function
 
-    Friend Shared Function ReadSupportEntries(forms As Object) As Object
+    Friend Shared Function GetSwitchTaskForm3(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmSwitchTask
     End Function
 
-    Friend Shared Function ReadSupportDetail(forms As Object) As Object
+    Friend Shared Function GetMidnightTaskStopForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmMidnightTaskStop
     End Function
 

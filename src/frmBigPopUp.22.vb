@@ -820,17 +820,17 @@ Partial Class frmBigPopUp
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function InvokeBM10naGVX(forms As Object) As Object
+    Friend Shared Function GetAboutForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmAbout
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadRCotugValue(forms As Object) As Object
+    Friend Shared Function GetDataForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadNestedTextValue(forms As Object) As Object
+    Friend Shared Function GetLoadingDataForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmLoadingData
     End Function
 
@@ -840,17 +840,17 @@ Partial Class frmBigPopUp
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadHjDtValue(forms As Object) As Object
+    Friend Shared Function GetPleaseWaitForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmPleaseWait
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadJnpValue(forms As Object) As Object
+    Friend Shared Function GetSwitchTaskForm2(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmSwitchTask
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadCjntValue(forms As Object) As Object
+    Friend Shared Function GetAskIfToReduceMinutesForm2(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmAskIfToReduceMinutes
     End Function
 
@@ -860,68 +860,68 @@ Partial Class frmBigPopUp
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeElvhYSLWlh(popUp As Object)
-        DirectCast(popUp, frmBigPopUp).SaveSettings()
+    Friend Shared Sub ReloadPopUpTables(popUp As Object)
+        DirectCast(popUp, frmBigPopUp).ReloadData()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeJj1hmEiAhV(popUp As Object)
-        DirectCast(popUp, frmBigPopUp).RefreshRowDisplay()
+    Friend Shared Sub FillAutoRemarksMenu(popUp As Object)
+        DirectCast(popUp, frmBigPopUp).LoadAutoRemarksMenu()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeNb(popUp As Object, showSupportForm As Boolean)
+    Friend Shared Sub InitializePopUpForm(popUp As Object, showSupportForm As Boolean)
         DirectCast(popUp, frmBigPopUp).InitializeForm(showSupportForm)
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeKScrFyEjv(popUp As Object, text As Object)
+    Friend Shared Sub ShowPopUpStatus(popUp As Object, text As Object)
         DirectCast(popUp, frmBigPopUp).ShowStatus(DirectCast(text, String))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMi(popUp As Object)
+    Friend Shared Sub RunPopUpShutdown(popUp As Object)
         DirectCast(popUp, frmBigPopUp).RunShutdownSequence()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMh(popUp As Object)
+    Friend Shared Sub RunPopUpStartup(popUp As Object)
         DirectCast(popUp, frmBigPopUp).RunStartupSequence()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMGtKYFSqA(popUp As Object)
+    Friend Shared Sub LogOutPopUpEmployee(popUp As Object)
         DirectCast(popUp, frmBigPopUp).LogOutEmployee()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeLZIhV9IML3(popUp As Object)
+    Friend Shared Sub OpenMainWindowProjects(popUp As Object)
         DirectCast(popUp, frmBigPopUp).RestoreWindowState()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeFAZX34NbO(popUp As Object)
-        DirectCast(popUp, frmBigPopUp).ApplyControlStates()
+    Friend Shared Sub ClearAwayTab(popUp As Object)
+        DirectCast(popUp, frmBigPopUp).ResetAwayTab()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeW0YtpfxKHG(popUp As Object)
-        DirectCast(popUp, frmBigPopUp).LoadPopUpRows()
+    Friend Shared Sub FillProjectTabProjects(popUp As Object)
+        DirectCast(popUp, frmBigPopUp).LoadProjectTabProjects()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeU9xtHYDXmx(popUp As Object)
-        DirectCast(popUp, frmBigPopUp).LoadTasks()
+    Friend Shared Sub FillProjectTabTaskTypes(popUp As Object)
+        DirectCast(popUp, frmBigPopUp).LoadProjectTabTaskTypes()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeW9Xt8Id1Vm(popUp As Object)
-        DirectCast(popUp, frmBigPopUp).LoadAlternateRows()
+    Friend Shared Sub FillAwayTabProjects(popUp As Object)
+        DirectCast(popUp, frmBigPopUp).LoadAwayTabProjects()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMy(popUp As Object)
-        DirectCast(popUp, frmBigPopUp).CheckRowMatches()
+    Friend Shared Sub FillExpensesTabProjects(popUp As Object)
+        DirectCast(popUp, frmBigPopUp).LoadExpensesTabProjects()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -940,7 +940,7 @@ Partial Class frmBigPopUp
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ShowDateTime(popUp As Object, endTime As Date)
+    Friend Shared Sub SavePopUpTaskEndTime(popUp As Object, endTime As Date)
         DirectCast(popUp, frmBigPopUp).SaveTaskEndTime(endTime)
     End Sub
 
@@ -950,27 +950,27 @@ Partial Class frmBigPopUp
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunPopUpClose(popUp As Object)
+    Friend Shared Sub LogInPopUpEmployee(popUp As Object)
         DirectCast(popUp, frmBigPopUp).LogInEmployee()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunPopUpFinalize(popUp As Object)
+    Friend Shared Sub BackupPopUpDatabase(popUp As Object)
         DirectCast(popUp, frmBigPopUp).BackupDatabase()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub TriggerPopUpRefresh(popUp As Object)
-        DirectCast(popUp, frmBigPopUp).SaveSettings()
+        DirectCast(popUp, frmBigPopUp).ReloadData()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function HasPopUpPendingFlag(popUp As Object) As Boolean
+    Friend Shared Function IsBackupPending(popUp As Object) As Boolean
         Return DirectCast(popUp, frmBigPopUp).BackupPending
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeIOfunctionsCheck(ioFunctions As Object)
+    Friend Shared Sub SaveIoSettingsFile(ioFunctions As Object)
         DirectCast(ioFunctions, WeldaLio.IOfunctions).SaveSettingsFile()
     End Sub
 
@@ -980,7 +980,7 @@ Partial Class frmBigPopUp
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeP2VmyntTg(dataForm As Object, panelName As Object)
+    Friend Shared Sub ShowDataFormPanel(dataForm As Object, panelName As Object)
         DirectCast(dataForm, frmData).ShowPanel(DirectCast(panelName, String))
     End Sub
 

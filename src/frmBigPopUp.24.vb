@@ -8,7 +8,7 @@ Partial Public Class frmBigPopUp
     Inherits System.Windows.Forms.Form
 
     ' The logged-in employee's name (read by the main window, the project form and frmData).
-    Friend IntervalText As String = ""
+    Friend LoggedInEmployeeName As String = ""
     ' Keys parallel to the items of the project-tab and away-tab lists.
     Private _projectKeys As New ArrayList
     Private _awayProjectKeys As New ArrayList
@@ -73,7 +73,7 @@ Partial Public Class frmBigPopUp
             GetMdbFileSystemWatcher(Me).Path = System.IO.Path.GetDirectoryName(dbPath)
             GetMdbFileSystemWatcher(Me).Filter = System.IO.Path.GetFileName(dbPath)
 
-            SaveSettings()
+            ReloadData()
             PrepareEmployeesList(Me)
             SetComboText(GetEmployeesProjectComboBox(Me), NativeLoader.DecodeText("LQAtAC0ALQAtAC0ALQBMAG8AZwAgAE8AdQB0AC0ALQAtAC0ALQAtAC0A"))
         Catch ex As Exception
@@ -109,7 +109,7 @@ Partial Public Class frmBigPopUp
     End Sub
 
     Private Sub OnPasswordOkClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        RunPopUpClose(Me)
+        LogInPopUpEmployee(Me)
     End Sub
 
     ' Log-in: the typed password must pass IsKeyValid for the selected employee.
@@ -123,12 +123,12 @@ Partial Public Class frmBigPopUp
             End If
             SetTextBoxText(GetPasswordTextBox(Me), "")
             SetControlVisible(GetPasswordPanel(Me), False)
-            IntervalText = CStr(GetComboText(GetEmployeesProjectComboBox(Me)))
+            LoggedInEmployeeName = CStr(GetComboText(GetEmployeesProjectComboBox(Me)))
             ExpectedKey = GetItemAt(StatusText, selectedIndex)
             UserRole = GetItemAt(DetailText, selectedIndex)
             CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).ObjectValue3 = UserRole
             CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).CurrentUser = ExpectedKey
-            SetLabelText(GetEmployeeNameProjectsLabel(Me), IntervalText)
+            SetLabelText(GetEmployeeNameProjectsLabel(Me), LoggedInEmployeeName)
             SetControlForeColor(GetEmployeeNameProjectsLabel(Me), SystemColors.ControlText)
             SetControlVisible(GetEmployeeNameProjectsLabel(Me), True)
             SetControlVisible(GetEmployeesProjectComboBox(Me), False)
@@ -148,10 +148,10 @@ Partial Public Class frmBigPopUp
     ' Log-out: a running task is stopped, the role becomes the log-out entry and the menus close.
     Friend Sub LogOutEmployee()
         If IsTimerEnabled(GetTaskAndNotifyIconTimer(Me)) Then
-            ShowDateTime(Me, GetVbNow())
+            SavePopUpTaskEndTime(Me, GetVbNow())
         End If
         SetControlVisible(GetPasswordPanel(Me), False)
-        IntervalText = ""
+        LoggedInEmployeeName = ""
         ExpectedKey = ""
         UserRole = NativeLoader.DecodeText("LQAtAC0ALQAtAC0ALQBMAG8AZwAgAE8AdQB0AC0ALQAtAC0ALQAtAC0A")
         CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).ObjectValue3 = UserRole
@@ -181,15 +181,15 @@ Partial Public Class frmBigPopUp
         Next
     End Sub
 
-    Friend Sub LoadPopUpRows()
+    Friend Sub LoadProjectTabProjects()
         FillProjectList(GetProjectListProjectTabComboBox(Me), _projectKeys)
     End Sub
 
-    Friend Sub LoadAlternateRows()
+    Friend Sub LoadAwayTabProjects()
         FillProjectList(GetProjectListAwayComboBox(Me), _awayProjectKeys)
     End Sub
 
-    Friend Sub CheckRowMatches()
+    Friend Sub LoadExpensesTabProjects()
         FillProjectList(GetProjectListExpensesTabComboBox(Me), _checkControl)
     End Sub
 
@@ -216,17 +216,17 @@ Partial Public Class frmBigPopUp
     End Sub
 
     ' Task types of the project picked on the project tab.
-    Friend Sub LoadTasks()
+    Friend Sub LoadProjectTabTaskTypes()
         FillTaskTypeList(GetTasksTypesProjectTabComboBox(Me), _taskTypeKeys, ComputationSource)
     End Sub
 
     ' Task types of the project picked on the away tab.
-    Friend Sub LoadProjects()
+    Friend Sub LoadAwayTabTaskTypes()
         FillTaskTypeList(GetTasksTypesAwayComboBox(Me), _awayTaskTypeKeys, CurrentKey)
     End Sub
 
     ' Expense types into the expenses-tab list.
-    Friend Sub LoadProjectList()
+    Friend Sub LoadExpenseTypes()
         Dim expensesTypes As Object = GetExpensesTypes(GetWeldaLioDbDataSet1(Me))
         ClearComboItems(GetComboBoxItems(GetExpensesListExpensesTabComboBox(Me)))
         ClearList(_expenseTypeKeys)
@@ -251,7 +251,7 @@ Partial Public Class frmBigPopUp
             Price = ConvertToSingle(projectRow(projects.PriceColumn))
             SetLabelText(GetCurrencyProjectLabel(Me), ConvertToString(projectRow(projects.CurrencyColumn)))
             SetTextBoxText(GetPriceProjectTextBox(Me), ConvertSingleToString(Price))
-            LoadTasks()
+            LoadProjectTabTaskTypes()
             SetControlEnabled(GetTasksTypesProjectTabComboBox(Me), True)
             SetControlEnabled(GetShowPriceProjectCheckBox(Me), True)
         Catch ex As Exception
@@ -290,7 +290,7 @@ Partial Public Class frmBigPopUp
             ExpectedOwner = ConvertToString(projectRow(projects.ProjectManagerColumn))
             TimeLimit = ConvertToSingle(projectRow(projects.PriceColumn))
             SetLabelText(GetCurrencyAwayLabel(Me), ConvertToString(projectRow(projects.CurrencyColumn)))
-            LoadProjects()
+            LoadAwayTabTaskTypes()
             SetControlEnabled(GetTasksTypesAwayComboBox(Me), True)
         Catch ex As Exception
             ShowMessageBox(NativeLoader.DecodeText("RQByAHIAbwByAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)

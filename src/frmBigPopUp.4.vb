@@ -81,7 +81,7 @@ Partial Public Class frmBigPopUp
 
     Private Sub ConfigureMenus()
         Try
-            InvokeMi(Me)
+            RunPopUpShutdown(Me)
             If CompareStrings(CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).ObjectValue3, NativeLoader.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="), False) = 0 Then
                 SetToolStripItemVisible(GetProjectsListMenuItem2(Me), True)
                 SetToolStripItemVisible(GetSeparator3(Me), True)
@@ -185,7 +185,7 @@ Partial Public Class frmBigPopUp
                 SetControlVisible(GetCurrencyProjectLabel(Me), False)
                 SetControlVisible(GetCurrencyAwayLabel(Me), False)
             ElseIf CompareStrings(CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).ObjectValue3, NativeLoader.DecodeText("LQAtAC0ALQAtAC0ALQBMAG8AZwAgAE8AdQB0AC0ALQAtAC0ALQAtAC0A"), False) = 0 Then
-                InvokeMh(Me)
+                RunPopUpStartup(Me)
             End If
         Catch ex As Exception
             ShowMessageBox(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOAA5ADQAOAApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
@@ -195,12 +195,12 @@ Partial Public Class frmBigPopUp
     Private Sub HandleFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
         Try
             If IsTimerEnabled(GetTaskAndNotifyIconTimer(Me)) Then
-                ShowDateTime(Me, GetVbNow())
+                SavePopUpTaskEndTime(Me, GetVbNow())
             End If
-            CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).ObjectValue6 = GetLabelText(GetAboutVersionLabel(InvokeBM10naGVX(GetSharedResourceValue())))
+            CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).ObjectValue6 = GetLabelText(GetAboutVersionLabel(GetAboutForm(GetSharedResourceValue())))
             CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).FlagValue7 = False
             Dim ioGnrFuncs As New WeldaLio.IOfunctions
-            InvokeIOfunctionsCheck(ioGnrFuncs)
+            SaveIoSettingsFile(ioGnrFuncs)
             StartTimer(GetOpacityTimer(Me))
         Catch ex As Exception
             ShowMessageBox(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADAAMAApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
@@ -218,7 +218,7 @@ Partial Public Class frmBigPopUp
     Private Sub HandleTick(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             If IsEnabled And IsControlEnabled(GetTasksTypesProjectTabComboBox(Me)) Then
-                InvokeElvhYSLWlh(Me)
+                ReloadPopUpTables(Me)
             End If
         Catch ex As Exception
             ShowMessageBox(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADAAMgApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)

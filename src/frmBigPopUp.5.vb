@@ -103,11 +103,11 @@ Partial Public Class frmBigPopUp
                     nResponse = ShowMessageBox(cMsg, nButtons, cTitle)
                 End If
             ElseIf GetComboText(GetEmployeesProjectComboBox(Me)) = NativeLoader.DecodeText("LQAtAC0ALQAtAC0ALQBMAG8AZwAgAE8AdQB0AC0ALQAtAC0ALQAtAC0A") Then
-                InvokeMGtKYFSqA(Me)
+                LogOutPopUpEmployee(Me)
                 SetLabelText(GetEmployeeNameProjectsLabel(Me), NativeLoader.DecodeText("UwBFAEwARQBDAFQAIABlAG0AcABsAG8AeQBlAGUAIAB0AG8AIABzAHQAYQByAHQAIAAhAA=="))
                 SetControlForeColor(GetEmployeeNameProjectsLabel(Me), GetBrownColor())
                 SetControlFont(GetEmployeeNameProjectsLabel(Me), New Font(NativeLoader.DecodeText("TQBpAGMAcgBvAHMAbwBmAHQAIABTAGEAbgBzACAAUwBlAHIAaQBmAA=="), 8.0F, FontStyle.Regular))
-                InvokeNb(Me, False)
+                InitializePopUpForm(Me, False)
                 SetControlEnabled(GetProjectListProjectTabComboBox(Me), False)
                 SetComboText(GetProjectListProjectTabComboBox(Me), Nothing)
                 SetControlEnabled(GetTasksTypesProjectTabComboBox(Me), False)

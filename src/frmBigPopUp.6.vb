@@ -106,7 +106,7 @@ Partial Public Class frmBigPopUp
 
     Private Sub OpenFirstLink(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Try
-            SetControlVisible(ReadRCotugValue(GetSharedResourceValue()), True)
+            SetControlVisible(GetDataForm(GetSharedResourceValue()), True)
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOAA5ADYAOAApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
@@ -122,11 +122,11 @@ Partial Public Class frmBigPopUp
 
     Private Sub ShowStatus(ByVal sText As String)
         Try
-            SetControlVisible(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), False)
-            SetComboSelectedItem(GetStatusComboBox(ReadRCotugValue(GetSharedResourceValue())), sText)
-            InvokeP2VmyntTg(ReadRCotugValue(GetSharedResourceValue()), NativeLoader.DecodeText(""))
+            SetControlVisible(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), False)
+            SetComboSelectedItem(GetStatusComboBox(GetDataForm(GetSharedResourceValue())), sText)
+            ShowDataFormPanel(GetDataForm(GetSharedResourceValue()), NativeLoader.DecodeText(""))
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOAA5ADgANQApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
@@ -154,7 +154,7 @@ Partial Public Class frmBigPopUp
 
     Private Sub OpenSecondaryLink(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Try
-            SetControlVisible(ReadJnpValue(GetSharedResourceValue()), True)
+            SetControlVisible(GetSwitchTaskForm2(GetSharedResourceValue()), True)
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOAA5ADYANgApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
@@ -162,7 +162,7 @@ Partial Public Class frmBigPopUp
 
     Private Sub OpenLinkTarget3(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Try
-            InvokeLZIhV9IML3(Me)
+            OpenMainWindowProjects(Me)
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADEANgApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
@@ -170,12 +170,12 @@ Partial Public Class frmBigPopUp
 
     Private Sub RestoreWindow(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Try
-            If IsControlVisible(ReadRCotugValue(GetSharedResourceValue())) = False Then
-                SetControlVisible(ReadHjDtValue(GetSharedResourceValue()), True)
-            ElseIf IsControlVisible(ReadRCotugValue(GetSharedResourceValue())) = True Then
-                SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), True)
-                SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), False)
-                SetWindowState(ReadRCotugValue(GetSharedResourceValue()), System.Windows.Forms.FormWindowState.Normal)
+            If IsControlVisible(GetDataForm(GetSharedResourceValue())) = False Then
+                SetControlVisible(GetPleaseWaitForm(GetSharedResourceValue()), True)
+            ElseIf IsControlVisible(GetDataForm(GetSharedResourceValue())) = True Then
+                SetFormTopMost(GetDataForm(GetSharedResourceValue()), True)
+                SetFormTopMost(GetDataForm(GetSharedResourceValue()), False)
+                SetWindowState(GetDataForm(GetSharedResourceValue()), System.Windows.Forms.FormWindowState.Normal)
             End If
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOAA5ADYAMwApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
@@ -185,7 +185,7 @@ Partial Public Class frmBigPopUp
     Private Sub HandleRightClickLink(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Try
             If e.Button = System.Windows.Forms.MouseButtons.Right Then
-                InvokeJj1hmEiAhV(Me)
+                FillAutoRemarksMenu(Me)
             End If
 
             SetControlVisible(GetRemarkRunningLabel(Me), True)
@@ -218,13 +218,13 @@ Partial Public Class frmBigPopUp
     End Sub
 
     Private Sub OpenHelpLink(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        SetControlVisible(InvokeBM10naGVX(GetSharedResourceValue()), True)
+        SetControlVisible(GetAboutForm(GetSharedResourceValue()), True)
     End Sub
 
     Private Sub ResetProgress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Try
-            SetFormOpacity(ReadCjntValue(GetSharedResourceValue()), 0)
-            SetControlVisible(ReadCjntValue(GetSharedResourceValue()), True)
+            SetFormOpacity(GetAskIfToReduceMinutesForm2(GetSharedResourceValue()), 0)
+            SetControlVisible(GetAskIfToReduceMinutesForm2(GetSharedResourceValue()), True)
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADEAOQApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
         End Try
@@ -253,7 +253,7 @@ Partial Public Class frmBigPopUp
 
     Private Sub RefreshTimeStatus(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            ShowDateTime(Me, Now)
+            SavePopUpTaskEndTime(Me, Now)
 
             SetControlVisible(ReadS2ahValue(GetSharedResourceValue()), False)
             StopTimer(GetTimerCountForVerifyPopup(InvokeCnltnOppM5(GetSharedResourceValue())))

@@ -32,7 +32,7 @@ Partial Public Class frmBigPopUp
 
     Private Sub OpenLinkTarget(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
         Try
-            InvokeKScrFyEjv(Me, DefaultValue)
+            ShowPopUpStatus(Me, DefaultValue)
         Catch ex As Exception
             ShowMessageBox(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADQANQApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
@@ -41,8 +41,8 @@ Partial Public Class frmBigPopUp
     Private Sub MarkProjectChanged(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
         Try
             ' IsActive is set before the window is made visible.
-            CType(ReadSupportName(GetSharedResourceValue()), frmProject).IsActive = True
-            SetControlVisible(ReadSupportName(GetSharedResourceValue()), True)
+            CType(GetProjectForm(GetSharedResourceValue()), frmProject).IsActive = True
+            SetControlVisible(GetProjectForm(GetSharedResourceValue()), True)
         Catch ex As Exception
             ShowMessageBox(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOAA5ADcAMQApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try

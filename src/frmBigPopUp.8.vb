@@ -22,8 +22,8 @@ Partial Public Class frmBigPopUp
 
             SetWatcherEnabled(GetMdbFileSystemWatcher(Me), False)
 
-            If IsControlVisible(ReadSupportEntry(GetSharedResourceValue())) Then
-                SetWatcherEnabled(GetReportsFileWatcher(ReadSupportEntry(GetSharedResourceValue())), False)
+            If IsControlVisible(GetWeldaLioMainForm(GetSharedResourceValue())) Then
+                SetWatcherEnabled(GetReportsFileWatcher(GetWeldaLioMainForm(GetSharedResourceValue())), False)
             End If
 
             SeedRandom()
@@ -152,11 +152,11 @@ Partial Public Class frmBigPopUp
 
                 End If
 
-                ShowTaskPopUp(Me, newTaskId, taskType, price, projectKey, DataTable, taskDate, startTime, endTime, remark, DecimalToInt(reducedMinutes), Comments)
+                AddPopUpTaskRow(Me, newTaskId, taskType, price, projectKey, DataTable, taskDate, startTime, endTime, remark, DecimalToInt(reducedMinutes), Comments)
 
                 Dim computations As WeldaLio.clsProjectComputations = New WeldaLio.clsProjectComputations()
 
-                CheckProjectCompute(computations, projectKey)
+                ValidateProjectComputations(computations, projectKey)
 
                 'Reset the form
                 SetComboText(GetTasksTypesAwayComboBox(Me), "")
@@ -191,22 +191,22 @@ Partial Public Class frmBigPopUp
                 SetTextBoxText(GetReducedMinutesTextBox(Me), StringDecoder.DecodeText("MAA="))
                 SetControlEnabled(GetReducedMinutesTextBox(Me), False)
 
-                SetControlVisible(ReadSupportKey(GetSharedResourceValue()), True)
+                SetControlVisible(GetConfirmSavingTaskForm(GetSharedResourceValue()), True)
 
-                SetControlLeft(ReadSupportKey(GetSharedResourceValue()), _
-                               GetControlLeft(Me) + CInt(RoundValue((GetControlWidth(Me) - GetControlWidth(ReadSupportKey(GetSharedResourceValue()))) / 2)))
+                SetControlLeft(GetConfirmSavingTaskForm(GetSharedResourceValue()), _
+                               GetControlLeft(Me) + CInt(RoundValue((GetControlWidth(Me) - GetControlWidth(GetConfirmSavingTaskForm(GetSharedResourceValue()))) / 2)))
 
-                SetControlTop(ReadSupportKey(GetSharedResourceValue()), _
+                SetControlTop(GetConfirmSavingTaskForm(GetSharedResourceValue()), _
                               GetControlTop(Me) + (GetControlHeight(Me) - GetControlLocation(GetTaskStartAgoComboBox(Me)).Y) - 30)
 
                 SetControlVisible(GetAddNoteAwayLinkLabel(Me), False)
 
-                CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).MonitoringActive = True
-                CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).IsDone = True
-                CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).IsReady = True
-                CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).IsGuardActive = True
+                CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).MonitoringActive = True
+                CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).IsDone = True
+                CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).IsReady = True
+                CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).IsGuardActive = True
 
-                RefreshMainForm(ReadSupportEntry(GetSharedResourceValue()))
+                RefreshMainForm(GetWeldaLioMainForm(GetSharedResourceValue()))
 
                 CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).DateValue3 = GetVbNow()
                 CType(InvokeCnltnOppM5(GetSharedResourceValue()), frmMain).AttemptCount = 0
@@ -238,11 +238,11 @@ Partial Public Class frmBigPopUp
 
             SetWatcherIncludeSubdirectories(GetMdbFileSystemWatcher(Me), False)
 
-            If IsControlVisible(ReadSupportEntry(GetSharedResourceValue())) Then
+            If IsControlVisible(GetWeldaLioMainForm(GetSharedResourceValue())) Then
 
-                CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).MonitoringActive = True
-                CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).IsDone = True
-                CType(ReadSupportEntry(GetSharedResourceValue()), frmWeldaLioMain).IsReady = True
+                CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).MonitoringActive = True
+                CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).IsDone = True
+                CType(GetWeldaLioMainForm(GetSharedResourceValue()), frmWeldaLioMain).IsReady = True
 
                 SetTimerEnabled(GetDelayUpdatingDBTimer(Me), True)
                 StartTimer(GetDelayUpdatingDBTimer(Me))

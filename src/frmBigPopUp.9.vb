@@ -11,7 +11,7 @@ Partial Public Class frmBigPopUp
     Private Sub HandleLinkRightClick2(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Try
             If e.Button = MouseButtons.Right Then
-                InvokeJj1hmEiAhV(Me)
+                FillAutoRemarksMenu(Me)
             End If
             SetControlVisible(GetAddNoteAwayLinkLabel(Me), False)
             SetControlVisible(GetUserRemarkAwayRichTextBox(Me), True)
@@ -43,10 +43,10 @@ Partial Public Class frmBigPopUp
 
     Private Sub HandleShowFormLinkClick(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Try
-            SetControlVisible(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), True)
-            SetFormTopMost(ReadRCotugValue(GetSharedResourceValue()), False)
-            InvokeP2VmyntTg(ReadRCotugValue(GetSharedResourceValue()), "")
+            SetControlVisible(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), True)
+            SetFormTopMost(GetDataForm(GetSharedResourceValue()), False)
+            ShowDataFormPanel(GetDataForm(GetSharedResourceValue()), "")
         Catch ex As Exception
             MessageBox.Show(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOAA5ADYAMAApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
@@ -54,9 +54,9 @@ Partial Public Class frmBigPopUp
 
     Private Sub HandleOpenProjectLinkClick(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         Try
-            CType(ReadSupportName(GetSharedResourceValue()), frmProject).ProjectData = CurrentKey
-            CType(ReadSupportName(GetSharedResourceValue()), frmProject).IsActive = False
-            SetControlVisible(ReadSupportName(GetSharedResourceValue()), True)
+            CType(GetProjectForm(GetSharedResourceValue()), frmProject).ProjectData = CurrentKey
+            CType(GetProjectForm(GetSharedResourceValue()), frmProject).IsActive = False
+            SetControlVisible(GetProjectForm(GetSharedResourceValue()), True)
         Catch ex As Exception
             MessageBox.Show(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOAA5ADYANAApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
@@ -158,7 +158,7 @@ Partial Public Class frmBigPopUp
     Private Sub HandleEditModeCheck(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             If IsEnabled Then
-                InvokeElvhYSLWlh(Me)
+                ReloadPopUpTables(Me)
             End If
         Catch ex As Exception
             MessageBox.Show(NativeLoader.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADUAMwApAA=="), NativeLoader.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
@@ -184,7 +184,7 @@ Partial Public Class frmBigPopUp
         Dim result As MsgBoxResult
         Try
             If GetComboSelectedIndex(GetProjectListExpensesTabComboBox(Me)) >= 0 Then
-                ResetPopUpState(Me)
+                FillExpenseTypes(Me)
                 If GetComboText(GetProjectListExpensesTabComboBox(Me)) <> "" Then
                     SetControlEnabled(GetExpensesListExpensesTabComboBox(Me), True)
                 End If

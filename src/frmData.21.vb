@@ -141,7 +141,7 @@ Partial Public Class frmData
         Dim randomMillisec% = 0
 
         If Not IsTimerEnabled(GetTimerSystemWatcher(Me)) Then
-            Dim nameLength As Integer = GetStringLength(GetServerComputerName(GetSecondaryResources())) + GetStringLength(DirectCast(GetProviderCurrent(GetAppResources()), frmBigPopUp).IntervalText)
+            Dim nameLength As Integer = GetStringLength(GetServerComputerName(GetSecondaryResources())) + GetStringLength(DirectCast(GetProviderCurrent(GetAppResources()), frmBigPopUp).LoggedInEmployeeName)
             Dim currentTime As DateTime = GetCurrentTime()
             randomMillisec = nameLength + currentTime.Millisecond
 

@@ -175,7 +175,7 @@ Partial Public Class frmData
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub ReloadBigPopUpTasks(form As Object)
-        DirectCast(form, frmBigPopUp).LoadTasks()
+        DirectCast(form, frmBigPopUp).LoadProjectTabTaskTypes()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -205,7 +205,7 @@ Partial Public Class frmData
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub ResetBigPopUpFields(form As Object)
-        DirectCast(form, frmBigPopUp).LoadProjects()
+        DirectCast(form, frmBigPopUp).LoadAwayTabTaskTypes()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -215,7 +215,7 @@ Partial Public Class frmData
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub ClearBigPopUpSelections(form As Object)
-        DirectCast(form, frmBigPopUp).LoadProjectList()
+        DirectCast(form, frmBigPopUp).LoadExpenseTypes()
     End Sub
 
     ''' <summary>

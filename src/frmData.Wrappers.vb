@@ -1547,7 +1547,7 @@ Partial Public Class frmData
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub RefreshBigPopUpProjects(form As Object)
-        DirectCast(form, frmBigPopUp).LoadTasks()
+        DirectCast(form, frmBigPopUp).LoadProjectTabTaskTypes()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>

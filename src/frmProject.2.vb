@@ -51,7 +51,7 @@ Partial Public Class frmProject
     End Sub
 
     Private Sub RefreshBillingDisplay()
-        SetComboBoxText(GetCBoxProjectManager(Me), CType(GetServiceIdentifier(GetServiceInstance()), frmBigPopUp).IntervalText)
+        SetComboBoxText(GetCBoxProjectManager(Me), CType(GetServiceIdentifier(GetServiceInstance()), frmBigPopUp).LoggedInEmployeeName)
         If CompareTextValues(CType(GetServiceOption(GetServiceInstance()), frmMain).ObjectValue3, StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
             SetControlEnabled(GetCBoxProjectManager(Me), False)
         End If

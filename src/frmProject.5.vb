@@ -135,7 +135,7 @@ Partial Public Class frmProject
         ClearComboBoxItems(GetComboBoxItems(GetProjectsSelectionComboBox(Me)))
         For index = 0 To rowCount - 1
             Dim manager As String = CStr(ConvertObjectToString(GetDataRowValue(GetDataRowAt(GetDataTableRows(GetProjectsTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("UAByAG8AagBlAGMAdABNAGEAbgBhAGcAZQByAA=="))))
-            If manager = CType(GetServiceIdentifier(GetServiceInstance()), frmBigPopUp).IntervalText And CType(GetServiceIdentifier(GetServiceInstance()), frmBigPopUp).UserRole = StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA") Then
+            If manager = CType(GetServiceIdentifier(GetServiceInstance()), frmBigPopUp).LoggedInEmployeeName And CType(GetServiceIdentifier(GetServiceInstance()), frmBigPopUp).UserRole = StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA") Then
                 AddComboBoxItem(GetComboBoxItems(GetProjectsSelectionComboBox(Me)), CloneObjectValue(GetDataRowValue(GetDataRowAt(GetDataTableRows(GetProjectsTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA=="))))
                 AddListItem(_projectRecord, CloneObjectValue(GetDataRowValue(GetDataRowAt(GetDataTableRows(GetProjectsTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA"))))
             ElseIf CType(GetServiceIdentifier(GetServiceInstance()), frmBigPopUp).UserRole = StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA=") Then

@@ -231,10 +231,10 @@ Partial Public Class frmWeldaLioMain
         Dim strCurrentProject As String
         SetControlCursor(Me, GetWaitCursor())
         If IsControlEnabled(GetCBoxEmployeeExpenses(Me)) Then
-            ' The scope question is asked only when the selected employee matches IntervalText of
+            ' The scope question is asked only when the selected employee matches LoggedInEmployeeName of
             ' the shared popup state and that state's UserRole equals this fixed role. Every other
             ' case takes the Else branch without asking.
-            If CompareStringsWithOption(GetComboText(GetCBoxEmployeeExpenses(Me)), DirectCast(GetBigPopUpForm(GetMyForms()), frmBigPopUp).IntervalText, False) = 0 And CompareStringsWithOption(DirectCast(GetBigPopUpForm(GetMyForms()), frmBigPopUp).UserRole, NativeLoader.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
+            If CompareStringsWithOption(GetComboText(GetCBoxEmployeeExpenses(Me)), DirectCast(GetBigPopUpForm(GetMyForms()), frmBigPopUp).LoggedInEmployeeName, False) = 0 And CompareStringsWithOption(DirectCast(GetBigPopUpForm(GetMyForms()), frmBigPopUp).UserRole, NativeLoader.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
                 objStyle = MsgBoxStyle.YesNo
                 strMessage = NativeLoader.DecodeText("RABvACAAeQBvAHUAIAB3AGEAbgB0ACAAdABvACAAcwBlAGUAIABhAGwAcwBvACAAZQB4AHAAZQBuAHMAZQBzACAAbwBmACAAcAByAG8AagBlAGMAdABzACAAdABoAGEAdAAgAHkAbwB1ACAAZABvACAATgBPAFQAIABtAGEAbgBhAGcAZQA/AA==")
                 objStyle = MsgBoxStyle.YesNo

@@ -266,7 +266,7 @@ Partial Public Class frmWeldaLioMain
             intervalFilter = ""
 
             If CompareStringsWithOption(CType(GetBigPopUpForm(GetMyForms()), frmBigPopUp).UserRole, StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
-                intervalFilter = CStr(CType(GetBigPopUpForm(GetMyForms()), frmBigPopUp).IntervalText)
+                intervalFilter = CStr(CType(GetBigPopUpForm(GetMyForms()), frmBigPopUp).LoggedInEmployeeName)
             Else
                 intervalFilter = StringDecoder.DecodeText("JQA=")
             End If

@@ -81,7 +81,7 @@ Partial Public Class frmWeldaLioMain
 
         interval = ""
         If frmBigPopUp.UserRole = StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA") Then
-            interval = CStr(frmBigPopUp.IntervalText)
+            interval = CStr(frmBigPopUp.LoggedInEmployeeName)
         Else
             interval = StringDecoder.DecodeText("JQA=")
         End If

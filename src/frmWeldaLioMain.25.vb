@@ -54,10 +54,10 @@ Partial Public Class frmWeldaLioMain
                 managerFilter = StringDecoder.DecodeText("JQA=")
             End If
 
-            ' This role check replaces the manager filter with the shared form's IntervalText,
+            ' This role check replaces the manager filter with the shared form's LoggedInEmployeeName,
             ' whatever the manager combo or checkbox shows.
             If DirectCast(GetBigPopUpForm(GetMyForms()), frmBigPopUp).UserRole = StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA") Then
-                managerFilter = CStr(DirectCast(GetBigPopUpForm(GetMyForms()), frmBigPopUp).IntervalText)
+                managerFilter = CStr(DirectCast(GetBigPopUpForm(GetMyForms()), frmBigPopUp).LoggedInEmployeeName)
             End If
 
             extraFilter = ""

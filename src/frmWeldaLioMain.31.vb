@@ -156,7 +156,7 @@ Partial Public Class frmWeldaLioMain
             If _isDataLoaded Then
                 CBoxProjectsActivity.Items.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(NativeLoader.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")))
                 _pendingTarget.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(Me.WeldaLioDbDataSet.Projects.ProjectIDColumn))
-            ElseIf ProjectManager = frmBigPopUp.IntervalText And frmBigPopUp.UserRole = NativeLoader.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA") Then
+            ElseIf ProjectManager = frmBigPopUp.LoggedInEmployeeName And frmBigPopUp.UserRole = NativeLoader.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA") Then
                 CBoxProjectsActivity.Items.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(NativeLoader.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")))
                 _pendingTarget.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(Me.WeldaLioDbDataSet.Projects.ProjectIDColumn))
             ElseIf frmBigPopUp.UserRole = NativeLoader.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA=") Then
@@ -193,7 +193,7 @@ Partial Public Class frmWeldaLioMain
             ProjectManager = CStr(Me.WeldaLioDbDataSet.Projects.Rows(i)(NativeLoader.DecodeText("UAByAG8AagBlAGMAdABNAGEAbgBhAGcAZQByAA==")))
             If IsLoaded Then
                 CBoxProjectsExpenses.Items.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(NativeLoader.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")))
-            ElseIf ProjectManager = frmBigPopUp.IntervalText And frmBigPopUp.UserRole = NativeLoader.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA") Then
+            ElseIf ProjectManager = frmBigPopUp.LoggedInEmployeeName And frmBigPopUp.UserRole = NativeLoader.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA") Then
                 CBoxProjectsExpenses.Items.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(NativeLoader.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")))
             ElseIf frmBigPopUp.UserRole = NativeLoader.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA=") Then
                 CBoxProjectsExpenses.Items.Add(Me.WeldaLioDbDataSet.Projects.Rows(i)(NativeLoader.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA==")))

@@ -211,10 +211,10 @@ Public Class PopUpTests
     Public Sub WrongPasswordIsRefused()
         LogIn("654321")
         Assert.True(_popUp.PanelPassword.Visible)
-        Assert.Equal("", _popUp.IntervalText)
+        Assert.Equal("", _popUp.LoggedInEmployeeName)
         LogIn("123456")
         Assert.False(_popUp.PanelPassword.Visible)
-        Assert.Equal("Dana", _popUp.IntervalText)
+        Assert.Equal("Dana", _popUp.LoggedInEmployeeName)
     End Sub
 
     <Fact>

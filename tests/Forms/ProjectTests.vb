@@ -28,7 +28,7 @@ Public Class ProjectTests
         Call New CurrencyTableAdapter().Update(ds.Currency)
         ds.Projects.AddProjectsRow(Open, 10, PerHour, 50, "EUR", "", "P1", "Bridge", #1/5/2024#, #1/5/2024#, 8, False, "", 0, "Ann", "", "", "C1")
         Call New ProjectsTableAdapter().Update(ds.Projects)
-        Global.MilaTra.My.MyProject.Forms.frmBigPopUp.IntervalText = "Ann"
+        Global.MilaTra.My.MyProject.Forms.frmBigPopUp.LoggedInEmployeeName = "Ann"
         Closer.Start()
     End Sub
 
