@@ -19,7 +19,7 @@ Partial Public Class DataReport1
             strPeriod = ""
             ' Widths are appended below, so the list is emptied first to keep a previous report's
             ' widths from being mixed in.
-            clsWeldaLioUserInterface.GlobalListOfSingle.Clear()
+            clsWeldaLioUserInterface.ReportColumnWidths.Clear()
 
             ' Panels are tested in this order, so Activity wins if more than one is visible. If
             ' none is visible, the titles are left unchanged and strPeriod stays empty.
@@ -387,10 +387,10 @@ Partial Public Class DataReport1
                     ' 100 px column out of 600 px, with 7.26 left over, gets 1.21. A zero pixel
                     ' total gives NaN or Infinity here, not an exception.
                     singleWidthOfColumn = intWidthOfColumnFromDBInPixels / intTotalWidthIncludingColumnForRemarks * singleWidthOfOtherColumnsWihoutRemarksInDataReport
-                    clsWeldaLioUserInterface.GlobalListOfSingle.Add(singleWidthOfColumn)
+                    clsWeldaLioUserInterface.ReportColumnWidths.Add(singleWidthOfColumn)
                 Next intColumnsIndex
                 ' Remarks is added last so the list keeps the grid's column order.
-                clsWeldaLioUserInterface.GlobalListOfSingle.Add(singleTotalWidthOfRemarksTitleColumn)
+                clsWeldaLioUserInterface.ReportColumnWidths.Add(singleTotalWidthOfRemarksTitleColumn)
             Else
                 Dim intWidthOfColumnFromDataGridInPixels As Integer = 0
                 Dim singleWidthOfColumn As Single = 0
@@ -400,7 +400,7 @@ Partial Public Class DataReport1
                     ' Without Remarks, each column gets its pixel fraction of the full total. For
                     ' example, 200 px of 800 px gives 0.25 * 9.68 = 2.42.
                     singleWidthOfColumn = intWidthOfColumnFromDataGridInPixels / intTotalWidthOfColumns * singleTotalWidthOfDataReportColumns
-                    clsWeldaLioUserInterface.GlobalListOfSingle.Add(singleWidthOfColumn)
+                    clsWeldaLioUserInterface.ReportColumnWidths.Add(singleWidthOfColumn)
                 Next intColumnsIndex
             End If
             Dim intCurrentColumnIndex As Integer = 0
@@ -408,14 +408,14 @@ Partial Public Class DataReport1
             ' The leading 0 turns this list into left edges: entry k is the sum of the widths
             ' before column k. Widths 2, 3 and 4.68 give 0, 2 and 5. The last column's right edge
             ' is not stored.
-            clsWeldaLioUserInterface.GlobalListOfSingleSum.Add(0)
+            clsWeldaLioUserInterface.ReportColumnLefts.Add(0)
 
             For intColumnsWidthIndex = 0 To intNumberOfDataGridColumns - 2
                 Dim singleTotalWidth As Single = 0.0F
                 For intCurrentColumnIndex = 0 To intColumnsWidthIndex
-                    singleTotalWidth = singleTotalWidth + clsWeldaLioUserInterface.GlobalListOfSingle.Item(intCurrentColumnIndex)
+                    singleTotalWidth = singleTotalWidth + clsWeldaLioUserInterface.ReportColumnWidths.Item(intCurrentColumnIndex)
                 Next intCurrentColumnIndex
-                clsWeldaLioUserInterface.GlobalListOfSingleSum.Add(singleTotalWidth)
+                clsWeldaLioUserInterface.ReportColumnLefts.Add(singleTotalWidth)
             Next intColumnsWidthIndex
 
             '*******************

@@ -3,6 +3,6 @@
 ''' left edges, in the grid's column order.
 ''' </summary>
 Public Class clsWeldaLioUserInterface
-    Friend Shared GlobalListOfSingle As New List(Of Single)
-    Friend Shared GlobalListOfSingleSum As New List(Of Single)
+    Friend Shared ReportColumnWidths As New List(Of Single)
+    Friend Shared ReportColumnLefts As New List(Of Single)
 End Class

@@ -6,7 +6,7 @@ Public Class frmLoadingData
     ''' Timer1 has no Interval set, so it uses the Timer default of 100 ms, which lets this window
     ''' paint before the tick.
     ''' </summary>
-    Private Sub frmPreparingReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmLoadingData_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         PictureBoxStar.Visible = True       ' Grapic Star;
         lblMessageText.Visible = True       ' Label messge;
         Timer1.Start()

@@ -144,10 +144,10 @@ Partial Public Class frmMain
             BigPopUp = Nothing
             StartTimer(GetTimerOpacityBigPopup(Me))
 
-            If IsControlEnabled(GetRecordSourceTotal(GetTertiarySharedValue())) Then
-                SetFormWindowState(GetRecordSourceTotal(GetTertiarySharedValue()), System.Windows.Forms.FormWindowState.Normal)
-                SetFormTopMost(GetRecordSourceTotal(GetTertiarySharedValue()), True)
-                SetFormTopMost(GetRecordSourceTotal(GetTertiarySharedValue()), False)
+            If IsControlEnabled(GetSwitchTaskForm(GetTertiarySharedValue())) Then
+                SetFormWindowState(GetSwitchTaskForm(GetTertiarySharedValue()), System.Windows.Forms.FormWindowState.Normal)
+                SetFormTopMost(GetSwitchTaskForm(GetTertiarySharedValue()), True)
+                SetFormTopMost(GetSwitchTaskForm(GetTertiarySharedValue()), False)
             End If
         End If
 
@@ -208,18 +208,18 @@ Partial Public Class frmMain
 
     Private Sub TimerOpacityBigPopup_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
         If Not FadeEnabled Then
-            _accumulatedSeconds = 1.0
+            _fadeOpacity = 1.0
         End If
 
-        SetFormOpacity(GetRecordSourceDetails(GetTertiarySharedValue()), _accumulatedSeconds)
+        SetFormOpacity(GetRecordSourceDetails(GetTertiarySharedValue()), _fadeOpacity)
 
-        If _accumulatedSeconds >= 1.0 Then
+        If _fadeOpacity >= 1.0 Then
             StopTimer(GetTimerOpacityBigPopup(Me))
             SetTimerEnabled(GetTimerOpacityBigPopup(Me), False)
-            _accumulatedSeconds = 0.0
+            _fadeOpacity = 0.0
         End If
 
-        _accumulatedSeconds = _accumulatedSeconds + 0.1
+        _fadeOpacity = _fadeOpacity + 0.1
     End Sub
 
     Private Sub TimerHideMainWindow_Tick(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -5,85 +5,85 @@ Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form
 
     Private Sub OnToggleWindowClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetLabelText(GetMessageTextLabel(GetRecordSourceHistory(GetTertiarySharedValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(GetRecordSourceHistory(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceHistory(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceHistory(GetTertiarySharedValue()), False)
-        RefreshControl(GetRecordSourceHistory(GetTertiarySharedValue()))
-        If GetFormWindowState(GetRecordSourceLabel(GetTertiarySharedValue())) = System.Windows.Forms.FormWindowState.Minimized Then
-            SetFormWindowState(GetRecordSourceLabel(GetTertiarySharedValue()), System.Windows.Forms.FormWindowState.Normal)
+        SetLabelText(GetMessageTextLabel(GetLoadingDataForm(GetTertiarySharedValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetLoadingDataForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetLoadingDataForm(GetTertiarySharedValue()), False)
+        RefreshControl(GetLoadingDataForm(GetTertiarySharedValue()))
+        If GetFormWindowState(GetDataForm(GetTertiarySharedValue())) = System.Windows.Forms.FormWindowState.Minimized Then
+            SetFormWindowState(GetDataForm(GetTertiarySharedValue()), System.Windows.Forms.FormWindowState.Normal)
         End If
-        SetControlVisible(GetRecordSourceLabel(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceLabel(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceLabel(GetTertiarySharedValue()), False)
-        SetControlVisible(GetTasksTypesPanel(GetRecordSourceLabel(GetTertiarySharedValue())), False)
-        ApplyDataFilter(GetRecordSourceLabel(GetTertiarySharedValue()), GetEmployeesListPanelName(GetRecordSourceLabel(GetTertiarySharedValue())))
+        SetControlVisible(GetDataForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetDataForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetDataForm(GetTertiarySharedValue()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetTertiarySharedValue())), False)
+        ApplyDataFilter(GetDataForm(GetTertiarySharedValue()), GetEmployeesListPanelName(GetDataForm(GetTertiarySharedValue())))
     End Sub
 
-    Private Sub OnActivityReportClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetLabelText(GetMessageTextLabel(GetRecordSourceHistory(GetTertiarySharedValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(GetRecordSourceHistory(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceHistory(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceHistory(GetTertiarySharedValue()), False)
-        RefreshControl(GetRecordSourceHistory(GetTertiarySharedValue()))
-        If GetFormWindowState(GetRecordSourceLabel(GetTertiarySharedValue())) = System.Windows.Forms.FormWindowState.Minimized Then
-            SetFormWindowState(GetRecordSourceLabel(GetTertiarySharedValue()), System.Windows.Forms.FormWindowState.Normal)
+    Private Sub OnEmployeesRatesMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetLabelText(GetMessageTextLabel(GetLoadingDataForm(GetTertiarySharedValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetLoadingDataForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetLoadingDataForm(GetTertiarySharedValue()), False)
+        RefreshControl(GetLoadingDataForm(GetTertiarySharedValue()))
+        If GetFormWindowState(GetDataForm(GetTertiarySharedValue())) = System.Windows.Forms.FormWindowState.Minimized Then
+            SetFormWindowState(GetDataForm(GetTertiarySharedValue()), System.Windows.Forms.FormWindowState.Normal)
         End If
-        SetControlVisible(GetRecordSourceLabel(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceLabel(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceLabel(GetTertiarySharedValue()), False)
-        SetControlVisible(GetTasksTypesPanel(GetRecordSourceLabel(GetTertiarySharedValue())), False)
-        ApplyDataFilter(GetRecordSourceLabel(GetTertiarySharedValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
+        SetControlVisible(GetDataForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetDataForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetDataForm(GetTertiarySharedValue()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetTertiarySharedValue())), False)
+        ApplyDataFilter(GetDataForm(GetTertiarySharedValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
     End Sub
 
-    Private Sub OnActivitiesClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetLabelText(GetMessageTextLabel(GetRecordSourceHistory(GetTertiarySharedValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(GetRecordSourceHistory(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceHistory(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceHistory(GetTertiarySharedValue()), False)
-        RefreshControl(GetRecordSourceHistory(GetTertiarySharedValue()))
-        If GetFormWindowState(GetRecordSourceLabel(GetTertiarySharedValue())) = System.Windows.Forms.FormWindowState.Minimized Then
-            SetFormWindowState(GetRecordSourceLabel(GetTertiarySharedValue()), System.Windows.Forms.FormWindowState.Normal)
+    Private Sub OnEmployeesTasksMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetLabelText(GetMessageTextLabel(GetLoadingDataForm(GetTertiarySharedValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetLoadingDataForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetLoadingDataForm(GetTertiarySharedValue()), False)
+        RefreshControl(GetLoadingDataForm(GetTertiarySharedValue()))
+        If GetFormWindowState(GetDataForm(GetTertiarySharedValue())) = System.Windows.Forms.FormWindowState.Minimized Then
+            SetFormWindowState(GetDataForm(GetTertiarySharedValue()), System.Windows.Forms.FormWindowState.Normal)
         End If
-        SetControlVisible(GetRecordSourceLabel(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceLabel(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceLabel(GetTertiarySharedValue()), False)
-        SetControlVisible(GetTasksTypesPanel(GetRecordSourceLabel(GetTertiarySharedValue())), False)
-        ApplyDataFilter(GetRecordSourceLabel(GetTertiarySharedValue()), StringDecoder.DecodeText(""))
+        SetControlVisible(GetDataForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetDataForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetDataForm(GetTertiarySharedValue()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetTertiarySharedValue())), False)
+        ApplyDataFilter(GetDataForm(GetTertiarySharedValue()), StringDecoder.DecodeText(""))
     End Sub
 
-    Private Sub OnExpensesReportClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetLabelText(GetMessageTextLabel(GetRecordSourceHistory(GetTertiarySharedValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
-        SetControlVisible(GetRecordSourceHistory(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceHistory(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceHistory(GetTertiarySharedValue()), False)
-        RefreshControl(GetRecordSourceHistory(GetTertiarySharedValue()))
-        If GetFormWindowState(GetRecordSourceLabel(GetTertiarySharedValue())) = System.Windows.Forms.FormWindowState.Minimized Then
-            SetFormWindowState(GetRecordSourceLabel(GetTertiarySharedValue()), System.Windows.Forms.FormWindowState.Normal)
+    Private Sub OnAssignEmployeesMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetLabelText(GetMessageTextLabel(GetLoadingDataForm(GetTertiarySharedValue())), StringDecoder.DecodeText("TABvAGEAZABpAG4AZwAsACAAcABsAGUAYQBzAGUAIAB3AGEAaQB0AC4ALgAuAA=="))
+        SetControlVisible(GetLoadingDataForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetLoadingDataForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetLoadingDataForm(GetTertiarySharedValue()), False)
+        RefreshControl(GetLoadingDataForm(GetTertiarySharedValue()))
+        If GetFormWindowState(GetDataForm(GetTertiarySharedValue())) = System.Windows.Forms.FormWindowState.Minimized Then
+            SetFormWindowState(GetDataForm(GetTertiarySharedValue()), System.Windows.Forms.FormWindowState.Normal)
         End If
-        SetControlVisible(GetRecordSourceLabel(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceLabel(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceLabel(GetTertiarySharedValue()), False)
-        SetControlVisible(GetTasksTypesPanel(GetRecordSourceLabel(GetTertiarySharedValue())), False)
-        ApplyDataFilter(GetRecordSourceLabel(GetTertiarySharedValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
+        SetControlVisible(GetDataForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetDataForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetDataForm(GetTertiarySharedValue()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetTertiarySharedValue())), False)
+        ApplyDataFilter(GetDataForm(GetTertiarySharedValue()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
     End Sub
 
-    Private Sub OnProjectsListClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetControlVisible(GetRecordSourceEntries(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceEntries(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceEntries(GetTertiarySharedValue()), False)
+    Private Sub OnRealTimeMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetControlVisible(GetRealTimeForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetRealTimeForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetRealTimeForm(GetTertiarySharedValue()), False)
     End Sub
 
     Private Sub OnProjectMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(GetRecordSourceFilter(GetTertiarySharedValue()), frmProject).IsActive = True
-        SetControlVisible(GetRecordSourceFilter(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceFilter(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceFilter(GetTertiarySharedValue()), False)
+        CType(GetProjectForm(GetTertiarySharedValue()), frmProject).IsActive = True
+        SetControlVisible(GetProjectForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetProjectForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetProjectForm(GetTertiarySharedValue()), False)
     End Sub
 
-    Private Sub OnStatusTimerTick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnExpensesReportMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Not IsControlVisible(GetRecordSourceKey(GetTertiarySharedValue())) Then
-            SetControlVisible(GetRecordSourceSettings(GetTertiarySharedValue()), True)
+            SetControlVisible(GetPleaseWaitForm(GetTertiarySharedValue()), True)
             SetControlVisible(GetActivityPanel(GetRecordSourceKey(GetTertiarySharedValue())), False)
             SetControlVisible(GetExpensesPanel(GetRecordSourceKey(GetTertiarySharedValue())), True)
             SetControlVisible(GetProjectsPanel(GetRecordSourceKey(GetTertiarySharedValue())), False)
@@ -99,9 +99,9 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnSessionTimerTick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnProjectsListMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Not IsControlVisible(GetRecordSourceKey(GetTertiarySharedValue())) Then
-            SetControlVisible(GetRecordSourceSettings(GetTertiarySharedValue()), True)
+            SetControlVisible(GetPleaseWaitForm(GetTertiarySharedValue()), True)
             SetControlVisible(GetActivityPanel(GetRecordSourceKey(GetTertiarySharedValue())), False)
             SetControlVisible(GetExpensesPanel(GetRecordSourceKey(GetTertiarySharedValue())), False)
             SetControlVisible(GetProjectsPanel(GetRecordSourceKey(GetTertiarySharedValue())), True)
@@ -117,9 +117,9 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnBreakTimerTick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnActivityReportMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Not IsControlVisible(GetRecordSourceKey(GetTertiarySharedValue())) Then
-            SetControlVisible(GetRecordSourceSettings(GetTertiarySharedValue()), True)
+            SetControlVisible(GetPleaseWaitForm(GetTertiarySharedValue()), True)
             SetControlVisible(GetActivityPanel(GetRecordSourceKey(GetTertiarySharedValue())), True)
             SetControlVisible(GetExpensesPanel(GetRecordSourceKey(GetTertiarySharedValue())), False)
             SetControlVisible(GetProjectsPanel(GetRecordSourceKey(GetTertiarySharedValue())), False)
@@ -165,10 +165,10 @@ Partial Public Class frmMain
             SetControlEnabled(MyPopup, True)
             MyPopup = Nothing
             StartTimer(GetTimerOpacityBigPopup(Me))
-            If IsControlEnabled(GetRecordSourceTotal(GetTertiarySharedValue())) Then
-                SetFormWindowState(GetRecordSourceTotal(GetTertiarySharedValue()), System.Windows.Forms.FormWindowState.Normal)
-                SetFormTopMost(GetRecordSourceTotal(GetTertiarySharedValue()), True)
-                SetFormTopMost(GetRecordSourceTotal(GetTertiarySharedValue()), False)
+            If IsControlEnabled(GetSwitchTaskForm(GetTertiarySharedValue())) Then
+                SetFormWindowState(GetSwitchTaskForm(GetTertiarySharedValue()), System.Windows.Forms.FormWindowState.Normal)
+                SetFormTopMost(GetSwitchTaskForm(GetTertiarySharedValue()), True)
+                SetFormTopMost(GetSwitchTaskForm(GetTertiarySharedValue()), False)
             End If
         End If
     End Sub

@@ -119,27 +119,27 @@ Partial Public Class frmMain
         AddHandler Me.Load, AddressOf HandleFormLoad
         AddHandler Me.FormClosed, AddressOf DisposeNotifyIcon_Handler
         AddHandler Me.NotifyIcon1.MouseClick, AddressOf NotifyIcon_MouseAction
-        AddHandler Me.NotifyIcon1.DoubleClick, AddressOf RestoreMainWindow
+        AddHandler Me.NotifyIcon1.DoubleClick, AddressOf ShowBigPopUp
         AddHandler Me.TimerHideMainWindow.Tick, AddressOf TimerHideMainWindow_Tick
         AddHandler Me.TimerOpacityBigPopup.Tick, AddressOf TimerOpacityBigPopup_Tick
-        AddHandler Me.TimerCountForVerifyPopup.Tick, AddressOf RunWeldaLioCheck
+        AddHandler Me.TimerCountForVerifyPopup.Tick, AddressOf TimerCountForVerifyPopup_Tick
         AddHandler Me.TimerEndProgram.Tick, AddressOf CloseAllAndExit_Handler
-        AddHandler Me.ToolStripMenuItemRealTime.Click, AddressOf OnProjectsListClick
-        AddHandler Me.ToolStripMenuItemActivityReport.Click, AddressOf OnBreakTimerTick
-        AddHandler Me.ToolStripMenuItemExpensesReport.Click, AddressOf OnStatusTimerTick
-        AddHandler Me.ToolStripMenuItemProjectsList.Click, AddressOf OnSessionTimerTick
+        AddHandler Me.ToolStripMenuItemRealTime.Click, AddressOf OnRealTimeMenuClick
+        AddHandler Me.ToolStripMenuItemActivityReport.Click, AddressOf OnActivityReportMenuClick
+        AddHandler Me.ToolStripMenuItemExpensesReport.Click, AddressOf OnExpensesReportMenuClick
+        AddHandler Me.ToolStripMenuItemProjectsList.Click, AddressOf OnProjectsListMenuClick
         AddHandler Me.ToolStripMenuItemNewProject.Click, AddressOf OnProjectMenuClick
-        AddHandler Me.ToolStripMenuItemPrivateTasks.Click, AddressOf MonitorMinimizeState
-        AddHandler Me.ToolStripMenuItemPublicTasks.Click, AddressOf SyncTaskPanels
-        AddHandler Me.ToolStripMenuItemAutoRemarks.Click, AddressOf UpdateTrayState
-        AddHandler Me.ToolStripMenuItemCurrencies.Click, AddressOf ApplyCurrentState
-        AddHandler Me.ToolStripMenuItemExpensesTypes.Click, AddressOf ResetDisplayState
-        AddHandler Me.ToolStripMenuItemClients.Click, AddressOf ProcessPanelCommands
+        AddHandler Me.ToolStripMenuItemPrivateTasks.Click, AddressOf OnPrivateTasksMenuClick
+        AddHandler Me.ToolStripMenuItemPublicTasks.Click, AddressOf OnPublicTasksMenuClick
+        AddHandler Me.ToolStripMenuItemAutoRemarks.Click, AddressOf OnAutoRemarksMenuClick
+        AddHandler Me.ToolStripMenuItemCurrencies.Click, AddressOf OnCurrenciesMenuClick
+        AddHandler Me.ToolStripMenuItemExpensesTypes.Click, AddressOf OnExpensesTypesMenuClick
+        AddHandler Me.ToolStripMenuItemClients.Click, AddressOf OnClientsMenuClick
         AddHandler Me.ToolStripMenuItemEmployees.Click, AddressOf OnEmptyClick
         AddHandler Me.EmployeesListToolStripMenuItem.Click, AddressOf OnToggleWindowClick
-        AddHandler Me.EmployeesRatesToolStripMenuItem.Click, AddressOf OnActivityReportClick
-        AddHandler Me.EmployeesTasksToolStripMenuItem.Click, AddressOf OnActivitiesClick
-        AddHandler Me.AssignEmployeesToProjectsToolStripMenuItem.Click, AddressOf OnExpensesReportClick
+        AddHandler Me.EmployeesRatesToolStripMenuItem.Click, AddressOf OnEmployeesRatesMenuClick
+        AddHandler Me.EmployeesTasksToolStripMenuItem.Click, AddressOf OnEmployeesTasksMenuClick
+        AddHandler Me.AssignEmployeesToProjectsToolStripMenuItem.Click, AddressOf OnAssignEmployeesMenuClick
         AddHandler Me.ToolStripMenuItemApplicationSettings.Click, AddressOf OnApplicationSettingsClick
         AddHandler Me.ToolStripMenuItemHelp.Click, AddressOf OnHelpClick
         AddHandler Me.ToolStripMenuItemExit.Click, AddressOf OnExitClick
@@ -147,9 +147,9 @@ Partial Public Class frmMain
 
     ' The Application Settings item had no handler: it opens the settings form (also the pop-up's item).
     Friend Shared Sub OnApplicationSettingsClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetControlVisible(GetRecordSourceOptions(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceOptions(GetTertiarySharedValue()), True)
-        SetFormTopMost(GetRecordSourceOptions(GetTertiarySharedValue()), False)
+        SetControlVisible(GetApplicationSettingsForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetApplicationSettingsForm(GetTertiarySharedValue()), True)
+        SetFormTopMost(GetApplicationSettingsForm(GetTertiarySharedValue()), False)
     End Sub
 
     ' The pop-up's Help link and item and the main window's second Help item make the tray Help's call.

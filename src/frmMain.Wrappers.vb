@@ -59,37 +59,37 @@ Partial Public Class frmMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetRecordSourceLabel(forms As Object) As Object
+    Friend Shared Function GetDataForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetRecordSourceTotal(forms As Object) As Object
+    Friend Shared Function GetSwitchTaskForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmSwitchTask
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetRecordSourceFilter(forms As Object) As Object
+    Friend Shared Function GetProjectForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmProject
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetRecordSourceItems(forms As Object) As Object
+    Friend Shared Function GetVerifyDialogForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmVerifyDialog
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetRecordSourceStatus(forms As Object) As Object
+    Friend Shared Function GetVerifyPromptForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmVerifyPrompt
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetRecordSourceHistory(forms As Object) As Object
+    Friend Shared Function GetLoadingDataForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmLoadingData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetRecordSourceSettings(forms As Object) As Object
+    Friend Shared Function GetPleaseWaitForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmPleaseWait
     End Function
 
@@ -104,7 +104,7 @@ Partial Public Class frmMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetRecordSourceEntries(forms As Object) As Object
+    Friend Shared Function GetRealTimeForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmSwitchTask
     End Function
 
@@ -114,7 +114,7 @@ Partial Public Class frmMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetRecordSourceOptions(forms As Object) As Object
+    Friend Shared Function GetApplicationSettingsForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmApplicationSettings
     End Function
 

@@ -110,7 +110,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Declared Private, unlike the fields around it, so only this class can change it.
     ''' </summary>
-    Private _accumulatedSeconds As Double
+    Private _fadeOpacity As Double
     Friend AttemptCount As Integer
 
     Friend IntValue28 As Integer
