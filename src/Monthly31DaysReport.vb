@@ -22,7 +22,7 @@ Partial Public Class Monthly31DaysReport
     ''' Fields declared without WithEvents take part in no Handles clauses. They start at their
     ''' defaults, which are 0, False or Nothing, until code assigns them.
     ''' </summary>
-    Private _dayCount As Integer
+    Private _pageNumber As Integer
     Private _isSuspended As Boolean
     Private _dataSource As Object
     Private _reportData As Object
@@ -76,14 +76,14 @@ Partial Public Class Monthly31DaysReport
     ''' precision once values grow large or are built up by many additions.
     ''' </summary>
     Private _baseOffset As Single
-    Private _marginTop As Single
-    Private _availableHeight As Single
+    Private _columnGap As Single
+    Private _availableWidth As Single
     ''' <summary>
     ''' A running Single total of fractional hours drifts. For example, adding 0.1 ten times gives
     ''' about 1.0000001 rather than 1. Round before comparing or displaying the total, or a day
     ''' count or average derived from it can be off in the last digit.
     ''' </summary>
-    Private _employeeHours As Single
+    Private _dayColumnWidth As Single
     Private _leftMargin As Single
     Private _reportTag As Object
     Friend WithEvents ReportHeader As dbAutoTrack.DataReports.ReportHeader

@@ -93,7 +93,7 @@ Partial Public Class MonthlySummaryReport
     Private _baseOffset As Single
     Private _detailOffset As Single
     Private _footerHeightScale As Single
-    Private _margin As Single
+    Private _dayColumnWidth As Single
     Friend WithEvents dEmptyRow As dbAutoTrack.DataReports.dbATTextBox
     Private _padding As Single
     ''' <summary>

@@ -118,12 +118,12 @@ Partial Class frmApplicationSettings
     ''' form instances it hands out are new ones, not the windows on screen.
     ''' </summary>
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetSharedToken() As Object
+    Friend Shared Function GetFormsCollection() As Object
         Return My.Forms
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadProviderItem(forms As Object) As Object
+    Friend Shared Function GetMainForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmMain
     End Function
 
@@ -141,47 +141,47 @@ Partial Class frmApplicationSettings
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeSettingsRefresh(target As Object)
+    Friend Shared Sub InvokeConfirmBackupRelocation(target As Object)
         DirectCast(target, frmApplicationSettings).ConfirmBackupRelocation()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub SendFunctionText(target As Object, value As Object)
+    Friend Shared Sub InvokeEnsureFolderStructure(target As Object, value As Object)
         DirectCast(target, WeldaLio.IOfunctions).EnsureFolderStructure(DirectCast(value, String))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshSettingsView(target As Object)
+    Friend Shared Sub InvokeSaveSettings(target As Object)
         DirectCast(target, frmApplicationSettings).SaveSettings()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeFunctionReset(target As Object)
+    Friend Shared Sub InvokeSaveSettingsFile(target As Object)
         DirectCast(target, WeldaLio.IOfunctions).SaveSettingsFile()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadProviderRecord(forms As Object) As Object
+    Friend Shared Function GetWeldaLioMainForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmWeldaLioMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeActivityRefresh(target As Object)
+    Friend Shared Sub InvokeRefreshActivityStatus(target As Object)
         DirectCast(target, frmWeldaLioMain).ApplyActivityClientMode()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshMainView(target As Object)
+    Friend Shared Sub InvokeApplyExpenseSettings(target As Object)
         DirectCast(target, frmWeldaLioMain).ApplyExpensesClientMode()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ApplyMainLayout(target As Object)
+    Friend Shared Sub InvokeApplyStartupOptions(target As Object)
         DirectCast(target, frmWeldaLioMain).ApplyProjectsMinimizedView()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadProviderEntry(forms As Object) As Object
+    Friend Shared Function GetWeldaLioMainWindow(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmWeldaLioMain
     End Function
 
@@ -228,7 +228,7 @@ Partial Class frmApplicationSettings
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ReloadMainData(target As Object)
+    Friend Shared Sub InvokeLoadReports(target As Object)
         DirectCast(target, frmWeldaLioMain).RefreshFilterLists()
     End Sub
 
@@ -311,7 +311,7 @@ Partial Class frmApplicationSettings
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetSecondarySharedToken() As Object
+    Friend Shared Function GetMyApplication() As Object
         Return My.Application
     End Function
 
@@ -482,7 +482,7 @@ Partial Class frmApplicationSettings
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetFunctionsResult(target As Object) As Object
+    Friend Shared Function InvokeLoadColumnSettings(target As Object) As Object
         Return DirectCast(target, WeldaLio.IOfunctions).LoadColumnSettings()
     End Function
 
@@ -528,7 +528,7 @@ Partial Class frmApplicationSettings
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub LoadFunctionItems(target As Object, list As Object)
+    Friend Shared Sub InvokeWriteListToFile(target As Object, list As Object)
         DirectCast(target, WeldaLio.IOfunctions).WriteListToFile(DirectCast(list, ArrayList))
     End Sub
 
@@ -584,7 +584,7 @@ Partial Class frmApplicationSettings
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetShowOpenProjectsCheckBox2(target As Object) As Object
+    Friend Shared Function GetMainShowOnlyOpenProjectsTasksCheckBox(target As Object) As Object
         Return DirectCast(target, frmWeldaLioMain).chkShowOnlyOpenProjectsTasks
     End Function
 
@@ -603,12 +603,12 @@ Partial Class frmApplicationSettings
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeFunctionFinish(target As Object)
+    Friend Shared Sub InvokeResetFormDefaults(target As Object)
         DirectCast(target, WeldaLio.IOfunctions).ResetFormDefaults()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadProviderTitle(forms As Object) As Object
+    Friend Shared Function GetBigPopUpForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmBigPopUp
     End Function
 
@@ -618,7 +618,7 @@ Partial Class frmApplicationSettings
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadProviderLabel(forms As Object) As Object
+    Friend Shared Function GetDataForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmData
     End Function
 
@@ -633,7 +633,7 @@ Partial Class frmApplicationSettings
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadProviderSummary(forms As Object) As Object
+    Friend Shared Function GetPleaseWaitForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmPleaseWait
     End Function
 
@@ -676,7 +676,7 @@ Partial Class frmApplicationSettings
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadProviderDetail(forms As Object) As Object
+    Friend Shared Function GetProjectForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmProject
     End Function
 

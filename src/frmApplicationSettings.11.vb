@@ -64,12 +64,12 @@ Partial Public Class frmApplicationSettings
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub SetPopUpDateTime(ByVal popUp As Object, ByVal value As DateTime)
+    Friend Shared Sub InvokeSaveTaskEndTime(ByVal popUp As Object, ByVal value As DateTime)
         DirectCast(popUp, frmBigPopUp).SaveTaskEndTime(value)
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetSharedSettingValue() As Object
+    Friend Shared Function GetMyComputer() As Object
         Return My.Computer
     End Function
 
@@ -105,7 +105,7 @@ Partial Public Class frmApplicationSettings
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ReloadPopUpData(ByVal popUp As Object)
+    Friend Shared Sub InvokeLoadPopUpRows(ByVal popUp As Object)
         DirectCast(popUp, frmBigPopUp).LoadProjectTabProjects()
     End Sub
 
@@ -115,7 +115,7 @@ Partial Public Class frmApplicationSettings
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshPopUpState(ByVal popUp As Object)
+    Friend Shared Sub InvokeLoadAlternateRows(ByVal popUp As Object)
         DirectCast(popUp, frmBigPopUp).LoadAwayTabProjects()
     End Sub
 
@@ -125,7 +125,7 @@ Partial Public Class frmApplicationSettings
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ShowPopUpDialog(ByVal popUp As Object)
+    Friend Shared Sub InvokeCheckRowMatches(ByVal popUp As Object)
         DirectCast(popUp, frmBigPopUp).LoadExpensesTabProjects()
     End Sub
 

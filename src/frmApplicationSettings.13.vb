@@ -332,56 +332,56 @@ Partial Public Class frmApplicationSettings
         AddHandler Me.btnClose.Click, AddressOf Me.ValidateDatabasePath
         AddHandler Me.PictureBox1.MouseDown, AddressOf Me.OnSplitterMouseDown
         AddHandler Me.Panel1.MouseDown, AddressOf Me.OnSplitterMouseDown
-        AddHandler Me.chkLoadAppAuto.CheckedChanged, AddressOf Me.OnFirstOptionChanged
-        AddHandler Me.chkShowSwitchTask.CheckedChanged, AddressOf Me.OnSecondOptionChanged
-        AddHandler Me.chkVerifyPopupSound.CheckedChanged, AddressOf Me.SyncOptionFlag
-        AddHandler Me.chkMonthlyReminder.CheckedChanged, AddressOf Me.StoreCheckedState
-        AddHandler Me.chkUseFadeAffect.CheckedChanged, AddressOf Me.UpdateMainFlagFromLayout
-        AddHandler Me.chkShowOpenProjectsInRealTime.CheckedChanged, AddressOf Me.ApplySettings
-        AddHandler Me.ComboBoxVerificationPopup.SelectedIndexChanged, AddressOf Me.ApplyTimerInterval
-        AddHandler Me.cBoxVerificationDialogInterval.SelectedIndexChanged, AddressOf Me.ApplyIdleTimeout
+        AddHandler Me.chkLoadAppAuto.CheckedChanged, AddressOf Me.chkLoadAppAuto_CheckedChanged
+        AddHandler Me.chkShowSwitchTask.CheckedChanged, AddressOf Me.chkShowSwitchTask_CheckedChanged
+        AddHandler Me.chkVerifyPopupSound.CheckedChanged, AddressOf Me.chkVerifyPopupSound_CheckedChanged
+        AddHandler Me.chkMonthlyReminder.CheckedChanged, AddressOf Me.chkMonthlyReminder_CheckedChanged
+        AddHandler Me.chkUseFadeAffect.CheckedChanged, AddressOf Me.chkUseFadeAffect_CheckedChanged
+        AddHandler Me.chkShowOpenProjectsInRealTime.CheckedChanged, AddressOf Me.chkShowOpenProjectsInRealTime_CheckedChanged
+        AddHandler Me.ComboBoxVerificationPopup.SelectedIndexChanged, AddressOf Me.ComboBoxVerificationPopup_SelectedIndexChanged
+        AddHandler Me.cBoxVerificationDialogInterval.SelectedIndexChanged, AddressOf Me.cBoxVerificationDialogInterval_SelectedIndexChanged
         AddHandler Me.cBoxAutoSaveTaskMinutes.SelectedIndexChanged, AddressOf Me.ApplyAutoSaveTaskMinutes
-        AddHandler Me.ComboBoxAskIfToStopAfter.SelectedIndexChanged, AddressOf Me.ApplyLockTimeout
-        AddHandler Me.cBoxAskIfToSaveTaskIfShorter.SelectedIndexChanged, AddressOf Me.ApplyShutdownTimeout
-        AddHandler Me.cBoxRemindToReportAfter.SelectedIndexChanged, AddressOf Me.ApplyLogoutTimeout
-        AddHandler Me.RadioButtonSundayTime.CheckedChanged, AddressOf Me.SetPriorityLow
-        AddHandler Me.RadioButtonMondayTime.CheckedChanged, AddressOf Me.SetPriorityHigh
-        AddHandler Me.cBoxDefaultCurrency.SelectedIndexChanged, AddressOf Me.OnPathChanged
-        AddHandler Me.chkMinimizedDefaultActivity.CheckedChanged, AddressOf Me.OnStartupModeChanged
-        AddHandler Me.ChkMinimizedProjectViewDefault.CheckedChanged, AddressOf Me.OnNotifyModeChanged
-        AddHandler Me.chkBusinessName.CheckedChanged, AddressOf Me.SyncStartupOptions
-        AddHandler Me.chkAddContactPerson.CheckedChanged, AddressOf Me.SyncMinimizeOptions
-        AddHandler Me.chkAddAddress.CheckedChanged, AddressOf Me.SyncTrayOptions
-        AddHandler Me.chkAddTel.CheckedChanged, AddressOf Me.SyncLogOptions
-        AddHandler Me.chkAddFax.CheckedChanged, AddressOf Me.SyncSoundOptions
-        AddHandler Me.chkAddEmail.CheckedChanged, AddressOf Me.SyncNotifyOptions
-        AddHandler Me.chkCellular.CheckedChanged, AddressOf Me.SyncCellularOptions
-        AddHandler Me.chkAddLogo.CheckedChanged, AddressOf Me.SyncAlarmOptions
-        AddHandler Me.chkAddBusinessWebsite.CheckedChanged, AddressOf Me.SaveStartWithWindows
-        AddHandler Me.chkAddPrintedBy.CheckedChanged, AddressOf Me.SyncNcxFlag
-        AddHandler Me.txtBoxTel.TextChanged, AddressOf Me.SyncAniSetting
-        AddHandler Me.txtBoxFax.TextChanged, AddressOf Me.SyncRegionSetting
-        AddHandler Me.txtBoxEmail.TextChanged, AddressOf Me.SyncHWxSetting
-        AddHandler Me.txtBoxContactPerson.TextChanged, AddressOf Me.SyncAneSetting
-        AddHandler Me.txtBoxCellular.TextChanged, AddressOf Me.SyncE8Setting
-        AddHandler Me.txtBoxWebSite.TextChanged, AddressOf Me.SaveSelectedTheme
-        AddHandler Me.btnBrowse.Click, AddressOf Me.OnSaveSettingsRequested
+        AddHandler Me.ComboBoxAskIfToStopAfter.SelectedIndexChanged, AddressOf Me.ComboBoxAskIfToStopAfter_SelectedIndexChanged
+        AddHandler Me.cBoxAskIfToSaveTaskIfShorter.SelectedIndexChanged, AddressOf Me.cBoxAskIfToSaveTaskIfShorter_SelectedIndexChanged
+        AddHandler Me.cBoxRemindToReportAfter.SelectedIndexChanged, AddressOf Me.cBoxRemindToReportAfter_SelectedIndexChanged
+        AddHandler Me.RadioButtonSundayTime.CheckedChanged, AddressOf Me.RadioButtonSundayTime_CheckedChanged
+        AddHandler Me.RadioButtonMondayTime.CheckedChanged, AddressOf Me.RadioButtonMondayTime_CheckedChanged
+        AddHandler Me.cBoxDefaultCurrency.SelectedIndexChanged, AddressOf Me.cBoxDefaultCurrency_SelectedIndexChanged
+        AddHandler Me.chkMinimizedDefaultActivity.CheckedChanged, AddressOf Me.chkMinimizedDefaultActivity_CheckedChanged
+        AddHandler Me.ChkMinimizedProjectViewDefault.CheckedChanged, AddressOf Me.ChkMinimizedProjectViewDefault_CheckedChanged
+        AddHandler Me.chkBusinessName.CheckedChanged, AddressOf Me.chkBusinessName_CheckedChanged
+        AddHandler Me.chkAddContactPerson.CheckedChanged, AddressOf Me.chkAddContactPerson_CheckedChanged
+        AddHandler Me.chkAddAddress.CheckedChanged, AddressOf Me.chkAddAddress_CheckedChanged
+        AddHandler Me.chkAddTel.CheckedChanged, AddressOf Me.chkAddTel_CheckedChanged
+        AddHandler Me.chkAddFax.CheckedChanged, AddressOf Me.chkAddFax_CheckedChanged
+        AddHandler Me.chkAddEmail.CheckedChanged, AddressOf Me.chkAddEmail_CheckedChanged
+        AddHandler Me.chkCellular.CheckedChanged, AddressOf Me.chkCellular_CheckedChanged
+        AddHandler Me.chkAddLogo.CheckedChanged, AddressOf Me.chkAddLogo_CheckedChanged
+        AddHandler Me.chkAddBusinessWebsite.CheckedChanged, AddressOf Me.chkAddBusinessWebsite_CheckedChanged
+        AddHandler Me.chkAddPrintedBy.CheckedChanged, AddressOf Me.chkAddPrintedBy_CheckedChanged
+        AddHandler Me.txtBoxTel.TextChanged, AddressOf Me.txtBoxTel_TextChanged
+        AddHandler Me.txtBoxFax.TextChanged, AddressOf Me.txtBoxFax_TextChanged
+        AddHandler Me.txtBoxEmail.TextChanged, AddressOf Me.txtBoxEmail_TextChanged
+        AddHandler Me.txtBoxContactPerson.TextChanged, AddressOf Me.txtBoxContactPerson_TextChanged
+        AddHandler Me.txtBoxCellular.TextChanged, AddressOf Me.txtBoxCellular_TextChanged
+        AddHandler Me.txtBoxWebSite.TextChanged, AddressOf Me.txtBoxWebSite_TextChanged
+        AddHandler Me.btnBrowse.Click, AddressOf Me.btnBrowse_Click
         AddHandler Me.btnBrowseForDatabase.Click, AddressOf Me.RestoreDatabase
         AddHandler Me.btnBrowseBackupDirectory.Click, AddressOf Me.ChooseBackupsDirectory
         AddHandler Me.btnClearDatabase.Click, AddressOf Me.CreateEmptyDatabaseTemplate
         AddHandler Me.btnClearDatabase.Click, AddressOf Me.ClearDatabaseConfirm
         AddHandler Me.btnBackupKeys.Click, AddressOf Me.SaveActivationKeys
-        AddHandler Me.txtBoxDataBasePath.TextChanged, AddressOf Me.MarkDirtyAndRefresh
-        AddHandler Me.txtBoxDataBasePath.GotFocus, AddressOf Me.FlagSettingsChanged
-        AddHandler Me.txtBoxDataBasePath.LostFocus, AddressOf Me.LoadSettingsPage
-        AddHandler Me.txtBoxBackupsDirectory.GotFocus, AddressOf Me.OnSettingsModified
-        AddHandler Me.ToolStripMenuItemNewProject.Click, AddressOf Me.OnProjectStateChanged
-        AddHandler Me.ToolStripMenuItemExpensesReport.Click, AddressOf Me.RestoreMainWindow
-        AddHandler Me.ToolStripMenuItemProjectsList.Click, AddressOf Me.ApplyWindowState
-        AddHandler Me.EmployeesListToolStripMenuItem.Click, AddressOf Me.RefreshTimeTabControls
-        AddHandler Me.EmployeesRatesToolStripMenuItem.Click, AddressOf Me.ApplyPanelStates
-        AddHandler Me.EmployeesTasksToolStripMenuItem.Click, AddressOf Me.ApplyPanelStatesByMode
-        AddHandler Me.AssignEmployeesToProjectsToolStripMenuItem.Click, AddressOf Me.ApplyProjectPanelStates
+        AddHandler Me.txtBoxDataBasePath.TextChanged, AddressOf Me.txtBoxDataBasePath_TextChanged
+        AddHandler Me.txtBoxDataBasePath.GotFocus, AddressOf Me.txtBoxDataBasePath_GotFocus
+        AddHandler Me.txtBoxDataBasePath.LostFocus, AddressOf Me.txtBoxDataBasePath_LostFocus
+        AddHandler Me.txtBoxBackupsDirectory.GotFocus, AddressOf Me.txtBoxBackupsDirectory_GotFocus
+        AddHandler Me.ToolStripMenuItemNewProject.Click, AddressOf Me.ToolStripMenuItemNewProject_Click
+        AddHandler Me.ToolStripMenuItemExpensesReport.Click, AddressOf Me.ToolStripMenuItemExpensesReport_Click
+        AddHandler Me.ToolStripMenuItemProjectsList.Click, AddressOf Me.ToolStripMenuItemProjectsList_Click
+        AddHandler Me.EmployeesListToolStripMenuItem.Click, AddressOf Me.EmployeesListToolStripMenuItem_Click
+        AddHandler Me.EmployeesRatesToolStripMenuItem.Click, AddressOf Me.EmployeesRatesToolStripMenuItem_Click
+        AddHandler Me.EmployeesTasksToolStripMenuItem.Click, AddressOf Me.EmployeesTasksToolStripMenuItem_Click
+        AddHandler Me.AssignEmployeesToProjectsToolStripMenuItem.Click, AddressOf Me.AssignEmployeesToProjectsToolStripMenuItem_Click
         AddHandler Me.ToolStripMenuItemHelp.Click, AddressOf Me.ShowHelpTopic
     End Sub
 

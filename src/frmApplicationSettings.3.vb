@@ -16,48 +16,48 @@ Partial Public Class frmApplicationSettings
         Dim dbFilePath As String = CStr(ConcatStrings(ReadTextBoxText(GetDataBasePathTextBox(Me)), StringDecoder.s("XABUAGkAbQBlAEcAdQBhAHIAZABEAGIAMgAuAG0AZABiAA==")))
         _databaseFound = FileExists(dbFilePath)
         If Not _databaseFound Then
-            CType(ReadProviderItem(GetSharedToken()), frmMain).CachedCode = _savedPathValue
+            CType(GetMainForm(GetFormsCollection()), frmMain).CachedCode = _savedPathValue
             WriteTextBoxText(GetDataBasePathTextBox(Me), _savedPathValue)
             ShowVbMessage(StringDecoder.s("VABoAGUAIABkAGEAdABhAGIAYQBzAGUAIABkAGkAcgBlAGMAdABvAHIAeQAgAHAAYQB0AGgAIAB5AG8AdQAgAHMAZQB0ACAAaQBuACAAdABoAGUAIAAnAEQAYQB0AGEAYgBhAHMAZQAnACAAdABhAGIALAAgAGkAcwAgAG4AbwB0ACAAcABvAGkAbgB0AGkAbgBnACAAdABvACAAYQAgAGQAYQB0AGEAYgBhAHMAZQAgAGYAaQBsAGUALgANAAoAUABsAGUAYQBzAGUAIABzAGUAdAAgAHQAaABlACAAZABhAHQAYQBiAGEAcwBlACAAZABpAHIAZQBjAHQAbwByAHkAIABwAGEAdABoACAAYQBnAGEAaQBuAC4A"), MsgBoxStyle.Exclamation, StringDecoder.s("RABhAHQAYQBiAGEAcwBlACAATgBvAHQAIABGAG8AdQBuAGQA"))
             Return
         End If
 
         If _dataCleared Then
-            InvokeSettingsRefresh(Me)
+            InvokeConfirmBackupRelocation(Me)
         End If
 
         Dim ioFunctions As New WeldaLio.IOfunctions()
-        SendFunctionText(ioFunctions, ReadTextBoxText(GetBackupsDirectoryTextBox(Me)))
-        CType(ReadProviderItem(GetSharedToken()), frmMain).ConfigData = ReadTextBoxText(GetBackupsDirectoryTextBox(Me))
-        CType(ReadProviderItem(GetSharedToken()), frmMain).FlagValue7 = False
-        CType(ReadProviderItem(GetSharedToken()), frmMain).CachedCode = ReadTextBoxText(GetDataBasePathTextBox(Me))
-        RefreshSettingsView(Me)
+        InvokeEnsureFolderStructure(ioFunctions, ReadTextBoxText(GetBackupsDirectoryTextBox(Me)))
+        CType(GetMainForm(GetFormsCollection()), frmMain).ConfigData = ReadTextBoxText(GetBackupsDirectoryTextBox(Me))
+        CType(GetMainForm(GetFormsCollection()), frmMain).FlagValue7 = False
+        CType(GetMainForm(GetFormsCollection()), frmMain).CachedCode = ReadTextBoxText(GetDataBasePathTextBox(Me))
+        InvokeSaveSettings(Me)
 
         Dim ioReset As New WeldaLio.IOfunctions()
-        InvokeFunctionReset(ioReset)
-        InvokeActivityRefresh(ReadProviderRecord(GetSharedToken()))
-        RefreshMainView(ReadProviderRecord(GetSharedToken()))
-        ApplyMainLayout(ReadProviderRecord(GetSharedToken()))
+        InvokeSaveSettingsFile(ioReset)
+        InvokeRefreshActivityStatus(GetWeldaLioMainForm(GetFormsCollection()))
+        InvokeApplyExpenseSettings(GetWeldaLioMainForm(GetFormsCollection()))
+        InvokeApplyStartupOptions(GetWeldaLioMainForm(GetFormsCollection()))
 
-        If GetControlVisible(ReadProviderEntry(GetSharedToken())) Then
-            Dim mainLeft As Integer = GetControlLeft(ReadProviderEntry(GetSharedToken()))
-            Dim mainTop As Integer = GetControlTop(ReadProviderEntry(GetSharedToken()))
-            Dim mainWidth As Integer = GetControlWidth(ReadProviderEntry(GetSharedToken()))
-            Dim mainHeight As Integer = GetControlHeight(ReadProviderEntry(GetSharedToken()))
-            CloseForm(ReadProviderEntry(GetSharedToken()))
-            DisposeComponent(ReadProviderEntry(GetSharedToken()))
-            ReloadMainData(ReadProviderRecord(GetSharedToken()))
-            SetControlLeft(ReadProviderEntry(GetSharedToken()), mainLeft)
-            SetControlTop(ReadProviderEntry(GetSharedToken()), mainTop)
-            SetControlWidth(ReadProviderEntry(GetSharedToken()), mainWidth)
-            SetControlHeight(ReadProviderEntry(GetSharedToken()), mainHeight)
-            SetControlVisible(ReadProviderEntry(GetSharedToken()), True)
+        If GetControlVisible(GetWeldaLioMainWindow(GetFormsCollection())) Then
+            Dim mainLeft As Integer = GetControlLeft(GetWeldaLioMainWindow(GetFormsCollection()))
+            Dim mainTop As Integer = GetControlTop(GetWeldaLioMainWindow(GetFormsCollection()))
+            Dim mainWidth As Integer = GetControlWidth(GetWeldaLioMainWindow(GetFormsCollection()))
+            Dim mainHeight As Integer = GetControlHeight(GetWeldaLioMainWindow(GetFormsCollection()))
+            CloseForm(GetWeldaLioMainWindow(GetFormsCollection()))
+            DisposeComponent(GetWeldaLioMainWindow(GetFormsCollection()))
+            InvokeLoadReports(GetWeldaLioMainForm(GetFormsCollection()))
+            SetControlLeft(GetWeldaLioMainWindow(GetFormsCollection()), mainLeft)
+            SetControlTop(GetWeldaLioMainWindow(GetFormsCollection()), mainTop)
+            SetControlWidth(GetWeldaLioMainWindow(GetFormsCollection()), mainWidth)
+            SetControlHeight(GetWeldaLioMainWindow(GetFormsCollection()), mainHeight)
+            SetControlVisible(GetWeldaLioMainWindow(GetFormsCollection()), True)
         End If
 
         If CompareStrings(_savedPathValue, ReadTextBoxText(GetDataBasePathTextBox(Me)), False) <> 0 And _databaseFound Then
             ShowVbMessage(StringDecoder.s("VABvACAAdQBzAGUAIAB0AGgAZQAgAG4AZQB3ACAAZABhAHQAYQBiAGEAcwBlACAAeQBvAHUAIABzAGgAbwB1AGwAZAAgAHIAdQBuACAAVABpAG0AZQBHAHUAYQByAGQAIABhAGcAYQBpAG4ALgANAAoARABvAG4AJwB0ACAAZgBvAHIAZwBlAHQAIAB0AG8AIAB1AHAAZABhAHQAZQAgAG8AdABoAGUAcgAgAHIAZQBsAGUAdgBhAG4AdAAgAHMAdABhAHQAaQBvAG4AcwAuAA0ACgANAAoAVABpAG0AZQBHAHUAYQByAGQAIAB3AGkAbABsACAAbgBvAHcAIABjAGwAbwBzAGUALgA="), MsgBoxStyle.Information, StringDecoder.s("VABpAG0AZQBHAHUAYQByAGQAIABXAGkAbABsACAAQwBsAG8AcwBlAA=="))
             ShowVbMessage(StringDecoder.s("TgBvAHQAZQA6ACAAVABoAGUAIABiAGEAYwBrAHUAcABzACAAZABpAHIAZQBjAHQAbwByAHkAIAB3AGEAcwAgAHAAbABhAGMAZQBkACAAaQBuAHMAaQBkAGUAIAB0AGgAZQAgAGQAYQB0AGEAYgBhAHMAZQAgAGQAaQByAGUAYwB0AG8AcgB5AC4A"), MsgBoxStyle.Information, StringDecoder.s("QgBhAGMAawB1AHAAIABEAGkAcgBlAGMAdABvAHIAeQAgAFAAYQB0AGgAIABDAGgAYQBuAGcAZQBkAA=="))
-            SetTrayIconVisible(GetTrayIcon(ReadProviderItem(GetSharedToken())), False)
+            SetTrayIconVisible(GetTrayIcon(GetMainForm(GetFormsCollection())), False)
             Dim ioStop As New WeldaLio.IOfunctions()
             InvokeFunctionStop(ioStop)
             EndApplication()
@@ -68,11 +68,11 @@ Partial Public Class frmApplicationSettings
         Try
             SetControlVisible(GetClearDatabaseButton(Me), False)
 
-            If CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).ObjectValue3, StringDecoder.s("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="), False) = 0 Then
+            If CompareStrings(CType(GetMainForm(GetFormsCollection()), frmMain).ObjectValue3, StringDecoder.s("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="), False) = 0 Then
                 SetControlVisible(GetMessageDatabaseAccessLabel(Me), False)
             End If
 
-            If CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).ObjectValue3, StringDecoder.s("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
+            If CompareStrings(CType(GetMainForm(GetFormsCollection()), frmMain).ObjectValue3, StringDecoder.s("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
                 SetControlVisible(GetDbPathGroupBox(Me), False)
                 SetControlVisible(GetDbBackupPathGroupBox(Me), False)
                 SetControlVisible(GetCurrencyDefaultsGroupBox(Me), False)
@@ -81,7 +81,7 @@ Partial Public Class frmApplicationSettings
                 SetToolStripItemVisible(GetEmployeesToolStripMenuItem(Me), False)
             End If
 
-            If CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).ObjectValue3, StringDecoder.s(""), False) = 0 Then
+            If CompareStrings(CType(GetMainForm(GetFormsCollection()), frmMain).ObjectValue3, StringDecoder.s(""), False) = 0 Then
                 SetControlVisible(GetDbPathGroupBox(Me), False)
                 SetControlVisible(GetDbBackupPathGroupBox(Me), False)
                 SetControlVisible(GetMessageDatabaseAccessLabel(Me), True)
@@ -107,15 +107,15 @@ Partial Public Class frmApplicationSettings
 
             ApplyUserPermissions(Me)
 
-            If CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).Edition, StringDecoder.s(""), False) = 0 Then
+            If CompareStrings(CType(GetMainForm(GetFormsCollection()), frmMain).Edition, StringDecoder.s(""), False) = 0 Then
                 SetControlVisible(GetShowSwitchTaskCheckBox(Me), False)
                 SetControlVisible(GetDbPathGroupBox(Me), False)
                 SetControlEnabled(GetDbPathGroupBox(Me), False)
-                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), ConcatStrings(GetAssemblyDirectory(GetAppInfo(GetSecondarySharedToken())), IO.Path.DirectorySeparatorChar.ToString()))
+                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), ConcatStrings(GetAssemblyDirectory(GetAppInfo(GetMyApplication())), IO.Path.DirectorySeparatorChar.ToString()))
             End If
 
-            If CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).Edition, StringDecoder.s("UAByAG8A"), False) = 0 Then
-                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), ConcatStrings(GetAssemblyDirectory(GetAppInfo(GetSecondarySharedToken())), IO.Path.DirectorySeparatorChar.ToString()))
+            If CompareStrings(CType(GetMainForm(GetFormsCollection()), frmMain).Edition, StringDecoder.s("UAByAG8A"), False) = 0 Then
+                SetAppDomainData(GetCurrentAppDomain(), StringDecoder.s("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="), ConcatStrings(GetAssemblyDirectory(GetAppInfo(GetMyApplication())), IO.Path.DirectorySeparatorChar.ToString()))
                 SetControlVisible(GetDbPathGroupBox(Me), False)
                 SetControlEnabled(GetDbPathGroupBox(Me), False)
             End If

@@ -136,7 +136,7 @@ Partial Public Class frmApplicationSettings
 
             Dim selectedHours As New ArrayList
             Dim HourNum As New WeldaLio.IOfunctions
-            selectedHours = CType(GetFunctionsResult(HourNum), ArrayList)
+            selectedHours = CType(InvokeLoadColumnSettings(HourNum), ArrayList)
             Dim i As Integer = 0
             Dim j As Int32 = 0
             For i = 1 To 11
@@ -225,47 +225,47 @@ Partial Public Class frmApplicationSettings
             NamesToSave.Add(CStr(CInt(GetTasksCheckedList(Me).GetItemCheckState(i))))
         Next
         Dim SavehrValue As New WeldaLio.IOfunctions
-        LoadFunctionItems(SavehrValue, NamesToSave)
+        InvokeWriteListToFile(SavehrValue, NamesToSave)
     End Sub
 
-    Private Sub OnFirstOptionChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub chkLoadAppAuto_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
         frmMain.FlagValue2 = CBool(GetLoadAppAutoCheckBox(Me).CheckState)
     End Sub
 
-    Private Sub OnSecondOptionChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub chkShowSwitchTask_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
         frmMain.FlagValue5 = CBool(GetShowSwitchTaskCheckBox(Me).CheckState)
     End Sub
 
-    Private Sub OnSettingsModified(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtBoxBackupsDirectory_GotFocus(ByVal sender As Object, ByVal e As EventArgs)
         _dataCleared = True
     End Sub
 
     Private Sub OnPlaceholderEvent(ByVal sender As Object, ByVal e As EventArgs)
     End Sub
 
-    Private Sub OnPathChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cBoxDefaultCurrency_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
         frmMain.ObjectValue5 = CStr(GetDefaultCurrencyComboBox(Me).SelectedItem)
     End Sub
 
-    Private Sub OnStartupModeChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub chkMinimizedDefaultActivity_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
         If GetMinimizedDefaultActivityCheckBox(Me).Checked = False Then
             frmMain.IntValue16 = 0
-            GetClientReportActivityCheckBox(ReadProviderRecord(GetSharedToken())).Checked = False
+            GetClientReportActivityCheckBox(GetWeldaLioMainForm(GetFormsCollection())).Checked = False
         ElseIf GetMinimizedDefaultActivityCheckBox(Me).Checked = True Then
             frmMain.IntValue16 = 1
-            GetClientReportActivityCheckBox(ReadProviderRecord(GetSharedToken())).Checked = True
+            GetClientReportActivityCheckBox(GetWeldaLioMainForm(GetFormsCollection())).Checked = True
         End If
         Me.TopMost = True
         Me.TopMost = False
     End Sub
 
-    Private Sub OnNotifyModeChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ChkMinimizedProjectViewDefault_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
         If GetMinimizedProjectViewDefaultCheckBox(Me).Checked = False Then
             frmMain.IntValue18 = 0
-            GetMinimizedProjectsCheckBox(ReadProviderRecord(GetSharedToken())).Checked = False
+            GetMinimizedProjectsCheckBox(GetWeldaLioMainForm(GetFormsCollection())).Checked = False
         ElseIf GetMinimizedProjectViewDefaultCheckBox(Me).Checked = True Then
             frmMain.IntValue18 = 1
-            GetMinimizedProjectsCheckBox(ReadProviderRecord(GetSharedToken())).Checked = True
+            GetMinimizedProjectsCheckBox(GetWeldaLioMainForm(GetFormsCollection())).Checked = True
         End If
         Me.TopMost = True
         Me.TopMost = False

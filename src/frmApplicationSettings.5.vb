@@ -16,11 +16,11 @@ Partial Public Class frmApplicationSettings
         End If
     End Sub
 
-    Private Sub OnProjectStateChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        CType(ReadProviderDetail(GetSharedToken()), frmProject).IsActive = True
-        SetControlVisible(ReadProviderDetail(GetSharedToken()), True)
-        SetFormTopMost(ReadProviderDetail(GetSharedToken()), True)
-        SetFormTopMost(ReadProviderDetail(GetSharedToken()), False)
+    Private Sub ToolStripMenuItemNewProject_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CType(GetProjectForm(GetFormsCollection()), frmProject).IsActive = True
+        SetControlVisible(GetProjectForm(GetFormsCollection()), True)
+        SetFormTopMost(GetProjectForm(GetFormsCollection()), True)
+        SetFormTopMost(GetProjectForm(GetFormsCollection()), False)
     End Sub
 
     Private Sub OnSplitterMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -117,32 +117,32 @@ Partial Public Class frmApplicationSettings
 
 #Region " Settings Management "
 
-    Private Sub SyncAniSetting(ByVal sender As Object, ByVal e As System.EventArgs)
-        CType(ReadProviderItem(GetSharedToken()), frmMain).ObjectValue13 = _
+    Private Sub txtBoxTel_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        CType(GetMainForm(GetFormsCollection()), frmMain).ObjectValue13 = _
         ReadTextBoxText(GetTelTextBox(Me))
     End Sub
 
-    Private Sub SyncRegionSetting(ByVal sender As Object, ByVal e As System.EventArgs)
-        CType(ReadProviderItem(GetSharedToken()), frmMain).ObjectValue14 = _
+    Private Sub txtBoxFax_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        CType(GetMainForm(GetFormsCollection()), frmMain).ObjectValue14 = _
         ReadTextBoxText(GetFaxTextBox(Me))
     End Sub
 
-    Private Sub SyncHWxSetting(ByVal sender As Object, ByVal e As System.EventArgs)
-        CType(ReadProviderItem(GetSharedToken()), frmMain).ObjectValue15 = _
+    Private Sub txtBoxEmail_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        CType(GetMainForm(GetFormsCollection()), frmMain).ObjectValue15 = _
         ReadTextBoxText(GetEmailTextBox(Me))
     End Sub
 
-    Private Sub SyncAneSetting(ByVal sender As Object, ByVal e As System.EventArgs)
-        CType(ReadProviderItem(GetSharedToken()), frmMain).ObjectValue8 = _
+    Private Sub txtBoxContactPerson_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        CType(GetMainForm(GetFormsCollection()), frmMain).ObjectValue8 = _
         ReadTextBoxText(GetContactPersonTextBox(Me))
     End Sub
 
-    Private Sub SyncE8Setting(ByVal sender As Object, ByVal e As System.EventArgs)
-        CType(ReadProviderItem(GetSharedToken()), frmMain).ObjectValue17 = _
+    Private Sub txtBoxCellular_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        CType(GetMainForm(GetFormsCollection()), frmMain).ObjectValue17 = _
         ReadTextBoxText(GetCellularTextBox(Me))
     End Sub
 
-    Private Sub OnSaveSettingsRequested(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnBrowse_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim SelectedFile As String
         Dim Message As String
         Dim Style As MsgBoxStyle
@@ -183,11 +183,11 @@ Partial Public Class frmApplicationSettings
         End If
     End Sub
 
-    Private Sub SyncNcxFlag(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkAddPrintedBy_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If IsCheckBoxChecked(GetAddPrintedByCheckBox(Me)) Then
-            CType(ReadProviderItem(GetSharedToken()), frmMain).FlagValue12 = True
+            CType(GetMainForm(GetFormsCollection()), frmMain).FlagValue12 = True
         Else
-            CType(ReadProviderItem(GetSharedToken()), frmMain).FlagValue12 = False
+            CType(GetMainForm(GetFormsCollection()), frmMain).FlagValue12 = False
         End If
     End Sub
 

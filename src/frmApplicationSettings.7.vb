@@ -5,20 +5,20 @@ Partial Public Class frmApplicationSettings
 	Inherits System.Windows.Forms.Form
 	Private _savedDirectory As Object
 
-	Private Sub ApplyWindowState(ByVal sender As Object, ByVal e As System.EventArgs)
-		If Not ReadProviderRecord(My.Forms).Visible Then
-			ReadProviderSummary(My.Forms).Visible = True
-			GetActivityPanel(ReadProviderRecord(My.Forms)).Visible = False
-			GetExpensesPanel(ReadProviderRecord(My.Forms)).Visible = False
-			GetProjectsPanel(ReadProviderRecord(My.Forms)).Visible = True
+	Private Sub ToolStripMenuItemProjectsList_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+		If Not GetWeldaLioMainForm(My.Forms).Visible Then
+			GetPleaseWaitForm(My.Forms).Visible = True
+			GetActivityPanel(GetWeldaLioMainForm(My.Forms)).Visible = False
+			GetExpensesPanel(GetWeldaLioMainForm(My.Forms)).Visible = False
+			GetProjectsPanel(GetWeldaLioMainForm(My.Forms)).Visible = True
 			frmMain.IntValue28 = 2
-		ElseIf ReadProviderRecord(My.Forms).Visible Then
-			ReadProviderRecord(My.Forms).WindowState = System.Windows.Forms.FormWindowState.Normal
-			ReadProviderRecord(My.Forms).TopMost = True
-			ReadProviderRecord(My.Forms).TopMost = False
-			GetActivityPanel(ReadProviderRecord(My.Forms)).Visible = False
-			GetExpensesPanel(ReadProviderRecord(My.Forms)).Visible = False
-			GetProjectsPanel(ReadProviderRecord(My.Forms)).Visible = True
+		ElseIf GetWeldaLioMainForm(My.Forms).Visible Then
+			GetWeldaLioMainForm(My.Forms).WindowState = System.Windows.Forms.FormWindowState.Normal
+			GetWeldaLioMainForm(My.Forms).TopMost = True
+			GetWeldaLioMainForm(My.Forms).TopMost = False
+			GetActivityPanel(GetWeldaLioMainForm(My.Forms)).Visible = False
+			GetExpensesPanel(GetWeldaLioMainForm(My.Forms)).Visible = False
+			GetProjectsPanel(GetWeldaLioMainForm(My.Forms)).Visible = True
 			frmMain.IntValue28 = 2
 		End If
 	End Sub
@@ -95,7 +95,7 @@ Partial Public Class frmApplicationSettings
 		firstStyle = MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question
 		firstTitle = "Clear Database First Confirmation"
 		If frmBigPopUp._inputValue <> "" Then
-			SetPopUpDateTime(frmBigPopUp, Now)
+			InvokeSaveTaskEndTime(frmBigPopUp, Now)
 		End If
 		firstResponse = MsgBox(firstMessage, firstStyle, firstTitle)
 		If firstResponse = MsgBoxResult.Yes Then
@@ -114,7 +114,7 @@ Partial Public Class frmApplicationSettings
 		End If
 	End Sub
 
-	Private Sub SyncOptionFlag(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub chkVerifyPopupSound_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 		frmMain.FlagValue22 = CBool(GetVerifyPopupSoundCheckBox(Me).CheckState)
 	End Sub
 
@@ -127,7 +127,7 @@ Partial Public Class frmApplicationSettings
 		databaseFilePath = CStr(GetDataBasePathTextBox(Me).Text & StringDecoder.DecodeText("XABUAGkAbQBlAEcAdQBhAHIAZABEAGIAMgAuAG0AZABiAA=="))
 		_databaseFound = FileExists(databaseFilePath)
 		If _databaseFound Then
-			InvokeSettingsRefresh(Me)
+			InvokeConfirmBackupRelocation(Me)
 			If _databaseFound Then
 				Me.Close()
 			End If

@@ -12,35 +12,35 @@ Imports Microsoft.VisualBasic
 Partial Public Class frmApplicationSettings
     Inherits System.Windows.Forms.Form
 
-    Private Sub ApplySettings(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkShowOpenProjectsInRealTime_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim awayText As String
         Dim expensesText As String
         Dim projectText As String
 
-        CType(ReadProviderItem(GetSharedToken()), frmMain).FlagValue9 = IsCheckBoxChecked(GetShowOpenProjectsCheckBox(Me))
+        CType(GetMainForm(GetFormsCollection()), frmMain).FlagValue9 = IsCheckBoxChecked(GetShowOpenProjectsCheckBox(Me))
 
-        projectText = CStr(GetComboBoxText(GetProjectTabComboBox(ReadProviderTitle(GetSharedToken()))))
-        ReloadPopUpData(ReadProviderTitle(GetSharedToken()))
-        SetComboBoxText(GetProjectTabComboBox(ReadProviderTitle(GetSharedToken())), projectText)
+        projectText = CStr(GetComboBoxText(GetProjectTabComboBox(GetBigPopUpForm(GetFormsCollection()))))
+        InvokeLoadPopUpRows(GetBigPopUpForm(GetFormsCollection()))
+        SetComboBoxText(GetProjectTabComboBox(GetBigPopUpForm(GetFormsCollection())), projectText)
 
-        awayText = CStr(GetComboBoxText(GetAwayTabComboBox(ReadProviderTitle(GetSharedToken()))))
-        RefreshPopUpState(ReadProviderTitle(GetSharedToken()))
-        SetComboBoxText(GetAwayTabComboBox(ReadProviderTitle(GetSharedToken())), awayText)
+        awayText = CStr(GetComboBoxText(GetAwayTabComboBox(GetBigPopUpForm(GetFormsCollection()))))
+        InvokeLoadAlternateRows(GetBigPopUpForm(GetFormsCollection()))
+        SetComboBoxText(GetAwayTabComboBox(GetBigPopUpForm(GetFormsCollection())), awayText)
 
-        expensesText = CStr(GetComboBoxText(GetExpensesTabComboBox(ReadProviderTitle(GetSharedToken()))))
-        ShowPopUpDialog(ReadProviderTitle(GetSharedToken()))
-        SetComboBoxText(GetExpensesTabComboBox(ReadProviderTitle(GetSharedToken())), expensesText)
+        expensesText = CStr(GetComboBoxText(GetExpensesTabComboBox(GetBigPopUpForm(GetFormsCollection()))))
+        InvokeCheckRowMatches(GetBigPopUpForm(GetFormsCollection()))
+        SetComboBoxText(GetExpensesTabComboBox(GetBigPopUpForm(GetFormsCollection())), expensesText)
     End Sub
 
-    Private Sub MarkDirtyAndRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBoxDataBasePath_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If _dataCleared Then
             WriteTextBoxText(GetBackupsDirectoryTextBox(Me), ConcatStrings(ReadTextBoxText(GetDataBasePathTextBox(Me)), NativeLoader.DecodeText("XABCAGEAYwBrAHUAcABfAEQAYgA=")))
         End If
         _dataCleared = True
     End Sub
 
-    Private Sub LoadSettingsPage(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        InvokeSettingsRefresh(Me)
+    Private Sub txtBoxDataBasePath_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        InvokeConfirmBackupRelocation(Me)
     End Sub
 
     Private Sub ConfirmBackupRelocation()
@@ -57,17 +57,17 @@ Partial Public Class frmApplicationSettings
 
             If result = MsgBoxResult.Yes Then
                 WriteTextBoxText(GetBackupsDirectoryTextBox(Me), ConcatStrings(ReadTextBoxText(GetDataBasePathTextBox(Me)), NativeLoader.DecodeText("XABCAGEAYwBrAHUAcABfAEQAYgA=")))
-                CType(ReadProviderItem(GetSharedToken()), frmMain).ConfigData = ReadTextBoxText(GetBackupsDirectoryTextBox(Me))
+                CType(GetMainForm(GetFormsCollection()), frmMain).ConfigData = ReadTextBoxText(GetBackupsDirectoryTextBox(Me))
             End If
         End If
     End Sub
 
-    Private Sub FlagSettingsChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBoxDataBasePath_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
         _dataCleared = True
     End Sub
 
     Private Sub ApplyMenuPermissions()
-        If CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).ObjectValue3, NativeLoader.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="), False) = 0 Then
+        If CompareStrings(CType(GetMainForm(GetFormsCollection()), frmMain).ObjectValue3, NativeLoader.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="), False) = 0 Then
             SetToolStripItemVisible(GetProjectsListToolStripMenuItem(Me), True)
             SetToolStripItemVisible(GetNewProjectToolStripMenuItem(Me), True)
             SetToolStripItemVisible(GetToolStripSeparator4(Me), True)
@@ -78,10 +78,10 @@ Partial Public Class frmApplicationSettings
             SetToolStripItemVisible(GetEmployeesToolStripMenuItem(Me), True)
             SetToolStripItemVisible(GetExpensesTypesToolStripMenuItem(Me), True)
 
-        ElseIf CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).ObjectValue3, NativeLoader.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
+        ElseIf CompareStrings(CType(GetMainForm(GetFormsCollection()), frmMain).ObjectValue3, NativeLoader.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
             SetToolStripItemVisible(GetEmployeesToolStripMenuItem(Me), False)
 
-        ElseIf CompareStrings(CType(ReadProviderItem(GetSharedToken()), frmMain).ObjectValue3, NativeLoader.DecodeText(""), False) = 0 Then
+        ElseIf CompareStrings(CType(GetMainForm(GetFormsCollection()), frmMain).ObjectValue3, NativeLoader.DecodeText(""), False) = 0 Then
             SetToolStripItemVisible(GetProjectsListToolStripMenuItem(Me), False)
             SetToolStripItemVisible(GetNewProjectToolStripMenuItem(Me), False)
             SetToolStripItemVisible(GetPrivateTasksToolStripMenuItem(Me), False)
@@ -93,15 +93,15 @@ Partial Public Class frmApplicationSettings
         End If
     End Sub
 
-    Private Sub StoreCheckedState(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        CType(ReadProviderItem(GetSharedToken()), frmMain).FlagValue23 = CBool(GetCheckBoxState(GetMonthlyReminderCheckBox(Me)))
+    Private Sub chkMonthlyReminder_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        CType(GetMainForm(GetFormsCollection()), frmMain).FlagValue23 = CBool(GetCheckBoxState(GetMonthlyReminderCheckBox(Me)))
     End Sub
 
-    Private Sub UpdateMainFlagFromLayout(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkUseFadeAffect_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If IsCheckBoxChecked(GetUseFadeEffectCheckBox(Me)) Then
-            CType(ReadProviderItem(GetSharedToken()), frmMain).FadeEnabled = True
+            CType(GetMainForm(GetFormsCollection()), frmMain).FadeEnabled = True
         Else
-            CType(ReadProviderItem(GetSharedToken()), frmMain).FadeEnabled = False
+            CType(GetMainForm(GetFormsCollection()), frmMain).FadeEnabled = False
         End If
     End Sub
 
@@ -124,36 +124,36 @@ Partial Public Class frmApplicationSettings
 
 #End Region
 
-    Private Sub RefreshTimeTabControls(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetControlVisible(ReadProviderLabel(GetSharedToken()), True)
-        SetFormTopMost(ReadProviderLabel(GetSharedToken()), True)
-        SetFormTopMost(ReadProviderLabel(GetSharedToken()), False)
-        SetControlVisible(GetTasksTypesPanel(ReadProviderLabel(GetSharedToken())), False)
-        ShowDataPanel(ReadProviderLabel(GetSharedToken()), NativeLoader.DecodeText(""))
+    Private Sub EmployeesListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetControlVisible(GetDataForm(GetFormsCollection()), True)
+        SetFormTopMost(GetDataForm(GetFormsCollection()), True)
+        SetFormTopMost(GetDataForm(GetFormsCollection()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetFormsCollection())), False)
+        ShowDataPanel(GetDataForm(GetFormsCollection()), NativeLoader.DecodeText(""))
     End Sub
 
-    Private Sub ApplyPanelStates(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetControlVisible(ReadProviderLabel(GetSharedToken()), True)
-        SetFormTopMost(ReadProviderLabel(GetSharedToken()), True)
-        SetFormTopMost(ReadProviderLabel(GetSharedToken()), False)
-        SetControlVisible(GetTasksTypesPanel(ReadProviderLabel(GetSharedToken())), False)
-        ShowDataPanel(ReadProviderLabel(GetSharedToken()), NativeLoader.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
+    Private Sub EmployeesRatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetControlVisible(GetDataForm(GetFormsCollection()), True)
+        SetFormTopMost(GetDataForm(GetFormsCollection()), True)
+        SetFormTopMost(GetDataForm(GetFormsCollection()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetFormsCollection())), False)
+        ShowDataPanel(GetDataForm(GetFormsCollection()), NativeLoader.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
     End Sub
 
-    Private Sub ApplyProjectPanelStates(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetControlVisible(ReadProviderLabel(GetSharedToken()), True)
-        SetFormTopMost(ReadProviderLabel(GetSharedToken()), True)
-        SetFormTopMost(ReadProviderLabel(GetSharedToken()), False)
-        SetControlVisible(GetTasksTypesPanel(ReadProviderLabel(GetSharedToken())), False)
-        ShowDataPanel(ReadProviderLabel(GetSharedToken()), NativeLoader.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
+    Private Sub AssignEmployeesToProjectsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetControlVisible(GetDataForm(GetFormsCollection()), True)
+        SetFormTopMost(GetDataForm(GetFormsCollection()), True)
+        SetFormTopMost(GetDataForm(GetFormsCollection()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetFormsCollection())), False)
+        ShowDataPanel(GetDataForm(GetFormsCollection()), NativeLoader.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
     End Sub
 
-    Private Sub ApplyPanelStatesByMode(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetControlVisible(ReadProviderLabel(GetSharedToken()), True)
-        SetFormTopMost(ReadProviderLabel(GetSharedToken()), True)
-        SetFormTopMost(ReadProviderLabel(GetSharedToken()), False)
-        SetControlVisible(GetTasksTypesPanel(ReadProviderLabel(GetSharedToken())), False)
-        ShowDataPanel(ReadProviderLabel(GetSharedToken()), NativeLoader.DecodeText(""))
+    Private Sub EmployeesTasksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetControlVisible(GetDataForm(GetFormsCollection()), True)
+        SetFormTopMost(GetDataForm(GetFormsCollection()), True)
+        SetFormTopMost(GetDataForm(GetFormsCollection()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetFormsCollection())), False)
+        ShowDataPanel(GetDataForm(GetFormsCollection()), NativeLoader.DecodeText(""))
     End Sub
 
     Private Sub OnNoOpEvent(ByVal sender As System.Object, ByVal e As System.EventArgs)

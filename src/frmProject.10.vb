@@ -4,47 +4,47 @@ Partial Public Class frmProject
     Inherits System.Windows.Forms.Form
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetServiceInstance() As Object
+    Friend Shared Function GetFormsCollection() As Object
         Return My.Forms
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetServiceIdentifier(forms As Object) As Object
+    Friend Shared Function GetBigPopUpForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmBigPopUp
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetServiceOption(forms As Object) As Object
+    Friend Shared Function GetMainForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetServiceState(forms As Object) As Object
+    Friend Shared Function GetWeldaLioMainForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmWeldaLioMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadProviderValue(forms As Object) As Object
+    Friend Shared Function GetDataForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadProviderData(forms As Object) As Object
+    Friend Shared Function GetApplicationSettingsForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmApplicationSettings
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadProviderItem(forms As Object) As Object
+    Friend Shared Function GetPleaseWaitForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmPleaseWait
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetServiceValue(forms As Object) As Object
+    Friend Shared Function GetProjectIdAndOrderForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmProjectIdAndOrder
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetProviderInstance() As Object
+    Friend Shared Function GetMyApplication() As Object
         Return My.Application
     End Function
 
@@ -402,32 +402,32 @@ Partial Public Class frmProject
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStartupStepOne(form As Object)
+    Friend Shared Sub InvokeLoadProjectFields(form As Object)
         DirectCast(form, frmProject).LoadProjectFields()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStartupStepTwo(form As Object)
+    Friend Shared Sub InvokeSyncProjectRows(form As Object)
         DirectCast(form, frmProject).SyncProjectRows()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStartupStepThree(form As Object)
+    Friend Shared Sub InvokeUpdateProjectRows(form As Object)
         DirectCast(form, frmProject).UpdateProjectRows()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStartupStepFour(form As Object)
+    Friend Shared Sub InvokeProjectLoadCurrencies(form As Object)
         DirectCast(form, frmProject).LoadCurrencies()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStartupStepFive(form As Object)
+    Friend Shared Sub InvokeRefreshBillingDisplay(form As Object)
         DirectCast(form, frmProject).RefreshBillingDisplay()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStartupStepSix(form As Object)
+    Friend Shared Sub InvokeLoadProjectDetails(form As Object)
         DirectCast(form, frmProject).LoadProjectDetails()
     End Sub
 
@@ -437,47 +437,47 @@ Partial Public Class frmProject
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ClearProjectFields(form As Object)
+    Friend Shared Sub InvokeSaveTimeRecord(form As Object)
         DirectCast(form, frmProject).SaveTimeRecord()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub SaveProjectDetails(form As Object, projectId As Object, projectName As Object, startDate As Date, clientId As Object, currency As Object, billingType As Object, price As Single, interval As Object, status As Object, statusDate As Date, estimation As Single, totalHours As Single, totalExpenses As Single, alertIfExceeds As Boolean, remarks As Object, projectManager As Object, projectGroup As Object, orderNumber As Object)
+    Friend Shared Sub InvokeFillProjectRow(form As Object, projectId As Object, projectName As Object, startDate As Date, clientId As Object, currency As Object, billingType As Object, price As Single, interval As Object, status As Object, statusDate As Date, estimation As Single, totalHours As Single, totalExpenses As Single, alertIfExceeds As Boolean, remarks As Object, projectManager As Object, projectGroup As Object, orderNumber As Object)
         DirectCast(form, frmProject).FillProjectRow(DirectCast(projectId, String), DirectCast(projectName, String), startDate, DirectCast(clientId, String), DirectCast(currency, String), DirectCast(billingType, String), price, DirectCast(interval, String), DirectCast(status, String), statusDate, estimation, totalHours, totalExpenses, alertIfExceeds, DirectCast(remarks, String), DirectCast(projectManager, String), DirectCast(projectGroup, String), DirectCast(orderNumber, String))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub StoreProjectDetails(form As Object, projectId As Object, projectName As Object, startDate As Date, clientId As Object, currency As Object, billingType As Object, price As Single, interval As Object, status As Object, statusDate As Date, estimation As Single, totalHours As Single, totalExpenses As Single, alertIfExceeds As Boolean, remarks As Object, projectManager As Object, projectGroup As Object, orderNumber As Object)
+    Friend Shared Sub InvokePopulateProjectRow(form As Object, projectId As Object, projectName As Object, startDate As Date, clientId As Object, currency As Object, billingType As Object, price As Single, interval As Object, status As Object, statusDate As Date, estimation As Single, totalHours As Single, totalExpenses As Single, alertIfExceeds As Boolean, remarks As Object, projectManager As Object, projectGroup As Object, orderNumber As Object)
         DirectCast(form, frmProject).PopulateProjectRow(DirectCast(projectId, String), DirectCast(projectName, String), startDate, DirectCast(clientId, String), DirectCast(currency, String), DirectCast(billingType, String), price, DirectCast(interval, String), DirectCast(status, String), statusDate, estimation, totalHours, totalExpenses, alertIfExceeds, DirectCast(remarks, String), DirectCast(projectManager, String), DirectCast(projectGroup, String), DirectCast(orderNumber, String))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshProjectView(form As Object)
+    Friend Shared Sub InvokeUpdateControlEnabledState(form As Object)
         DirectCast(form, frmProject).UpdateControlEnabledState(Nothing, EventArgs.Empty)
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepOne(mainWindow As Object)
+    Friend Shared Sub InvokeSyncTextValues(mainWindow As Object)
         DirectCast(mainWindow, frmWeldaLioMain).LoadFilterLists()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainFormStepTwo(mainWindow As Object)
+    Friend Shared Sub InvokeRunStartupSequence(mainWindow As Object)
         DirectCast(mainWindow, frmWeldaLioMain).ReloadProjectsReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainPanelOne(mainWindow As Object)
+    Friend Shared Sub InvokeUpdateViewState(mainWindow As Object)
         DirectCast(mainWindow, frmWeldaLioMain).ShowActivityReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainPanelTwo(mainWindow As Object)
+    Friend Shared Sub InvokeRestoreWindowState(mainWindow As Object)
         DirectCast(mainWindow, frmWeldaLioMain).ReloadExpensesReport()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeMainPanelThree(mainWindow As Object)
+    Friend Shared Sub InvokeRefreshActivityStatus(mainWindow As Object)
         DirectCast(mainWindow, frmWeldaLioMain).ApplyActivityClientMode()
     End Sub
 
@@ -507,7 +507,7 @@ Partial Public Class frmProject
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetEditControl(form As Object) As Object
+    Friend Shared Function GetSetProjectIdAndOrderLinkLabel(form As Object) As Object
         Return DirectCast(form, frmProject).LinkLabelSetProjectIdAndOrder
     End Function
 

@@ -17,16 +17,16 @@ Partial Public Class frmProject
 
     Friend IsActive As Boolean
 
-    Private Sub OnFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
-        CloseForm(GetServiceValue(GetServiceInstance()))
+    Private Sub frmProject_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+        CloseForm(GetProjectIdAndOrderForm(GetFormsCollection()))
         DisposeComponent(Me)
     End Sub
 
-    Private Sub OnFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
-        If IsControlEnabled(GetServiceState(GetServiceInstance())) Then
-            CType(GetServiceState(GetServiceInstance()), frmWeldaLioMain).IsDirty = False
-            InvokeMainFormStepOne(GetServiceState(GetServiceInstance()))
-            InvokeMainFormStepTwo(GetServiceState(GetServiceInstance()))
+    Private Sub frmProject_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+        If IsControlEnabled(GetWeldaLioMainForm(GetFormsCollection())) Then
+            CType(GetWeldaLioMainForm(GetFormsCollection()), frmWeldaLioMain).IsDirty = False
+            InvokeSyncTextValues(GetWeldaLioMainForm(GetFormsCollection()))
+            InvokeRunStartupSequence(GetWeldaLioMainForm(GetFormsCollection()))
         End If
     End Sub
 
@@ -35,32 +35,32 @@ Partial Public Class frmProject
         FillEmployees(GetEmployeesTableAdapter(Me), GetEmployeesTable(GetWeldaLioDbDataSet(Me)))
         FillProjects(GetProjectsTableAdapter(Me), GetProjectsTable(GetWeldaLioDbDataSet(Me)))
         If Not IsActive Then
-            RunStartupStepOne(Me)
+            InvokeLoadProjectFields(Me)
         End If
-        RunStartupStepTwo(Me)
-        RunStartupStepThree(Me)
-        RunStartupStepFour(Me)
+        InvokeSyncProjectRows(Me)
+        InvokeUpdateProjectRows(Me)
+        InvokeProjectLoadCurrencies(Me)
         If IsActive Then
-            RunStartupStepFive(Me)
+            InvokeRefreshBillingDisplay(Me)
         Else
-            RunStartupStepSix(Me)
+            InvokeLoadProjectDetails(Me)
         End If
-        If CompareTextValues(CType(GetServiceOption(GetServiceInstance()), frmMain).ObjectValue3, StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
+        If CompareTextValues(CType(GetMainForm(GetFormsCollection()), frmMain).ObjectValue3, StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
             SetToolStripItemVisible(GetEmployeesToolStripMenuItem(Me), False)
         End If
     End Sub
 
     Private Sub RefreshBillingDisplay()
-        SetComboBoxText(GetCBoxProjectManager(Me), CType(GetServiceIdentifier(GetServiceInstance()), frmBigPopUp).LoggedInEmployeeName)
-        If CompareTextValues(CType(GetServiceOption(GetServiceInstance()), frmMain).ObjectValue3, StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
+        SetComboBoxText(GetCBoxProjectManager(Me), CType(GetBigPopUpForm(GetFormsCollection()), frmBigPopUp).LoggedInEmployeeName)
+        If CompareTextValues(CType(GetMainForm(GetFormsCollection()), frmMain).ObjectValue3, StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), False) = 0 Then
             SetControlEnabled(GetCBoxProjectManager(Me), False)
         End If
-        SetControlEnabled(GetEditControl(Me), True)
+        SetControlEnabled(GetSetProjectIdAndOrderLinkLabel(Me), True)
         ClearComboBoxItems(GetComboBoxItems(GetProjectsSelectionComboBox(Me)))
         SetDateTimePickerValue(GetStartDateTimePicker(Me), GetCurrentDateTime())
         SetComboBoxSelectedItem(GetClientNameComboBox(Me), Nothing)
         SetComboBoxText(GetClientNameComboBox(Me), "")
-        SetComboBoxSelectedItem(GetCurrencyComboBox(Me), CType(GetServiceOption(GetServiceInstance()), frmMain).ObjectValue5)
+        SetComboBoxSelectedItem(GetCurrencyComboBox(Me), CType(GetMainForm(GetFormsCollection()), frmMain).ObjectValue5)
         ClearComboBoxItems(GetComboBoxItems(GetBillingTypeComboBox(Me)))
         SetComboBoxText(GetBillingTypeComboBox(Me), "")
         AddComboBoxItem(GetComboBoxItems(GetBillingTypeComboBox(Me)), StringDecoder.DecodeText("UABlAHIAIABoAG8AdQByAA=="))
@@ -70,7 +70,7 @@ Partial Public Class frmProject
         SetControlVisible(GetPanelPerHour(Me), False)
         SetControlVisible(GetPanelRetainer(Me), False)
         SetControlVisible(GetPanelFixedPrice(Me), False)
-        SetTextBoxText(GetPricePerHourTextBox(Me), ConvertFloatToString(CType(GetServiceOption(GetServiceInstance()), frmMain).FloatValue1))
+        SetTextBoxText(GetPricePerHourTextBox(Me), ConvertFloatToString(CType(GetMainForm(GetFormsCollection()), frmMain).FloatValue1))
         SetTextBoxText(GetFixedPriceTextBox(Me), StringDecoder.DecodeText("MAA="))
         SetTextBoxText(GetRetainerPriceTextBox(Me), StringDecoder.DecodeText("MAA="))
         SetComboBoxText(GetIntervalComboBox(Me), "")

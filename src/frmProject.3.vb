@@ -7,7 +7,7 @@ Partial Public Class frmProject
     Private _hasPendingChanges As Boolean
     Private _billingMode As Object
 
-    Private Sub UpdateControlStates(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cBoxBillingType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If GetSelectedIndex(GetBillingTypeComboBox(Me)) = 0 Then
             SetControlVisible(GetPanelPerHour(Me), True)
             SetControlVisible(GetPanelRetainer(Me), False)
@@ -26,7 +26,7 @@ Partial Public Class frmProject
             SetComboBoxSelectedItem(GetIntervalComboBox(Me), NativeLoader.DecodeText(""))
             _billingMode = NativeLoader.DecodeText("UgBlAHQAYQBpAG4AZQByAA==")
         End If
-        RefreshProjectView(Me)
+        InvokeUpdateControlEnabledState(Me)
     End Sub
 
     Private Sub CalculateProjectProgress(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -82,17 +82,17 @@ Partial Public Class frmProject
         End If
     End Sub
 
-    Private Sub ApplySettingsChange(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cBoxProjectStatus_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetDateTimePickerValue(GetStatusDateTimePicker(Me), GetCurrentDateTime())
     End Sub
 
-    Private Sub UpdatePopUpVisibility(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If IsActive Then
-            ClearProjectFields(Me)
-            DirectCast(GetServiceIdentifier(GetServiceInstance()), frmBigPopUp).NeedsRefresh = True
+            InvokeSaveTimeRecord(Me)
+            DirectCast(GetBigPopUpForm(GetFormsCollection()), frmBigPopUp).NeedsRefresh = True
             If _hasPendingChanges Then
-                SetTopMost(ReadProviderValue(GetServiceInstance()), True)
-                SetTopMost(ReadProviderValue(GetServiceInstance()), False)
+                SetTopMost(GetDataForm(GetFormsCollection()), True)
+                SetTopMost(GetDataForm(GetFormsCollection()), False)
             End If
             Exit Sub
         End If
@@ -106,29 +106,29 @@ Partial Public Class frmProject
         End If
 
         FillProjects(GetProjectsTableAdapter(Me), GetProjectsTable(GetWeldaLioDbDataSet(Me)))
-        CloseForm(GetServiceValue(GetServiceInstance()))
+        CloseForm(GetProjectIdAndOrderForm(GetFormsCollection()))
         CloseForm(Me)
         DisposeComponent(Me)
     End Sub
 
     Private Sub OnClearLinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        SetControlVisible(ReadProviderValue(GetServiceInstance()), True)
-        SelectDataPanel(ReadProviderValue(GetServiceInstance()), NativeLoader.DecodeText(""))
+        SetControlVisible(GetDataForm(GetFormsCollection()), True)
+        SelectDataPanel(GetDataForm(GetFormsCollection()), NativeLoader.DecodeText(""))
     End Sub
 
     Private Sub OnCurrencyLinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        SetControlVisible(ReadProviderValue(GetServiceInstance()), True)
-        SetControlVisible(GetTaskTypesPanel(ReadProviderValue(GetServiceInstance())), False)
-        SelectDataPanel(ReadProviderValue(GetServiceInstance()), NativeLoader.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
+        SetControlVisible(GetDataForm(GetFormsCollection()), True)
+        SetControlVisible(GetTaskTypesPanel(GetDataForm(GetFormsCollection())), False)
+        SelectDataPanel(GetDataForm(GetFormsCollection()), NativeLoader.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
     End Sub
 
-    Private Sub OnPanelsLinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        SetControlVisible(ReadProviderValue(GetServiceInstance()), True)
-        SetControlVisible(GetTaskTypesPanel(ReadProviderValue(GetServiceInstance())), False)
-        SelectDataPanel(ReadProviderValue(GetServiceInstance()), NativeLoader.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"))
+    Private Sub LinkLabelClientsList_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        SetControlVisible(GetDataForm(GetFormsCollection()), True)
+        SetControlVisible(GetTaskTypesPanel(GetDataForm(GetFormsCollection())), False)
+        SelectDataPanel(GetDataForm(GetFormsCollection()), NativeLoader.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"))
     End Sub
 
-    Private Sub LoadTimeEntries(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cBoxProjectsSelection_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim index As Integer = 0
         Dim selectedProject As String = NativeLoader.DecodeText("MAA=")
 
@@ -138,7 +138,7 @@ Partial Public Class frmProject
         ProjectData = selectedProject
 
         If _isBusy Then
-            RunStartupStepSix(Me)
+            InvokeLoadProjectDetails(Me)
         End If
     End Sub
 

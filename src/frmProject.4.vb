@@ -178,21 +178,21 @@ Partial Public Class frmProject
             Exit Sub
         End If
 
-        SaveProjectDetails(Me, RecordId, projectName, startDate, clientId, currency, billingType, price, interval, projectStatus, statusDate, estimationTime, actualTime, totalExpenses, alertExceeds, remarks, projectManager, otherInfo, OrderReference)
-        SetComboBoxText(GetProjectListComboBox(GetServiceIdentifier(GetServiceInstance())), GetComboText(GetProjectsSelectionComboBox(Me)))
-        If IsControlVisible(GetServiceState(GetServiceInstance())) Then
-            InvokeMainPanelOne(GetServiceState(GetServiceInstance()))
-            InvokeMainFormStepTwo(GetServiceState(GetServiceInstance()))
-            InvokeMainPanelTwo(GetServiceState(GetServiceInstance()))
-            InvokeMainPanelThree(GetServiceState(GetServiceInstance()))
+        InvokeFillProjectRow(Me, RecordId, projectName, startDate, clientId, currency, billingType, price, interval, projectStatus, statusDate, estimationTime, actualTime, totalExpenses, alertExceeds, remarks, projectManager, otherInfo, OrderReference)
+        SetComboBoxText(GetProjectListComboBox(GetBigPopUpForm(GetFormsCollection())), GetComboText(GetProjectsSelectionComboBox(Me)))
+        If IsControlVisible(GetWeldaLioMainForm(GetFormsCollection())) Then
+            InvokeUpdateViewState(GetWeldaLioMainForm(GetFormsCollection()))
+            InvokeRunStartupSequence(GetWeldaLioMainForm(GetFormsCollection()))
+            InvokeRestoreWindowState(GetWeldaLioMainForm(GetFormsCollection()))
+            InvokeRefreshActivityStatus(GetWeldaLioMainForm(GetFormsCollection()))
         End If
 
         FillAssignEmployeesToProjects(GetAssignEmployeesTableAdapter(Me), GetAssignEmployeesToProjectsTable(GetWeldaLioDbDataSet(Me)))
         If GetAssignmentCount(GetAssignEmployeesToProjectsTable(GetWeldaLioDbDataSet(Me))) > 0 Then
             If ShowMsgBox(NativeLoader.DecodeText(""), MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, NativeLoader.DecodeText("QQBzAHMAaQBnAG4AIABFAG0AcABsAG8AeQBlAGUAcwAgAFQAbwAgAFQAaABlACAAUAByAG8AagBlAGMAdAA/AA==")) = MsgBoxResult.Yes Then
-                SetControlVisible(ReadProviderValue(GetServiceInstance()), True)
-                SetControlVisible(GetTaskTypesPanel(ReadProviderValue(GetServiceInstance())), False)
-                SelectDataPanel(ReadProviderValue(GetServiceInstance()), NativeLoader.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
+                SetControlVisible(GetDataForm(GetFormsCollection()), True)
+                SetControlVisible(GetTaskTypesPanel(GetDataForm(GetFormsCollection())), False)
+                SelectDataPanel(GetDataForm(GetFormsCollection()), NativeLoader.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
                 _hasPendingChanges = True
             End If
         End If

@@ -106,23 +106,23 @@ Partial Public Class frmProject
         End If
         additionalInfo = ""
 
-        StoreProjectDetails(Me, projectInfo, projectName, startDate, clientId, currency, billingType, price, interval, status, statusDate, estimatedTime, totalTime, totalExpenses, alertExceeds, remarks, projectManager, additionalInfo, OrderReference)
+        InvokePopulateProjectRow(Me, projectInfo, projectName, startDate, clientId, currency, billingType, price, interval, status, statusDate, estimatedTime, totalTime, totalExpenses, alertExceeds, remarks, projectManager, additionalInfo, OrderReference)
 
-        If IsControlVisible(GetServiceState(GetServiceInstance())) Then
-            InvokeMainPanelOne(GetServiceState(GetServiceInstance()))
-            InvokeMainFormStepTwo(GetServiceState(GetServiceInstance()))
-            InvokeMainPanelTwo(GetServiceState(GetServiceInstance()))
-            InvokeMainPanelThree(GetServiceState(GetServiceInstance()))
+        If IsControlVisible(GetWeldaLioMainForm(GetFormsCollection())) Then
+            InvokeUpdateViewState(GetWeldaLioMainForm(GetFormsCollection()))
+            InvokeRunStartupSequence(GetWeldaLioMainForm(GetFormsCollection()))
+            InvokeRestoreWindowState(GetWeldaLioMainForm(GetFormsCollection()))
+            InvokeRefreshActivityStatus(GetWeldaLioMainForm(GetFormsCollection()))
         End If
 
-        If IsControlVisible(GetServiceState(GetServiceInstance())) Then
+        If IsControlVisible(GetWeldaLioMainForm(GetFormsCollection())) Then
             If CStr(_projectName) <> CStr(GetComboText(GetProjectsSelectionComboBox(Me))) Or CStr(_projectKey) <> CStr(GetComboText(GetCurrencyComboBox(Me))) Then
-                InvokeMainPanelOne(GetServiceState(GetServiceInstance()))
+                InvokeUpdateViewState(GetWeldaLioMainForm(GetFormsCollection()))
             End If
         End If
 
         If CStr(_projectName) <> CStr(GetComboText(GetProjectsSelectionComboBox(Me))) Then
-            CType(GetServiceIdentifier(GetServiceInstance()), frmBigPopUp).ProjectsChanged = True
+            CType(GetBigPopUpForm(GetFormsCollection()), frmBigPopUp).ProjectsChanged = True
         End If
         Return True
     End Function
@@ -135,10 +135,10 @@ Partial Public Class frmProject
         ClearComboBoxItems(GetComboBoxItems(GetProjectsSelectionComboBox(Me)))
         For index = 0 To rowCount - 1
             Dim manager As String = CStr(ConvertObjectToString(GetDataRowValue(GetDataRowAt(GetDataTableRows(GetProjectsTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("UAByAG8AagBlAGMAdABNAGEAbgBhAGcAZQByAA=="))))
-            If manager = CType(GetServiceIdentifier(GetServiceInstance()), frmBigPopUp).LoggedInEmployeeName And CType(GetServiceIdentifier(GetServiceInstance()), frmBigPopUp).UserRole = StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA") Then
+            If manager = CType(GetBigPopUpForm(GetFormsCollection()), frmBigPopUp).LoggedInEmployeeName And CType(GetBigPopUpForm(GetFormsCollection()), frmBigPopUp).UserRole = StringDecoder.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA") Then
                 AddComboBoxItem(GetComboBoxItems(GetProjectsSelectionComboBox(Me)), CloneObjectValue(GetDataRowValue(GetDataRowAt(GetDataTableRows(GetProjectsTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA=="))))
                 AddListItem(_projectRecord, CloneObjectValue(GetDataRowValue(GetDataRowAt(GetDataTableRows(GetProjectsTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA"))))
-            ElseIf CType(GetServiceIdentifier(GetServiceInstance()), frmBigPopUp).UserRole = StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA=") Then
+            ElseIf CType(GetBigPopUpForm(GetFormsCollection()), frmBigPopUp).UserRole = StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA=") Then
                 AddComboBoxItem(GetComboBoxItems(GetProjectsSelectionComboBox(Me)), CloneObjectValue(GetDataRowValue(GetDataRowAt(GetDataTableRows(GetProjectsTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA=="))))
                 AddListItem(_projectRecord, CloneObjectValue(GetDataRowValue(GetDataRowAt(GetDataTableRows(GetProjectsTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA"))))
             End If

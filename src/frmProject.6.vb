@@ -125,11 +125,11 @@ Partial Public Class frmProject
         End If
     End Sub
 
-    Private Sub LoadFormLayout(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cBoxCurrency_DropDown(ByVal sender As Object, ByVal e As EventArgs)
         Dim currencyText As String
         'keep the chosen currency while the lists are reloaded
         currencyText = CStr(GetComboText(GetCurrencyComboBox(Me)))
-        RunStartupStepFour(Me)
+        InvokeProjectLoadCurrencies(Me)
         SetComboBoxText(GetCurrencyComboBox(Me), currencyText)
     End Sub
 
@@ -147,35 +147,35 @@ Partial Public Class frmProject
         SetLabelText(GetLblBalanceCurrency(Me), GetComboText(GetCurrencyComboBox(Me)))
     End Sub
 
-    Private Sub ShowMainForm(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ToolStripMenuItemRealTime_Click(ByVal sender As Object, ByVal e As EventArgs)
         'bring the form to the front
-        SetControlVisible(GetServiceIdentifier(GetServiceInstance()), True)
-        SetWindowState(GetServiceIdentifier(GetServiceInstance()), FormWindowState.Normal)
-        SetTopMost(GetServiceIdentifier(GetServiceInstance()), True)
-        SetTopMost(GetServiceIdentifier(GetServiceInstance()), False)
+        SetControlVisible(GetBigPopUpForm(GetFormsCollection()), True)
+        SetWindowState(GetBigPopUpForm(GetFormsCollection()), FormWindowState.Normal)
+        SetTopMost(GetBigPopUpForm(GetFormsCollection()), True)
+        SetTopMost(GetBigPopUpForm(GetFormsCollection()), False)
     End Sub
 
-    Private Sub RestoreMainWindow(ByVal sender As Object, ByVal e As EventArgs)
-        If GetWindowState(ReadProviderValue(GetServiceInstance())) = FormWindowState.Minimized Then
-            SetWindowState(ReadProviderValue(GetServiceInstance()), FormWindowState.Normal)
+    Private Sub ToolStripMenuItemPrivateTasks_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If GetWindowState(GetDataForm(GetFormsCollection())) = FormWindowState.Minimized Then
+            SetWindowState(GetDataForm(GetFormsCollection()), FormWindowState.Normal)
         End If
         'bring the form to the front
-        SetControlVisible(ReadProviderValue(GetServiceInstance()), True)
-        SetTopMost(ReadProviderValue(GetServiceInstance()), True)
-        SetTopMost(ReadProviderValue(GetServiceInstance()), False)
-        SelectDataPanel(ReadProviderValue(GetServiceInstance()), NativeLoader.DecodeText(""))
+        SetControlVisible(GetDataForm(GetFormsCollection()), True)
+        SetTopMost(GetDataForm(GetFormsCollection()), True)
+        SetTopMost(GetDataForm(GetFormsCollection()), False)
+        SelectDataPanel(GetDataForm(GetFormsCollection()), NativeLoader.DecodeText(""))
     End Sub
 
-    Private Sub ToggleDefaultTasksPanel(ByVal sender As Object, ByVal e As EventArgs)
-        If GetWindowState(ReadProviderValue(GetServiceInstance())) = FormWindowState.Minimized Then
-            SetWindowState(ReadProviderValue(GetServiceInstance()), FormWindowState.Normal)
+    Private Sub ToolStripMenuItemPublicTasks_Click(ByVal sender As Object, ByVal e As EventArgs)
+        If GetWindowState(GetDataForm(GetFormsCollection())) = FormWindowState.Minimized Then
+            SetWindowState(GetDataForm(GetFormsCollection()), FormWindowState.Normal)
         End If
         'bring the form to the front
-        SetControlVisible(ReadProviderValue(GetServiceInstance()), True)
-        SetTopMost(ReadProviderValue(GetServiceInstance()), True)
-        SetTopMost(ReadProviderValue(GetServiceInstance()), False)
-        SetControlVisible(GetTaskTypesPanel(ReadProviderValue(GetServiceInstance())), False)
-        SelectDataPanel(ReadProviderValue(GetServiceInstance()), NativeLoader.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
+        SetControlVisible(GetDataForm(GetFormsCollection()), True)
+        SetTopMost(GetDataForm(GetFormsCollection()), True)
+        SetTopMost(GetDataForm(GetFormsCollection()), False)
+        SetControlVisible(GetTaskTypesPanel(GetDataForm(GetFormsCollection())), False)
+        SelectDataPanel(GetDataForm(GetFormsCollection()), NativeLoader.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
     End Sub
 
 End Class

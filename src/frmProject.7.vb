@@ -3,162 +3,162 @@ Option Explicit On
 Partial Public Class frmProject
 	Inherits System.Windows.Forms.Form
 	
-	Private Sub ToggleMainWindowVisibility(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		If GetWindowState(ReadProviderValue(GetServiceInstance())) = FormWindowState.Minimized Then
-			SetWindowState(ReadProviderValue(GetServiceInstance()), FormWindowState.Normal)
+	Private Sub AutoRemarksToolStripMenuItem_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If GetWindowState(GetDataForm(GetFormsCollection())) = FormWindowState.Minimized Then
+			SetWindowState(GetDataForm(GetFormsCollection()), FormWindowState.Normal)
 		End If
-		SetControlVisible(ReadProviderValue(GetServiceInstance()), True)
-		SetTopMost(ReadProviderValue(GetServiceInstance()), True)
-		SetTopMost(ReadProviderValue(GetServiceInstance()), False)
-		SetControlVisible(GetTaskTypesPanel(ReadProviderValue(GetServiceInstance())), False)
-		SelectDataPanel(ReadProviderValue(GetServiceInstance()), StringDecoder.DecodeText("UABhAG4AZQBsAEEAdQB0AG8AUgBlAG0AYQByAGsAcwA="))
+		SetControlVisible(GetDataForm(GetFormsCollection()), True)
+		SetTopMost(GetDataForm(GetFormsCollection()), True)
+		SetTopMost(GetDataForm(GetFormsCollection()), False)
+		SetControlVisible(GetTaskTypesPanel(GetDataForm(GetFormsCollection())), False)
+		SelectDataPanel(GetDataForm(GetFormsCollection()), StringDecoder.DecodeText("UABhAG4AZQBsAEEAdQB0AG8AUgBlAG0AYQByAGsAcwA="))
 	End Sub
 	
-	Private Sub RefreshMainWindowState(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		If GetWindowState(ReadProviderValue(GetServiceInstance())) = FormWindowState.Minimized Then
-			SetWindowState(ReadProviderValue(GetServiceInstance()), FormWindowState.Normal)
+	Private Sub ToolStripMenuItemCurrencies_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If GetWindowState(GetDataForm(GetFormsCollection())) = FormWindowState.Minimized Then
+			SetWindowState(GetDataForm(GetFormsCollection()), FormWindowState.Normal)
 		End If
-		SetControlVisible(ReadProviderValue(GetServiceInstance()), True)
-		SetTopMost(ReadProviderValue(GetServiceInstance()), True)
-		SetTopMost(ReadProviderValue(GetServiceInstance()), False)
-		SetControlVisible(GetTaskTypesPanel(ReadProviderValue(GetServiceInstance())), False)
-		SelectDataPanel(ReadProviderValue(GetServiceInstance()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
+		SetControlVisible(GetDataForm(GetFormsCollection()), True)
+		SetTopMost(GetDataForm(GetFormsCollection()), True)
+		SetTopMost(GetDataForm(GetFormsCollection()), False)
+		SetControlVisible(GetTaskTypesPanel(GetDataForm(GetFormsCollection())), False)
+		SelectDataPanel(GetDataForm(GetFormsCollection()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
 	End Sub
 	
-	Private Sub ResetPanelsVisibility(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		If GetWindowState(ReadProviderValue(GetServiceInstance())) = FormWindowState.Minimized Then
-			SetWindowState(ReadProviderValue(GetServiceInstance()), FormWindowState.Normal)
+	Private Sub ToolStripMenuItemExpenses_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If GetWindowState(GetDataForm(GetFormsCollection())) = FormWindowState.Minimized Then
+			SetWindowState(GetDataForm(GetFormsCollection()), FormWindowState.Normal)
 		End If
-		SetControlVisible(ReadProviderValue(GetServiceInstance()), True)
-		SetTopMost(ReadProviderValue(GetServiceInstance()), True)
-		SetTopMost(ReadProviderValue(GetServiceInstance()), False)
-		SetControlVisible(GetTaskTypesPanel(ReadProviderValue(GetServiceInstance())), False)
-		SelectDataPanel(ReadProviderValue(GetServiceInstance()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAeABwAGUAbgBzAGUAcwA="))
+		SetControlVisible(GetDataForm(GetFormsCollection()), True)
+		SetTopMost(GetDataForm(GetFormsCollection()), True)
+		SetTopMost(GetDataForm(GetFormsCollection()), False)
+		SetControlVisible(GetTaskTypesPanel(GetDataForm(GetFormsCollection())), False)
+		SelectDataPanel(GetDataForm(GetFormsCollection()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAeABwAGUAbgBzAGUAcwA="))
 	End Sub
 	
-	Private Sub HandleCalendarToggle(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		If GetWindowState(ReadProviderValue(GetServiceInstance())) = FormWindowState.Minimized Then
-			SetWindowState(ReadProviderValue(GetServiceInstance()), FormWindowState.Normal)
+	Private Sub ToolStripMenuItemClients_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If GetWindowState(GetDataForm(GetFormsCollection())) = FormWindowState.Minimized Then
+			SetWindowState(GetDataForm(GetFormsCollection()), FormWindowState.Normal)
 		End If
-		SetControlVisible(ReadProviderValue(GetServiceInstance()), True)
-		SetTopMost(ReadProviderValue(GetServiceInstance()), True)
-		SetTopMost(ReadProviderValue(GetServiceInstance()), False)
-		SetControlVisible(GetTaskTypesPanel(ReadProviderValue(GetServiceInstance())), False)
-		SelectDataPanel(ReadProviderValue(GetServiceInstance()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"))
+		SetControlVisible(GetDataForm(GetFormsCollection()), True)
+		SetTopMost(GetDataForm(GetFormsCollection()), True)
+		SetTopMost(GetDataForm(GetFormsCollection()), False)
+		SetControlVisible(GetTaskTypesPanel(GetDataForm(GetFormsCollection())), False)
+		SelectDataPanel(GetDataForm(GetFormsCollection()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"))
 	End Sub
 	
-	Private Sub ResetStatusAndWindow(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		If GetWindowState(ReadProviderValue(GetServiceInstance())) = FormWindowState.Minimized Then
-			SetWindowState(ReadProviderValue(GetServiceInstance()), FormWindowState.Normal)
+	Private Sub EmployeesListToolStripMenuItem_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If GetWindowState(GetDataForm(GetFormsCollection())) = FormWindowState.Minimized Then
+			SetWindowState(GetDataForm(GetFormsCollection()), FormWindowState.Normal)
 		End If
-		SetControlVisible(ReadProviderValue(GetServiceInstance()), True)
-		SetTopMost(ReadProviderValue(GetServiceInstance()), True)
-		SetTopMost(ReadProviderValue(GetServiceInstance()), False)
-		SetControlVisible(GetTaskTypesPanel(ReadProviderValue(GetServiceInstance())), False)
-		SelectDataPanel(ReadProviderValue(GetServiceInstance()), StringDecoder.DecodeText(""))
+		SetControlVisible(GetDataForm(GetFormsCollection()), True)
+		SetTopMost(GetDataForm(GetFormsCollection()), True)
+		SetTopMost(GetDataForm(GetFormsCollection()), False)
+		SetControlVisible(GetTaskTypesPanel(GetDataForm(GetFormsCollection())), False)
+		SelectDataPanel(GetDataForm(GetFormsCollection()), StringDecoder.DecodeText(""))
 	End Sub
 	
-	Private Sub ApplyRatesWindowState(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		If GetWindowState(ReadProviderValue(GetServiceInstance())) = FormWindowState.Minimized Then
-			SetWindowState(ReadProviderValue(GetServiceInstance()), FormWindowState.Normal)
+	Private Sub EmployeesRatesToolStripMenuItem_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If GetWindowState(GetDataForm(GetFormsCollection())) = FormWindowState.Minimized Then
+			SetWindowState(GetDataForm(GetFormsCollection()), FormWindowState.Normal)
 		End If
-		SetControlVisible(ReadProviderValue(GetServiceInstance()), True)
-		SetTopMost(ReadProviderValue(GetServiceInstance()), True)
-		SetTopMost(ReadProviderValue(GetServiceInstance()), False)
-		SetControlVisible(GetTaskTypesPanel(ReadProviderValue(GetServiceInstance())), False)
-		SelectDataPanel(ReadProviderValue(GetServiceInstance()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
+		SetControlVisible(GetDataForm(GetFormsCollection()), True)
+		SetTopMost(GetDataForm(GetFormsCollection()), True)
+		SetTopMost(GetDataForm(GetFormsCollection()), False)
+		SetControlVisible(GetTaskTypesPanel(GetDataForm(GetFormsCollection())), False)
+		SelectDataPanel(GetDataForm(GetFormsCollection()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
 	End Sub
 	
-	Private Sub ResetMainWindowLayout(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		If GetWindowState(ReadProviderValue(GetServiceInstance())) = FormWindowState.Minimized Then
-			SetWindowState(ReadProviderValue(GetServiceInstance()), FormWindowState.Normal)
+	Private Sub EmployeesTasksToolStripMenuItem_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If GetWindowState(GetDataForm(GetFormsCollection())) = FormWindowState.Minimized Then
+			SetWindowState(GetDataForm(GetFormsCollection()), FormWindowState.Normal)
 		End If
-		SetControlVisible(ReadProviderValue(GetServiceInstance()), True)
-		SetTopMost(ReadProviderValue(GetServiceInstance()), True)
-		SetTopMost(ReadProviderValue(GetServiceInstance()), False)
-		SetControlVisible(GetTaskTypesPanel(ReadProviderValue(GetServiceInstance())), False)
-		SelectDataPanel(ReadProviderValue(GetServiceInstance()), StringDecoder.DecodeText(""))
+		SetControlVisible(GetDataForm(GetFormsCollection()), True)
+		SetTopMost(GetDataForm(GetFormsCollection()), True)
+		SetTopMost(GetDataForm(GetFormsCollection()), False)
+		SetControlVisible(GetTaskTypesPanel(GetDataForm(GetFormsCollection())), False)
+		SelectDataPanel(GetDataForm(GetFormsCollection()), StringDecoder.DecodeText(""))
 	End Sub
 	
-	Private Sub ToggleProjectsWindow(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		If GetWindowState(ReadProviderValue(GetServiceInstance())) = FormWindowState.Minimized Then
-			SetWindowState(ReadProviderValue(GetServiceInstance()), FormWindowState.Normal)
+	Private Sub AssignEmployeesToProjectsToolStripMenuItem_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If GetWindowState(GetDataForm(GetFormsCollection())) = FormWindowState.Minimized Then
+			SetWindowState(GetDataForm(GetFormsCollection()), FormWindowState.Normal)
 		End If
-		SetControlVisible(ReadProviderValue(GetServiceInstance()), True)
-		SetTopMost(ReadProviderValue(GetServiceInstance()), True)
-		SetTopMost(ReadProviderValue(GetServiceInstance()), False)
-		SetControlVisible(GetTaskTypesPanel(ReadProviderValue(GetServiceInstance())), False)
-		SelectDataPanel(ReadProviderValue(GetServiceInstance()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
+		SetControlVisible(GetDataForm(GetFormsCollection()), True)
+		SetTopMost(GetDataForm(GetFormsCollection()), True)
+		SetTopMost(GetDataForm(GetFormsCollection()), False)
+		SetControlVisible(GetTaskTypesPanel(GetDataForm(GetFormsCollection())), False)
+		SelectDataPanel(GetDataForm(GetFormsCollection()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
 	End Sub
 	
-	Private Sub SetStationVisibility(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		SetControlVisible(ReadProviderData(GetServiceInstance()), True)
-		SetTopMost(ReadProviderData(GetServiceInstance()), True)
-		SetTopMost(ReadProviderData(GetServiceInstance()), False)
+	Private Sub ToolStripMenuItemApplicationSettings_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		SetControlVisible(GetApplicationSettingsForm(GetFormsCollection()), True)
+		SetTopMost(GetApplicationSettingsForm(GetFormsCollection()), True)
+		SetTopMost(GetApplicationSettingsForm(GetFormsCollection()), False)
 	End Sub
 	
-	Private Sub RefreshTimeDisplay(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		CloseForm(GetServiceIdentifier(GetServiceInstance()))
-		DisposeComponent(GetServiceIdentifier(GetServiceInstance()))
-		DisposeComponent(GetNotifyIcon(GetServiceOption(GetServiceInstance())))
+	Private Sub ToolStripMenuItemExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		CloseForm(GetBigPopUpForm(GetFormsCollection()))
+		DisposeComponent(GetBigPopUpForm(GetFormsCollection()))
+		DisposeComponent(GetNotifyIcon(GetMainForm(GetFormsCollection())))
 		EndApplication()
 	End Sub
 	
-	Private Sub DisableStartupOptions(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		If Not IsControlVisible(GetServiceState(GetServiceInstance())) Then
-			SetControlVisible(ReadProviderItem(GetServiceInstance()), True)
-			SetControlVisible(GetActivityPanel(GetServiceState(GetServiceInstance())), True)
-			SetControlVisible(GetExpensesPanel(GetServiceState(GetServiceInstance())), False)
-			SetControlVisible(GetProjectsPanel(GetServiceState(GetServiceInstance())), False)
-			CType(GetServiceOption(GetServiceInstance()), frmMain).IntValue28 = 0
-		ElseIf IsControlVisible(GetServiceState(GetServiceInstance())) Then
-			SetWindowState(GetServiceState(GetServiceInstance()), FormWindowState.Normal)
-			SetTopMost(GetServiceState(GetServiceInstance()), True)
-			SetTopMost(GetServiceState(GetServiceInstance()), False)
-			SetControlVisible(GetActivityPanel(GetServiceState(GetServiceInstance())), True)
-			SetControlVisible(GetExpensesPanel(GetServiceState(GetServiceInstance())), False)
-			SetControlVisible(GetProjectsPanel(GetServiceState(GetServiceInstance())), False)
-			CType(GetServiceOption(GetServiceInstance()), frmMain).IntValue28 = 0
+	Private Sub ToolStripMenuItemActivityReport_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If Not IsControlVisible(GetWeldaLioMainForm(GetFormsCollection())) Then
+			SetControlVisible(GetPleaseWaitForm(GetFormsCollection()), True)
+			SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetFormsCollection())), True)
+			SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetFormsCollection())), False)
+			SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetFormsCollection())), False)
+			CType(GetMainForm(GetFormsCollection()), frmMain).IntValue28 = 0
+		ElseIf IsControlVisible(GetWeldaLioMainForm(GetFormsCollection())) Then
+			SetWindowState(GetWeldaLioMainForm(GetFormsCollection()), FormWindowState.Normal)
+			SetTopMost(GetWeldaLioMainForm(GetFormsCollection()), True)
+			SetTopMost(GetWeldaLioMainForm(GetFormsCollection()), False)
+			SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetFormsCollection())), True)
+			SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetFormsCollection())), False)
+			SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetFormsCollection())), False)
+			CType(GetMainForm(GetFormsCollection()), frmMain).IntValue28 = 0
 		End If
 	End Sub
 	
-	Private Sub EnableStartupOptions(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		If Not IsControlVisible(GetServiceState(GetServiceInstance())) Then
-			SetControlVisible(ReadProviderItem(GetServiceInstance()), True)
-			SetControlVisible(GetActivityPanel(GetServiceState(GetServiceInstance())), False)
-			SetControlVisible(GetExpensesPanel(GetServiceState(GetServiceInstance())), True)
-			SetControlVisible(GetProjectsPanel(GetServiceState(GetServiceInstance())), False)
-			CType(GetServiceOption(GetServiceInstance()), frmMain).IntValue28 = 1
-		ElseIf IsControlVisible(GetServiceState(GetServiceInstance())) Then
-			SetWindowState(GetServiceState(GetServiceInstance()), FormWindowState.Normal)
-			SetTopMost(GetServiceState(GetServiceInstance()), True)
-			SetTopMost(GetServiceState(GetServiceInstance()), False)
-			SetControlVisible(GetActivityPanel(GetServiceState(GetServiceInstance())), False)
-			SetControlVisible(GetExpensesPanel(GetServiceState(GetServiceInstance())), True)
-			SetControlVisible(GetProjectsPanel(GetServiceState(GetServiceInstance())), False)
-			CType(GetServiceOption(GetServiceInstance()), frmMain).IntValue28 = 1
+	Private Sub ToolStripMenuItemExpensesReport_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If Not IsControlVisible(GetWeldaLioMainForm(GetFormsCollection())) Then
+			SetControlVisible(GetPleaseWaitForm(GetFormsCollection()), True)
+			SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetFormsCollection())), False)
+			SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetFormsCollection())), True)
+			SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetFormsCollection())), False)
+			CType(GetMainForm(GetFormsCollection()), frmMain).IntValue28 = 1
+		ElseIf IsControlVisible(GetWeldaLioMainForm(GetFormsCollection())) Then
+			SetWindowState(GetWeldaLioMainForm(GetFormsCollection()), FormWindowState.Normal)
+			SetTopMost(GetWeldaLioMainForm(GetFormsCollection()), True)
+			SetTopMost(GetWeldaLioMainForm(GetFormsCollection()), False)
+			SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetFormsCollection())), False)
+			SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetFormsCollection())), True)
+			SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetFormsCollection())), False)
+			CType(GetMainForm(GetFormsCollection()), frmMain).IntValue28 = 1
 		End If
 	End Sub
 	
-	Private Sub ApplyStartupMode(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		If Not IsControlVisible(GetServiceState(GetServiceInstance())) Then
-			SetControlVisible(ReadProviderItem(GetServiceInstance()), True)
-			SetControlVisible(GetActivityPanel(GetServiceState(GetServiceInstance())), False)
-			SetControlVisible(GetExpensesPanel(GetServiceState(GetServiceInstance())), False)
-			SetControlVisible(GetProjectsPanel(GetServiceState(GetServiceInstance())), True)
-			CType(GetServiceOption(GetServiceInstance()), frmMain).IntValue28 = 2
-		ElseIf IsControlVisible(GetServiceState(GetServiceInstance())) Then
-			SetWindowState(GetServiceState(GetServiceInstance()), FormWindowState.Normal)
-			SetTopMost(GetServiceState(GetServiceInstance()), True)
-			SetTopMost(GetServiceState(GetServiceInstance()), False)
-			SetControlVisible(GetActivityPanel(GetServiceState(GetServiceInstance())), False)
-			SetControlVisible(GetExpensesPanel(GetServiceState(GetServiceInstance())), False)
-			SetControlVisible(GetProjectsPanel(GetServiceState(GetServiceInstance())), True)
-			CType(GetServiceOption(GetServiceInstance()), frmMain).IntValue28 = 2
+	Private Sub ToolStripMenuItemProjectsList_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+		If Not IsControlVisible(GetWeldaLioMainForm(GetFormsCollection())) Then
+			SetControlVisible(GetPleaseWaitForm(GetFormsCollection()), True)
+			SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetFormsCollection())), False)
+			SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetFormsCollection())), False)
+			SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetFormsCollection())), True)
+			CType(GetMainForm(GetFormsCollection()), frmMain).IntValue28 = 2
+		ElseIf IsControlVisible(GetWeldaLioMainForm(GetFormsCollection())) Then
+			SetWindowState(GetWeldaLioMainForm(GetFormsCollection()), FormWindowState.Normal)
+			SetTopMost(GetWeldaLioMainForm(GetFormsCollection()), True)
+			SetTopMost(GetWeldaLioMainForm(GetFormsCollection()), False)
+			SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetFormsCollection())), False)
+			SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetFormsCollection())), False)
+			SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetFormsCollection())), True)
+			CType(GetMainForm(GetFormsCollection()), frmMain).IntValue28 = 2
 		End If
 	End Sub
 	
-	Private Sub ValidateTimeRange(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub chkAlertExceeds_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		Dim Msg As String
 		Dim Style As MsgBoxStyle
 		Dim Title As String
@@ -185,7 +185,7 @@ Partial Public Class frmProject
 		
 		Try
 			topic = StringDecoder.DecodeText("UAByAG8AagBlAGMAdABEAGUAdABhAGkAbABzAFcAaQBuAGQAbwB3AC4AaAB0AG0A")
-			helpFile = CStr(ConcatStrings(GetDirectoryPath(GetAppInfo(GetProviderInstance())), StringDecoder.DecodeText("XABIAGUAbABwAFwAVABpAG0AZQBHAHUAYQByAGQAMgBIAGUAbABwAC4AYwBoAG0A")))
+			helpFile = CStr(ConcatStrings(GetDirectoryPath(GetAppInfo(GetMyApplication())), StringDecoder.DecodeText("XABIAGUAbABwAFwAVABpAG0AZQBHAHUAYQByAGQAMgBIAGUAbABwAC4AYwBoAG0A")))
 			ShowContextHelp(Me, helpFile, HelpNavigator.Topic, topic)
 		Catch ex As Exception
 			Msg = StringDecoder.DecodeText("SABlAGwAcAAgAGYAaQBsAGUAIAB3AGEAcwAgAG4AbwB0ACAAZgBvAHUAbgBkAC4A")

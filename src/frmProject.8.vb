@@ -21,7 +21,7 @@ Partial Public Class frmProject
     ''' after a save. Any exception is shown in a message box and then swallowed, so the form stays
     ''' open and keeps the list it had before.
     ''' </summary>
-    Private Sub SaveProjectClick(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub cBoxProjectManager_DropDown(ByVal a As Object, ByVal e As EventArgs)
         Try
             ' The adapter, the data set and the table are looked up again on every click, so no
             ' reference is held between clicks.
@@ -34,10 +34,10 @@ Partial Public Class frmProject
     End Sub
 
     ''' <summary>
-    ''' This does the same reload as SaveProjectClick. A change to one should be matched in the
+    ''' This does the same reload as cBoxProjectManager_DropDown. A change to one should be matched in the
     ''' other, or the two buttons would leave different employee lists.
     ''' </summary>
-    Private Sub ConfirmSaveClick(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub cBoxProjectManager_Enter(ByVal a As Object, ByVal e As EventArgs)
         Try
             FillEmployeesByManagerStatus(GetEmployeesTableAdapter(Me), GetEmployeesTable(GetWeldaLioDbDataSet(Me)))
         Catch ex As Exception
@@ -50,7 +50,7 @@ Partial Public Class frmProject
     ''' before the reload, because the reload can repopulate the combo box and lose the selection.
     ''' Reading it afterwards would restore the value the reload left behind.
     ''' </summary>
-    Private Sub LoadRemarkOnClick(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub cBoxClientName_DropDown(ByVal a As Object, ByVal e As EventArgs)
         Dim tmp As String
 
         ' Under Option Strict On, a value that is not already a String must be converted
@@ -58,7 +58,7 @@ Partial Public Class frmProject
         tmp = CStr(GetComboText(GetClientNameComboBox(Me)))
         ' This must stay between the capture and the restore. Moving it after the restore would
         ' overwrite the restored choice.
-        RunStartupStepThree(Me)
+        InvokeUpdateProjectRows(Me)
         ' The choice is put back from its text rather than from a saved index, so it does not
         ' depend on the order of the items after the reload.
         SetComboBoxText(GetClientNameComboBox(Me), tmp)
@@ -69,13 +69,13 @@ Partial Public Class frmProject
     ''' Uses the same capture, reload and restore order for the project selection list, with step
     ''' one of the startup sequence instead of step three.
     ''' </summary>
-    Private Sub SaveRemarkOnClick(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub cBoxProjectsSelection_DropDown(ByVal a As Object, ByVal e As EventArgs)
         Dim tmp As String
 
         tmp = CStr(GetComboText(GetProjectsSelectionComboBox(Me)))
         ' This must run after tmp is read and before the text is set back, for the same reason as
-        ' in LoadRemarkOnClick.
-        RunStartupStepOne(Me)
+        ' in cBoxClientName_DropDown.
+        InvokeLoadProjectFields(Me)
         SetComboBoxText(GetProjectsSelectionComboBox(Me), tmp)
 
     End Sub
@@ -83,9 +83,9 @@ Partial Public Class frmProject
     ''' <summary>
     ''' This handler only makes the control visible. Nothing here hides it again.
     ''' </summary>
-    Private Sub OnLinkLabelClicked(ByVal a As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabelSetProjectIdAndOrder_LinkClicked(ByVal a As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 
-        SetControlVisible(GetServiceValue(GetServiceInstance()), True)
+        SetControlVisible(GetProjectIdAndOrderForm(GetFormsCollection()), True)
 
     End Sub
 
@@ -97,24 +97,24 @@ Partial Public Class frmProject
     ''' Hides the notice that the project manager is missing. It stays hidden until other code shows
     ''' it again.
     ''' </summary>
-    Private Sub ResetFilterClick(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub cBoxProjectManager_SelectedIndexChanged(ByVal a As Object, ByVal e As EventArgs)
 
         SetControlVisible(GetLabelProjectManagerNotExist(Me), False)
 
     End Sub
 
     ''' <summary>
-    ''' Does the same as ResetFilterClick, so the notice is cleared whichever of the two is clicked.
+    ''' Does the same as cBoxProjectManager_SelectedIndexChanged, so the notice is cleared whichever of the two is clicked.
     ''' </summary>
-    Private Sub ClearFilterClick(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub cBoxProjectManager_TextChanged(ByVal a As Object, ByVal e As EventArgs)
 
         SetControlVisible(GetLabelProjectManagerNotExist(Me), False)
 
     End Sub
 
-    Private Sub RefreshViewClick(ByVal a As Object, ByVal e As EventArgs)
+    Private Sub cBoxCurrency_TextChanged(ByVal a As Object, ByVal e As EventArgs)
 
-        RefreshProjectView(Me)
+        InvokeUpdateControlEnabledState(Me)
 
     End Sub
 
@@ -268,7 +268,7 @@ Partial Public Class frmProject
     End Sub
 
     ''' <summary>
-    ''' The client combo box assigned here is the one whose text LoadRemarkOnClick captures and
+    ''' The client combo box assigned here is the one whose text cBoxClientName_DropDown captures and
     ''' restores when it reads the client list through GetClientNameComboBox.
     ''' </summary>
     Friend Shared Sub SetCBoxClientName(ByVal a As Object, ByVal e As Object)
@@ -352,7 +352,7 @@ Partial Public Class frmProject
     End Sub
 
     ''' <summary>
-    ''' The project selection combo box assigned here is the one whose text SaveRemarkOnClick
+    ''' The project selection combo box assigned here is the one whose text cBoxProjectsSelection_DropDown
     ''' captures and restores when it reads the project list through GetProjectsSelectionComboBox.
     ''' </summary>
     Friend Shared Sub SetCBoxProjectsSelection(ByVal a As Object, ByVal e As Object)
@@ -512,7 +512,7 @@ Partial Public Class frmProject
     End Sub
 
     ''' <summary>
-    ''' The label assigned here is the one ResetFilterClick and ClearFilterClick hide when they
+    ''' The label assigned here is the one cBoxProjectManager_SelectedIndexChanged and cBoxProjectManager_TextChanged hide when they
     ''' reach it through GetLabelProjectManagerNotExist.
     ''' </summary>
     Friend Shared Sub SetLabelProjectManagerNotExist(ByVal a As Object, ByVal e As Object)

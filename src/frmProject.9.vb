@@ -162,7 +162,7 @@ Partial Public Class frmProject
         PlaceControl(Me, Me.cBoxBillingType, 165, 170, 250, Nothing)
         Me.cBoxBillingType.DropDownStyle = ComboBoxStyle.DropDownList
 
-        ' The three billing panels share one place; UpdateControlStates shows the one of the billing type.
+        ' The three billing panels share one place; cBoxBillingType_SelectedIndexChanged shows the one of the billing type.
         For Each billingPanel As Panel In New Panel() {Me.PanelPerHour, Me.PanelFixedPrice, Me.PanelRetainer}
             billingPanel.Location = New Point(0, 198)
             billingPanel.Size = New Size(600, 60)
@@ -276,48 +276,48 @@ Partial Public Class frmProject
         ' Handlers (frmProject.2-.8).
         AddHandler Me.Load, AddressOf OnFormLoad2
         AddHandler Me.Load, AddressOf OnFormLoad
-        AddHandler Me.FormClosing, AddressOf OnFormClosing
-        AddHandler Me.FormClosed, AddressOf OnFormClosed
-        AddHandler Me.btnSave.Click, AddressOf UpdatePopUpVisibility
-        AddHandler Me.cBoxBillingType.SelectedIndexChanged, AddressOf UpdateControlStates
+        AddHandler Me.FormClosing, AddressOf frmProject_FormClosing
+        AddHandler Me.FormClosed, AddressOf frmProject_FormClosed
+        AddHandler Me.btnSave.Click, AddressOf btnSave_Click
+        AddHandler Me.cBoxBillingType.SelectedIndexChanged, AddressOf cBoxBillingType_SelectedIndexChanged
         AddHandler Me.txtEstimationTime.Leave, AddressOf CalculateProjectProgress
-        AddHandler Me.cBoxProjectStatus.SelectedIndexChanged, AddressOf ApplySettingsChange
+        AddHandler Me.cBoxProjectStatus.SelectedIndexChanged, AddressOf cBoxProjectStatus_SelectedIndexChanged
         AddHandler Me.DateTimePickerStatusDate.ValueChanged, AddressOf ValidateStatusDate
         AddHandler Me.DatePickerStartDate.ValueChanged, AddressOf CheckStatusDateChanged
         AddHandler Me.txtBoxPricePerHour.Leave, AddressOf WarnDefaultPriceChange
         AddHandler Me.cBoxCurrency.SelectedIndexChanged, AddressOf UpdateControlEnabledState
-        AddHandler Me.cBoxCurrency.TextChanged, AddressOf RefreshViewClick
-        AddHandler Me.cBoxCurrency.DropDown, AddressOf LoadFormLayout
-        AddHandler Me.cBoxClientName.DropDown, AddressOf LoadRemarkOnClick
-        AddHandler Me.cBoxProjectsSelection.DropDown, AddressOf SaveRemarkOnClick
+        AddHandler Me.cBoxCurrency.TextChanged, AddressOf cBoxCurrency_TextChanged
+        AddHandler Me.cBoxCurrency.DropDown, AddressOf cBoxCurrency_DropDown
+        AddHandler Me.cBoxClientName.DropDown, AddressOf cBoxClientName_DropDown
+        AddHandler Me.cBoxProjectsSelection.DropDown, AddressOf cBoxProjectsSelection_DropDown
         AddHandler Me.cBoxProjectsSelection.DropDown, AddressOf OnBusyStarted
         AddHandler Me.cBoxProjectsSelection.DropDownClosed, AddressOf OnBusyEnded
-        AddHandler Me.cBoxProjectsSelection.SelectedIndexChanged, AddressOf LoadTimeEntries
-        AddHandler Me.cBoxProjectManager.DropDown, AddressOf SaveProjectClick
-        AddHandler Me.cBoxProjectManager.Enter, AddressOf ConfirmSaveClick
-        AddHandler Me.cBoxProjectManager.SelectedIndexChanged, AddressOf ResetFilterClick
-        AddHandler Me.cBoxProjectManager.TextChanged, AddressOf ClearFilterClick
-        AddHandler Me.chkAlertExceeds.CheckedChanged, AddressOf ValidateTimeRange
+        AddHandler Me.cBoxProjectsSelection.SelectedIndexChanged, AddressOf cBoxProjectsSelection_SelectedIndexChanged
+        AddHandler Me.cBoxProjectManager.DropDown, AddressOf cBoxProjectManager_DropDown
+        AddHandler Me.cBoxProjectManager.Enter, AddressOf cBoxProjectManager_Enter
+        AddHandler Me.cBoxProjectManager.SelectedIndexChanged, AddressOf cBoxProjectManager_SelectedIndexChanged
+        AddHandler Me.cBoxProjectManager.TextChanged, AddressOf cBoxProjectManager_TextChanged
+        AddHandler Me.chkAlertExceeds.CheckedChanged, AddressOf chkAlertExceeds_CheckedChanged
         AddHandler Me.LinkLabelCurrencyList.LinkClicked, AddressOf OnCurrencyLinkClicked
-        AddHandler Me.LinkLabelClientsList.LinkClicked, AddressOf OnPanelsLinkClicked
-        AddHandler Me.LinkLabelSetProjectIdAndOrder.LinkClicked, AddressOf OnLinkLabelClicked
-        AddHandler Me.ToolStripMenuItemRealTime.Click, AddressOf ShowMainForm
-        AddHandler Me.ToolStripMenuItemActivityReport.Click, AddressOf DisableStartupOptions
-        AddHandler Me.ToolStripMenuItemExpensesReport.Click, AddressOf EnableStartupOptions
-        AddHandler Me.ToolStripMenuItemProjectsList.Click, AddressOf ApplyStartupMode
-        AddHandler Me.ToolStripMenuItemPrivateTasks.Click, AddressOf RestoreMainWindow
-        AddHandler Me.ToolStripMenuItemPublicTasks.Click, AddressOf ToggleDefaultTasksPanel
-        AddHandler Me.ToolStripMenuItemExpenses.Click, AddressOf ResetPanelsVisibility
-        AddHandler Me.AutoRemarksToolStripMenuItem.Click, AddressOf ToggleMainWindowVisibility
-        AddHandler Me.ToolStripMenuItemCurrencies.Click, AddressOf RefreshMainWindowState
-        AddHandler Me.ToolStripMenuItemClients.Click, AddressOf HandleCalendarToggle
-        AddHandler Me.EmployeesListToolStripMenuItem.Click, AddressOf ResetStatusAndWindow
-        AddHandler Me.EmployeesRatesToolStripMenuItem.Click, AddressOf ApplyRatesWindowState
-        AddHandler Me.EmployeesTasksToolStripMenuItem.Click, AddressOf ResetMainWindowLayout
-        AddHandler Me.AssignEmployeesToProjectsToolStripMenuItem.Click, AddressOf ToggleProjectsWindow
-        AddHandler Me.ToolStripMenuItemApplicationSettings.Click, AddressOf SetStationVisibility
+        AddHandler Me.LinkLabelClientsList.LinkClicked, AddressOf LinkLabelClientsList_LinkClicked
+        AddHandler Me.LinkLabelSetProjectIdAndOrder.LinkClicked, AddressOf LinkLabelSetProjectIdAndOrder_LinkClicked
+        AddHandler Me.ToolStripMenuItemRealTime.Click, AddressOf ToolStripMenuItemRealTime_Click
+        AddHandler Me.ToolStripMenuItemActivityReport.Click, AddressOf ToolStripMenuItemActivityReport_Click
+        AddHandler Me.ToolStripMenuItemExpensesReport.Click, AddressOf ToolStripMenuItemExpensesReport_Click
+        AddHandler Me.ToolStripMenuItemProjectsList.Click, AddressOf ToolStripMenuItemProjectsList_Click
+        AddHandler Me.ToolStripMenuItemPrivateTasks.Click, AddressOf ToolStripMenuItemPrivateTasks_Click
+        AddHandler Me.ToolStripMenuItemPublicTasks.Click, AddressOf ToolStripMenuItemPublicTasks_Click
+        AddHandler Me.ToolStripMenuItemExpenses.Click, AddressOf ToolStripMenuItemExpenses_Click
+        AddHandler Me.AutoRemarksToolStripMenuItem.Click, AddressOf AutoRemarksToolStripMenuItem_Click
+        AddHandler Me.ToolStripMenuItemCurrencies.Click, AddressOf ToolStripMenuItemCurrencies_Click
+        AddHandler Me.ToolStripMenuItemClients.Click, AddressOf ToolStripMenuItemClients_Click
+        AddHandler Me.EmployeesListToolStripMenuItem.Click, AddressOf EmployeesListToolStripMenuItem_Click
+        AddHandler Me.EmployeesRatesToolStripMenuItem.Click, AddressOf EmployeesRatesToolStripMenuItem_Click
+        AddHandler Me.EmployeesTasksToolStripMenuItem.Click, AddressOf EmployeesTasksToolStripMenuItem_Click
+        AddHandler Me.AssignEmployeesToProjectsToolStripMenuItem.Click, AddressOf AssignEmployeesToProjectsToolStripMenuItem_Click
+        AddHandler Me.ToolStripMenuItemApplicationSettings.Click, AddressOf ToolStripMenuItemApplicationSettings_Click
         AddHandler Me.ToolStripMenuItemHelp.Click, AddressOf ShowHelpTopic
-        AddHandler Me.ToolStripMenuItemExit.Click, AddressOf RefreshTimeDisplay
+        AddHandler Me.ToolStripMenuItemExit.Click, AddressOf ToolStripMenuItemExit_Click
     End Sub
 
     ' Loads the project whose ProjectID another form put into ProjectData (IsActive = False) into the controls:

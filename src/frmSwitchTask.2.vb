@@ -13,7 +13,7 @@ Partial Public Class frmSwitchTask
     ''' </summary>
     Private Sub HandleFormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
         If IsTimerEnabled(GetTimerTaskAndNotifyIcon(Me)) Then
-            InvokeUpdateTimer(Me, GetCurrentTime())
+            InvokeStopTaskAndSave(Me, GetCurrentTime())
         End If
     End Sub
 
@@ -30,9 +30,9 @@ Partial Public Class frmSwitchTask
 
         ' Puts this window to the left of the main form, overlapping it by 15 pixels: main Left
         ' 800 and width 300 gives Left 515.
-        SetControlLeft(Me, GetControlLeft(GetProviderData(GetMyForms())) - GetControlWidth(Me) + 15)
+        SetControlLeft(Me, GetControlLeft(GetBigPopUpForm(GetMyForms())) - GetControlWidth(Me) + 15)
         ' Top sits 300 pixels below the main form's top edge.
-        SetControlTop(Me, GetControlTop(GetProviderData(GetMyForms())) + 300)
+        SetControlTop(Me, GetControlTop(GetBigPopUpForm(GetMyForms())) + 300)
         ' Starts fully transparent so the opacity timer can fade the window in from zero.
         SetFormOpacity(Me, 0.0)
         ' Setting TopMost on and then off brings the window to the front once without keeping it
@@ -46,7 +46,7 @@ Partial Public Class frmSwitchTask
 
         ' FlagValue3 on the main form controls price entry: True unchecks Show Price and hides the
         ' price box.
-        If DirectCast(GetProviderItem(GetMyForms()), frmMain).FlagValue3 Then
+        If DirectCast(GetMainForm(GetMyForms()), frmMain).FlagValue3 Then
             SetCheckBoxChecked(GetChkShowPrice(Me), False)
             SetControlVisible(GetTxtBoxPrice(Me), False)
         Else
@@ -54,10 +54,10 @@ Partial Public Class frmSwitchTask
             SetControlVisible(GetTxtBoxPrice(Me), True)
         End If
 
-        RefreshTaskView(Me)
+        InvokeRunSwitchSequence(Me)
         ' The closing countdown is taken again from the main form on every load.
-        _closingCountdown = DirectCast(GetProviderItem(GetMyForms()), frmMain).IntValue3
-        ReloadFormData(Me)
+        _closingCountdown = DirectCast(GetMainForm(GetMyForms()), frmMain).IntValue3
+        InvokeProcessTaskRows(Me)
         SetLabelText(GetLblMinReducedFromTask(Me), NativeLoader.DecodeText("MAA="))
     End Sub
 

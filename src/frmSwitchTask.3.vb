@@ -63,10 +63,10 @@ Partial Public Class frmSwitchTask
     End Sub
 
     Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        InitializeFormState(Me)
+        InvokeCreateTaskLists(Me)
     End Sub
 
-    Private Sub OnProgressTick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TimerOpacity_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Not frmMain.FadeEnabled Then
             _hourlyRate = 1
         End If

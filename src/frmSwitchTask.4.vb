@@ -8,7 +8,7 @@ Partial Public Class frmSwitchTask
         Dim projectIndex As Integer
         Dim projectRow As DataRow
 
-        UpdateStatusDisplay(Me)
+        InvokeRunTaskLoop(Me)
         projectIndex = GetComboBoxSelectedIndex(GetCBoxProjectList(Me))
         _selectedTaskKey = ConvertToString(GetArrayListItem(_selectedProject, projectIndex))
         projectRow = CType(FindDataRow(GetTableRows(GetProjectsTable(GetWeldaLioDbDataSet1(Me))), _selectedTaskKey), DataRow)
@@ -34,16 +34,16 @@ Partial Public Class frmSwitchTask
         SetControlEnabled(GetBtnStart(Me), False)
     End Sub
 
-    Private Sub OnCancelClicked(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnStop_Click(ByVal sender As Object, ByVal e As EventArgs)
         SetControlVisible(GetBtnStart(Me), True)
         SetControlEnabled(GetBtnStart(Me), False)
         SetControlVisible(GetBtnStop(Me), False)
-        SetControlVisible(GetProviderSetting(GetForms()), False)
-        StopTimer(GetMainTimer(GetProviderItem(GetForms())))
-        StartTimer(GetMainTimer(GetProviderItem(GetForms())))
-        CType(GetProviderItem(GetForms()), frmMain).AttemptCount = 0
-        SetFileWatcherEnabled(GetPopUpFileWatcher(GetProviderData(GetForms())), False)
-        InvokeUpdateTimer(Me, GetNow())
+        SetControlVisible(GetAskUserIfToEndTaskForm(GetForms()), False)
+        StopTimer(GetVerifyPopupTimer(GetMainForm(GetForms())))
+        StartTimer(GetVerifyPopupTimer(GetMainForm(GetForms())))
+        CType(GetMainForm(GetForms()), frmMain).AttemptCount = 0
+        SetFileWatcherEnabled(GetPopUpFileWatcher(GetBigPopUpForm(GetForms())), False)
+        InvokeStopTaskAndSave(Me, GetNow())
     End Sub
 
     Private Sub AddTask()
@@ -76,13 +76,13 @@ Partial Public Class frmSwitchTask
             errorCount = 0
             nowTime = GetNow()
             _startTime = GetNow()
-            CType(GetProviderData(GetForms()), frmBigPopUp).ProgressValue = 0
+            CType(GetBigPopUpForm(GetForms()), frmBigPopUp).ProgressValue = 0
             taskName = CStr(_currentTask)
             RandomizeSeed()
             CurrentTaskId = ConvertLongToString(CLng(TruncateToInteger(1.0E+13F * GetRandomValue()) + 1.0F))
             projectRow = CType(FindDataRow(GetTableRows(GetProjectsTable(GetWeldaLioDbDataSet1(Me))), _currentTask), DataRow)
             taskNote = ""
-            expectedKey = CStr(CType(GetProviderData(GetForms()), frmBigPopUp).ExpectedKey)
+            expectedKey = CStr(CType(GetBigPopUpForm(GetForms()), frmBigPopUp).ExpectedKey)
             status = CStr(ConvertToString(GetDataRowField(projectRow, StringDecoder.DecodeText("UwB0AGEAdAB1AHMA"))))
             projectName = CStr(ConvertToString(GetDataRowField(projectRow, StringDecoder.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA=="))))
             pricingMode = CStr(ConvertToString(GetDataRowField(projectRow, WeldaLioDbDataSet1.Projects.BillingColumn.ColumnName)))
@@ -132,9 +132,9 @@ Partial Public Class frmSwitchTask
             SetComboBoxDropDownStyle(GetCBoxProjectList(Me), ComboBoxStyle.DropDown)
             SetControlEnabled(GetCBoxProjectList(Me), False)
             SetControlEnabled(GetCBoxTasksTypes(Me), False)
-            currentYear = GetLocalClockTime(GetServerClock(GetSharedConfigValue())).Year
-            currentMonth = GetLocalClockTime(GetServerClock(GetSharedConfigValue())).Month
-            currentDay = GetLocalClockTime(GetServerClock(GetSharedConfigValue())).Day
+            currentYear = GetLocalClockTime(GetComputerClock(GetMyComputer())).Year
+            currentMonth = GetLocalClockTime(GetComputerClock(GetMyComputer())).Month
+            currentDay = GetLocalClockTime(GetComputerClock(GetMyComputer())).Day
             taskType = CStr(GetComboBoxText(GetCBoxTasksTypes(Me)))
             price = 0.0F
             If CompareStrings(GetTextBoxText(GetTxtBoxPrice(Me)), "", False) <> 0 Then
@@ -153,18 +153,18 @@ Partial Public Class frmSwitchTask
             lastTime = GetNow()
             minutesReduced = 0
             userRemark = CStr(GetRichTextBoxText(GetRichTextBoxUserRemark(Me)))
-            SetFileWatcherEnabled(GetPopUpFileWatcher(GetProviderData(GetForms())), False)
-            SaveTaskEntry(Me, CurrentTaskId, taskType, price, taskName, expectedKey, taskDate, entryTime, lastTime, userRemark, minutesReduced, _currentStatus)
-            SetControlVisible(GetProviderSetting(GetForms()), False)
-            StopTimer(GetMainTimer(GetProviderItem(GetForms())))
-            StartTimer(GetMainTimer(GetProviderItem(GetForms())))
-            CType(GetProviderItem(GetForms()), frmMain).AttemptCount = 0
-            SetFileWatcherEnabled(GetPopUpFileWatcher(GetProviderData(GetForms())), True)
+            SetFileWatcherEnabled(GetPopUpFileWatcher(GetBigPopUpForm(GetForms())), False)
+            InvokeAddTaskRow(Me, CurrentTaskId, taskType, price, taskName, expectedKey, taskDate, entryTime, lastTime, userRemark, minutesReduced, _currentStatus)
+            SetControlVisible(GetAskUserIfToEndTaskForm(GetForms()), False)
+            StopTimer(GetVerifyPopupTimer(GetMainForm(GetForms())))
+            StartTimer(GetVerifyPopupTimer(GetMainForm(GetForms())))
+            CType(GetMainForm(GetForms()), frmMain).AttemptCount = 0
+            SetFileWatcherEnabled(GetPopUpFileWatcher(GetBigPopUpForm(GetForms())), True)
             SetTimerEnabled(GetTimerUpdatingActivityReport(Me), True)
             StartTimer(GetTimerUpdatingActivityReport(Me))
-            StopTimer(GetUserAwayTimer(GetProviderData(GetForms())))
-            CType(GetProviderData(GetForms()), frmBigPopUp).IsAlarmActive = True
-            StartTimer(GetHibernationCheckTimer(GetProviderData(GetForms())))
+            StopTimer(GetUserAwayTimer(GetBigPopUpForm(GetForms())))
+            CType(GetBigPopUpForm(GetForms()), frmBigPopUp).IsAlarmActive = True
+            StartTimer(GetHibernationCheckTimer(GetBigPopUpForm(GetForms())))
             SetControlVisible(GetBtnStart(Me), False)
             SetControlVisible(GetBtnStop(Me), True)
         Catch ex As Exception
@@ -172,36 +172,36 @@ Partial Public Class frmSwitchTask
     End Sub
 
     Friend Sub RefreshSwitchState()
-        RunStartupChecks(Me)
-        InvokeUpdateTimer(Me, GetNow())
+        InvokeCenterPopUp(Me)
+        InvokeStopTaskAndSave(Me, GetNow())
         StartTimer(GetTimerClosing(Me))
     End Sub
 
     Private Sub CenterPopUp()
-        SetControlVisible(GetProviderRecord(GetForms()), True)
-        SetControlLeft(GetProviderRecord(GetForms()), CInt(GetControlLeft(Me) + GetControlWidth(Me) / 2 - GetControlWidth(GetProviderRecord(GetForms())) / 2))
-        SetControlTop(GetProviderRecord(GetForms()), CInt(GetControlTop(Me) + GetControlHeight(Me) / 2 - GetControlHeight(GetProviderRecord(GetForms())) / 2))
+        SetControlVisible(GetConfirmSavingTaskForm(GetForms()), True)
+        SetControlLeft(GetConfirmSavingTaskForm(GetForms()), CInt(GetControlLeft(Me) + GetControlWidth(Me) / 2 - GetControlWidth(GetConfirmSavingTaskForm(GetForms())) / 2))
+        SetControlTop(GetConfirmSavingTaskForm(GetForms()), CInt(GetControlTop(Me) + GetControlHeight(Me) / 2 - GetControlHeight(GetConfirmSavingTaskForm(GetForms())) / 2))
         _isRunning = True
     End Sub
 
     Friend Sub StopTaskAndSave(ByVal endDate As Date)
         Try
-            StopTimer(GetHibernationCheckTimer(GetProviderData(GetForms())))
-            CType(GetProviderData(GetForms()), frmBigPopUp).CurrentTime = GetNow()
-            CType(GetProviderData(GetForms()), frmBigPopUp).LastPromptTime = CType(GetProviderData(GetForms()), frmBigPopUp).CurrentTime
-            _notifyInterval = CType(GetProviderData(GetForms()), frmBigPopUp).ProgressValue
+            StopTimer(GetHibernationCheckTimer(GetBigPopUpForm(GetForms())))
+            CType(GetBigPopUpForm(GetForms()), frmBigPopUp).CurrentTime = GetNow()
+            CType(GetBigPopUpForm(GetForms()), frmBigPopUp).LastPromptTime = CType(GetBigPopUpForm(GetForms()), frmBigPopUp).CurrentTime
+            _notifyInterval = CType(GetBigPopUpForm(GetForms()), frmBigPopUp).ProgressValue
             If Not _isRunning Then
-                RunStartupChecks(Me)
+                InvokeCenterPopUp(Me)
             End If
             Dim endTime As Date
             Dim iconText As WeldaLio.clsChangeNotifyIconText
             Dim interval As Integer
             Dim projectIndex As Integer = GetComboBoxSelectedIndex(GetCBoxProjectList(Me))
-            CType(GetProviderItem(GetForms()), frmMain).AttemptCount = 0
+            CType(GetMainForm(GetForms()), frmMain).AttemptCount = 0
             TaskRow = FindDataRow(GetTableRows(GetTasksListTable(GetWeldaLioDbDataSet1(Me))), CurrentTaskId)
             SetDataRowField(TaskRow, StringDecoder.DecodeText("RQBuAGQAVABpAG0AZQA="), endDate)
             SetDataRowField(TaskRow, WeldaLioDbDataSet1.TasksList.Columns(8).ColumnName, GetRichTextBoxText(GetRichTextBoxUserRemark(Me)))
-            SetDataRowField(TaskRow, StringDecoder.DecodeText("TenantID"), CType(GetProviderItem(GetForms()), frmMain).CurrentUser)
+            SetDataRowField(TaskRow, StringDecoder.DecodeText("TenantID"), CType(GetMainForm(GetForms()), frmMain).CurrentUser)
             SetDataRowField(TaskRow, StringDecoder.DecodeText("TaskDuration"), 0)
             Dim startTime As Date = ConvertToDate(GetDataRowField(TaskRow, StringDecoder.DecodeText("UwB0AGEAcgB0AFQAaQBtAGUA")))
             endTime = ConvertToDate(GetDataRowField(TaskRow, StringDecoder.DecodeText("RQBuAGQAVABpAG0AZQA=")))
@@ -213,9 +213,9 @@ Partial Public Class frmSwitchTask
                 SetDataRowField(TaskRow, StringDecoder.DecodeText("VABhAHMAawBSAGEAdABlAA=="), 0)
                 ShowMessageBox(StringDecoder.DecodeText("VABhAHMAawAgAHIAYQB0AGUAIAB2AGEAbAB1AGUAIABoAGEAZAAgAGkAbABsAGUAZwBhAGwAIAB2AGEAbAB1AGUAIABhAG4AZAAgAHMAZQB0ACAAdABvACAAMAAuAA0ACgAoAE4AbwB0AGUAOgAgAHkAbwB1ACAAYwBhAG4AIABlAGQAaQB0ACAAdABoAGkAcwAgAGMAbwBtAHAAbABlAHQAZQBkACAAdABhAHMAawAgAHIAYQB0AGUAIABpAG4AIAB0AGgAZQAgAGEAYwB0AGkAdgBpAHQAeQAgAHIAZQBwAG8AcgB0ACkALgA="), MsgBoxStyle.Exclamation, StringDecoder.DecodeText("VABhAHMAawAgAFQAYQB0AGUA"))
             End Try
-            SetFileWatcherEnabled(GetPopUpFileWatcher(GetProviderData(GetForms())), False)
+            SetFileWatcherEnabled(GetPopUpFileWatcher(GetBigPopUpForm(GetForms())), False)
             UpdateTasksList(GetTasksListTableAdapter1(Me), GetTasksListTable(GetWeldaLioDbDataSet1(Me)))
-            SetFileWatcherEnabled(GetPopUpFileWatcher(GetProviderData(GetForms())), True)
+            SetFileWatcherEnabled(GetPopUpFileWatcher(GetBigPopUpForm(GetForms())), True)
             SetComboBoxSelectedIndex(GetCBoxProjectList(Me), projectIndex)
             SetControlEnabled(GetCBoxProjectList(Me), True)
             SetComboBoxSelectedItem(GetCBoxTasksTypes(Me), Nothing)
@@ -231,7 +231,7 @@ Partial Public Class frmSwitchTask
             SetLabelText(GetLblMinReducedFromTask(Me), StringDecoder.DecodeText("MAA="))
             StopTimer(GetTimerTaskAndNotifyIcon(Me))
             _elapsedHours = 0
-            SetNotifyIconIcon(GetMainNotifyIcon(GetProviderItem(GetForms())), CType(GetProviderItem(GetForms()), frmMain).ObjectValue21)
+            SetNotifyIconIcon(GetMainNotifyIcon(GetMainForm(GetForms())), CType(GetMainForm(GetForms()), frmMain).ObjectValue21)
             _currentStatus = StringDecoder.DecodeText("TgBvAG4AZQA=")
             SetControlVisible(GetPictureBoxRotateStar(Me), False)
             SetControlVisible(GetLblHours(Me), False)
@@ -241,15 +241,15 @@ Partial Public Class frmSwitchTask
             _minuteCounter = 0
             _attemptCount = 0
             CurrentTaskId = ""
-            SetControlVisible(GetProviderSetting(GetForms()), False)
-            CType(GetProviderItem(GetForms()), frmMain).AttemptCount = 0
+            SetControlVisible(GetAskUserIfToEndTaskForm(GetForms()), False)
+            CType(GetMainForm(GetForms()), frmMain).AttemptCount = 0
             SetTimerEnabled(GetTimerUpdatingActivityReport(Me), True)
             StartTimer(GetTimerUpdatingActivityReport(Me))
             iconText = New WeldaLio.clsChangeNotifyIconText()
             RefreshNotifyIconText(iconText)
             _isRunning = False
-            StartTimer(GetUserAwayTimer(GetProviderData(GetForms())))
-            CType(GetProviderData(GetForms()), frmBigPopUp).ProgressValue = 0
+            StartTimer(GetUserAwayTimer(GetBigPopUpForm(GetForms())))
+            CType(GetBigPopUpForm(GetForms()), frmBigPopUp).ProgressValue = 0
             _notifyInterval = 0
             SetLabelText(GetLblMinReducedFromTask(Me), ConvertIntToString(_notifyInterval))
         Catch ex As Exception

@@ -1,177 +1,177 @@
 Partial Public Class frmSwitchTask
     Inherits System.Windows.Forms.Form
 
-    Private Sub ExitActionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItemExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         CloseWindow(Me)
         DisposeComponent(Me)
     End Sub
 
     Private Sub frmSwitchTask_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs)
-        CType(GetProviderItem(GetProvider()), frmMain).FlagValue5 = False
+        CType(GetMainForm(GetProvider()), frmMain).FlagValue5 = False
     End Sub
 
-    Private Sub ActivityViewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If IsControlVisible(GetProviderKey(GetProvider())) Then
-            SetFormWindowState(GetProviderKey(GetProvider()), FormWindowState.Normal)
-            SetFormTopMost(GetProviderKey(GetProvider()), True)
-            SetFormTopMost(GetProviderKey(GetProvider()), False)
-            SetControlVisible(GetActivityPanel(GetProviderKey(GetProvider())), True)
-            SetControlVisible(GetExpensesPanel(GetProviderKey(GetProvider())), False)
-            SetControlVisible(GetProjectsPanel(GetProviderKey(GetProvider())), False)
-            CType(GetProviderItem(GetProvider()), frmMain).IntValue28 = 0
+    Private Sub ToolStripMenuItemActivityReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If IsControlVisible(GetWeldaLioMainForm(GetProvider())) Then
+            SetFormWindowState(GetWeldaLioMainForm(GetProvider()), FormWindowState.Normal)
+            SetFormTopMost(GetWeldaLioMainForm(GetProvider()), True)
+            SetFormTopMost(GetWeldaLioMainForm(GetProvider()), False)
+            SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetProvider())), True)
+            SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetProvider())), False)
+            SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetProvider())), False)
+            CType(GetMainForm(GetProvider()), frmMain).IntValue28 = 0
         Else
-            SetControlVisible(GetProviderText(GetProvider()), True)
-            SetControlVisible(GetActivityPanel(GetProviderKey(GetProvider())), True)
-            SetControlVisible(GetExpensesPanel(GetProviderKey(GetProvider())), False)
-            SetControlVisible(GetProjectsPanel(GetProviderKey(GetProvider())), False)
-            CType(GetProviderItem(GetProvider()), frmMain).IntValue28 = 0
+            SetControlVisible(GetPleaseWaitForm(GetProvider()), True)
+            SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetProvider())), True)
+            SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetProvider())), False)
+            SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetProvider())), False)
+            CType(GetMainForm(GetProvider()), frmMain).IntValue28 = 0
         End If
     End Sub
 
-    Private Sub ExpensesViewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If IsControlVisible(GetProviderKey(GetProvider())) Then
-            SetFormWindowState(GetProviderKey(GetProvider()), FormWindowState.Normal)
-            SetFormTopMost(GetProviderKey(GetProvider()), True)
-            SetFormTopMost(GetProviderKey(GetProvider()), False)
-            SetControlVisible(GetActivityPanel(GetProviderKey(GetProvider())), False)
-            SetControlVisible(GetExpensesPanel(GetProviderKey(GetProvider())), True)
-            SetControlVisible(GetProjectsPanel(GetProviderKey(GetProvider())), False)
-            CType(GetProviderItem(GetProvider()), frmMain).IntValue28 = 1
+    Private Sub ToolStripMenuItemExpensesReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If IsControlVisible(GetWeldaLioMainForm(GetProvider())) Then
+            SetFormWindowState(GetWeldaLioMainForm(GetProvider()), FormWindowState.Normal)
+            SetFormTopMost(GetWeldaLioMainForm(GetProvider()), True)
+            SetFormTopMost(GetWeldaLioMainForm(GetProvider()), False)
+            SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetProvider())), False)
+            SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetProvider())), True)
+            SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetProvider())), False)
+            CType(GetMainForm(GetProvider()), frmMain).IntValue28 = 1
         Else
-            SetControlVisible(GetProviderText(GetProvider()), True)
-            SetControlVisible(GetActivityPanel(GetProviderKey(GetProvider())), False)
-            SetControlVisible(GetExpensesPanel(GetProviderKey(GetProvider())), True)
-            SetControlVisible(GetProjectsPanel(GetProviderKey(GetProvider())), False)
-            CType(GetProviderItem(GetProvider()), frmMain).IntValue28 = 1
+            SetControlVisible(GetPleaseWaitForm(GetProvider()), True)
+            SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetProvider())), False)
+            SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetProvider())), True)
+            SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetProvider())), False)
+            CType(GetMainForm(GetProvider()), frmMain).IntValue28 = 1
         End If
     End Sub
 
-    Private Sub ProjectsViewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If IsControlVisible(GetProviderKey(GetProvider())) Then
-            SetFormWindowState(GetProviderKey(GetProvider()), FormWindowState.Normal)
-            SetFormTopMost(GetProviderKey(GetProvider()), True)
-            SetFormTopMost(GetProviderKey(GetProvider()), False)
-            SetControlVisible(GetActivityPanel(GetProviderKey(GetProvider())), False)
-            SetControlVisible(GetExpensesPanel(GetProviderKey(GetProvider())), False)
-            SetControlVisible(GetProjectsPanel(GetProviderKey(GetProvider())), True)
-            CType(GetProviderItem(GetProvider()), frmMain).IntValue28 = 2
+    Private Sub ToolStripMenuItemProjectsList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If IsControlVisible(GetWeldaLioMainForm(GetProvider())) Then
+            SetFormWindowState(GetWeldaLioMainForm(GetProvider()), FormWindowState.Normal)
+            SetFormTopMost(GetWeldaLioMainForm(GetProvider()), True)
+            SetFormTopMost(GetWeldaLioMainForm(GetProvider()), False)
+            SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetProvider())), False)
+            SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetProvider())), False)
+            SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetProvider())), True)
+            CType(GetMainForm(GetProvider()), frmMain).IntValue28 = 2
         Else
-            SetControlVisible(GetProviderText(GetProvider()), True)
-            SetControlVisible(GetActivityPanel(GetProviderKey(GetProvider())), False)
-            SetControlVisible(GetExpensesPanel(GetProviderKey(GetProvider())), False)
-            SetControlVisible(GetProjectsPanel(GetProviderKey(GetProvider())), True)
-            CType(GetProviderItem(GetProvider()), frmMain).IntValue28 = 2
+            SetControlVisible(GetPleaseWaitForm(GetProvider()), True)
+            SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetProvider())), False)
+            SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetProvider())), False)
+            SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetProvider())), True)
+            CType(GetMainForm(GetProvider()), frmMain).IntValue28 = 2
         End If
     End Sub
 
     Private Sub VisibleTaskDBAlertToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        SetControlVisible(GetProviderSource(GetProvider()), True)
-        SetFormTopMost(GetProviderSource(GetProvider()), True)
-        SetFormTopMost(GetProviderSource(GetProvider()), False)
+        SetControlVisible(GetApplicationSettingsForm(GetProvider()), True)
+        SetFormTopMost(GetApplicationSettingsForm(GetProvider()), True)
+        SetFormTopMost(GetApplicationSettingsForm(GetProvider()), False)
     End Sub
 
-    Private Sub ActionConfig_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
-        SetControlVisible(GetProviderData(GetProvider()), True)
-        SetFormWindowState(GetProviderData(GetProvider()), FormWindowState.Normal)
-        SetFormTopMost(GetProviderData(GetProvider()), True)
-        SetFormTopMost(GetProviderData(GetProvider()), False)
+    Private Sub ToolStripMenuItemRealTime_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        SetControlVisible(GetBigPopUpForm(GetProvider()), True)
+        SetFormWindowState(GetBigPopUpForm(GetProvider()), FormWindowState.Normal)
+        SetFormTopMost(GetBigPopUpForm(GetProvider()), True)
+        SetFormTopMost(GetBigPopUpForm(GetProvider()), False)
     End Sub
 
-    Private Sub ActionConfig_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
-        If GetFormWindowState(GetProviderSnapshot(GetProvider())) = FormWindowState.Minimized Then
-            SetFormWindowState(GetProviderSnapshot(GetProvider()), FormWindowState.Normal)
+    Private Sub ToolStripMenuItemPrivateTasks_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If GetFormWindowState(GetDataForm(GetProvider())) = FormWindowState.Minimized Then
+            SetFormWindowState(GetDataForm(GetProvider()), FormWindowState.Normal)
         End If
-        SetControlVisible(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), False)
-        ApplyDataFilter(GetProviderSnapshot(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAE4AbwBXAHYAbAA="))
+        SetControlVisible(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), False)
+        ApplyDataFilter(GetDataForm(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAE4AbwBXAHYAbAA="))
     End Sub
 
-    Private Sub ActionTasks_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetFormWindowState(GetProviderSnapshot(GetProvider())) = FormWindowState.Minimized Then
-            SetFormWindowState(GetProviderSnapshot(GetProvider()), FormWindowState.Normal)
+    Private Sub ToolStripMenuItemPublicTasks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetFormWindowState(GetDataForm(GetProvider())) = FormWindowState.Minimized Then
+            SetFormWindowState(GetDataForm(GetProvider()), FormWindowState.Normal)
         End If
-        SetControlVisible(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), False)
-        SetControlVisible(GetTasksTypesPanel(GetProviderSnapshot(GetProvider())), False)
-        ApplyDataFilter(GetProviderSnapshot(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
+        SetControlVisible(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetProvider())), False)
+        ApplyDataFilter(GetDataForm(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
     End Sub
 
-    Private Sub ActionAutoRemarks_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetFormWindowState(GetProviderSnapshot(GetProvider())) = FormWindowState.Minimized Then
-            SetFormWindowState(GetProviderSnapshot(GetProvider()), FormWindowState.Normal)
+    Private Sub ToolStripMenuItemAutoRemarks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetFormWindowState(GetDataForm(GetProvider())) = FormWindowState.Minimized Then
+            SetFormWindowState(GetDataForm(GetProvider()), FormWindowState.Normal)
         End If
-        SetControlVisible(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), False)
-        SetControlVisible(GetTasksTypesPanel(GetProviderSnapshot(GetProvider())), False)
-        ApplyDataFilter(GetProviderSnapshot(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAEEAdQB0AG8AUgBlAG0AYQByAGsAcwA="))
+        SetControlVisible(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetProvider())), False)
+        ApplyDataFilter(GetDataForm(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAEEAdQB0AG8AUgBlAG0AYQByAGsAcwA="))
     End Sub
 
-    Private Sub ActionSettings_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetFormWindowState(GetProviderSnapshot(GetProvider())) = FormWindowState.Minimized Then
-            SetFormWindowState(GetProviderSnapshot(GetProvider()), FormWindowState.Normal)
+    Private Sub ToolStripMenuItemCurrencies_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetFormWindowState(GetDataForm(GetProvider())) = FormWindowState.Minimized Then
+            SetFormWindowState(GetDataForm(GetProvider()), FormWindowState.Normal)
         End If
-        SetControlVisible(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), False)
-        SetControlVisible(GetTasksTypesPanel(GetProviderSnapshot(GetProvider())), False)
-        ApplyDataFilter(GetProviderSnapshot(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
+        SetControlVisible(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetProvider())), False)
+        ApplyDataFilter(GetDataForm(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
     End Sub
 
-    Private Sub ActionExpenses_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetFormWindowState(GetProviderSnapshot(GetProvider())) = FormWindowState.Minimized Then
-            SetFormWindowState(GetProviderSnapshot(GetProvider()), FormWindowState.Normal)
+    Private Sub ToolStripMenuItemExpensesTypes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetFormWindowState(GetDataForm(GetProvider())) = FormWindowState.Minimized Then
+            SetFormWindowState(GetDataForm(GetProvider()), FormWindowState.Normal)
         End If
-        SetControlVisible(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), False)
-        SetControlVisible(GetTasksTypesPanel(GetProviderSnapshot(GetProvider())), False)
-        ApplyDataFilter(GetProviderSnapshot(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAeABwAGUAbgBzAGUAcwA="))
+        SetControlVisible(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetProvider())), False)
+        ApplyDataFilter(GetDataForm(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAeABwAGUAbgBzAGUAcwA="))
     End Sub
 
-    Private Sub ActionClient_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetFormWindowState(GetProviderSnapshot(GetProvider())) = FormWindowState.Minimized Then
-            SetFormWindowState(GetProviderSnapshot(GetProvider()), FormWindowState.Normal)
+    Private Sub ToolStripMenuItemClients_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetFormWindowState(GetDataForm(GetProvider())) = FormWindowState.Minimized Then
+            SetFormWindowState(GetDataForm(GetProvider()), FormWindowState.Normal)
         End If
-        SetControlVisible(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), False)
-        SetControlVisible(GetTasksTypesPanel(GetProviderSnapshot(GetProvider())), False)
-        ApplyDataFilter(GetProviderSnapshot(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"))
+        SetControlVisible(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetProvider())), False)
+        ApplyDataFilter(GetDataForm(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"))
     End Sub
 
-    Private Sub ActionComplain_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetFormWindowState(GetProviderSnapshot(GetProvider())) = FormWindowState.Minimized Then
-            SetFormWindowState(GetProviderSnapshot(GetProvider()), FormWindowState.Normal)
+    Private Sub EmployeesListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetFormWindowState(GetDataForm(GetProvider())) = FormWindowState.Minimized Then
+            SetFormWindowState(GetDataForm(GetProvider()), FormWindowState.Normal)
         End If
-        SetControlVisible(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), False)
-        SetControlVisible(GetTasksTypesPanel(GetProviderSnapshot(GetProvider())), False)
-        ApplyDataFilter(GetProviderSnapshot(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAbwBtAHAAbABhAGkAbgB0AA=="))
+        SetControlVisible(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetProvider())), False)
+        ApplyDataFilter(GetDataForm(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAEMAbwBtAHAAbABhAGkAbgB0AA=="))
     End Sub
 
-    Private Sub ActionEmployeesRate_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetFormWindowState(GetProviderSnapshot(GetProvider())) = FormWindowState.Minimized Then
-            SetFormWindowState(GetProviderSnapshot(GetProvider()), FormWindowState.Normal)
+    Private Sub EmployeesRatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetFormWindowState(GetDataForm(GetProvider())) = FormWindowState.Minimized Then
+            SetFormWindowState(GetDataForm(GetProvider()), FormWindowState.Normal)
         End If
-        SetControlVisible(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), False)
-        SetControlVisible(GetTasksTypesPanel(GetProviderSnapshot(GetProvider())), False)
-        ApplyDataFilter(GetProviderSnapshot(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
+        SetControlVisible(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetProvider())), False)
+        ApplyDataFilter(GetDataForm(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
     End Sub
 
-    Private Sub ActionTaskDB_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
-        If GetFormWindowState(GetProviderSnapshot(GetProvider())) = FormWindowState.Minimized Then
-            SetFormWindowState(GetProviderSnapshot(GetProvider()), FormWindowState.Normal)
+    Private Sub EmployeesTasksToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If GetFormWindowState(GetDataForm(GetProvider())) = FormWindowState.Minimized Then
+            SetFormWindowState(GetDataForm(GetProvider()), FormWindowState.Normal)
         End If
-        SetControlVisible(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), True)
-        SetFormTopMost(GetProviderSnapshot(GetProvider()), False)
-        SetControlVisible(GetTasksTypesPanel(GetProviderSnapshot(GetProvider())), False)
-        ApplyDataFilter(GetProviderSnapshot(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAFQAYQBzAGsARABCAA=="))
+        SetControlVisible(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), True)
+        SetFormTopMost(GetDataForm(GetProvider()), False)
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(GetProvider())), False)
+        ApplyDataFilter(GetDataForm(GetProvider()), StringDecoder.DecodeText("UABhAG4AZQBsAFQAYQBzAGsARABCAA=="))
     End Sub
 End Class

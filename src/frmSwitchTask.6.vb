@@ -3,36 +3,36 @@ Partial Public Class frmSwitchTask
 
 #Region "Events"
 
-    Private Sub RestoreWindowState( _
+    Private Sub AssignEmployeesToProjectsToolStripMenuItem_Click( _
     ByVal sender As Object, ByVal e As System.EventArgs)
 
         ' Bring the window back to its normal size if it was minimized.
-        If GetFormWindowState(GetProviderSnapshot(My.Forms)) = FormWindowState.Minimized Then
-            SetFormWindowState(GetProviderSnapshot(My.Forms), FormWindowState.Normal)
+        If GetFormWindowState(GetDataForm(My.Forms)) = FormWindowState.Minimized Then
+            SetFormWindowState(GetDataForm(My.Forms), FormWindowState.Normal)
         End If
 
         ' Show the window and bring it to the front.
-        SetControlVisible(GetProviderSnapshot(My.Forms), True)
-        SetFormTopMost(GetProviderSnapshot(My.Forms), True)
-        SetFormTopMost(GetProviderSnapshot(My.Forms), False)
+        SetControlVisible(GetDataForm(My.Forms), True)
+        SetFormTopMost(GetDataForm(My.Forms), True)
+        SetFormTopMost(GetDataForm(My.Forms), False)
 
-        SetControlVisible(GetTasksTypesPanel(GetProviderSnapshot(My.Forms)), False)
-        ApplyDataFilter(GetProviderSnapshot(My.Forms), _
+        SetControlVisible(GetTasksTypesPanel(GetDataForm(My.Forms)), False)
+        ApplyDataFilter(GetDataForm(My.Forms), _
                         StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
 
     End Sub
 
-    Private Sub ToggleFormVisibility( _
+    Private Sub ToolStripMenuItemApplicationSettings_Click( _
     ByVal sender As Object, ByVal e As System.EventArgs)
 
         ' Show the window and bring it to the front.
-        SetControlVisible(GetProviderSource(My.Forms), True)
-        SetFormTopMost(GetProviderSource(My.Forms), True)
-        SetFormTopMost(GetProviderSource(My.Forms), False)
+        SetControlVisible(GetApplicationSettingsForm(My.Forms), True)
+        SetFormTopMost(GetApplicationSettingsForm(My.Forms), True)
+        SetFormTopMost(GetApplicationSettingsForm(My.Forms), False)
 
     End Sub
 
-    Private Sub OnProjectSelected( _
+    Private Sub ToolStripMenuItemNewProject_Click( _
     ByVal sender As Object, ByVal e As System.EventArgs)
 
         frmProject.IsActive = True
@@ -71,17 +71,17 @@ Partial Public Class frmSwitchTask
 
         If e.Button = MouseButtons.Right Then
 
-            ApplyFormLayout(Me)
+            InvokePopulateTaskRates(Me)
             SetDropDownVisible(ContextMenuStripRemarks, True)
 
         End If
 
     End Sub
 
-    Private Sub HandleCloseRequest( _
+    Private Sub RichTextBoxUserRemark_Enter( _
     ByVal sender As Object, ByVal e As System.EventArgs)
 
-        ApplyFormLayout(Me)
+        InvokePopulateTaskRates(Me)
 
     End Sub
 
@@ -113,13 +113,13 @@ Partial Public Class frmSwitchTask
 
         If CurrentTaskId <> "" Then
 
-            InvokeUpdateTimer(Me, frmBigPopUp.AlertTime)
+            InvokeStopTaskAndSave(Me, frmBigPopUp.AlertTime)
 
             frmMain.DateValue3 = GetCurrentDateTime()
             frmMain.AttemptCount = 0
 
-            CloseWindow(GetProviderSetting(My.Forms))
-            CloseWindow(GetProviderCatalog(My.Forms))
+            CloseWindow(GetAskUserIfToEndTaskForm(My.Forms))
+            CloseWindow(GetAskIfToReduceMinutesForm(My.Forms))
 
         End If
 
@@ -132,8 +132,8 @@ Partial Public Class frmSwitchTask
         frmMain.DateValue3 = GetCurrentDateTime()
         frmMain.AttemptCount = 0
 
-        CloseWindow(GetProviderSetting(My.Forms))
-        CloseWindow(GetProviderCatalog(My.Forms))
+        CloseWindow(GetAskUserIfToEndTaskForm(My.Forms))
+        CloseWindow(GetAskIfToReduceMinutesForm(My.Forms))
 
         frmBigPopUp.IsAlarmActive = True
 

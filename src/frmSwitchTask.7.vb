@@ -204,38 +204,38 @@ Partial Public Class frmSwitchTask
         AddHandler Me.FormClosing, AddressOf HandleFormClosing
         AddHandler Me.FormClosed, AddressOf frmSwitchTask_FormClosed
         AddHandler Me.FormClosed, AddressOf OnFormClosed
-        AddHandler Me.TimerOpacity.Tick, AddressOf OnProgressTick
+        AddHandler Me.TimerOpacity.Tick, AddressOf TimerOpacity_Tick
         AddHandler Me.TimerTaskAndNotifyIcon.Tick, AddressOf OnTaskTimerTick
         AddHandler Me.TimerUpdatingActivityReport.Tick, AddressOf OnActivityReportTimerTick
         AddHandler Me.TimerClosing.Tick, AddressOf OnClosingTimerTick
         AddHandler Me.cBoxProjectList.SelectedIndexChanged, AddressOf PopulateSelectedTask
         AddHandler Me.cBoxTasksTypes.SelectedIndexChanged, AddressOf OnTaskTypeSelected
         AddHandler Me.btnStart.Click, AddressOf AddTask
-        AddHandler Me.btnStop.Click, AddressOf OnCancelClicked
+        AddHandler Me.btnStop.Click, AddressOf btnStop_Click
         AddHandler Me.RichTextBoxUserRemark.MouseDown, AddressOf HandleRightMouseClick
-        AddHandler Me.RichTextBoxUserRemark.Enter, AddressOf HandleCloseRequest
+        AddHandler Me.RichTextBoxUserRemark.Enter, AddressOf RichTextBoxUserRemark_Enter
         AddHandler Me.ContextMenuStripRemarks.ItemClicked, AddressOf OnRemarkMenuItemClicked
         AddHandler Me.Item1ToolStripMenuItem.Click, AddressOf OnPlaceholderClick
         AddHandler Me.Item2ToolStripMenuItem.Click, AddressOf OnPlaceholderClick
         AddHandler Me.Item3ToolStripMenuItem.Click, AddressOf OnPlaceholderClick
-        AddHandler Me.ToolStripMenuItemRealTime.Click, AddressOf ActionConfig_MouseEnter
-        AddHandler Me.ToolStripMenuItemActivityReport.Click, AddressOf ActivityViewToolStripMenuItem_Click
-        AddHandler Me.ToolStripMenuItemExpensesReport.Click, AddressOf ExpensesViewToolStripMenuItem_Click
-        AddHandler Me.ToolStripMenuItemProjectsList.Click, AddressOf ProjectsViewToolStripMenuItem_Click
-        AddHandler Me.ToolStripMenuItemNewProject.Click, AddressOf OnProjectSelected
-        AddHandler Me.ToolStripMenuItemPrivateTasks.Click, AddressOf ActionConfig_MouseLeave
-        AddHandler Me.ToolStripMenuItemPublicTasks.Click, AddressOf ActionTasks_MouseEnter
-        AddHandler Me.ToolStripMenuItemAutoRemarks.Click, AddressOf ActionAutoRemarks_MouseEnter
-        AddHandler Me.ToolStripMenuItemCurrencies.Click, AddressOf ActionSettings_MouseEnter
-        AddHandler Me.ToolStripMenuItemExpensesTypes.Click, AddressOf ActionExpenses_MouseEnter
-        AddHandler Me.ToolStripMenuItemClients.Click, AddressOf ActionClient_MouseEnter
-        AddHandler Me.EmployeesListToolStripMenuItem.Click, AddressOf ActionComplain_MouseEnter
-        AddHandler Me.EmployeesRatesToolStripMenuItem.Click, AddressOf ActionEmployeesRate_MouseEnter
-        AddHandler Me.EmployeesTasksToolStripMenuItem.Click, AddressOf ActionTaskDB_MouseEnter
-        AddHandler Me.AssignEmployeesToProjectsToolStripMenuItem.Click, AddressOf RestoreWindowState
-        AddHandler Me.ToolStripMenuItemApplicationSettings.Click, AddressOf ToggleFormVisibility
+        AddHandler Me.ToolStripMenuItemRealTime.Click, AddressOf ToolStripMenuItemRealTime_Click
+        AddHandler Me.ToolStripMenuItemActivityReport.Click, AddressOf ToolStripMenuItemActivityReport_Click
+        AddHandler Me.ToolStripMenuItemExpensesReport.Click, AddressOf ToolStripMenuItemExpensesReport_Click
+        AddHandler Me.ToolStripMenuItemProjectsList.Click, AddressOf ToolStripMenuItemProjectsList_Click
+        AddHandler Me.ToolStripMenuItemNewProject.Click, AddressOf ToolStripMenuItemNewProject_Click
+        AddHandler Me.ToolStripMenuItemPrivateTasks.Click, AddressOf ToolStripMenuItemPrivateTasks_Click
+        AddHandler Me.ToolStripMenuItemPublicTasks.Click, AddressOf ToolStripMenuItemPublicTasks_Click
+        AddHandler Me.ToolStripMenuItemAutoRemarks.Click, AddressOf ToolStripMenuItemAutoRemarks_Click
+        AddHandler Me.ToolStripMenuItemCurrencies.Click, AddressOf ToolStripMenuItemCurrencies_Click
+        AddHandler Me.ToolStripMenuItemExpensesTypes.Click, AddressOf ToolStripMenuItemExpensesTypes_Click
+        AddHandler Me.ToolStripMenuItemClients.Click, AddressOf ToolStripMenuItemClients_Click
+        AddHandler Me.EmployeesListToolStripMenuItem.Click, AddressOf EmployeesListToolStripMenuItem_Click
+        AddHandler Me.EmployeesRatesToolStripMenuItem.Click, AddressOf EmployeesRatesToolStripMenuItem_Click
+        AddHandler Me.EmployeesTasksToolStripMenuItem.Click, AddressOf EmployeesTasksToolStripMenuItem_Click
+        AddHandler Me.AssignEmployeesToProjectsToolStripMenuItem.Click, AddressOf AssignEmployeesToProjectsToolStripMenuItem_Click
+        AddHandler Me.ToolStripMenuItemApplicationSettings.Click, AddressOf ToolStripMenuItemApplicationSettings_Click
         AddHandler Me.ToolStripMenuItemHelp.Click, AddressOf ShowHelp
-        AddHandler Me.ToolStripMenuItemExit.Click, AddressOf ExitActionToolStripMenuItem_Click
+        AddHandler Me.ToolStripMenuItemExit.Click, AddressOf ToolStripMenuItemExit_Click
     End Sub
 
     ' The list fields that ProcessTaskRows and RunTaskLoop fill (project IDs of cBoxProjectList; task type IDs
@@ -255,7 +255,7 @@ Partial Public Class frmSwitchTask
         btnStart.Enabled = CStr(_taskRowKey) <> "-1" AndAlso Not TimerTaskAndNotifyIcon.Enabled
     End Sub
 
-    ' The TasksList row of a started task (SaveTaskEntry in AddTask), saved at once.
+    ' The TasksList row of a started task (InvokeAddTaskRow in AddTask), saved at once.
     Private Sub AddTaskRow(ByVal taskId As String, ByVal taskType As String, ByVal price As Single, ByVal projectId As String, ByVal employeeId As String, ByVal taskDate As Date, ByVal startTime As Date, ByVal endTime As Date, ByVal remark As String, ByVal reducedMinutes As Integer, ByVal status As String)
         WeldaLioDbDataSet1.TasksList.AddTasksListRow(taskId, taskType, price, projectId, employeeId, taskDate, startTime, endTime, remark, reducedMinutes, status)
         TasksListTableAdapter1.Update(WeldaLioDbDataSet1.TasksList)

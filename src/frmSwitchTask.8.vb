@@ -19,57 +19,57 @@ Partial Public Class frmSwitchTask
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetProviderItem(forms As Object) As Object
+    Friend Shared Function GetMainForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetProviderData(forms As Object) As Object
+    Friend Shared Function GetBigPopUpForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmBigPopUp
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetProviderKey(forms As Object) As Object
+    Friend Shared Function GetWeldaLioMainForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmWeldaLioMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetProviderSnapshot(forms As Object) As Object
+    Friend Shared Function GetDataForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetProviderSource(forms As Object) As Object
+    Friend Shared Function GetApplicationSettingsForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmApplicationSettings
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetProviderText(forms As Object) As Object
+    Friend Shared Function GetPleaseWaitForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmPleaseWait
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetProviderRecord(forms As Object) As Object
+    Friend Shared Function GetConfirmSavingTaskForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmConfirmSavingTask
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetProviderSetting(forms As Object) As Object
+    Friend Shared Function GetAskUserIfToEndTaskForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmAskUserIfToEndTask
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetProviderCatalog(forms As Object) As Object
+    Friend Shared Function GetAskIfToReduceMinutesForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmAskIfToReduceMinutes
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetSharedConfigValue() As Object
+    Friend Shared Function GetMyComputer() As Object
         Return My.Computer
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetServerClock(computer As Object) As Object
+    Friend Shared Function GetComputerClock(computer As Object) As Object
         Return DirectCast(computer, Microsoft.VisualBasic.Devices.Computer).Clock
     End Function
 
@@ -304,7 +304,7 @@ Partial Public Class frmSwitchTask
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetMainTimer(mainForm As Object) As Object
+    Friend Shared Function GetVerifyPopupTimer(mainForm As Object) As Object
         Return DirectCast(mainForm, frmMain).TimerCountForVerifyPopup
     End Function
 
@@ -379,42 +379,42 @@ Partial Public Class frmSwitchTask
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshTaskView(form As Object)
+    Friend Shared Sub InvokeRunSwitchSequence(form As Object)
         DirectCast(form, frmSwitchTask).RunSwitchSequence()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ReloadFormData(form As Object)
+    Friend Shared Sub InvokeProcessTaskRows(form As Object)
         DirectCast(form, frmSwitchTask).ProcessTaskRows()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub UpdateStatusDisplay(form As Object)
+    Friend Shared Sub InvokeRunTaskLoop(form As Object)
         DirectCast(form, frmSwitchTask).RunTaskLoop()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeUpdateTimer(form As Object, endDate As Date)
+    Friend Shared Sub InvokeStopTaskAndSave(form As Object, endDate As Date)
         DirectCast(form, frmSwitchTask).StopTaskAndSave(endDate)
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunStartupChecks(form As Object)
+    Friend Shared Sub InvokeCenterPopUp(form As Object)
         DirectCast(form, frmSwitchTask).CenterPopUp()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ApplyFormLayout(form As Object)
+    Friend Shared Sub InvokePopulateTaskRates(form As Object)
         DirectCast(form, frmSwitchTask).PopulateTaskRates()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InitializeFormState(form As Object)
+    Friend Shared Sub InvokeCreateTaskLists(form As Object)
         DirectCast(form, frmSwitchTask).CreateTaskLists()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub SaveTaskEntry(form As Object, taskId As Object, taskType As Object, price As Single, projectId As Object, employeeId As Object, taskDate As Date, startTime As Date, endTime As Date, remark As Object, reducedMinutes As Integer, status As Object)
+    Friend Shared Sub InvokeAddTaskRow(form As Object, taskId As Object, taskType As Object, price As Single, projectId As Object, employeeId As Object, taskDate As Date, startTime As Date, endTime As Date, remark As Object, reducedMinutes As Integer, status As Object)
         DirectCast(form, frmSwitchTask).AddTaskRow(DirectCast(taskId, String), DirectCast(taskType, String), price, DirectCast(projectId, String), DirectCast(employeeId, String), taskDate, startTime, endTime, DirectCast(remark, String), reducedMinutes, DirectCast(status, String))
     End Sub
 

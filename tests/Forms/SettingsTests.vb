@@ -22,7 +22,7 @@ Public Class SettingsTests
     End Function
 
     Private Shared Function MainForm() As Form
-        Return Friendly(GetType(frmApplicationSettings), "ReadProviderItem", Friendly(GetType(frmApplicationSettings), "GetSharedToken"))
+        Return Friendly(GetType(frmApplicationSettings), "GetMainForm", Friendly(GetType(frmApplicationSettings), "GetFormsCollection"))
     End Function
 
     ' A new folder holding a database, made the main form's database (and backups) folder as frmMain makes it.
