@@ -15,7 +15,7 @@ Partial Public Class frmData
             intFirstRowIndex = GetFirstVisibleRowIndex(GetDataGridViewCurrency(Me))
 
             'check if only one row is selected to delete
-            Dim blnReturn As Boolean = InvokeAreCellsFromSameRow(Me, GetSelectedCells(GetDataGridViewCurrency(Me)))
+            Dim blnReturn As Boolean = InvokeIsSelectionContiguous(Me, GetSelectedCells(GetDataGridViewCurrency(Me)))
             If Not blnReturn Then
                 ShowMessageBox(NativeLoader.DecodeText("UABsAGUAYQBzAGUAIABzAGUAbABlAGMAdAAgAG8AbgBsAHkAIABvAG4AZQAgAHIAbwB3AC4A"), NativeLoader.DecodeText("TQB1AGwAdABpAHAAbABlACAAUgBvAHcAcwAgAFMAZQBsAGUAYwB0AGUAZAA="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
@@ -50,7 +50,7 @@ Partial Public Class frmData
                 Dim response2 As MsgBoxResult = ShowMsgBox(msg2, buttons2, title2)
 
                 If response2 = MsgBoxResult.Yes Then
-                    RefreshProjectsGrid(Me)
+                    InvokeRefreshSelection(Me)
                     IsDirty = True
                     SetControlEnabled(GetGroupBoxEditCurrencies(Me), False)
                     SetTextBoxText(GetCurrencyNameTextBox(Me), "")
@@ -72,9 +72,9 @@ Partial Public Class frmData
 
 #End Region
 
-    Private Sub OnFormLoad5(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DataGridViewCurrency_DoubleClick(ByVal sender As Object, ByVal e As EventArgs)
 
-        LoadTasksTypesGrid(Me)
+        InvokeLoadCurrencyDetails(Me)
 
     End Sub
 
@@ -84,7 +84,7 @@ Partial Public Class frmData
 
     End Sub
 
-    Private Sub EnterEditMode()
+    Private Sub BeginNewCurrency()
 
         Try
             IsDirty = True
@@ -97,15 +97,15 @@ Partial Public Class frmData
 
     End Sub
 
-    Private Sub HandleDeleteKey6(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DataGridViewCurrency_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
 
         If GetKeyCode(e) = Keys.Delete Then
-            LoadCurrencyGrid(Me)
+            InvokeDeleteCurrency(Me)
         End If
 
     End Sub
 
-    Private Sub OnRefreshClicked(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PanelCurrency_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs)
 
         FocusControl(GetDataGridViewCurrency(Me))
 
@@ -216,7 +216,7 @@ Partial Public Class frmData
 
                     Dim strCategory As String = ""
                     Try
-                        strCategory = GetTextBoxText(GetExpensesCategoryTextBox(Me))
+                        strCategory = GetTextBoxText(GetSupplierExpensesTextBox(Me))
                     Catch ex As Exception
                         strCategory = ""
                     End Try
@@ -235,7 +235,7 @@ Partial Public Class frmData
 
                     Try
                         Dim strOldDescription As String = GetTextBoxText(GetExpensesDescriptionTextBox(Me))
-                        Dim strOldCategory As String = GetTextBoxText(GetExpensesCategoryTextBox(Me))
+                        Dim strOldCategory As String = GetTextBoxText(GetSupplierExpensesTextBox(Me))
                         Dim strOldRemark As String = GetTextBoxText(GetExpensesRemarkTextBox(Me))
 
                         'check whether the description already exists
@@ -249,14 +249,14 @@ Partial Public Class frmData
                             Dim response As MsgBoxResult = ShowMsgBox(msg, buttons, title)
                             SetControlEnabled(GetGroupBoxExpenseDetails(Me), True)
                             SetTextBoxText(GetExpensesDescriptionTextBox(Me), strOldDescription)
-                            SetTextBoxText(GetExpensesCategoryTextBox(Me), strOldCategory)
+                            SetTextBoxText(GetSupplierExpensesTextBox(Me), strOldCategory)
                             SetTextBoxText(GetExpensesRemarkTextBox(Me), strOldRemark)
                             Exit Sub
                         End If
                     Catch ex As Exception
                     End Try
 
-                    SaveCurrencyRecord(Me, strNewId, strDescription, strCategory, strRemark)
+                    InvokeAddExpenseType(Me, strNewId, strDescription, strCategory, strRemark)
                     FillExpensesTypes(GetExpensesTypesTableAdapter(Me), GetExpensesTypes(GetWeldaLioDbDataSet(Me)))
 
                     Dim msgSaved As String = NativeLoader.DecodeText("")
@@ -267,7 +267,7 @@ Partial Public Class frmData
                     IsSaved = True
                     SetControlEnabled(GetGroupBoxExpenseDetails(Me), False)
                     SetTextBoxText(GetExpensesDescriptionTextBox(Me), "")
-                    SetTextBoxText(GetExpensesCategoryTextBox(Me), "")
+                    SetTextBoxText(GetSupplierExpensesTextBox(Me), "")
                     SetTextBoxText(GetExpensesRemarkTextBox(Me), "")
 
                 ElseIf Not IsSaved Then
@@ -284,7 +284,7 @@ Partial Public Class frmData
 
                     Dim strCategory As String = ""
                     Try
-                        strCategory = GetTextBoxText(GetExpensesCategoryTextBox(Me))
+                        strCategory = GetTextBoxText(GetSupplierExpensesTextBox(Me))
                     Catch ex As Exception
                         strCategory = ""
                     End Try
@@ -296,7 +296,7 @@ Partial Public Class frmData
                         strRemark = ""
                     End Try
 
-                    SaveTaskTypeRecord(Me, strTypeId, strDescription, strCategory, strRemark)
+                    InvokeUpdateExpenseType(Me, strTypeId, strDescription, strCategory, strRemark)
                     FillExpensesTypes(GetExpensesTypesTableAdapter(Me), GetExpensesTypes(GetWeldaLioDbDataSet(Me)))
 
                     ShowMessage(NativeLoader.DecodeText("RQB4AHAAZQBuAHMAZQAgAHcAYQBzACAAdQBwAGQAYQB0AGUAZAAhAA=="), NativeLoader.DecodeText("RQB4AHAAZQBuAHMAZQAgAFUAcABkAGEAdABlAGQA"), MessageBoxButtons.OK)
@@ -304,7 +304,7 @@ Partial Public Class frmData
                     IsSaved = True
                     SetControlEnabled(GetGroupBoxExpenseDetails(Me), False)
                     SetTextBoxText(GetExpensesDescriptionTextBox(Me), "")
-                    SetTextBoxText(GetExpensesCategoryTextBox(Me), "")
+                    SetTextBoxText(GetSupplierExpensesTextBox(Me), "")
                     SetTextBoxText(GetExpensesRemarkTextBox(Me), "")
                 End If
 

@@ -11,7 +11,7 @@ Partial Public Class frmData
 
     Private Sub DeleteExpenseType()
         Try
-            Dim sameRow As Boolean = InvokeAreCellsFromSameRow(Me, GetSelectedCells(GetDataGridViewExpenses(Me)))
+            Dim sameRow As Boolean = InvokeIsSelectionContiguous(Me, GetSelectedCells(GetDataGridViewExpenses(Me)))
             If Not sameRow Then
                 ShowMessageBox(StringDecoder.DecodeText("UABsAGUAYQBzAGUAIABzAGUAbABlAGMAdAAgAG8AbgBsAHkAIABvAG4AZQAgAHIAbwB3AC4A"), StringDecoder.DecodeText("TQB1AGwAdABpAHAAbABlACAAUgBvAHcAcwAgAFMAZQBsAGUAYwB0AGUAZAA="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return
@@ -51,11 +51,11 @@ Partial Public Class frmData
                     Me.IsSaved = True
                     SetControlEnabled(GetGroupBoxExpenseDetails(Me), False)
                     SetTextBoxText(GetExpensesDescriptionTextBox(Me), "")
-                    SetTextBoxText(GetExpensesCodeTextBox(Me), "")
+                    SetTextBoxText(GetSupplierExpensesTextBox2(Me), "")
                     SetTextBoxText(GetExpensesRemarkTextBox(Me), "")
                 End If
-                If IsControlEnabled(GetExpensesListTabBox(GetProviderCurrent(GetAppResources()))) Then
-                    ClearBigPopUpSelections(GetProviderCurrent(GetAppResources()))
+                If IsControlEnabled(GetExpensesListTabBox(GetBigPopUpForm(GetMyProjectForms()))) Then
+                    LoadBigPopUpProjectList(GetBigPopUpForm(GetMyProjectForms()))
                 End If
             End If
             FocusControl(GetDataGridViewExpenses(Me))
@@ -65,21 +65,21 @@ Partial Public Class frmData
     End Sub
 
 
-    Private Sub OnCancelClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub LinkLabelEditExpense_LinkClicked(ByVal sender As Object, ByVal e As EventArgs)
         Me.IsSaved = False
-        ClearProjectFields(Me)
+        InvokeRefreshExpenseTypes(Me)
     End Sub
 
-    Private Sub OnLinkClicked2(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
-        RefreshTasksTypesView(Me)
+    Private Sub LinkNewExpenseType_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+        InvokeBeginNewExpenseType(Me)
     End Sub
 
-    Private Sub EnterEditMode2()
+    Private Sub BeginNewExpenseType()
         Try
             Me.IsSaved = True
             SetControlEnabled(GetGroupBoxExpenseDetails(Me), True)
             SetTextBoxText(GetExpensesDescriptionTextBox(Me), "")
-            SetTextBoxText(GetExpensesCodeTextBox(Me), "")
+            SetTextBoxText(GetSupplierExpensesTextBox2(Me), "")
             SetTextBoxText(GetExpensesRemarkTextBox(Me), "")
         Catch ex As Exception
         End Try
@@ -128,7 +128,7 @@ Partial Public Class frmData
                 strExpensesTypeID = CStr(ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), StringDecoder.DecodeText("RQB4AHAAZQBuAHMAZQBUAHkAcABlAEkARABFAHgAcABlAG4AcwBlAHMAMgA="), Me._selectedIndex))))
                 SetControlEnabled(GetGroupBoxExpenseDetails(Me), True)
                 SetTextBoxText(GetExpensesDescriptionTextBox(Me), "")
-                SetTextBoxText(GetExpensesCodeTextBox(Me), "")
+                SetTextBoxText(GetSupplierExpensesTextBox2(Me), "")
                 SetTextBoxText(GetExpensesRemarkTextBox(Me), "")
                 Me._selectedIndex = GetBandIndex(GetCurrentGridRow(GetDataGridViewExpenses(Me)))
                 Me._currentKey3 = ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewExpenses(Me), StringDecoder.DecodeText("RQB4AHAAZQBuAHMAZQBUAHkAcABlAEkARABFAHgAcABlAG4AcwBlAHMAMgA="), Me._selectedIndex)))
@@ -137,7 +137,7 @@ Partial Public Class frmData
                 firstValue = CStr(ConvertToText(GetRowValue(dataRow, GetColumnName(GetExpensesTypes(GetWeldaLioDbDataSet(Me)), 2))))
                 secondValue = CStr(ConvertToText(GetRowValue(dataRow, GetColumnName(GetExpensesTypes(GetWeldaLioDbDataSet(Me)), 3))))
                 SetTextBoxText(GetExpensesDescriptionTextBox(Me), Me._currentDescription)
-                SetTextBoxText(GetExpensesCodeTextBox(Me), firstValue)
+                SetTextBoxText(GetSupplierExpensesTextBox2(Me), firstValue)
                 SetTextBoxText(GetExpensesRemarkTextBox(Me), secondValue)
             End If
         Catch ex As Exception
@@ -159,13 +159,13 @@ Partial Public Class frmData
 
     End Sub
 
-    Private Sub OnGridKeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DataGridViewExpenses_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
         If GetKeyCode(e) = Keys.Delete Then
-            ReloadProjectsExpensesView(Me)
+            InvokeDeleteExpenseType(Me)
         End If
     End Sub
 
-    Private Sub OnFormLoad2(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PanelExpenses_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs)
         FocusControl(GetDataGridViewExpenses(Me))
     End Sub
 

@@ -57,7 +57,7 @@ Partial Public Class frmData
 
         Try
 
-            RowConfirmed = InvokeAreCellsFromSameRow(Me, Me.dataGridViewEmployees.SelectedCells)
+            RowConfirmed = InvokeIsSelectionContiguous(Me, Me.dataGridViewEmployees.SelectedCells)
 
             If RowConfirmed = False Then
 
@@ -93,7 +93,7 @@ Partial Public Class frmData
             FirstRow = 0
             FirstRow = Me.dataGridViewEmployees.FirstDisplayedScrollingRowIndex
 
-            ShiftConfirmed = InvokeAreCellsFromSameRow(Me, Me.dataGridViewEmployees.SelectedCells)
+            ShiftConfirmed = InvokeIsSelectionContiguous(Me, Me.dataGridViewEmployees.SelectedCells)
 
             If ShiftConfirmed = False Then
 
@@ -136,7 +136,7 @@ Partial Public Class frmData
 
                 Try
 
-                    If EmployeeName = GetEmployeeProjectsLabel(GetProviderCurrent(GetAppResources())).Text Or EmployeeName = GetEmployeeAwayLabel(GetProviderCurrent(GetAppResources())).Text Or EmployeeName = GetEmployeeExpensesLabel(GetProviderCurrent(GetAppResources())).Text Then
+                    If EmployeeName = GetEmployeeProjectsLabel(GetBigPopUpForm(GetMyProjectForms())).Text Or EmployeeName = GetEmployeeAwayLabel(GetBigPopUpForm(GetMyProjectForms())).Text Or EmployeeName = GetEmployeeExpensesLabel(GetBigPopUpForm(GetMyProjectForms())).Text Then
 
                         Dim Msg As String
                         Dim Style As MsgBoxStyle
@@ -198,7 +198,7 @@ Partial Public Class frmData
 
                     If Item = MsgBoxResult.Yes Then
 
-                        Call RefreshEmployeeSummary(Me)
+                        Call InvokeDeleteSelectedEmployee(Me)
 
                     End If
 
@@ -229,8 +229,8 @@ Partial Public Class frmData
 
             Me.dataGridViewEmployees.Focus()
 
-            If GetEntryValue(GetAppResources()).Visible Then
-                Call RefreshProjectDetails(GetEntryValue(GetAppResources()))
+            If GetProjectForm(GetMyProjectForms()).Visible Then
+                Call InvokeSyncProjectRows(GetProjectForm(GetMyProjectForms()))
             End If
 
         Catch ex As Exception
@@ -251,8 +251,8 @@ Partial Public Class frmData
 
             End If
 
-            GetDescriptionBox(Me).DropDownStyle = ComboBoxStyle.DropDownList
-            GetDescriptionBox(Me).SelectedIndex = 2
+            GetDescriptionComboBox(Me).DropDownStyle = ComboBoxStyle.DropDownList
+            GetDescriptionComboBox(Me).SelectedIndex = 2
 
             IsEditMode = True
 
@@ -264,8 +264,8 @@ Partial Public Class frmData
             GetEmployeeNameTextBox(Me).Text = ""
             GetEmployeeNameTextBox(Me).Enabled = True
 
-            GetDescriptionBox(Me).Text = StringDecoder.DecodeText("")
-            GetDescriptionBox(Me).Enabled = True
+            GetDescriptionComboBox(Me).Text = StringDecoder.DecodeText("")
+            GetDescriptionComboBox(Me).Enabled = True
 
             GetPasswordTextBox(Me).Text = ""
             GetPasswordTextBox(Me).Enabled = True
@@ -322,27 +322,27 @@ Partial Public Class frmData
 
 #Region " Event "
 
-    Private Sub OnHelpLinkClicked3(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabelEditEmployee_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 
-        Call ReloadTasksListView(Me)
-
-    End Sub
-
-    Private Sub OnReportLinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-
-        Call RefreshBigPopUpData(Me)
+        Call InvokeConfirmSingleRowSelection(Me)
 
     End Sub
 
-    Private Sub RefreshOnLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LinkLabelDeleteEmployee_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+
+        Call InvokeDeleteEmployee(Me)
+
+    End Sub
+
+    Private Sub DataGridViewEmployees_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Call InvokeShowEmployeeDetails(Me)
 
     End Sub
 
-    Private Sub OnBackLinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkNewEmployee_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 
-        Call RefreshTasksSummary(Me)
+        Call InvokeInitializeEmployeeControls(Me)
 
     End Sub
 

@@ -173,7 +173,7 @@ Partial Public Class frmData
             Next 'intRowIndex
             
             Try
-                InvokeRefreshComboItems(Me)
+                InvokeValidateGridRows(Me)
             Catch exc As Exception
                 'not critical
             End Try
@@ -203,7 +203,7 @@ Partial Public Class frmData
         _isMouseDown = True
     End Sub
     
-    Private Sub UpdateLabelState(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxRatesProjects_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim strCurrency As String
         Dim strProjectId As String
         If _isMouseDown Then
@@ -213,12 +213,12 @@ Partial Public Class frmData
                 strProjectId = DirectCast(ConvertToText(GetListItemAt(_dataSource, GetComboSelectedIndex(GetRatesProjectsComboBox(Me)))), String)
                 strCurrency = DirectCast(ConvertToText(GetRowValue(FindProjectById(GetProjectsTable(GetWeldaLioDbDataSet(Me)), strProjectId), GetColumnName(GetProjectsTable(GetWeldaLioDbDataSet(Me)), 4))), String)
                 SetComboBoxText(GetRateCurrencyComboBox(Me), strCurrency)
-                RefreshSettingsView(Me)
+                InvokeLoadDataViewRows(Me)
             End If
         End If
     End Sub
 
-    Private Sub CaptureSelectedValue(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxRatesTasks_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If IsCheckBoxChecked(GetRatesByTaskCheckBox(Me)) Then
             PendingValue = ConvertToText(GetListItemAt(_filterSource, GetComboSelectedIndex(GetRatesTasksComboBox(Me))))
         End If
@@ -232,19 +232,19 @@ Partial Public Class frmData
         FocusControl(GetDataGridViewRates(Me))
     End Sub
     
-    Private Sub OnFirstLinkClicked( _
+    Private Sub lnkEditRate_LinkClicked( _
   ByVal sender As System.Object, _
   ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 
-        LoadBigPopUpLists(Me)
+        InvokeSaveRate(Me)
 
     End Sub
     
-    Private Sub OnSecondLinkClicked( _
+    Private Sub lnkNewRate_LinkClicked( _
   ByVal sender As System.Object, _
   ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 
-        HandleSecondLink(Me)
+        InvokeInitializeControls2(Me)
 
     End Sub
 
@@ -257,20 +257,20 @@ Partial Public Class frmData
         SetControlEnabled(GetRatesByTaskCheckBox(Me), True)
         SetControlEnabled(GetEmployeesCheckedListBox(Me), True)
         SetTextBoxText(GetRateHourPriceTextBox(Me), "")
-        SetComboSelectedItem(GetRateCurrencyComboBox(Me), DirectCast(GetBoundDataSource(GetAppResources()), frmMain).ObjectValue5)
+        SetComboSelectedItem(GetRateCurrencyComboBox(Me), DirectCast(GetMainForm(GetMyProjectForms()), frmMain).ObjectValue5)
         SetControlEnabled(GetRateCurrencyComboBox(Me), True)
     End Sub
       
-    Private Sub HandleDeleteKey7(ByVal sender As Object, _
+    Private Sub DataGridViewAutoRemarks_KeyDown(ByVal sender As Object, _
            ByVal e As System.Windows.Forms.KeyEventArgs)
 
         If GetKeyCode(e) = Keys.Delete Then
-            RefreshAllGrids(Me)
+            InvokeConfirmDelete(Me)
         End If
         
     End Sub
     
-    Private Sub OnRefreshRequested(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DataGridViewAutoRemarks_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
         FocusControl(GetDataGridViewAutoRemarks(Me))
     End Sub
 End Class

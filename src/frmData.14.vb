@@ -73,7 +73,7 @@ Partial Public Class frmData
                 If GetRowCount(GetTableRows(GetEmployeesRates(GetWeldaLioDbDataSet(Me)))) > 0 Then
                     If applyToAll Then
                         rateId = CStr(GetRowValueAt(GetRowAt(GetTableRows(GetEmployeesRates(GetWeldaLioDbDataSet(Me))), 0), 0))
-                        AddAutoNoteEntry(Me, rateId, employeeId, PrimaryFilter, PendingValue, currency, remark, entryDate, hourPrice)
+                        InvokeFillRateRow(Me, rateId, employeeId, PrimaryFilter, PendingValue, currency, remark, entryDate, hourPrice)
                         UpdateEmployeeRates(GetEmployeesRatesTableAdapter(Me), GetEmployeesRates(GetWeldaLioDbDataSet(Me)))
                     Else
                         employeeName = CStr(GetEmployeeName(FindEmployeeById(GetEmployees(GetWeldaLioDbDataSet(Me)), employeeId)))
@@ -83,7 +83,7 @@ Partial Public Class frmData
                         answer = MsgBox(message, style, title)
                         If answer = MsgBoxResult.Yes Then
                             rateId = CStr(GetRowValueAt(GetRowAt(GetTableRows(GetEmployeesRates(GetWeldaLioDbDataSet(Me))), 0), 0))
-                            AddAutoNoteEntry(Me, rateId, employeeId, PrimaryFilter, PendingValue, currency, remark, entryDate, hourPrice)
+                            InvokeFillRateRow(Me, rateId, employeeId, PrimaryFilter, PendingValue, currency, remark, entryDate, hourPrice)
                             ratesSaved = True
                             If Not asked And GetCheckedItemCount(GetCheckedItems(GetEmployeesCheckedListBox(Me))) > 1 Then
                                 allMessage = StringDecoder.DecodeText("")
@@ -98,16 +98,16 @@ Partial Public Class frmData
                         End If
                     End If
                 Else
-                    AddEmployeeRateEntry(Me, rateId, employeeId, PrimaryFilter, PendingValue, currency, remark, entryDate, hourPrice)
+                    InvokeFillEmployeeRateRow(Me, rateId, employeeId, PrimaryFilter, PendingValue, currency, remark, entryDate, hourPrice)
                     UpdateEmployeeRates(GetEmployeesRatesTableAdapter(Me), GetEmployeesRates(GetWeldaLioDbDataSet(Me)))
                     ratesSaved = True
                 End If
             Next
-            InvokeFillComboBoxes(Me)
+            InvokeLoadRateGrid(Me)
             If ratesSaved Then
-                SetText(GetCurrentItem(GetAppResources()), StringDecoder.DecodeText("UgBhAHQAZQBzACAAUwBhAHYAZQBkAA=="))
-                SetLabelText(GetTaskSavedLabel(GetCurrentItem(GetAppResources())), StringDecoder.DecodeText("UgBhAHQAZQBzACAAcwBhAHYAZQBkACAAIQA="))
-                ShowControl(GetCurrentItem(GetAppResources()))
+                SetText(GetConfirmSavingItemForm(GetMyProjectForms()), StringDecoder.DecodeText("UgBhAHQAZQBzACAAUwBhAHYAZQBkAA=="))
+                SetLabelText(GetTaskSavedLabel(GetConfirmSavingItemForm(GetMyProjectForms())), StringDecoder.DecodeText("UgBhAHQAZQBzACAAcwBhAHYAZQBkACAAIQA="))
+                ShowControl(GetConfirmSavingItemForm(GetMyProjectForms()))
             End If
         Catch ex As Exception
             Dim errorMessage As String = StringDecoder.DecodeText("RQByAHIAbwByACAAbwBjAGMAdQByAHIAZQBkACAAdwBoAGUAbgAgAHQAcgB5AGkAbgBnACAAdABvACAAcwBhAHYAZQAgAHQAaABlACAAcgBhAHQAZQAoAHMAKQAuACAAUABsAGUAYQBzAGUAIAB0AHIAeQAgAHMAYQB2AGkAbgBnACAAYQBnAGEAaQBuACAAKAA5ADIAMwA0ADkAOAAxADIAMwApAC4A")
@@ -151,11 +151,11 @@ Partial Public Class frmData
         UpdateEmployeeRates(GetEmployeesRatesTableAdapter(Me), GetEmployeesRates(GetWeldaLioDbDataSet(Me)))
     End Sub
 
-    Private Sub OnRefreshRequested2(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtBoxRemarkClient_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
         AssignToolTipText(GetToolTip1(Me), GetRemarkClientTextBox(Me), GetTextBoxText(GetRemarkClientTextBox(Me)))
     End Sub
 
-    Private Sub LoadProjects()
+    Private Sub LoadRateProjects()
         Dim projectsView As DataView
         Dim projectCount As Integer, i As Integer
         Dim rateType As String, clientId As String

@@ -39,7 +39,7 @@ Partial Public Class frmData
 
     End Sub
 
-    Private Sub ProcessDataRows()
+    Private Sub LoadRateCurrencies()
 
         Dim i As Integer
         Dim currencyRow As DataRow
@@ -74,7 +74,7 @@ Partial Public Class frmData
         Dim result As MsgBoxResult
 
         Try
-            isSingleRow = InvokeAreCellsFromSameRow(Me, GetSelectedCells(GetDataGridViewRates(Me)))
+            isSingleRow = InvokeIsSelectionContiguous(Me, GetSelectedCells(GetDataGridViewRates(Me)))
 
             If Not isSingleRow Then
                 ShowMessageBox(StringDecoder.DecodeText("UABsAGUAYQBzAGUAIABzAGUAbABlAGMAdAAgAG8AbgBsAHkAIABvAG4AZQAgAHIAbwB3AC4A"), StringDecoder.DecodeText("TQB1AGwAdABpAHAAbABlACAAUgBvAHcAcwAgAFMAZQBsAGUAYwB0AGUAZAA="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -118,13 +118,13 @@ Partial Public Class frmData
             rateRow = CType(FindRow(GetTableRows(GetEmployeesRates(GetWeldaLioDbDataSet(Me))), key), DataRow)
             DeleteRow(rateRow)
             UpdateEmployeeRates(GetEmployeesRatesTableAdapter(Me), GetEmployeesRates(GetWeldaLioDbDataSet(Me)))
-            InvokeFillComboBoxes(Me)
+            InvokeLoadRateGrid(Me)
         End If
 
     End Sub
 
-    Private Sub HandleLinkClicked2(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
-        SaveAllChanges(Me)
+    Private Sub lnkDeleteRate_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+        InvokeConfirmAndDeleteRow(Me)
     End Sub
 
     Private Sub ValidateGridRows()
@@ -159,24 +159,24 @@ Partial Public Class frmData
 
     End Sub
 
-    Private Sub HandleDeleteKey2(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub DataGridViewRates_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
         If GetKeyCode(e) = Keys.Delete Then
-            SaveAllChanges(Me)
+            InvokeConfirmAndDeleteRow(Me)
         End If
     End Sub
 
-    Private Sub HandleGridMouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
-        LoadBigPopUpLists(Me)
+    Private Sub DataGridViewRates_MouseDoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs)
+        InvokeSaveRate(Me)
     End Sub
 
-    Private Sub HandleFormLoad(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub PanelEmployeesRates_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs)
 
-        InvokeResetLayout(Me)
+        InvokeLoadRateProjects(Me)
 
         If GetControlVisible(GetRatesProjectsComboBox(Me)) Then
             Try
                 SetComboSelectedIndex(GetRatesProjectsComboBox(Me), 0)
-                RefreshSettingsView(Me)
+                InvokeLoadDataViewRows(Me)
             Catch ex As Exception
             End Try
         End If
@@ -185,10 +185,10 @@ Partial Public Class frmData
 
     Private Sub ValidateBeforeSave()
 
-        ResetClientState(Me)
+        LoadAssignEmployeesToProjects(Me)
         SetStatusText("")
-        InvokeReloadTasks(Me)
-        ReloadProjectList(Me)
+        InvokeLoadAssignProjects(Me)
+        InvokeMarkObsoleteAssignments(Me)
 
         If _hasErrors Then
             MsgBox(StringDecoder.DecodeText("TwBiAHMAbwBsAGUAdABlACAAYQBzAHMAaQBnAG4AbQBlAG4AdABzACAAdwBlAHIAZQAgAGYAbwB1AG4AZAAgAGEAbgBkACAAbQBhAHIAawBlAGQAIABpAG4AIAByAGUAZAAuAA0ACgBUAGgAZQB5ACAAcgBlAGwAYQB0AGUAIAB0AG8AIABvAG4AZQAgAG8AcgAgAG0AbwByAGUAIABvAGYAIAB0AGgAZQAgAGYAbwBsAGwAbwB3AGkAbgBnADoADQAKAA0ACgAxACkAIABOAG8AbgBlACAAZQB4AGkAcwB0AGkAbgBnACAAZQBtAHAAbABvAHkAZQBlAC4ADQAKADIAKQAgAE4AbwBuAGUAIABlAHgAaQBzAHQAaQBuAGcAIABwAHIAbwBqAGUAYwB0AC4ADQAKAA0ACgBQAGwAZQBhAHMAZQAgAHIAZQB2AGkAZQB3ACAAdABoAGUAIABhAHMAcwBpAGcAbgBtAGUAbgB0AHMAIABhAG4AZAAgAGQAZQBsAGUAdABlACAAdABoAGUAIABvAGIAcwBvAGwAZQB0AGUAIABvAG4AZQBzACAAbQBhAG4AdQBhAGwAbAB5AC4A"), MsgBoxStyle.Exclamation, StringDecoder.DecodeText(""))
@@ -196,11 +196,11 @@ Partial Public Class frmData
 
     End Sub
 
-    Private Sub HandleButtonClick(ByVal sender As Object, ByVal e As EventArgs)
-        ReloadEmployeeList(Me)
+    Private Sub btnSaveEmployeesAassignments_Click(ByVal sender As Object, ByVal e As EventArgs)
+        InvokeSaveEmployeeAssignments(Me)
     End Sub
 
-    Private Sub HandleSecondLinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabelNewAssign_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
         SetControlEnabled(GetGroupBoxEmployeesToProjects(Me), True)
     End Sub
 
@@ -217,7 +217,7 @@ Partial Public Class frmData
         Try
             firstRowIndex = 0
             firstRowIndex = GetFirstVisibleRowIndex(GetDataGridViewEmployeesToProjects(Me))
-            isSingleRow = InvokeAreCellsFromSameRow(Me, GetSelectedCells(GetDataGridViewEmployeesToProjects(Me)))
+            isSingleRow = InvokeIsSelectionContiguous(Me, GetSelectedCells(GetDataGridViewEmployeesToProjects(Me)))
 
             If Not isSingleRow Then
                 ShowMessageBox(StringDecoder.DecodeText("UABsAGUAYQBzAGUAIABzAGUAbABlAGMAdAAgAG8AbgBsAHkAIABvAG4AZQAgAHIAbwB3AC4A"), StringDecoder.DecodeText("TQB1AGwAdABpAHAAbABlACAAUgBvAHcAcwAgAFMAZQBsAGUAYwB0AGUAZAA="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -236,9 +236,9 @@ Partial Public Class frmData
                     assignRow = CType(FindRow(GetTableRows(GetAssignEmployeesToProjects(GetWeldaLioDbDataSet(Me))), _selectedId), DataRow)
                     DeleteRow(assignRow)
                     UpdateAssignments(GetAssignEmployeesToProjectsTableAdapter(Me), GetAssignEmployeesToProjects(GetWeldaLioDbDataSet(Me)))
-                    ResetClientState(Me)
-                    SetTimerInterval(GetPopUpTimer(GetProviderCurrent(GetAppResources())), 100)
-                    StartTimer(GetPopUpTimer(GetProviderCurrent(GetAppResources())))
+                    LoadAssignEmployeesToProjects(Me)
+                    SetTimerInterval(GetPopUpTimer(GetBigPopUpForm(GetMyProjectForms())), 100)
+                    StartTimer(GetPopUpTimer(GetBigPopUpForm(GetMyProjectForms())))
 
                     If firstRowIndex <> -1 Then
                         SetFirstVisibleRowIndex(GetDataGridViewEmployeesToProjects(Me), firstRowIndex)

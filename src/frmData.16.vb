@@ -10,11 +10,11 @@ Partial Public Class frmData
 
 #Region "Buttons"
 
-    Private Sub HandleLinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        Call ReloadAssignments(Me)
+    Private Sub LinkLabelDeleteAssign_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        Call InvokeSaveSelectedRow(Me)
     End Sub
 
-    Private Sub HandleSaveClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBoxRatesByProject_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         If IsCheckBoxChecked(GetRatesByProjectCheckBox(Me)) Then
 
@@ -24,13 +24,13 @@ Partial Public Class frmData
 
             If _ratesProjectsPending Then
 
-                Call InvokeResetLayout(Me)
+                Call InvokeLoadRateProjects(Me)
 
                 If GetComboItemCount(GetComboBoxItems(GetRatesProjectsComboBox(Me))) > 0 Then
 
                     SetComboSelectedIndex(GetRatesProjectsComboBox(Me), 0)
                     PrimaryFilter = ConvertToText(GetListItemAt(_dataSource, GetComboSelectedIndex(GetRatesProjectsComboBox(Me))))
-                    Call RefreshSettingsView(Me)
+                    Call InvokeLoadDataViewRows(Me)
 
                 Else
 
@@ -51,7 +51,7 @@ Partial Public Class frmData
             SetControlVisible(GetAnyProjectComboBox(Me), True)
 
             PrimaryFilter = NativeLoader.DecodeText("LQAxAA==")
-            Call RefreshSettingsView(Me)
+            Call InvokeLoadDataViewRows(Me)
 
         End If
 
@@ -274,7 +274,7 @@ Partial Public Class frmData
 
                     ElseIf GetRowCount(GetTableRows(GetAssignEmployeesToProjects(GetWeldaLioDbDataSet(Me)))) = 0 Then
 
-                        Call AddAssignment(Me, assignmentId, employeeId, projectId)
+                        Call InvokeUpdateAssignmentRow(Me, assignmentId, employeeId, projectId)
 
                         UpdateAssignments(GetAssignEmployeesToProjectsTableAdapter(Me), GetAssignEmployeesToProjects(GetWeldaLioDbDataSet(Me)))
 
@@ -286,7 +286,7 @@ Partial Public Class frmData
 
             Next
 
-            Call ResetClientState(Me)
+            Call LoadAssignEmployeesToProjects(Me)
 
             If saved Then
 
@@ -297,16 +297,16 @@ Partial Public Class frmData
 
                 End If
 
-                SetText(GetCurrentItem(GetAppResources()), NativeLoader.DecodeText(""))
-                SetLabelText(GetTaskSavedLabel(GetCurrentItem(GetAppResources())), NativeLoader.DecodeText("QQBzAHMAaQBnAG4AbQBlAG4AdABzACAAcwBhAHYAZQBkACAAIQA="))
-                Call ShowControl(GetCurrentItem(GetAppResources()))
+                SetText(GetConfirmSavingItemForm(GetMyProjectForms()), NativeLoader.DecodeText(""))
+                SetLabelText(GetTaskSavedLabel(GetConfirmSavingItemForm(GetMyProjectForms())), NativeLoader.DecodeText("QQBzAHMAaQBnAG4AbQBlAG4AdABzACAAcwBhAHYAZQBkACAAIQA="))
+                Call ShowControl(GetConfirmSavingItemForm(GetMyProjectForms()))
 
             End If
 
             SetControlEnabled(GetGroupBoxEmployeesToProjects(Me), False)
 
-            SetTimerInterval(GetPopUpTimer(GetProviderCurrent(GetAppResources())), 100)
-            Call StartTimer(GetPopUpTimer(GetProviderCurrent(GetAppResources())))
+            SetTimerInterval(GetPopUpTimer(GetBigPopUpForm(GetMyProjectForms())), 100)
+            Call StartTimer(GetPopUpTimer(GetBigPopUpForm(GetMyProjectForms())))
 
             Call FocusControl(GetDataGridViewEmployeesToProjects(Me))
 

@@ -9,14 +9,14 @@ Partial Public Class frmData
         Try
             _isLoading = True
             SetControlEnabled(GetGroupBoxClients(Me), True)
-            ApplyLayoutChanges(Me)
+            InvokeClearClientFields(Me)
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub HandleDeleteKey4(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub DataGridViewClients_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If GetKeyCode(e) = Keys.Delete Then
-            UpdateStatusBar(Me)
+            InvokeFindClientRow(Me)
         End If
     End Sub
 
@@ -158,11 +158,11 @@ Partial Public Class frmData
         SetTextBoxText(GetRemarkClientTextBox(Me), "")
     End Sub
 
-    Private Sub HandleMouseDownLock(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ComboBoxParentReportTypeReports_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         SetControlVisible(GetLabelSelectReport(Me), False)
     End Sub
 
-    Private Sub ArrangeControlsOnResize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonByProjectsSubReports_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         If GetControlWidth(GetCheckedListBoxProjectsSubReports(Me)) = GetControlWidth(GetSubReportsPanel(Me)) - 20 Then
             SetButtonBaseBackColor(GetButtonByProjectsSubReports(Me), GetGainsboroColor())
             CompleteLayout(Me)
@@ -170,7 +170,7 @@ Partial Public Class frmData
             SetControlWidth(GetCheckedListBoxProjectsSubReports(Me), GetControlWidth(GetSubReportsPanel(Me)) - 20)
             SetControlLeft(GetCheckedListBoxProjectsSubReports(Me), 10)
             BringControlToFront(GetCheckedListBoxProjectsSubReports(Me))
-            ToggleSidePanel(Me)
+            InvokeResetSubReportButtonColors(Me)
             SetButtonBaseBackColor(GetButtonByProjectsSubReports(Me), GetNavyColor())
             SetControlWidth(GetCheckedListBoxEmployeesSubReports(Me), _defaultLimit)
             SetControlWidth(GetCheckedListBoxTasksSubReports(Me), _defaultLimit)
@@ -184,7 +184,7 @@ Partial Public Class frmData
         End If
     End Sub
 
-    Private Sub ArrangeControlsOnLoad(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonByEmployeesSubReports_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         If GetControlWidth(GetCheckedListBoxEmployeesSubReports(Me)) = GetControlWidth(GetSubReportsPanel(Me)) - 20 Then
             SetButtonBaseBackColor(GetButtonByEmployeesSubReports(Me), GetGainsboroColor())
             CompleteLayout(Me)
@@ -192,7 +192,7 @@ Partial Public Class frmData
             SetControlWidth(GetCheckedListBoxEmployeesSubReports(Me), GetControlWidth(GetSubReportsPanel(Me)) - 20)
             SetControlLeft(GetCheckedListBoxEmployeesSubReports(Me), 10)
             BringControlToFront(GetCheckedListBoxEmployeesSubReports(Me))
-            ToggleSidePanel(Me)
+            InvokeResetSubReportButtonColors(Me)
             SetButtonBaseBackColor(GetButtonByEmployeesSubReports(Me), GetNavyColor())
             SetControlWidth(GetCheckedListBoxProjectsSubReports(Me), _defaultLimit)
             SetControlWidth(GetCheckedListBoxTasksSubReports(Me), _defaultLimit)
@@ -214,7 +214,7 @@ Partial Public Class frmData
             SetControlWidth(GetCheckedListBoxTasksSubReports(Me), GetControlWidth(GetSubReportsPanel(Me)) - 20)
             SetControlLeft(GetCheckedListBoxTasksSubReports(Me), 10)
             BringControlToFront(GetCheckedListBoxTasksSubReports(Me))
-            ToggleSidePanel(Me)
+            InvokeResetSubReportButtonColors(Me)
             SetButtonBaseBackColor(GetButtonByTasksSubReports(Me), GetNavyColor())
             SetControlWidth(GetCheckedListBoxProjectsSubReports(Me), _defaultLimit)
             SetControlWidth(GetCheckedListBoxEmployeesSubReports(Me), _defaultLimit)
@@ -228,7 +228,7 @@ Partial Public Class frmData
         End If
     End Sub
 
-    Private Sub ArrangeControlsOnScroll(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonBySubTasksSubReports_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         If GetControlWidth(GetCheckedListBoxSubTasksSubReports(Me)) = GetControlWidth(GetSubReportsPanel(Me)) - 20 Then
             SetButtonBaseBackColor(GetButtonBySubTasksSubReports(Me), GetGainsboroColor())
             CompleteLayout(Me)
@@ -236,7 +236,7 @@ Partial Public Class frmData
             SetControlWidth(GetCheckedListBoxSubTasksSubReports(Me), GetControlWidth(GetSubReportsPanel(Me)) - 20)
             SetControlLeft(GetCheckedListBoxSubTasksSubReports(Me), 10)
             BringControlToFront(GetCheckedListBoxSubTasksSubReports(Me))
-            ToggleSidePanel(Me)
+            InvokeResetSubReportButtonColors(Me)
             SetButtonBaseBackColor(GetButtonBySubTasksSubReports(Me), GetNavyColor())
             SetControlWidth(GetCheckedListBoxProjectsSubReports(Me), _defaultLimit)
             SetControlWidth(GetCheckedListBoxEmployeesSubReports(Me), _defaultLimit)

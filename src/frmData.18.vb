@@ -8,11 +8,11 @@ Partial Public Class frmData
     ''' calls. It is also what the method returns when no title matches.
     ''' </summary>
     Private _statusText As Object
-    Private _itemList As Object
-    Private _logWriter As Object
-    Private _itemsSource As Object
-    Private _errorWriter As Object
-    Private _dataView As Object
+    Private _subReportProjects As Object
+    Private _subReportEmployees As Object
+    Private _subReportTasks As Object
+    Private _subReportSubTasks As Object
+    Private _subReportExpenses As Object
     Private _infoLabel As Object
     Private _reportTitle As Object
     Private _dateBox As Object
@@ -88,7 +88,7 @@ Partial Public Class frmData
 
     ''' <summary>
     ''' Builds one text from the ticked entries of the projects sub-report list. Each ticked entry
-    ''' adds the _itemList element just before the one that matches its text, followed by the same
+    ''' adds the _subReportProjects element just before the one that matches its text, followed by the same
     ''' separator every time. A non-empty result therefore always ends with that separator, and
     ''' nothing ticked gives "".
     ''' </summary>
@@ -107,12 +107,12 @@ Partial Public Class frmData
                 If IsCheckedListItem(GetCheckedListBoxProjectsSubReports(Me), index) Then
                     Try
                         tempValue = CStr(ConvertToText(GetListBoxItem(GetCheckedListBoxItems(GetCheckedListBoxProjectsSubReports(Me)), index)))
-                        ' Example: if _itemList holds A, B, C and the ticked text is B at position
+                        ' Example: if _subReportProjects holds A, B, C and the ticked text is B at position
                         ' 1, the element at position 0, A, is appended below.
-                        Selected = ArrayListIndexOf(_itemList, tempValue)
+                        Selected = ArrayListIndexOf(_subReportProjects, tempValue)
                         ' Any exception while handling one entry is swallowed by the inner Catch.
                         ' That entry is left out and the loop goes on with the next index.
-                        ReadItemTexts = CStr(ConcatThreeStrings(ReadItemTexts, ConvertToText(GetListItemAt(_itemList, Selected - 1)), NativeLoader.DecodeText("JQA=")))
+                        ReadItemTexts = CStr(ConcatThreeStrings(ReadItemTexts, ConvertToText(GetListItemAt(_subReportProjects, Selected - 1)), NativeLoader.DecodeText("JQA=")))
                     Catch itemError As Exception
                     End Try
                 End If
@@ -129,7 +129,7 @@ Partial Public Class frmData
 
     ''' <summary>
     ''' Same steps and edge cases as ReadItemTexts, for the employees sub-report list, looking
-    ''' entries up in _logWriter.
+    ''' entries up in _subReportEmployees.
     ''' </summary>
     Private Function ReadNameTexts() As String
         Dim numSelected As Integer
@@ -144,8 +144,8 @@ Partial Public Class frmData
                 If IsCheckedListItem(GetCheckedListBoxEmployeesSubReports(Me), index) Then
                     Try
                         tempValue = CStr(ConvertToText(GetListBoxItem(GetCheckedListBoxItems(GetCheckedListBoxEmployeesSubReports(Me)), index)))
-                        Selected = ArrayListIndexOf(_logWriter, tempValue)
-                        ReadNameTexts = CStr(ConcatThreeStrings(ReadNameTexts, ConvertToText(GetListItemAt(_logWriter, Selected - 1)), NativeLoader.DecodeText("JQA=")))
+                        Selected = ArrayListIndexOf(_subReportEmployees, tempValue)
+                        ReadNameTexts = CStr(ConcatThreeStrings(ReadNameTexts, ConvertToText(GetListItemAt(_subReportEmployees, Selected - 1)), NativeLoader.DecodeText("JQA=")))
                     Catch itemError As Exception
                     End Try
                 End If
@@ -159,7 +159,7 @@ Partial Public Class frmData
 
     ''' <summary>
     ''' Same steps and edge cases as ReadItemTexts, for the tasks sub-report list, looking entries
-    ''' up in _itemsSource.
+    ''' up in _subReportTasks.
     ''' </summary>
     Private Function ReadPathTexts() As String
         Dim numSelected As Integer
@@ -174,8 +174,8 @@ Partial Public Class frmData
                 If IsCheckedListItem(GetCheckedListBoxTasksSubReports(Me), index) Then
                     Try
                         tempValue = CStr(ConvertToText(GetListBoxItem(GetCheckedListBoxItems(GetCheckedListBoxTasksSubReports(Me)), index)))
-                        Selected = ArrayListIndexOf(_itemsSource, tempValue)
-                        ReadPathTexts = CStr(ConcatThreeStrings(ReadPathTexts, ConvertToText(GetListItemAt(_itemsSource, Selected - 1)), NativeLoader.DecodeText("JQA=")))
+                        Selected = ArrayListIndexOf(_subReportTasks, tempValue)
+                        ReadPathTexts = CStr(ConcatThreeStrings(ReadPathTexts, ConvertToText(GetListItemAt(_subReportTasks, Selected - 1)), NativeLoader.DecodeText("JQA=")))
                     Catch itemError As Exception
                     End Try
                 End If
@@ -189,7 +189,7 @@ Partial Public Class frmData
 
     ''' <summary>
     ''' Same steps and edge cases as ReadItemTexts, for the sub-tasks sub-report list, looking
-    ''' entries up in _errorWriter.
+    ''' entries up in _subReportSubTasks.
     ''' </summary>
     Private Function ReadTagTexts() As String
         Dim numSelected As Integer
@@ -204,8 +204,8 @@ Partial Public Class frmData
                 If IsCheckedListItem(GetCheckedListBoxSubTasksSubReports(Me), index) Then
                     Try
                         tempValue = CStr(ConvertToText(GetListBoxItem(GetCheckedListBoxItems(GetCheckedListBoxSubTasksSubReports(Me)), index)))
-                        Selected = ArrayListIndexOf(_errorWriter, tempValue)
-                        ReadTagTexts = CStr(ConcatThreeStrings(ReadTagTexts, ConvertToText(GetListItemAt(_errorWriter, Selected - 1)), NativeLoader.DecodeText("JQA=")))
+                        Selected = ArrayListIndexOf(_subReportSubTasks, tempValue)
+                        ReadTagTexts = CStr(ConcatThreeStrings(ReadTagTexts, ConvertToText(GetListItemAt(_subReportSubTasks, Selected - 1)), NativeLoader.DecodeText("JQA=")))
                     Catch itemError As Exception
                     End Try
                 End If
@@ -220,7 +220,7 @@ Partial Public Class frmData
 
     ''' <summary>
     ''' Same steps and edge cases as ReadItemTexts, for the expenses sub-report list, looking
-    ''' entries up in _dataView.
+    ''' entries up in _subReportExpenses.
     ''' </summary>
     Private Function ReadKeyTexts() As String
         Dim numSelected As Integer
@@ -235,8 +235,8 @@ Partial Public Class frmData
                 If IsCheckedListItem(GetCheckedListBoxExpensesSubReports(Me), index) Then
                     Try
                         tempValue = CStr(ConvertToText(GetListBoxItem(GetCheckedListBoxItems(GetCheckedListBoxExpensesSubReports(Me)), index)))
-                        Selected = ArrayListIndexOf(_dataView, tempValue)
-                        ReadKeyTexts = CStr(ConcatThreeStrings(ReadKeyTexts, ConvertToText(GetListItemAt(_dataView, Selected - 1)), NativeLoader.DecodeText("JQA=")))
+                        Selected = ArrayListIndexOf(_subReportExpenses, tempValue)
+                        ReadKeyTexts = CStr(ConcatThreeStrings(ReadKeyTexts, ConvertToText(GetListItemAt(_subReportExpenses, Selected - 1)), NativeLoader.DecodeText("JQA=")))
                     Catch itemError As Exception
                     End Try
                 End If

@@ -4,7 +4,7 @@ Imports VB = Microsoft.VisualBasic
 Partial Public Class frmData
 	Inherits System.Windows.Forms.Form
 
-	Private Sub FillTimeSheet()
+	Private Sub ArrangeSubReportLists()
 		Dim listHeight As Integer
 		Dim spacing As Integer
 		Dim listTop As Integer
@@ -70,7 +70,7 @@ Partial Public Class frmData
 		SetControlTop(GetButtonByExpensesSubReports(Me), GetControlTop(GetCheckedListBoxExpensesSubReports(Me)) - buttonRaise)
 	End Sub
 
-	Private Sub ApplyTimeLimits()
+	Private Sub ShowSelectedSubReportList()
 		If ColorsAreEqual(GetControlBackColor(GetButtonByProjectsSubReports(Me)), GetNavyColor()) Then
 			SetControlVisible(GetCheckedListBoxProjectsSubReports(Me), True)
 			SetControlVisible(GetCheckedListBoxEmployeesSubReports(Me), False)
@@ -119,40 +119,40 @@ Partial Public Class frmData
 		End If
 	End Sub
 
-	Private Sub WriteStringRows()
+	Private Sub LoadSubReportProjects()
 		Dim count As Integer
 		Dim index As Integer
 		count = GetProjectsCount(GetProjectsTable(GetWeldaLioDbDataSet(Me)))
 		index = 0
 		ClearListBoxItems(GetCheckedListBoxItems(GetCheckedListBoxProjectsSubReports(Me)))
-		ClearArrayList(_itemList)
+		ClearArrayList(_subReportProjects)
 		For index = 0 To count - 1
-			AddListItem(_itemList, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetProjectsTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA"))))
-			AddListItem(_itemList, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetProjectsTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA=="))))
+			AddListItem(_subReportProjects, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetProjectsTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA"))))
+			AddListItem(_subReportProjects, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetProjectsTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("UAByAG8AagBlAGMAdABOAGEAbQBlAA=="))))
 		Next
-		TrimArrayList(_itemList)
+		TrimArrayList(_subReportProjects)
 	End Sub
 
-	Private Sub WriteCharacterRows()
+	Private Sub LoadSubReportEmployees()
 		Dim count As Integer
 		Dim index As Integer
 		count = GetEmployeesCount(GetEmployees(GetWeldaLioDbDataSet(Me)))
 		index = 0
 		ClearListBoxItems(GetCheckedListBoxItems(GetCheckedListBoxEmployeesSubReports(Me)))
-		ClearArrayList(_logWriter)
+		ClearArrayList(_subReportEmployees)
 		For index = 0 To count - 1
-			AddListItem(_logWriter, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetEmployees(GetWeldaLioDbDataSet(Me))), index), GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 1))))
-			AddListItem(_logWriter, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetEmployees(GetWeldaLioDbDataSet(Me))), index), GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 2))))
+			AddListItem(_subReportEmployees, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetEmployees(GetWeldaLioDbDataSet(Me))), index), GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 1))))
+			AddListItem(_subReportEmployees, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetEmployees(GetWeldaLioDbDataSet(Me))), index), GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 2))))
 		Next
 	End Sub
 
-	Private Sub ReadSettingsFile()
+	Private Sub LoadSubReportTasks()
 		Dim count As Integer
 		Dim index As Integer
 		Dim typeName As String
 		count = GetTasksTypesDisplayCount(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me)))
 		index = 0
-		ClearArrayList(_itemsSource)
+		ClearArrayList(_subReportTasks)
 		For index = 0 To count - 1
 			typeName = ""
 			Try
@@ -161,20 +161,20 @@ Partial Public Class frmData
 				typeName = ""
 			End Try
 			If typeName <> StringDecoder.DecodeText("UwB1AGIAIAB0AGEAcwBrAA==") Then
-				AddListItem(_itemsSource, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("VABhAHMAawBUAHkAcABlAEkARAA="))))
-				AddListItem(_itemsSource, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("VABhAHMAawA="))))
+				AddListItem(_subReportTasks, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("VABhAHMAawBUAHkAcABlAEkARAA="))))
+				AddListItem(_subReportTasks, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("VABhAHMAawA="))))
 			End If
 		Next
 	End Sub
 
-	Private Sub WriteLogEntries()
+	Private Sub LoadSubReportSubTasks()
 		Dim count As Integer
 		Dim index As Integer
 		Dim typeName As String
 		count = GetTasksTypesDisplayCount(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me)))
 		index = 0
-		ClearArrayList(_errorWriter)
-		ClearArrayList(_errorWriter)
+		ClearArrayList(_subReportSubTasks)
+		ClearArrayList(_subReportSubTasks)
 		For index = 0 To count - 1
 			typeName = ""
 			Try
@@ -183,23 +183,23 @@ Partial Public Class frmData
 				typeName = ""
 			End Try
 			If typeName = StringDecoder.DecodeText("UwB1AGIAIAB0AGEAcwBrAA==") Then
-				AddListItem(_errorWriter, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("VABhAHMAawBUAHkAcABlAEkARAA="))))
-				AddListItem(_errorWriter, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("VABhAHMAawA="))))
+				AddListItem(_subReportSubTasks, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("VABhAHMAawBUAHkAcABlAEkARAA="))))
+				AddListItem(_subReportSubTasks, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("VABhAHMAawA="))))
 			End If
 		Next
 	End Sub
 
-	Private Sub WriteExpenseRows()
+	Private Sub LoadSubReportExpenses()
 		Dim count As Integer
 		Dim index As Integer
 		count = GetExpensesTypesCount(GetExpensesTypes(GetWeldaLioDbDataSet(Me)))
 		index = 0
 		ClearListBoxItems(GetCheckedListBoxItems(GetCheckedListBoxExpensesSubReports(Me)))
-		ClearArrayList(_dataView)
-		ClearArrayList(_dataView)
+		ClearArrayList(_subReportExpenses)
+		ClearArrayList(_subReportExpenses)
 		For index = 0 To count - 1
-			AddListItem(_dataView, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetExpensesTypes(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("RQB4AHAAZQBuAHMAZQBUAHkAcABlAEkARAA="))))
-			AddListItem(_dataView, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetExpensesTypes(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("RABlAHMAYwByAGkAcAB0AGkAbwBuAA=="))))
+			AddListItem(_subReportExpenses, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetExpensesTypes(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("RQB4AHAAZQBuAHMAZQBUAHkAcABlAEkARAA="))))
+			AddListItem(_subReportExpenses, ConvertToText(GetRowValue(GetRowAt(GetTableRows(GetExpensesTypes(GetWeldaLioDbDataSet(Me))), index), StringDecoder.DecodeText("RABlAHMAYwByAGkAcAB0AGkAbwBuAA=="))))
 		Next
 	End Sub
 End Class

@@ -32,14 +32,14 @@ Partial Public Class frmData
         If _closeApproved Then
             ' The main form is updated only while it is visible. A hidden main form keeps its old
             ' today's tasks and guard state.
-            If GetControlVisible(GetResourceEntryValue(GetAppResources())) Then
+            If GetControlVisible(GetWeldaLioMainForm(GetMyProjectForms())) Then
                 ' Today's tasks are reloaded before the guard is switched on and the form
                 ' refreshed, so the refresh shows the reloaded rows.
-                FillTodayTasks(GetTodayTasksTableAdapter(GetResourceEntryValue(GetAppResources())), GetTodayTasksDisplay(GetMainDataSet(GetResourceEntryValue(GetAppResources()))))
+                FillTodayTasks(GetTodayTasksTableAdapter(GetWeldaLioMainForm(GetMyProjectForms())), GetTodayTasksDisplay(GetMainDataSet(GetWeldaLioMainForm(GetMyProjectForms()))))
                 ' The cast throws an InvalidCastException if the resource entry is not a
                 ' frmWeldaLioMain.
-                CType(GetResourceEntryValue(GetAppResources()), frmWeldaLioMain).IsGuardActive = True
-                RefreshMainForm(GetResourceEntryValue(GetAppResources()))
+                CType(GetWeldaLioMainForm(GetMyProjectForms()), frmWeldaLioMain).IsGuardActive = True
+                RefreshMainForm(GetWeldaLioMainForm(GetMyProjectForms()))
             End If
         End If
     End Sub

@@ -5,48 +5,48 @@ Partial Public Class frmData
     Private _autoNoteText As Object
     Private _isDirty2 As Boolean
 
-    Private Sub ProcessRows()
+    Private Sub ListSubReportProjects()
         Dim count As Integer
-        count = GetArrayListCount(_itemList)
+        count = GetArrayListCount(_subReportProjects)
         ClearListBoxItems(GetCheckedListBoxItems(GetCheckedListBoxProjectsSubReports(Me)))
         For i As Integer = 0 To count - 1 Step 2
-            AddListBoxItem(GetCheckedListBoxItems(GetCheckedListBoxProjectsSubReports(Me)), ConvertToText(GetListItemAt(_itemList, i + 1)))
+            AddListBoxItem(GetCheckedListBoxItems(GetCheckedListBoxProjectsSubReports(Me)), ConvertToText(GetListItemAt(_subReportProjects, i + 1)))
         Next
     End Sub
 
-    Private Sub ScanRecordsForUpdate()
+    Private Sub ListSubReportEmployees()
         Dim count As Integer
-        count = GetArrayListCount(_logWriter)
+        count = GetArrayListCount(_subReportEmployees)
         ClearListBoxItems(GetCheckedListBoxItems(GetCheckedListBoxEmployeesSubReports(Me)))
         For i As Integer = 0 To count - 1 Step 2
-            AddListBoxItem(GetCheckedListBoxItems(GetCheckedListBoxEmployeesSubReports(Me)), ConvertToText(GetListItemAt(_logWriter, i + 1)))
+            AddListBoxItem(GetCheckedListBoxItems(GetCheckedListBoxEmployeesSubReports(Me)), ConvertToText(GetListItemAt(_subReportEmployees, i + 1)))
         Next
     End Sub
 
-    Private Sub ScanRecords()
+    Private Sub ListSubReportTasks()
         Dim count As Integer
-        count = GetArrayListCount(_itemsSource)
+        count = GetArrayListCount(_subReportTasks)
         ClearListBoxItems(GetCheckedListBoxItems(GetCheckedListBoxTasksSubReports(Me)))
         For i As Integer = 0 To count - 1 Step 2
-            AddListBoxItem(GetCheckedListBoxItems(GetCheckedListBoxTasksSubReports(Me)), ConvertToText(GetListItemAt(_itemsSource, i + 1)))
+            AddListBoxItem(GetCheckedListBoxItems(GetCheckedListBoxTasksSubReports(Me)), ConvertToText(GetListItemAt(_subReportTasks, i + 1)))
         Next
     End Sub
 
-    Private Sub BuildSummary()
+    Private Sub ListSubReportSubTasks()
         Dim count As Integer
-        count = GetArrayListCount(_errorWriter)
+        count = GetArrayListCount(_subReportSubTasks)
         ClearListBoxItems(GetCheckedListBoxItems(GetCheckedListBoxSubTasksSubReports(Me)))
         For i As Integer = 0 To count - 1 Step 2
-            AddListBoxItem(GetCheckedListBoxItems(GetCheckedListBoxSubTasksSubReports(Me)), ConvertToText(GetListItemAt(_errorWriter, i + 1)))
+            AddListBoxItem(GetCheckedListBoxItems(GetCheckedListBoxSubTasksSubReports(Me)), ConvertToText(GetListItemAt(_subReportSubTasks, i + 1)))
         Next
     End Sub
 
-    Private Sub ProcessBatch()
+    Private Sub ListSubReportExpenses()
         Dim count As Integer
-        count = GetArrayListCount(_dataView)
+        count = GetArrayListCount(_subReportExpenses)
         ClearListBoxItems(GetCheckedListBoxItems(GetCheckedListBoxExpensesSubReports(Me)))
         For i As Integer = 0 To count - 1 Step 2
-            AddListBoxItem(GetCheckedListBoxItems(GetCheckedListBoxExpensesSubReports(Me)), ConvertToText(GetListItemAt(_dataView, i + 1)))
+            AddListBoxItem(GetCheckedListBoxItems(GetCheckedListBoxExpensesSubReports(Me)), ConvertToText(GetListItemAt(_subReportExpenses, i + 1)))
         Next
     End Sub
 
@@ -58,9 +58,9 @@ Partial Public Class frmData
         SetButtonBaseBackColor(GetButtonByExpensesSubReports(Me), GetGainsboroColor())
     End Sub
 
-    Private Sub OnFormLoad4(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PanelAutoRemarks_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         LoadAutoNotes(Me)
-        ResetTimerWatcher(Me)
+        StopTimerSystemWatcher(Me)
     End Sub
 
     Private Sub OnRefreshClick3(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -70,7 +70,7 @@ Partial Public Class frmData
     Private Sub SetDirtyState()
         Try
             _isDirty2 = True
-            SetControlEnabled(GetSaveButton(Me), True)
+            SetControlEnabled(GetSaveAutoRemarkButton(Me), True)
             SetTextBoxText(GetAutoRemarkTextBox(Me), "")
         Catch ex As Exception
         End Try
@@ -79,14 +79,14 @@ Partial Public Class frmData
     Private Sub ClearDirtyState()
         Try
             _isDirty2 = False
-            ProcessPendingItems(Me)
+            InvokeProcessSelection(Me)
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub ProcessSelection()
         Try
-            Dim isSingleRow As Boolean = InvokeAreCellsFromSameRow(Me, GetSelectedCells(GetDataGridViewAutoRemarks(Me)))
+            Dim isSingleRow As Boolean = InvokeIsSelectionContiguous(Me, GetSelectedCells(GetDataGridViewAutoRemarks(Me)))
             If Not isSingleRow Then
                 ShowMessageBox(StringDecoder.DecodeText("UABsAGUAYQBzAGUAIABzAGUAbABlAGMAdAAgAG8AbgBsAHkAIABvAG4AZQAgAHIAbwB3AC4A"), StringDecoder.DecodeText("TQB1AGwAdABpAHAAbABlACAAUgBvAHcAcwAgAFMAZQBsAGUAYwB0AGUAZAA="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return
@@ -97,7 +97,7 @@ Partial Public Class frmData
             key = ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewAutoRemarks(Me), StringDecoder.DecodeText(""), rowIndex)))
             row = FindRow(GetTableRows(GetAutoNoteTable(GetWeldaLioDbDataSet(Me))), key)
             If GetGridRowCollectionCount(GetGridRows(GetDataGridViewAutoRemarks(Me))) > 0 Then
-                SetControlEnabled(GetSaveButton(Me), True)
+                SetControlEnabled(GetSaveAutoRemarkButton(Me), True)
                 rowIndex = GetBandIndex(GetCurrentGridRow(GetDataGridViewAutoRemarks(Me)))
                 _currentKey2 = ConvertToText(GetCellValue(GetGridCellValue(GetDataGridViewAutoRemarks(Me), StringDecoder.DecodeText("QQB1AHQAbwBOAG8AdABlAEkARAA="), rowIndex)))
                 row = FindRow(GetTableRows(GetAutoNoteTable(GetWeldaLioDbDataSet(Me))), _currentKey2)
@@ -113,12 +113,12 @@ Partial Public Class frmData
         End Try
     End Sub
 
-    Private Sub OnHelpLinkClicked2(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        RefreshSearchResults(Me)
+    Private Sub lblNewAutoRemark_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        InvokeSetDirtyState(Me)
     End Sub
 
-    Private Sub OnSettingsLinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        RefreshAllGrids(Me)
+    Private Sub lnkDeleteAutoRemark_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        InvokeConfirmDelete(Me)
     End Sub
 
     Private Sub ConfirmDelete()
@@ -134,7 +134,7 @@ Partial Public Class frmData
         Try
             firstVisibleRow = 0
             firstVisibleRow = GetFirstVisibleRowIndex(GetDataGridViewAutoRemarks(Me))
-            isSingleRow = InvokeAreCellsFromSameRow(Me, GetSelectedCells(GetDataGridViewAutoRemarks(Me)))
+            isSingleRow = InvokeIsSelectionContiguous(Me, GetSelectedCells(GetDataGridViewAutoRemarks(Me)))
             If isSingleRow Then
                 If GetGridRowCollectionCount(GetGridRows(GetDataGridViewAutoRemarks(Me))) > 0 Then
                     rowIndex = GetBandIndex(GetCurrentGridRow(GetDataGridViewAutoRemarks(Me)))
@@ -145,9 +145,9 @@ Partial Public Class frmData
                     title = StringDecoder.DecodeText("")
                     response = ShowMsgBox(message, style, title)
                     If response = MsgBoxResult.Yes Then
-                        ReloadTasks(Me)
+                        InvokeRefreshRows(Me)
                         _isDirty2 = True
-                        SetControlEnabled(GetSaveButton(Me), False)
+                        SetControlEnabled(GetSaveAutoRemarkButton(Me), False)
                         SetTextBoxText(GetAutoRemarkTextBox(Me), "")
                         If firstVisibleRow <> -1 Then
                             SetFirstVisibleRowIndex(GetDataGridViewAutoRemarks(Me), firstVisibleRow)
@@ -173,12 +173,12 @@ Partial Public Class frmData
             DeleteRow(row)
             UpdateAutoNotes(GetAutoNoteTableAdapter(Me), GetAutoNoteTable(GetWeldaLioDbDataSet(Me)))
             RefreshControl(GetDataGridViewAutoRemarks(Me))
-            SetTimerInterval(GetPopUpTimer(GetProviderCurrent(GetAppResources())), 100)
-            StartTimer(GetPopUpTimer(GetProviderCurrent(GetAppResources())))
+            SetTimerInterval(GetPopUpTimer(GetBigPopUpForm(GetMyProjectForms())), 100)
+            StartTimer(GetPopUpTimer(GetBigPopUpForm(GetMyProjectForms())))
         End If
     End Sub
 
-    Private Sub OnProcessLinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        ProcessPendingItems(Me)
+    Private Sub lnkEditAutoRemark_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        InvokeProcessSelection(Me)
     End Sub
 End Class

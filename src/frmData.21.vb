@@ -15,46 +15,46 @@ Partial Public Class frmData
     ' form level functions
     '***********************************
 
-    Private Sub HandleStateToggle(ByVal sender As Object, ByVal e As System.EventArgs)
-        If GetControlVisible(GetResourceEntryValue(GetAppResources())) Then
-            SetFormWindowState(GetResourceEntryValue(GetAppResources()), FormWindowState.Normal)
-            SetFormTopMost(GetResourceEntryValue(GetAppResources()), True)
-            SetFormTopMost(GetResourceEntryValue(GetAppResources()), False)
-            SetControlVisible(GetActivityPanel(GetResourceEntryValue(GetAppResources())), False)
-            SetControlVisible(GetExpensesPanel(GetResourceEntryValue(GetAppResources())), False)
-            SetControlVisible(GetProjectsPanel(GetResourceEntryValue(GetAppResources())), True)
-            DirectCast(GetBoundDataSource(GetAppResources()), frmMain).IntValue28 = 2
+    Private Sub ToolStripMenuItemProjectsList_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If GetControlVisible(GetWeldaLioMainForm(GetMyProjectForms())) Then
+            SetFormWindowState(GetWeldaLioMainForm(GetMyProjectForms()), FormWindowState.Normal)
+            SetFormTopMost(GetWeldaLioMainForm(GetMyProjectForms()), True)
+            SetFormTopMost(GetWeldaLioMainForm(GetMyProjectForms()), False)
+            SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetMyProjectForms())), False)
+            SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetMyProjectForms())), False)
+            SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetMyProjectForms())), True)
+            DirectCast(GetMainForm(GetMyProjectForms()), frmMain).IntValue28 = 2
         Else
-            SetControlVisible(GetProviderItems(GetAppResources()), True)
-            SetFormTopMost(GetProviderItems(GetAppResources()), True)
-            SetControlVisible(GetActivityPanel(GetResourceEntryValue(GetAppResources())), False)
-            SetControlVisible(GetExpensesPanel(GetResourceEntryValue(GetAppResources())), False)
-            SetControlVisible(GetProjectsPanel(GetResourceEntryValue(GetAppResources())), True)
-            SetFormTopMost(GetProviderItems(GetAppResources()), False)
-            DirectCast(GetBoundDataSource(GetAppResources()), frmMain).IntValue28 = 2
+            SetControlVisible(GetLoadingDataForm(GetMyProjectForms()), True)
+            SetFormTopMost(GetLoadingDataForm(GetMyProjectForms()), True)
+            SetControlVisible(GetActivityPanel(GetWeldaLioMainForm(GetMyProjectForms())), False)
+            SetControlVisible(GetExpensesPanel(GetWeldaLioMainForm(GetMyProjectForms())), False)
+            SetControlVisible(GetProjectsPanel(GetWeldaLioMainForm(GetMyProjectForms())), True)
+            SetFormTopMost(GetLoadingDataForm(GetMyProjectForms()), False)
+            DirectCast(GetMainForm(GetMyProjectForms()), frmMain).IntValue28 = 2
         End If
     End Sub
 
-    Private Sub HandleMinimizeToggle(ByVal sender As Object, ByVal e As System.EventArgs)
-        SetControlVisible(GetProviderCurrent(GetAppResources()), True)
-        SetFormWindowState(GetProviderCurrent(GetAppResources()), FormWindowState.Normal)
-        SetFormTopMost(GetProviderCurrent(GetAppResources()), True)
-        SetFormTopMost(GetProviderCurrent(GetAppResources()), False)
+    Private Sub ToolStripMenuItemRealTime_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        SetControlVisible(GetBigPopUpForm(GetMyProjectForms()), True)
+        SetFormWindowState(GetBigPopUpForm(GetMyProjectForms()), FormWindowState.Normal)
+        SetFormTopMost(GetBigPopUpForm(GetMyProjectForms()), True)
+        SetFormTopMost(GetBigPopUpForm(GetMyProjectForms()), False)
     End Sub
 
-    Private Sub HandleRestoreFromTray(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItemPrivateTasks_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlVisible(Me, True)
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
-        InvokeSetStatusText(Me, StringDecoder.DecodeText(""))
+        InvokeShowPanel(Me, StringDecoder.DecodeText(""))
     End Sub
 
-    Private Sub HandleVisibilityChange(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItemPublicTasks_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlVisible(Me, True)
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
+        InvokeShowPanel(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA=="))
     End Sub
 
     Private Sub HandleAutoRefresh(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -62,7 +62,7 @@ Partial Public Class frmData
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEEAdQB0AG8AUgBlAG0AYQByAGsAcwA="))
+        InvokeShowPanel(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEEAdQB0AG8AUgBlAG0AYQByAGsAcwA="))
     End Sub
 
     Private Sub HandlePanelSelect(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -70,7 +70,7 @@ Partial Public Class frmData
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
+        InvokeShowPanel(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
     End Sub
 
     Private Sub HandleDetailPanelSelect(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -78,7 +78,7 @@ Partial Public Class frmData
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEUAeABwAGUAbgBzAGUAcwA="))
+        InvokeShowPanel(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEUAeABwAGUAbgBzAGUAcwA="))
     End Sub
 
     Private Sub HandleDisplayModeChange(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -86,7 +86,7 @@ Partial Public Class frmData
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
+        InvokeShowPanel(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
     End Sub
 
     Private Sub HandleProjectSelect(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -94,20 +94,20 @@ Partial Public Class frmData
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
+        InvokeShowPanel(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
     End Sub
 
-    Private Sub HandleCopyCommand(ByVal sender As Object, ByVal e As System.EventArgs)
-        SetControlVisible(ReadHelperValue(GetAppResources()), True)
-        SetFormTopMost(ReadHelperValue(GetAppResources()), True)
-        SetFormTopMost(ReadHelperValue(GetAppResources()), False)
+    Private Sub ToolStripMenuItemApplicationSettings_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        SetControlVisible(GetApplicationSettingsForm(GetMyProjectForms()), True)
+        SetFormTopMost(GetApplicationSettingsForm(GetMyProjectForms()), True)
+        SetFormTopMost(GetApplicationSettingsForm(GetMyProjectForms()), False)
     End Sub
 
-    Private Sub HandleProjectLoaded(ByVal sender As Object, ByVal e As System.EventArgs)
-        DirectCast(GetEntryValue(GetAppResources()), frmProject).IsActive = True
-        SetControlVisible(GetEntryValue(GetAppResources()), True)
-        SetFormTopMost(GetEntryValue(GetAppResources()), True)
-        SetFormTopMost(GetEntryValue(GetAppResources()), False)
+    Private Sub ToolStripMenuItemNewProject_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        DirectCast(GetProjectForm(GetMyProjectForms()), frmProject).IsActive = True
+        SetControlVisible(GetProjectForm(GetMyProjectForms()), True)
+        SetFormTopMost(GetProjectForm(GetMyProjectForms()), True)
+        SetFormTopMost(GetProjectForm(GetMyProjectForms()), False)
     End Sub
 
     Private Sub HandleSafeRunClick(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -118,19 +118,19 @@ Partial Public Class frmData
         End Try
     End Sub
 
-    Private Sub HandleProgressTimer(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TimerOpcaityDataDefinitions_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
         If _progressValue >= 1 Then
             StopTimer(GetOpacityTimer(Me))
             SetTimerEnabled(GetOpacityTimer(Me), False)
             _progressValue = 0
             SetFormWindowState(Me, FormWindowState.Normal)
-            SetControlVisible(GetProviderItems(GetAppResources()), False)
-            DisposeComponent(GetProviderItems(GetAppResources()))
-            SetControlVisible(GetProviderItems(GetAppResources()), False)
-            DisposeComponent(GetProviderItems(GetAppResources()))
+            SetControlVisible(GetLoadingDataForm(GetMyProjectForms()), False)
+            DisposeComponent(GetLoadingDataForm(GetMyProjectForms()))
+            SetControlVisible(GetLoadingDataForm(GetMyProjectForms()), False)
+            DisposeComponent(GetLoadingDataForm(GetMyProjectForms()))
             SetFormTopMost(Me, True)
             SetFormTopMost(Me, False)
-            InvokeValidateInput(Me)
+            InvokePlaceholder(Me)
         Else
             SetOpacity(Me, _progressValue)
             _progressValue += 0.1
@@ -141,7 +141,7 @@ Partial Public Class frmData
         Dim randomMillisec% = 0
 
         If Not IsTimerEnabled(GetTimerSystemWatcher(Me)) Then
-            Dim nameLength As Integer = GetStringLength(GetServerComputerName(GetSecondaryResources())) + GetStringLength(DirectCast(GetProviderCurrent(GetAppResources()), frmBigPopUp).LoggedInEmployeeName)
+            Dim nameLength As Integer = GetStringLength(GetServerComputerName(GetMyComputer())) + GetStringLength(DirectCast(GetBigPopUpForm(GetMyProjectForms()), frmBigPopUp).LoggedInEmployeeName)
             Dim currentTime As DateTime = GetCurrentTime()
             randomMillisec = nameLength + currentTime.Millisecond
 
@@ -154,9 +154,9 @@ Partial Public Class frmData
     Private Sub HandleFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
         StopTimer(GetTimerSystemWatcher(Me))
         DisposeComponent(GetFileSystemWatcherDataWindowMdb(Me))
-        If GetFormWindowState(GetProviderCurrent(GetAppResources())) = FormWindowState.Normal And Not GetControlVisible(GetResourceEntryValue(GetAppResources())) Then
-            SetFormTopMost(GetProviderCurrent(GetAppResources()), True)
-            SetFormTopMost(GetProviderCurrent(GetAppResources()), False)
+        If GetFormWindowState(GetBigPopUpForm(GetMyProjectForms())) = FormWindowState.Normal And Not GetControlVisible(GetWeldaLioMainForm(GetMyProjectForms())) Then
+            SetFormTopMost(GetBigPopUpForm(GetMyProjectForms()), True)
+            SetFormTopMost(GetBigPopUpForm(GetMyProjectForms()), False)
         End If
         DisposeComponent(Me)
     End Sub

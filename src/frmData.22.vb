@@ -8,7 +8,7 @@ Partial Public Class frmData
 
 #Region " Buttons "
     ' Reloads all tables and restores the scroll position of every grid
-    Private Sub OnApplyClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TimerSystemWatcher_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim autoRemarksRow As Integer
         Dim clientsRow As Integer
         Dim currencyRow As Integer
@@ -102,13 +102,13 @@ Partial Public Class frmData
 
             comboText = DirectCast(GetComboText(GetComboBoxProjectNamePrivateTasks(Me)), String)
             SetComboBoxDropDownStyle(GetComboBoxProjectNamePrivateTasks(Me), ComboBoxStyle.DropDownList)
-            InvokeRefreshProjectList(Me)
+            InvokeLoadProjectNames(Me)
             SetComboBoxText(GetComboBoxProjectNamePrivateTasks(Me), comboText)
 
             If Not GetControlVisible(GetDataGridViewRates(Me)) Then
                 SelectMatchingRow("")
-                InvokeResetLayout(Me)
-                InvokeRefreshGrid(Me)
+                InvokeLoadRateProjects(Me)
+                InvokeLoadRateCurrencies(Me)
             End If
 
         Catch ex As Exception
@@ -123,83 +123,83 @@ Partial Public Class frmData
 
     End Sub
 
-    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)
-        CloseForm(GetProviderCurrent(GetAppResources()))
-        DisposeComponent(GetProviderCurrent(GetAppResources()))
-        DisposeComponent(GetNotifyIcon(GetBoundDataSource(GetAppResources())))
+    Private Sub ToolStripMenuItemExit_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CloseForm(GetBigPopUpForm(GetMyProjectForms()))
+        DisposeComponent(GetBigPopUpForm(GetMyProjectForms()))
+        DisposeComponent(GetNotifyIcon(GetMainForm(GetMyProjectForms())))
         EndApplication()
     End Sub
 
-    Private Sub OnRefreshClick2(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TaskToolStripMenuItemNew_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         If GetControlVisible(GetPanelTasksTypes(Me)) Then
-            ReloadSettingsData(Me)
+            InvokeSaveChanges2(Me)
         ElseIf GetControlVisible(GetPanelDefaultTasks(Me)) Then
-            ReloadCurrencyData(Me)
+            InvokeBeginEditing(Me)
         ElseIf GetControlVisible(GetPanelAutoRemarks(Me)) Then
-            RefreshSearchResults(Me)
+            InvokeSetDirtyState(Me)
         ElseIf GetControlVisible(GetPanelCurrency(Me)) Then
-            ReloadCurrencyPanelData(Me)
+            InvokeBeginNewCurrency2(Me)
         ElseIf GetControlVisible(GetPanelExpenses(Me)) Then
-            RefreshTasksTypesView(Me)
+            InvokeBeginNewExpenseType(Me)
         ElseIf GetControlVisible(GetPanelClients(Me)) Then
-            CollapsePanels(Me)
+            InvokeLoadClientData(Me)
         ElseIf GetControlVisible(GetPanelEmployeesList(Me)) Then
-            RefreshTasksSummary(Me)
+            InvokeInitializeEmployeeControls(Me)
         ElseIf GetControlVisible(GetPanelEmployeesRates(Me)) Then
-            ReloadEmployeesRatesData(Me)
+            InvokeInitializeControls3(Me)
         ElseIf GetControlVisible(GetPanelEmployeesToProjects(Me)) Then
-            ReloadEmployeesToProjectsData(Me)
+            InvokeEnableDataControls(Me)
         End If
     End Sub
 
-    Private Sub OnEditClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItemDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         If GetControlVisible(GetPanelTasksTypes(Me)) Then
-            InvokeToggleEditMode(Me)
+            InvokeDeleteTaskType(Me)
         ElseIf GetControlVisible(GetPanelDefaultTasks(Me)) Then
-            LoadExpensesTypesData(Me)
+            InvokeConfirmDeleteGeneralTaskType(Me)
         ElseIf GetControlVisible(GetPanelAutoRemarks(Me)) Then
-            RefreshAllGrids(Me)
+            InvokeConfirmDelete(Me)
         ElseIf GetControlVisible(GetPanelCurrency(Me)) Then
-            LoadCurrencyGrid(Me)
+            InvokeDeleteCurrency(Me)
         ElseIf GetControlVisible(GetPanelExpenses(Me)) Then
-            ReloadProjectsExpensesView(Me)
+            InvokeDeleteExpenseType(Me)
         ElseIf GetControlVisible(GetPanelClients(Me)) Then
-            UpdateStatusBar(Me)
+            InvokeFindClientRow(Me)
         ElseIf GetControlVisible(GetPanelEmployeesList(Me)) Then
-            RefreshBigPopUpData(Me)
+            InvokeDeleteEmployee(Me)
         ElseIf GetControlVisible(GetPanelEmployeesRates(Me)) Then
-            SaveAllChanges(Me)
+            InvokeConfirmAndDeleteRow(Me)
         ElseIf GetControlVisible(GetPanelEmployeesToProjects(Me)) Then
-            ReloadAssignments(Me)
+            InvokeSaveSelectedRow(Me)
         End If
     End Sub
 
     Private Sub OnNextClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        SaveSettings(Me)
+        InvokeValidate(Me)
     End Sub
 
     Private Sub OnPreviousClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        ApplyAppearance(Me)
+        RefreshForm(Me)
     End Sub
 
     Private Sub OnResetClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        ConfigureTimers(Me)
+        StopTimerSystemWatcher2(Me)
     End Sub
 
     Private Sub OnHelpClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        ShowSettingsPanel(Me)
+        ShowActivePanel(Me)
     End Sub
 
     Private Sub OnExportClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        ShowDetailPanel(Me)
+        ShowActivePanel2(Me)
     End Sub
 
     Private Sub OnImportClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        RunImport(Me)
+        InvokeTimerSystemWatcherTick(Me)
     End Sub
 
     Private Sub OnDeleteClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        ResetGrids(Me)
+        InvokeTimerSystemWatcherTick2(Me)
     End Sub
 
 #End Region
@@ -210,7 +210,7 @@ Partial Public Class frmData
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, NativeLoader.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
+        InvokeShowPanel(Me, NativeLoader.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
     End Sub
 
     Private Sub UpdateProjectsState(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -218,7 +218,7 @@ Partial Public Class frmData
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, NativeLoader.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
+        InvokeShowPanel(Me, NativeLoader.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
     End Sub
 
     Private Sub UpdateColumnsState(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -226,7 +226,7 @@ Partial Public Class frmData
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, NativeLoader.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"))
+        InvokeShowPanel(Me, NativeLoader.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"))
     End Sub
 
     Private Sub UpdateCaptionState(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -234,12 +234,12 @@ Partial Public Class frmData
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, NativeLoader.DecodeText(""))
+        InvokeShowPanel(Me, NativeLoader.DecodeText(""))
     End Sub
 
     Private Sub RefreshStatusText(ByVal sender As Object, ByVal e As System.EventArgs)
         ActivePanel = NativeLoader.DecodeText("")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         RefreshControl(GetDataGridViewTasksTypes(Me))
     End Sub
 #End Region

@@ -4,66 +4,66 @@ Option Explicit On
 Partial Public Class frmData
 	Inherits System.Windows.Forms.Form
 
-    Private Sub HandleDefaultTasksLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GeneralTasksTypesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim selectedIndex As Integer
         ActivePanel = StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA==")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         selectedIndex = GetComboSelectedIndex(GetComboBoxProjectNamePrivateTasks(Me))
         FillPublicTasksTypes(GetTasksTypesTableAdapter(Me), GetTasksTypesTable(GetWeldaLioDbDataSet(Me)))
         SetComboSelectedIndex(GetComboBoxProjectNamePrivateTasks(Me), selectedIndex)
         RefreshControl(GetDataGridViewPublicTasks(Me))
     End Sub
 
-    Private Sub HandleExpensesLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AutoRemarksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ActivePanel = StringDecoder.DecodeText("UABhAG4AZQBsAEEAdQB0AG8AUgBlAG0AYQByAGsAcwA=")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         RefreshControl(GetDataGridViewAutoRemarks(Me))
     End Sub
 
     Private Sub HandleCurrencyLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ActivePanel = StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA=")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         RefreshControl(GetDataGridViewCurrency(Me))
     End Sub
 
-    Private Sub HandleExpensesPanelLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExpensesTypesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ActivePanel = StringDecoder.DecodeText("UABhAG4AZQBsAEUAeABwAGUAbgBzAGUAcwA=")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         RefreshControl(GetDataGridViewExpenses(Me))
     End Sub
 
-    Private Sub HandleEmployeeReportsLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EmployeesRatesToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(Me, True)
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
+        InvokeShowPanel(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
     End Sub
 
     Private Sub HandleEmptyPanelLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ActivePanel = StringDecoder.DecodeText("")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         RefreshControl(GetDataGridViewExpenses(Me))
     End Sub
 
-    Private Sub HandleEmployeeProjectsLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EmployeesToProjectsToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SetControlVisible(Me, True)
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
+        InvokeShowPanel(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
     End Sub
 
-    Private Sub HandleEmptyPanelReset(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ParticularTasksTypesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ActivePanel = StringDecoder.DecodeText("")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         RefreshControl(GetDataGridViewTasksTypes(Me))
     End Sub
 
     Private Sub HandleDefaultTasksRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim selectedIndex As Integer
         ActivePanel = StringDecoder.DecodeText("UABhAG4AZQBsAEQAZQBmAGEAdQBsAHQAVABhAHMAawBzAA==")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         selectedIndex = GetComboSelectedIndex(GetComboBoxProjectNamePrivateTasks(Me))
         FillPublicTasksTypes(GetTasksTypesTableAdapter(Me), GetTasksTypesTable(GetWeldaLioDbDataSet(Me)))
         SetComboSelectedIndex(GetComboBoxProjectNamePrivateTasks(Me), selectedIndex)
@@ -72,65 +72,65 @@ Partial Public Class frmData
 
     Private Sub HandleExpensesPanelRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ActivePanel = StringDecoder.DecodeText("UABhAG4AZQBsAEUAeABwAGUAbgBzAGUAcwA=")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         RefreshControl(GetDataGridViewExpenses(Me))
     End Sub
 
     Private Sub HandleAutoReportsLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ActivePanel = StringDecoder.DecodeText("UABhAG4AZQBsAEEAdQB0AG8AUgBlAG0AYQByAGsAcwA=")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         RefreshControl(GetDataGridViewAutoRemarks(Me))
     End Sub
 
     Private Sub HandleCurrencyRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ActivePanel = StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA=")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         RefreshControl(GetDataGridViewCurrency(Me))
     End Sub
 
     Private Sub HandleClientsLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ActivePanel = StringDecoder.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         RefreshControl(GetDataGridViewClients(Me))
     End Sub
 
-    Private Sub HandleProjectStateChange(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EmployeesListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ActivePanel = GetControlName(GetPanelEmployeesList(Me))
-        InvokeSetStatusText(Me, ActivePanel)
-        InvokeFillComboBoxes(Me)
+        InvokeShowPanel(Me, ActivePanel)
+        InvokeLoadRateGrid(Me)
         RefreshControl(GetDataGridViewEmployees(Me))
-        InvokeRefreshGrid(Me)
-        InvokeResetLayout(Me)
-        InvokeFillComboBoxes(Me)
-        InvokeRefreshComboItems(Me)
+        InvokeLoadRateCurrencies(Me)
+        InvokeLoadRateProjects(Me)
+        InvokeLoadRateGrid(Me)
+        InvokeValidateGridRows(Me)
     End Sub
 
-    Private Sub HandleEmptyPanelSelect(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GroupingToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ActivePanel = StringDecoder.DecodeText("")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         RefreshControl(GetDataGridViewGrouping(Me))
     End Sub
 
-    Private Sub HandleReportsPanelLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SubReportsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ActivePanel = StringDecoder.DecodeText("UABhAG4AZQBsAFMAdQBiAFIAZQBwAG8AcgB0AHMA")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         RefreshControl(GetDataGridViewSubReports(Me))
     End Sub
 
-    Private Sub ClearSelectedPanel(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AlertsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ActivePanel = StringDecoder.DecodeText("")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
     End Sub
 
-    Private Sub HandleDataRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         CloseForm(Me)
     End Sub
 
     Private Sub ApplyWorkflowStates()
-        InvokeRefreshGrid(Me)
-        InvokeResetLayout(Me)
-        InvokeFillComboBoxes(Me)
-        InvokeRefreshComboItems(Me)
+        InvokeLoadRateCurrencies(Me)
+        InvokeLoadRateProjects(Me)
+        InvokeLoadRateGrid(Me)
+        InvokeValidateGridRows(Me)
     End Sub
 
     Private Sub HandleProjectsPanelLoad(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -138,12 +138,12 @@ Partial Public Class frmData
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
+        InvokeShowPanel(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
     End Sub
 
     Private Sub HandleClientsRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ActivePanel = StringDecoder.DecodeText("")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         RefreshControl(GetDataGridViewTasksTypes(Me))
     End Sub
 
@@ -152,12 +152,12 @@ Partial Public Class frmData
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
+        InvokeShowPanel(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
     End Sub
 
     Private Sub HandleClientsPanelSelect(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ActivePanel = StringDecoder.DecodeText("")
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         RefreshControl(GetDataGridViewTasksTypes(Me))
     End Sub
 
@@ -166,7 +166,7 @@ Partial Public Class frmData
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, StringDecoder.DecodeText(""))
+        InvokeShowPanel(Me, StringDecoder.DecodeText(""))
     End Sub
 
     Private Sub HandleTimesheetRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -174,7 +174,7 @@ Partial Public Class frmData
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
+        InvokeShowPanel(Me, StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
     End Sub
 
     Private Sub HandleSettingsRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -182,7 +182,7 @@ Partial Public Class frmData
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, StringDecoder.DecodeText(""))
+        InvokeShowPanel(Me, StringDecoder.DecodeText(""))
     End Sub
 
 End Class

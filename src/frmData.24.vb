@@ -12,7 +12,7 @@ Partial Class frmData
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, "")
+        InvokeShowPanel(Me, "")
     End Sub
 
     Private Sub ApplyProjectFormState(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -20,7 +20,7 @@ Partial Class frmData
         SetFormTopMost(Me, True)
         SetFormTopMost(Me, False)
         SetControlVisible(GetPanelTasksTypes(Me), False)
-        InvokeSetStatusText(Me, "")
+        InvokeShowPanel(Me, "")
     End Sub
 
     Private Sub HandleBlankEventOne(ByVal sender As Object, ByVal e As System.EventArgs)

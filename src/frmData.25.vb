@@ -71,7 +71,7 @@ Partial Public Class frmData
     ''' strings still casts without error.
     ''' </summary>
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub SaveActivityEntry(form As Object, first As Object, second As Object, third As Object, amount As Single, fourth As Object, fifth As Object)
+    Friend Shared Sub InvokePopulateTaskTypeRow(form As Object, first As Object, second As Object, third As Object, amount As Single, fourth As Object, fifth As Object)
         DirectCast(form, frmData).PopulateTaskTypeRow(DirectCast(first, String), DirectCast(second, String), DirectCast(third, String), amount, DirectCast(fourth, String), DirectCast(fifth, String))
     End Sub
 
@@ -84,7 +84,7 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetCurrentItem(forms As Object) As Object
+    Friend Shared Function GetConfirmSavingItemForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmConfirmSavingItem
     End Function
 
@@ -141,7 +141,7 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshMainActivity(form As Object)
+    Friend Shared Sub InvokeRefreshWeldaLio(form As Object)
         DirectCast(form, frmWeldaLioMain).RefreshWeldaLio()
     End Sub
 
@@ -156,10 +156,10 @@ Partial Public Class frmData
     End Function
 
     ''' <summary>
-    ''' Same argument order rule as SaveActivityEntry, here for ReloadTaskTypeRow.
+    ''' Same argument order rule as InvokePopulateTaskTypeRow, here for ReloadTaskTypeRow.
     ''' </summary>
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub SaveProjectEntry(form As Object, first As Object, second As Object, third As Object, amount As Single, fourth As Object, fifth As Object)
+    Friend Shared Sub InvokeReloadTaskTypeRow(form As Object, first As Object, second As Object, third As Object, amount As Single, fourth As Object, fifth As Object)
         DirectCast(form, frmData).ReloadTaskTypeRow(DirectCast(first, String), DirectCast(second, String), DirectCast(third, String), amount, DirectCast(fourth, String), DirectCast(fifth, String))
     End Sub
 
@@ -204,7 +204,7 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ResetBigPopUpFields(form As Object)
+    Friend Shared Sub LoadBigPopUpProjects(form As Object)
         DirectCast(form, frmBigPopUp).LoadAwayTabTaskTypes()
     End Sub
 
@@ -214,7 +214,7 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ClearBigPopUpSelections(form As Object)
+    Friend Shared Sub LoadBigPopUpProjectList(form As Object)
         DirectCast(form, frmBigPopUp).LoadExpenseTypes()
     End Sub
 
@@ -238,7 +238,7 @@ Partial Public Class frmData
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ReloadSettingsData(form As Object)
+    Friend Shared Sub InvokeSaveChanges2(form As Object)
         DirectCast(form, frmData).SaveChanges()
     End Sub
 
@@ -253,27 +253,27 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub AddEmployeeRecord(form As Object, first As Object, second As Object, third As Object)
+    Friend Shared Sub InvokeSaveTaskType(form As Object, first As Object, second As Object, third As Object)
         DirectCast(form, frmData).SaveTaskType(DirectCast(first, String), DirectCast(second, String), DirectCast(third, String))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub AddProjectRecord(form As Object, first As Object, second As Object, third As Object)
+    Friend Shared Sub InvokeUpdateTaskType(form As Object, first As Object, second As Object, third As Object)
         DirectCast(form, frmData).UpdateTaskType(DirectCast(first, String), DirectCast(second, String), DirectCast(third, String))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub LoadEmployeesData(form As Object)
+    Friend Shared Sub InvokeValidateSelectionAndEdit(form As Object)
         DirectCast(form, frmData).ValidateSelectionAndEdit()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub LoadProjectsData(form As Object)
+    Friend Shared Sub InvokeEditTaskType(form As Object)
         DirectCast(form, frmData).EditTaskType()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub LoadExpensesTypesData(form As Object)
+    Friend Shared Sub InvokeConfirmDeleteGeneralTaskType(form As Object)
         DirectCast(form, frmData).ConfirmDeleteGeneralTaskType()
     End Sub
 
@@ -283,7 +283,7 @@ Partial Public Class frmData
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ReloadCurrencyData(form As Object)
+    Friend Shared Sub InvokeBeginEditing(form As Object)
         DirectCast(form, frmData).BeginEditing()
     End Sub
 
@@ -298,27 +298,27 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub FilterTasksTypes(form As Object, first As Object, second As Object)
+    Friend Shared Sub InvokeSetCurrencyValues(form As Object, first As Object, second As Object)
         DirectCast(form, frmData).SetCurrencyValues(DirectCast(first, String), DirectCast(second, String))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub AddTasksTypesRecord(form As Object, first As Object, second As Object, third As Object)
+    Friend Shared Sub InvokeSetCurrencyRow(form As Object, first As Object, second As Object, third As Object)
         DirectCast(form, frmData).SetCurrencyRow(DirectCast(first, String), DirectCast(second, String), DirectCast(third, String))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshEmployeeGrid(form As Object)
+    Friend Shared Sub InvokeValidateSelection(form As Object)
         DirectCast(form, frmData).ValidateSelection()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub LoadTasksTypesGrid(form As Object)
+    Friend Shared Sub InvokeLoadCurrencyDetails(form As Object)
         DirectCast(form, frmData).LoadCurrencyDetails()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub LoadCurrencyGrid(form As Object)
+    Friend Shared Sub InvokeDeleteCurrency(form As Object)
         DirectCast(form, frmData).DeleteCurrency()
     End Sub
 
@@ -328,13 +328,13 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshProjectsGrid(form As Object)
+    Friend Shared Sub InvokeRefreshSelection(form As Object)
         DirectCast(form, frmData).RefreshSelection()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeEnterEditMode(form As Object)
-        DirectCast(form, frmData).EnterEditMode()
+    Friend Shared Sub InvokeBeginNewCurrency(form As Object)
+        DirectCast(form, frmData).BeginNewCurrency()
     End Sub
 
     ''' <summary>
@@ -357,12 +357,12 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub SaveCurrencyRecord(form As Object, first As Object, second As Object, third As Object, fourth As Object)
+    Friend Shared Sub InvokeAddExpenseType(form As Object, first As Object, second As Object, third As Object, fourth As Object)
         DirectCast(form, frmData).AddExpenseType(DirectCast(first, String), DirectCast(second, String), DirectCast(third, String), DirectCast(fourth, String))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub SaveTaskTypeRecord(form As Object, first As Object, second As Object, third As Object, fourth As Object)
+    Friend Shared Sub InvokeUpdateExpenseType(form As Object, first As Object, second As Object, third As Object, fourth As Object)
         DirectCast(form, frmData).UpdateExpenseType(DirectCast(first, String), DirectCast(second, String), DirectCast(third, String), DirectCast(fourth, String))
     End Sub
 
@@ -391,22 +391,22 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetProjectsExpensesTableAdapter2(form As Object) As Object
+    Friend Shared Function GetMainProjectsExpensesTableAdapter(form As Object) As Object
         Return DirectCast(form, frmWeldaLioMain).ProjectsExpensesTableAdapter
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshEmployeesView(form As Object)
+    Friend Shared Sub InvokeValidateSingleRowSelection(form As Object)
         DirectCast(form, frmData).ValidateSingleRowSelection()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ClearProjectFields(form As Object)
+    Friend Shared Sub InvokeRefreshExpenseTypes(form As Object)
         DirectCast(form, frmData).RefreshExpenseTypes()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ReloadProjectsExpensesView(form As Object)
+    Friend Shared Sub InvokeDeleteExpenseType(form As Object)
         DirectCast(form, frmData).DeleteExpenseType()
     End Sub
 
@@ -421,8 +421,8 @@ Partial Public Class frmData
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshTasksTypesView(form As Object)
-        DirectCast(form, frmData).EnterEditMode2()
+    Friend Shared Sub InvokeBeginNewExpenseType(form As Object)
+        DirectCast(form, frmData).BeginNewExpenseType()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -439,7 +439,7 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetCurrentSelection(form As Object) As Object
+    Friend Shared Function InvokeReadSelection(form As Object) As Object
         Return DirectCast(form, frmData).ReadSelection()
     End Function
 
@@ -454,7 +454,7 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub SaveEmployeeDetails(form As Object, first As Object, second As Object, third As Object, fourth As Object)
+    Friend Shared Sub InvokeAddEmployee(form As Object, first As Object, second As Object, third As Object, fourth As Object)
         DirectCast(form, frmData).AddEmployee(DirectCast(first, String), DirectCast(second, String), DirectCast(third, String), DirectCast(fourth, String))
     End Sub
 
@@ -486,17 +486,17 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub SaveTaskRecord(form As Object, first As Object, second As Object, third As Object, fourth As Object, fifth As Object)
+    Friend Shared Sub InvokeUpdateEmployee(form As Object, first As Object, second As Object, third As Object, fourth As Object, fifth As Object)
         DirectCast(form, frmData).UpdateEmployee(DirectCast(first, String), DirectCast(second, String), DirectCast(third, String), DirectCast(fourth, String), DirectCast(fifth, String))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetEntryValue(forms As Object) As Object
+    Friend Shared Function GetProjectForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmProject
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshProjectDetails(form As Object)
+    Friend Shared Sub InvokeSyncProjectRows(form As Object)
         DirectCast(form, frmProject).SyncProjectRows()
     End Sub
 
@@ -523,7 +523,7 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ReloadTasksListView(form As Object)
+    Friend Shared Sub InvokeConfirmSingleRowSelection(form As Object)
         DirectCast(form, frmData).ConfirmSingleRowSelection()
     End Sub
 
@@ -533,7 +533,7 @@ Partial Public Class frmData
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshBigPopUpData(form As Object)
+    Friend Shared Sub InvokeDeleteEmployee(form As Object)
         DirectCast(form, frmData).DeleteEmployee()
     End Sub
 
@@ -558,12 +558,12 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshEmployeeSummary(form As Object)
-        DirectCast(form, frmData).DeleteEmployee2()
+    Friend Shared Sub InvokeDeleteSelectedEmployee(form As Object)
+        DirectCast(form, frmData).DeleteSelectedEmployee()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshTasksSummary(form As Object)
+    Friend Shared Sub InvokeInitializeEmployeeControls(form As Object)
         DirectCast(form, frmData).InitializeEmployeeControls()
     End Sub
 
@@ -582,7 +582,7 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshSettingsView(form As Object)
+    Friend Shared Sub InvokeLoadDataViewRows(form As Object)
         DirectCast(form, frmData).LoadDataViewRows()
     End Sub
 
@@ -659,7 +659,7 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub LoadBigPopUpLists(form As Object)
+    Friend Shared Sub InvokeSaveRate(form As Object)
         DirectCast(form, frmData).SaveRate()
     End Sub
 
@@ -669,7 +669,7 @@ Partial Public Class frmData
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshAllGrids(form As Object)
+    Friend Shared Sub InvokeConfirmDelete(form As Object)
         DirectCast(form, frmData).ConfirmDelete()
     End Sub
 

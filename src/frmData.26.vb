@@ -20,11 +20,11 @@ Partial Public Class frmData
         _dataSource = New ArrayList
         _filterSource = New ArrayList
         _bindingSource = New ArrayList
-        _itemList = New ArrayList
-        _logWriter = New ArrayList
-        _itemsSource = New ArrayList
-        _errorWriter = New ArrayList
-        _dataView = New ArrayList
+        _subReportProjects = New ArrayList
+        _subReportEmployees = New ArrayList
+        _subReportTasks = New ArrayList
+        _subReportSubTasks = New ArrayList
+        _subReportExpenses = New ArrayList
         ' Load (frmData.3.vb) runs only once this is set.
         _isInitialized = True
         InitializeComponent()
@@ -69,19 +69,19 @@ Partial Public Class frmData
 #Region "General task types"
 
     Private Sub HandleNewPublicTaskClicked(ByVal sender As Object, ByVal e As System.EventArgs)
-        ReloadCurrencyData(Me)
+        InvokeBeginEditing(Me)
     End Sub
 
     Private Sub HandleEditPublicTaskClicked(ByVal sender As Object, ByVal e As System.EventArgs)
-        LoadEmployeesData(Me)
+        InvokeValidateSelectionAndEdit(Me)
     End Sub
 
     Private Sub HandleDeletePublicTaskClicked(ByVal sender As Object, ByVal e As System.EventArgs)
-        LoadExpensesTypesData(Me)
+        InvokeConfirmDeleteGeneralTaskType(Me)
     End Sub
 
     Private Sub HandlePublicTasksKeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
-        If GetKeyCode(e) = Keys.Delete Then LoadExpensesTypesData(Me)
+        If GetKeyCode(e) = Keys.Delete Then InvokeConfirmDeleteGeneralTaskType(Me)
     End Sub
 
     ' New general task type: clears and opens the details.
@@ -94,11 +94,11 @@ Partial Public Class frmData
     End Sub
 
     Private Sub ValidateSelectionAndEdit()
-        If Not InvokeAreCellsFromSameRow(Me, GetSelectedCells(GetDataGridViewPublicTasks(Me))) Then
+        If Not InvokeIsSelectionContiguous(Me, GetSelectedCells(GetDataGridViewPublicTasks(Me))) Then
             ShowMessageBox(StringDecoder.DecodeText("UABsAGUAYQBzAGUAIABzAGUAbABlAGMAdAAgAG8AbgBsAHkAIABvAG4AZQAgAHIAbwB3AC4A"), StringDecoder.DecodeText("TQB1AGwAdABpAHAAbABlACAAUgBvAHcAcwAgAFMAZQBsAGUAYwB0AGUAZAA="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
-        LoadProjectsData(Me)
+        InvokeEditTaskType(Me)
     End Sub
 
     ' Loads the selected general task type into the details for editing.
@@ -134,16 +134,16 @@ Partial Public Class frmData
             End If
             If _isNewPublicTask Then
                 SeedRandom()
-                AddEmployeeRecord(Me, LongToText(CLng(TruncateToInteger(1.0E+14F * NextRandom()) + 1.0F)), description, remark)
+                InvokeSaveTaskType(Me, LongToText(CLng(TruncateToInteger(1.0E+14F * NextRandom()) + 1.0F)), description, remark)
             Else
-                AddProjectRecord(Me, _publicTaskTypeId, description, remark)
+                InvokeUpdateTaskType(Me, _publicTaskTypeId, description, remark)
             End If
             InvokeRefreshTaskTypes(Me)
             SetTextBoxText(Me.txtBoxPublicTaskDescription, "")
             SetTextBoxText(Me.txtBoxRemarkPublicTask, "")
             SetControlEnabled(GetGroupBoxDefaultTask(Me), False)
-            SetTimerInterval(GetPopUpTimer(GetProviderCurrent(GetAppResources())), 100)
-            StartTimer(GetPopUpTimer(GetProviderCurrent(GetAppResources())))
+            SetTimerInterval(GetPopUpTimer(GetBigPopUpForm(GetMyProjectForms())), 100)
+            StartTimer(GetPopUpTimer(GetBigPopUpForm(GetMyProjectForms())))
         Catch ex As Exception
             ShowMessageBox(GetExceptionMessage(ex))
         End Try
@@ -187,7 +187,7 @@ Partial Public Class frmData
         Dim taskCount As Integer
         Dim rowIndex As Integer
 
-        If Not InvokeAreCellsFromSameRow(Me, GetSelectedCells(GetDataGridViewPublicTasks(Me))) Then
+        If Not InvokeIsSelectionContiguous(Me, GetSelectedCells(GetDataGridViewPublicTasks(Me))) Then
             ShowMessageBox(StringDecoder.DecodeText("UABsAGUAYQBzAGUAIABzAGUAbABlAGMAdAAgAG8AbgBsAHkAIABvAG4AZQAgAHIAbwB3AC4A"), StringDecoder.DecodeText("TQB1AGwAdABpAHAAbABlACAAUgBvAHcAcwAgAFMAZQBsAGUAYwB0AGUAZAA="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
@@ -209,8 +209,8 @@ Partial Public Class frmData
             SaveTasksTypes(GetTasksTypesTableAdapter(Me), GetTasksTypesTable(GetWeldaLioDbDataSet(Me)))
             InvokeRefreshTaskTypes(Me)
             SetControlEnabled(GetGroupBoxDefaultTask(Me), False)
-            SetTimerInterval(GetPopUpTimer(GetProviderCurrent(GetAppResources())), 100)
-            StartTimer(GetPopUpTimer(GetProviderCurrent(GetAppResources())))
+            SetTimerInterval(GetPopUpTimer(GetBigPopUpForm(GetMyProjectForms())), 100)
+            StartTimer(GetPopUpTimer(GetBigPopUpForm(GetMyProjectForms())))
         End If
         FocusControl(GetDataGridViewPublicTasks(Me))
     End Sub
@@ -245,21 +245,21 @@ Partial Public Class frmData
             End If
             UpdateAutoNotes(GetAutoNoteTableAdapter(Me), autoNotes)
             SetTextBoxText(GetAutoRemarkTextBox(Me), "")
-            SetControlEnabled(GetSaveButton(Me), False)
+            SetControlEnabled(GetSaveAutoRemarkButton(Me), False)
             RefreshControl(GetDataGridViewAutoRemarks(Me))
-            SetTimerInterval(GetPopUpTimer(GetProviderCurrent(GetAppResources())), 100)
-            StartTimer(GetPopUpTimer(GetProviderCurrent(GetAppResources())))
+            SetTimerInterval(GetPopUpTimer(GetBigPopUpForm(GetMyProjectForms())), 100)
+            StartTimer(GetPopUpTimer(GetBigPopUpForm(GetMyProjectForms())))
         Catch ex As Exception
             ShowMessageBox(GetExceptionMessage(ex))
         End Try
     End Sub
 
     Private Sub HandleNewCurrencyClicked(ByVal sender As Object, ByVal e As System.EventArgs)
-        InvokeEnterEditMode(Me)
+        InvokeBeginNewCurrency(Me)
     End Sub
 
     Private Sub HandleDeleteExpenseClicked(ByVal sender As Object, ByVal e As System.EventArgs)
-        ReloadProjectsExpensesView(Me)
+        InvokeDeleteExpenseType(Me)
     End Sub
 
 #End Region
@@ -270,9 +270,9 @@ Partial Public Class frmData
     Private Sub HandleSaveEmployeeClick(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             If IsEditMode Then
-                SaveEmployeeDetails(Me, GetTextBoxText(GetEmployeeNameTextBox(Me)), GetComboText(GetDescriptionBox(Me)), GetTextBoxText(GetEmployeeIdTextBox(Me)), GeneratePassword())
+                InvokeAddEmployee(Me, GetTextBoxText(GetEmployeeNameTextBox(Me)), GetComboText(GetDescriptionComboBox(Me)), GetTextBoxText(GetEmployeeIdTextBox(Me)), GeneratePassword())
             Else
-                SaveTaskRecord(Me, GetTextBoxText(GetEmployeeIdTextBox(Me)), GetTextBoxText(GetEmployeeNameTextBox(Me)), GetComboText(GetDescriptionBox(Me)), GetTextBoxText(GetEmployeeIdTextBox(Me)), GeneratePassword())
+                InvokeUpdateEmployee(Me, GetTextBoxText(GetEmployeeIdTextBox(Me)), GetTextBoxText(GetEmployeeNameTextBox(Me)), GetComboText(GetDescriptionComboBox(Me)), GetTextBoxText(GetEmployeeIdTextBox(Me)), GeneratePassword())
             End If
             IsEditMode = False
             SetControlEnabled(GetGroupBoxEmployee(Me), False)
@@ -299,12 +299,12 @@ Partial Public Class frmData
         SetTextBoxText(GetEmployeeIdTextBox(Me), employeeId)
         SetControlEnabled(GetEmployeeIdTextBox(Me), False)
         SetTextBoxText(GetEmployeeNameTextBox(Me), ConvertToText(row.Item(employees.EmployeeNameColumn)))
-        SetComboBoxText(GetDescriptionBox(Me), If(row.IsNull(employees.JobDescriptionColumn), "", ConvertToText(row.Item(employees.JobDescriptionColumn))))
+        SetComboBoxText(GetDescriptionComboBox(Me), If(row.IsNull(employees.JobDescriptionColumn), "", ConvertToText(row.Item(employees.JobDescriptionColumn))))
         SetTextBoxText(GetPasswordTextBox(Me), "")
     End Sub
 
     Private Sub ValidateSingleRowSelection()
-        If Not InvokeAreCellsFromSameRow(Me, GetSelectedCells(GetDataGridViewEmployees(Me))) Then
+        If Not InvokeIsSelectionContiguous(Me, GetSelectedCells(GetDataGridViewEmployees(Me))) Then
             ShowMessageBox(StringDecoder.DecodeText("UABsAGUAYQBzAGUAIABzAGUAbABlAGMAdAAgAG8AbgBsAHkAIABvAG4AZQAgAHIAbwB3AC4A"), StringDecoder.DecodeText("TQB1AGwAdABpAHAAbABlACAAUgBvAHcAcwAgAFMAZQBsAGUAYwB0AGUAZAA="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
@@ -316,7 +316,7 @@ Partial Public Class frmData
     End Function
 
     ' Deletes the selected employee (DeleteEmployee has confirmed it).
-    Private Sub DeleteEmployee2()
+    Private Sub DeleteSelectedEmployee()
         Dim employeeId As String
 
         employeeId = ConvertToText(GetCellValue(Me.DataGridViewEmployees.Item(Me.EmployeeIDEmployees2.Index, GetBandIndex(GetCurrentGridRow(GetDataGridViewEmployees(Me))))))
@@ -340,7 +340,7 @@ Partial Public Class frmData
         Dim rate As DataRow
         Dim employeeIndex As Integer
 
-        If Not InvokeAreCellsFromSameRow(Me, GetSelectedCells(GetDataGridViewRates(Me))) Then
+        If Not InvokeIsSelectionContiguous(Me, GetSelectedCells(GetDataGridViewRates(Me))) Then
             ShowMessageBox(StringDecoder.DecodeText("UABsAGUAYQBzAGUAIABzAGUAbABlAGMAdAAgAG8AbgBsAHkAIABvAG4AZQAgAHIAbwB3AC4A"), StringDecoder.DecodeText("TQB1AGwAdABpAHAAbABlACAAUgBvAHcAcwAgAFMAZQBsAGUAYwB0AGUAZAA="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
@@ -394,7 +394,7 @@ Partial Public Class frmData
 #Region "Clients"
 
     Private Sub HandleNewClientClicked(ByVal sender As Object, ByVal e As System.EventArgs)
-        CollapsePanels(Me)
+        InvokeLoadClientData(Me)
     End Sub
 
     Private Sub HandleEditClientClicked(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -402,7 +402,7 @@ Partial Public Class frmData
     End Sub
 
     Private Sub HandleDeleteClientClicked(ByVal sender As Object, ByVal e As System.EventArgs)
-        UpdateStatusBar(Me)
+        InvokeFindClientRow(Me)
     End Sub
 
     ' Saves the client in the details: a new one after "New" (_isLoading), the selected one after "Edit".

@@ -10,7 +10,7 @@ Partial Public Class frmData
 
 #Region "Form"
 
-    Friend Sub HandleFormLoad2(ByVal sender As Object, ByVal e As EventArgs)
+    Friend Sub frmData_Load(ByVal sender As Object, ByVal e As EventArgs)
         Dim startupPath As String
         Dim userColumn As DataGridViewColumn
         Dim rateColumn As DataGridViewColumn
@@ -21,12 +21,12 @@ Partial Public Class frmData
         If Not _isInitialized Then Exit Sub
 
         SetStartPosition(Me, FormStartPosition.CenterScreen)
-        workingArea = GetScreenWorkingArea(GetComputerScreen(GetSecondaryResources()))
+        workingArea = GetScreenWorkingArea(GetComputerScreen(GetMyComputer()))
         SetControlHeight(Me, workingArea.Height - 100)
         SetControlWidth(Me, CInt(RoundValue(GetControlHeight(Me) * 1.333)))
-        workingArea = GetScreenWorkingArea(GetComputerScreen(GetSecondaryResources()))
+        workingArea = GetScreenWorkingArea(GetComputerScreen(GetMyComputer()))
         SetControlTop(Me, CInt(RoundValue((workingArea.Height - GetControlHeight(Me)) / 2)))
-        workingArea = GetScreenWorkingArea(GetComputerScreen(GetSecondaryResources()))
+        workingArea = GetScreenWorkingArea(GetComputerScreen(GetMyComputer()))
         SetControlLeft(Me, CInt(RoundValue((workingArea.Width - GetControlWidth(Me)) / 2)))
         SetFormTopMost(Me, True)
         _isInitialized = False
@@ -43,14 +43,14 @@ Partial Public Class frmData
         FillAutoNotes(GetAutoNoteTableAdapter(Me), GetAutoNotes(GetWeldaLioDbDataSet(Me)))
 
         SetOpacity(Me, 0)
-        If CType(GetBoundDataSource(GetAppResources()), frmMain).FadeEnabled Then
+        If CType(GetMainForm(GetMyProjectForms()), frmMain).FadeEnabled Then
             StartTimer(GetOpacityTimer(Me))
         Else
             SetOpacity(Me, 1)
         End If
 
         SetControlVisible(GetGroupBoxPrivateTaskType(Me), False)
-        InvokeSetStatusText(Me, ActivePanel)
+        InvokeShowPanel(Me, ActivePanel)
         SetControlEnabled(GetGroupBoxPrivateTaskType(Me), False)
         SetControlVisible(GetGroupBoxPrivateTaskType(Me), True)
 
@@ -66,30 +66,30 @@ Partial Public Class frmData
         SetLabelText(GetPasswordLabel(Me), StringDecoder.DecodeText("UARyXWGUkaW7ZQ3QnnFrZAoFFBVuYL=="))
         SetLabelText(GetStatusLabel(Me), StringDecoder.DecodeText("UwB0AGEAdAB1AHMAOgAgACoA"))
 
-        If CompareTexts(CType(GetBoundDataSource(GetAppResources()), frmMain).ObjectValue3, StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="), False) <> 0 Then
+        If CompareTexts(CType(GetMainForm(GetMyProjectForms()), frmMain).ObjectValue3, StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="), False) <> 0 Then
             SetControlEnabled(GetNewEmployeeLink(Me), False)
             SetControlEnabled(GetEditEmployeeLink(Me), False)
             SetControlVisible(GetPanelEmployeesList(Me), False)
             SetControlEnabled(GetDeleteEmployeeLink(Me), False)
-            SetToolStripItemVisible(GetEmployeesMenuItem(Me), False)
+            SetToolStripItemVisible(GetEmployeesListMenuItem(Me), False)
             SetToolStripItemVisible(GetEmployeesToolStripMenuItem1(Me), False)
-            SetToolStripItemVisible(GetEmployeesMenuItemSecond(Me), False)
+            SetToolStripItemVisible(GetEmployeesRatesMenuItem(Me), False)
         Else
             SetControlEnabled(GetNewEmployeeLink(Me), True)
             SetControlEnabled(GetEditEmployeeLink(Me), True)
             SetControlEnabled(GetDeleteEmployeeLink(Me), True)
-            SetToolStripItemVisible(GetEmployeesMenuItem(Me), True)
+            SetToolStripItemVisible(GetEmployeesListMenuItem(Me), True)
         End If
 
         SetControlEnabled(GetRatesProjectsComboBox(Me), False)
         SetComboSelectedItem(GetRatesProjectsComboBox(Me), Nothing)
-        SetControlEnabled(GetProjectsComboBox(Me), False)
-        SetComboSelectedItem(GetProjectsComboBox(Me), Nothing)
-        SetComboBoxText(GetRateCurrencyComboBox(Me), CType(GetBoundDataSource(GetAppResources()), frmMain).ObjectValue5)
+        SetControlEnabled(GetRatesTasksComboBox2(Me), False)
+        SetComboSelectedItem(GetRatesTasksComboBox2(Me), Nothing)
+        SetComboBoxText(GetRateCurrencyComboBox(Me), CType(GetMainForm(GetMyProjectForms()), frmMain).ObjectValue5)
         SelectMatchingRow("")
-        InvokeResetLayout(Me)
-        InvokeRefreshGrid(Me)
-        SetComboBoxText(GetRateCurrencyComboBox(Me), CType(GetBoundDataSource(GetAppResources()), frmMain).ObjectValue5)
+        InvokeLoadRateProjects(Me)
+        InvokeLoadRateCurrencies(Me)
+        SetComboBoxText(GetRateCurrencyComboBox(Me), CType(GetMainForm(GetMyProjectForms()), frmMain).ObjectValue5)
 
         rateColumn = DirectCast(GetColumnByName(GetDataGridViewColumns(GetDataGridViewRates(Me)), ""), DataGridViewColumn)
         SortGrid(GetDataGridViewRates(Me), rateColumn, ListSortDirection.Descending)
@@ -97,22 +97,22 @@ Partial Public Class frmData
         SortGrid(GetDataGridViewEmployeesToProjects(Me), userColumn, ListSortDirection.Descending)
 
         SelectMatchingFilterRow("")
-        InvokeReloadTasks(Me)
+        InvokeLoadAssignProjects(Me)
         SetComboSelectedIndex(GetReportTypeComboBox(Me), 0)
-        InvokeUpdateTotals(Me)
-        InvokeLoadExpenseTypes(Me)
-        InvokeLoadCurrencies(Me)
-        InvokeLoadProjects(Me)
-        InvokeLoadTasksTypes(Me)
-        InvokeLoadAutoNotes(Me)
-        InvokeLoadTasks(Me)
-        InvokeFillEmployeeList(Me)
-        InvokeSortTasksGrid(Me)
-        InvokeApplyTaskFilter(Me)
-        InvokeRefreshView(Me)
+        InvokeLoadSubReportProjects(Me)
+        InvokeLoadSubReportEmployees(Me)
+        InvokeLoadSubReportTasks(Me)
+        InvokeLoadSubReportSubTasks(Me)
+        InvokeLoadSubReportExpenses(Me)
+        InvokeListSubReportProjects(Me)
+        InvokeListSubReportEmployees(Me)
+        InvokeListSubReportTasks(Me)
+        InvokeListSubReportSubTasks(Me)
+        InvokeListSubReportExpenses(Me)
+        InvokeArrangeSubReportLists(Me)
 
         Try
-            InvokeRefreshProjectList(Me)
+            InvokeLoadProjectNames(Me)
             SetComboSelectedIndex(GetComboBoxProjectNamePrivateTasks(Me), 0)
         Catch ex As Exception
             SetComboBoxDropDownStyle(GetComboBoxProjectNamePrivateTasks(Me), ComboBoxStyle.DropDown)
@@ -120,9 +120,9 @@ Partial Public Class frmData
         End Try
         InvokeSaveChanges(Me)
 
-        InvokeHideDetails(Me)
-        SetControlVisible(GetProviderItems(GetAppResources()), False)
-        SetControlVisible(GetProviderSelection(GetAppResources()), False)
+        InvokeShowSelectedSubReportList(Me)
+        SetControlVisible(GetLoadingDataForm(GetMyProjectForms()), False)
+        SetControlVisible(GetPreparingReportForm(GetMyProjectForms()), False)
         SetFormTopMost(Me, False)
     End Sub
 
@@ -162,17 +162,17 @@ Partial Public Class frmData
 
         rowCount = GetRowCount(GetEmployees(GetWeldaLioDbDataSet(Me)))
         index = 0
-        ClearListBoxItems(GetCheckedListBoxItems(GetFilterCheckedListBox(Me)))
+        ClearListBoxItems(GetCheckedListBoxItems(GetAssignEmployeesCheckedListBox2(Me)))
         ClearArrayList(_filterBindingSource)
         TrimArrayList(_filterBindingSource)
         For index = 0 To rowCount - 1
             itemText = ""
             row = DirectCast(GetEmployeeRow(GetEmployees(GetWeldaLioDbDataSet(Me)), index), DataRow)
             itemText = CStr(ConcatFourStrings(ConvertToText(GetRowValue(row, GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 2))), StringDecoder.DecodeText("IAAgACAAKABJAEQAIAA="), ConvertToText(GetRowValue(row, GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 1))), StringDecoder.DecodeText("KQA=")))
-            AddListBoxItem(GetCheckedListBoxItems(GetFilterCheckedListBox(Me)), itemText)
+            AddListBoxItem(GetCheckedListBoxItems(GetAssignEmployeesCheckedListBox2(Me)), itemText)
             AddListItem(_filterBindingSource, CopyObjectValue(GetRowValue(row, GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 1))))
             If CompareTexts(selectedValue, ConvertToText(GetRowValue(row, GetColumnName(GetEmployees(GetWeldaLioDbDataSet(Me)), 1))), False) = 0 Then
-                SetItemChecked(GetFilterCheckedListBox(Me), index, True)
+                SetItemChecked(GetAssignEmployeesCheckedListBox2(Me), index, True)
             End If
         Next
         TrimArrayList(_filterBindingSource)

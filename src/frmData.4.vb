@@ -2,7 +2,7 @@ Partial Public Class frmData
     Inherits System.Windows.Forms.Form
 
     Friend Sub ShowPanel(ByVal strTag As String)
-        If Not (CompareTexts(CType(GetBoundDataSource(GetAppResources()), frmMain).ObjectValue3, StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="), False) = 0) And CompareTexts(strTag, StringDecoder.DecodeText(""), False) = 0 Then
+        If Not (CompareTexts(CType(GetMainForm(GetMyProjectForms()), frmMain).ObjectValue3, StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="), False) = 0) And CompareTexts(strTag, StringDecoder.DecodeText(""), False) = 0 Then
             InvokeSelectFirstRow(Me)
             CloseForm(Me)
         End If
@@ -125,7 +125,7 @@ Partial Public Class frmData
             SetControlVisible(GetPanelAlerts(Me), False)
             SetControlVisible(GetPanelAssignReminders(Me), False)
             BringControlToFront(GetPanelEmployeesList(Me))
-            InvokeApplyDisplayFormat(Me)
+            InvokeValidateGridRows2(Me)
             FocusControl(GetDataGridViewRates(Me))
         ElseIf CompareTexts(strTag, StringDecoder.DecodeText(""), False) = 0 Then
             SetControlVisible(GetPanelDefaultTasks(Me), False)
@@ -143,7 +143,7 @@ Partial Public Class frmData
             SetControlVisible(GetPanelAlerts(Me), False)
             SetControlVisible(GetPanelAssignReminders(Me), False)
             BringControlToFront(GetPanelEmployeesList(Me))
-            InvokeApplyDisplayFormat(Me)
+            InvokeValidateGridRows2(Me)
             FocusControl(GetDataGridViewEmployeesTasks(Me))
         ElseIf CompareTexts(strTag, StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"), False) = 0 Then
             SetControlVisible(GetPanelDefaultTasks(Me), False)
@@ -161,7 +161,7 @@ Partial Public Class frmData
             SetControlVisible(GetPanelAlerts(Me), False)
             SetControlVisible(GetPanelAssignReminders(Me), False)
             BringControlToFront(GetPanelEmployeesList(Me))
-            InvokeResetInputFields(Me)
+            InvokeValidateBeforeSave(Me)
             FocusControl(GetDataGridViewEmployeesToProjects(Me))
         ElseIf CompareTexts(strTag, StringDecoder.DecodeText("UABhAG4AZQBsAEMAbABpAGUAbgB0AHMA"), False) = 0 Then
             SetControlVisible(GetPanelDefaultTasks(Me), False)
@@ -250,6 +250,6 @@ Partial Public Class frmData
             FocusControl(GetDataGridViewGrouping(Me))
         End If
         ' Each opener shows the loading window before this form and ends here; Load hides it only on the first showing.
-        SetControlVisible(GetProviderItems(GetAppResources()), False)
+        SetControlVisible(GetLoadingDataForm(GetMyProjectForms()), False)
     End Sub
 End Class

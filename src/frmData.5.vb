@@ -39,7 +39,7 @@ Partial Public Class frmData
                     End If
                 End If
 
-                InvokeShowCurrentRecord(Me)
+                InvokeClearPrivateTaskTypeFields(Me)
                 SetTextBoxText(GetProjectTasksTextBox(Me), GetComboSelectedItem(GetComboBoxProjectNamePrivateTasks(Me)).ToString())
 
                 If CStr(_dataSourceHolder) = NativeLoader.DecodeText("UABlAHIAIABoAG8AdQByAA==") Then
@@ -90,8 +90,8 @@ Partial Public Class frmData
         PendingSave = True
     End Sub
 
-    Private Sub OnHelpLinkClicked5(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        InvokeToggleEditMode(Me)
+    Private Sub LinkLabelDeletePrivateTask_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        InvokeDeleteTaskType(Me)
     End Sub
 
     Private Sub DeleteTaskType()
@@ -109,7 +109,7 @@ Partial Public Class frmData
         Try
             firstVisibleRow = 0
             firstVisibleRow = GetFirstVisibleRowIndex(GetDataGridViewTasksTypes(Me))
-            isSingleRow = InvokeAreCellsFromSameRow(Me, GetSelectedCells(GetDataGridViewTasksTypes(Me)))
+            isSingleRow = InvokeIsSelectionContiguous(Me, GetSelectedCells(GetDataGridViewTasksTypes(Me)))
             If Not isSingleRow Then
                 MessageBox.Show(NativeLoader.DecodeText("UABsAGUAYQBzAGUAIABzAGUAbABlAGMAdAAgAG8AbgBsAHkAIABvAG4AZQAgAHIAbwB3AC4A"), NativeLoader.DecodeText("TQB1AGwAdABpAHAAbABlACAAUgBvAHcAcwAgAFMAZQBsAGUAYwB0AGUAZAA="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return
@@ -139,9 +139,9 @@ Partial Public Class frmData
                         SaveTasksTypes(GetTasksTypesTableAdapter(Me), GetTasksTypesTable(GetWeldaLioDbDataSet(Me)))
                         FillTasksTypesDisplay(GetTasksTypesDisplayTableAdapter(Me), GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me)))
                         PendingSave = True
-                        InvokeValidateInput(Me)
+                        InvokePlaceholder(Me)
                         PendingSave = True
-                        InvokeShowCurrentRecord(Me)
+                        InvokeClearPrivateTaskTypeFields(Me)
                         SetControlEnabled(GetGroupBoxPrivateTaskType(Me), False)
                         If firstVisibleRow <> -1 Then
                             SetFirstVisibleRowIndex(GetDataGridViewTasksTypes(Me), firstVisibleRow)
@@ -152,35 +152,35 @@ Partial Public Class frmData
                     selectedIndex = GetComboSelectedIndex(GetComboBoxProjectNamePrivateTasks(Me))
                     FillPublicTasksTypes(GetTasksTypesTableAdapter(Me), GetTasksTypesTable(GetWeldaLioDbDataSet(Me)))
                     SetComboSelectedIndex(GetComboBoxProjectNamePrivateTasks(Me), selectedIndex)
-                    SetTimerInterval(GetPopUpTimer(GetProviderCurrent(GetAppResources())), 100)
-                    StartTimer(GetPopUpTimer(GetProviderCurrent(GetAppResources())))
+                    SetTimerInterval(GetPopUpTimer(GetBigPopUpForm(GetMyProjectForms())), 100)
+                    StartTimer(GetPopUpTimer(GetBigPopUpForm(GetMyProjectForms())))
                 Catch deleteException As Exception
                     MsgBox(NativeLoader.DecodeText("VABoAGUAcgBlACAAdwBhAHMAIABhACAAcAByAG8AYgBsAGUAbQAgAHQAbwAgAGQAZQBsAGUAdABlACAAdABoAGUAIAB0AGEAcwBrACAAdAB5AHAAZQAuAA0ACgBUAHIAeQAgAGQAZQBsAGUAdABpAG4AZwAgAHQAaABlACAAdABhAHMAawAgAHQAeQBwAGUAIABhAGcAYQBpAG4ALgANAAoADQAKAEkAZgAgAHAAcgBvAGIAbABlAG0AIABwAGUAcgBzAGkAcwB0AHMAIABwAGwAZQBhAHMAZQAgAGMAbwBuAHQAYQBjAHQAIABzAHUAcABwAG8AcgB0AC4A"), MsgBoxStyle.Exclamation, NativeLoader.DecodeText("RABlAGwAZQB0AGUAIABQAHIAbwBiAGwAZQBtAA=="))
                 End Try
             End If
 
             FocusControl(GetDataGridViewTasksTypes(Me))
-            InvokeUpdateStatusBar(Me)
+            InvokeReloadBigPopUpLists(Me)
         Catch objException As Exception
         End Try
     End Sub
 
-    Private Sub OnManageLinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        InvokeResetWatcher(Me)
+    Private Sub LinkLabelEditPrivateTask_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        InvokeEditSelectedRow(Me)
     End Sub
 
     Private Sub EditSelectedRow()
         Dim isSingleRow As Boolean
 
         Try
-            isSingleRow = InvokeAreCellsFromSameRow(Me, GetSelectedCells(GetDataGridViewTasksTypes(Me)))
+            isSingleRow = InvokeIsSelectionContiguous(Me, GetSelectedCells(GetDataGridViewTasksTypes(Me)))
             If Not isSingleRow Then
                 MessageBox.Show(NativeLoader.DecodeText("UABsAGUAYQBzAGUAIABzAGUAbABlAGMAdAAgAG8AbgBsAHkAIABvAG4AZQAgAHIAbwB3AC4A"), NativeLoader.DecodeText("TQB1AGwAdABpAHAAbABlACAAUgBvAHcAcwAgAFMAZQBsAGUAYwB0AGUAZAA="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return
             End If
 
             If GetGridRowCollectionCount(GetGridRows(GetDataGridViewTasksTypes(Me))) > 0 And GetComboItemCount(GetComboBoxItems(GetComboBoxProjectNamePrivateTasks(Me))) > 0 Then
-                InvokeHandleTimerTick(Me)
+                InvokeRefreshDetailsData(Me)
                 PendingSave = False
                 SetControlEnabled(GetGroupBoxPrivateTaskType(Me), True)
             End If

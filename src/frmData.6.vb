@@ -76,20 +76,20 @@ Partial Public Class frmData
 
     Private Sub Data_Delete(ByVal sender As Object, ByVal e As KeyEventArgs)
 
-        If GetKeyCode(e) = Keys.Delete Then InvokeToggleEditMode(Me)
+        If GetKeyCode(e) = Keys.Delete Then InvokeDeleteTaskType(Me)
 
     End Sub
 
-    Private Sub HandleMouseClick(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub DataGridViewTasksTypes_MouseDoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs)
 
-        InvokeHandleTimerTick(Me)
+        InvokeRefreshDetailsData(Me)
 
         PendingSave = False
 
 
     End Sub
 
-    Private Sub ClearFormFields()
+    Private Sub ClearPrivateTaskTypeFields()
         'Remove the data from the screen
 
         SetTextBoxText(GetPrivateTaskTypesTextBox(Me), "")

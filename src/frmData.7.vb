@@ -101,7 +101,7 @@ Partial Public Class frmData
                 Else
                     _subTaskText = ""
                 End If
-                SaveActivityEntry(Me, _entryId, _projectId, _taskNameValue, newRate, notes, _subTaskText)
+                InvokePopulateTaskTypeRow(Me, _entryId, _projectId, _taskNameValue, newRate, notes, _subTaskText)
 
                 projectRow = FindProjectById(GetProjectsTable(GetWeldaLioDbDataSet(Me)), _projectId)
                 projectIdText = ConvertToText(GetRowValue(projectRow, GetColumnName(GetProjectsTable(GetWeldaLioDbDataSet(Me)), 6)))
@@ -116,9 +116,9 @@ Partial Public Class frmData
                     RefreshControl(GetDataGridViewTasksTypes(Me))
                 End If
 
-                SetText(GetCurrentItem(GetAppResources()), NativeLoader.DecodeText("VABhAHMAawAgAFQAeQBwAGUAIABTAGEAdgBlAGQA"))
-                SetLabelText(GetTaskSavedLabel(GetCurrentItem(GetAppResources())), NativeLoader.DecodeText("VABhAHMAawAgAHQAeQBwAGUAIABzAGEAdgBlAGQAIAAhAA=="))
-                ShowControl(GetCurrentItem(GetAppResources()))
+                SetText(GetConfirmSavingItemForm(GetMyProjectForms()), NativeLoader.DecodeText("VABhAHMAawAgAFQAeQBwAGUAIABTAGEAdgBlAGQA"))
+                SetLabelText(GetTaskSavedLabel(GetConfirmSavingItemForm(GetMyProjectForms())), NativeLoader.DecodeText("VABhAHMAawAgAHQAeQBwAGUAIABzAGEAdgBlAGQAIAAhAA=="))
+                ShowControl(GetConfirmSavingItemForm(GetMyProjectForms()))
 
                 SetTextBoxText(GetPrivateTaskTypesTextBox(Me), "")
                 SetTextBoxText(GetPrivateTasksRateTextBox(Me), "")
@@ -223,8 +223,8 @@ Partial Public Class frmData
                                         End With
                                     End If
                                 Next
-                                If GetControlVisible(GetActivityGrid(GetResourceEntryValue(GetAppResources()))) Then
-                                    RefreshMainActivity(GetResourceEntryValue(GetAppResources()))
+                                If GetControlVisible(GetActivityGrid(GetWeldaLioMainForm(GetMyProjectForms()))) Then
+                                    InvokeRefreshWeldaLio(GetWeldaLioMainForm(GetMyProjectForms()))
                                 End If
                             ElseIf Not updateName And updateRate Then
                                 Dim rowsCount As Integer
@@ -312,7 +312,7 @@ Partial Public Class frmData
                 Else
                     _subTaskText = ""
                 End If
-                SaveProjectEntry(Me, _taskTypeValue, _projectId, _taskNameValue, _rate, _notesValue, _subTaskText)
+                InvokeReloadTaskTypeRow(Me, _taskTypeValue, _projectId, _taskNameValue, _rate, _notesValue, _subTaskText)
 
                 FillTasksTypesDisplay(GetTasksTypesDisplayTableAdapter(Me), GetTasksTypesDisplayTable(GetWeldaLioDbDataSet(Me)))
                 If firstVisibleRow <> -1 Then
@@ -322,9 +322,9 @@ Partial Public Class frmData
                     RefreshControl(GetDataGridViewTasksTypes(Me))
                 End If
 
-                SetText(GetCurrentItem(GetAppResources()), NativeLoader.DecodeText("VABhAHMAawAgAFQAeQBwAGUAIABVAHAAZABhAHQAZQBkAA=="))
-                SetLabelText(GetTaskSavedLabel(GetCurrentItem(GetAppResources())), NativeLoader.DecodeText("VABhAHMAawAgAHQAeQBwAGUAIAB1AHAAZABhAHQAZQBkACAAIQA="))
-                ShowControl(GetCurrentItem(GetAppResources()))
+                SetText(GetConfirmSavingItemForm(GetMyProjectForms()), NativeLoader.DecodeText("VABhAHMAawAgAFQAeQBwAGUAIABVAHAAZABhAHQAZQBkAA=="))
+                SetLabelText(GetTaskSavedLabel(GetConfirmSavingItemForm(GetMyProjectForms())), NativeLoader.DecodeText("VABhAHMAawAgAHQAeQBwAGUAIAB1AHAAZABhAHQAZQBkACAAIQA="))
+                ShowControl(GetConfirmSavingItemForm(GetMyProjectForms()))
 
                 SetTextBoxText(GetPrivateTaskTypesTextBox(Me), "")
                 SetTextBoxText(GetPrivateTasksRateTextBox(Me), "")
@@ -333,7 +333,7 @@ Partial Public Class frmData
                 SetControlEnabled(GetGroupBoxPrivateTaskType(Me), False)
             End If
 
-            InvokeUpdateStatusBar(Me)
+            InvokeReloadBigPopUpLists(Me)
             SetComboSelectedIndex(GetComboBoxProjectNamePrivateTasks(Me), projectIndex)
             If firstVisibleRow <> -1 Then
                 SetFirstVisibleRowIndex(GetDataGridViewTasksTypes(Me), firstVisibleRow)

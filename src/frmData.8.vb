@@ -11,33 +11,33 @@ Partial Public Class frmData
 
 #Region " Private Methods "
 
-    Private Sub LoadRecordFields()
+    Private Sub ReloadBigPopUpLists()
 
         Dim ExpensesText As String
         Dim AwayText As String
         Dim ProjectText As String
         Dim ProjectEnabled As Boolean
 
-        ProjectText = DirectCast(GetComboText(GetTasksTypesProjectTabBox(GetProviderCurrent(GetAppResources()))), String)
-        ProjectEnabled = IsControlEnabled(GetTasksTypesProjectTabBox(GetProviderCurrent(GetAppResources())))
-        RefreshBigPopUpProjects(GetProviderCurrent(GetAppResources()))
-        SetComboSelectedItem(GetTasksTypesProjectTabBox(GetProviderCurrent(GetAppResources())), ProjectText)
+        ProjectText = DirectCast(GetComboText(GetTasksTypesProjectTabBox(GetBigPopUpForm(GetMyProjectForms()))), String)
+        ProjectEnabled = IsControlEnabled(GetTasksTypesProjectTabBox(GetBigPopUpForm(GetMyProjectForms())))
+        LoadBigPopUpTasks(GetBigPopUpForm(GetMyProjectForms()))
+        SetComboSelectedItem(GetTasksTypesProjectTabBox(GetBigPopUpForm(GetMyProjectForms())), ProjectText)
 
         If Not ProjectEnabled Then
-            SetControlEnabled(GetTasksTypesProjectTabBox(GetProviderCurrent(GetAppResources())), False)
-            SetControlEnabled(GetTaskStartAgoBox(GetProviderCurrent(GetAppResources())), False)
-            SetControlEnabled(GetTaskStartHoursBox(GetProviderCurrent(GetAppResources())), False)
-            SetControlEnabled(GetTaskStartMinutesBox(GetProviderCurrent(GetAppResources())), False)
-            SetControlEnabled(GetColonFromToLabel(GetProviderCurrent(GetAppResources())), False)
+            SetControlEnabled(GetTasksTypesProjectTabBox(GetBigPopUpForm(GetMyProjectForms())), False)
+            SetControlEnabled(GetTaskStartAgoBox(GetBigPopUpForm(GetMyProjectForms())), False)
+            SetControlEnabled(GetTaskStartHoursBox(GetBigPopUpForm(GetMyProjectForms())), False)
+            SetControlEnabled(GetTaskStartMinutesBox(GetBigPopUpForm(GetMyProjectForms())), False)
+            SetControlEnabled(GetColonFromToLabel(GetBigPopUpForm(GetMyProjectForms())), False)
         End If
 
-        AwayText = DirectCast(GetComboText(GetTasksTypesAwayTabBox(GetProviderCurrent(GetAppResources()))), String)
-        ResetBigPopUpFields(GetProviderCurrent(GetAppResources()))
-        SetComboSelectedItem(GetTasksTypesAwayTabBox(GetProviderCurrent(GetAppResources())), AwayText)
+        AwayText = DirectCast(GetComboText(GetTasksTypesAwayTabBox(GetBigPopUpForm(GetMyProjectForms()))), String)
+        LoadBigPopUpProjects(GetBigPopUpForm(GetMyProjectForms()))
+        SetComboSelectedItem(GetTasksTypesAwayTabBox(GetBigPopUpForm(GetMyProjectForms())), AwayText)
 
-        ExpensesText = DirectCast(GetComboText(GetExpensesListTabBox(GetProviderCurrent(GetAppResources()))), String)
-        ClearBigPopUpSelections(GetProviderCurrent(GetAppResources()))
-        SetComboSelectedItem(GetExpensesListTabBox(GetProviderCurrent(GetAppResources())), ExpensesText)
+        ExpensesText = DirectCast(GetComboText(GetExpensesListTabBox(GetBigPopUpForm(GetMyProjectForms()))), String)
+        LoadBigPopUpProjectList(GetBigPopUpForm(GetMyProjectForms()))
+        SetComboSelectedItem(GetExpensesListTabBox(GetBigPopUpForm(GetMyProjectForms())), ExpensesText)
 
     End Sub
 
@@ -97,8 +97,8 @@ Partial Public Class frmData
 
     End Sub
 
-    Private Sub HandleLinkLabelClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
-        ReloadSettingsData(Me)
+    Private Sub LinkNewPrivateTaskType_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        InvokeSaveChanges2(Me)
     End Sub
 
     Private Sub SaveChanges()
@@ -126,7 +126,7 @@ Partial Public Class frmData
         End Try
     End Sub
 
-    Private Sub OnLoadRefresh(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PanelTasksTypes_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         FocusControl(GetDataGridViewTasksTypes(Me))
     End Sub
 
@@ -140,7 +140,7 @@ Partial Public Class frmData
         End If
     End Sub
 
-    Private Sub OnResizeCenterPanel(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DataGridViewTasksTypes_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
         SetControlLeft(GetProjectHasNoTaskTypesLabel(Me), CInt(RoundValue(GetControlLeft(GetDataGridViewTasksTypes(Me)) + (GetControlWidth(GetDataGridViewTasksTypes(Me)) - GetControlWidth(GetProjectHasNoTaskTypesLabel(Me))) / 2)))
         SetControlTop(GetProjectHasNoTaskTypesLabel(Me), CInt(RoundValue(GetControlTop(GetDataGridViewTasksTypes(Me)) + (GetControlHeight(GetDataGridViewTasksTypes(Me)) - GetControlHeight(GetProjectHasNoTaskTypesLabel(Me))) / 2)))
     End Sub

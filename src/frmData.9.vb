@@ -131,15 +131,15 @@ Partial Public Class frmData
                 If IsDirty Then   '==== Adds new currency name and symbol ================================
                     Dim strNewName As String = CStr(GetTextBoxText(GetCurrencyNameTextBox(Me)))
                     Dim strNewSymbol As String = CStr(GetTextBoxText(GetSymbolTextBox(Me)))
-                    FilterTasksTypes(Me, strNewName, strNewSymbol)
+                    InvokeSetCurrencyValues(Me, strNewName, strNewSymbol)
                     FillCurrency(GetCurrencyTableAdapter(Me), GetCurrencyTable(GetWeldaLioDbDataSet(Me)))
                     If intFirstRow <> -1 Then
                         SetFirstVisibleRowIndex(GetDataGridViewCurrency(Me), intFirstRow)
                         RefreshControl(GetDataGridViewCurrency(Me))
                     End If
-                    SetText(GetCurrentItem(GetAppResources()), StringDecoder.DecodeText("QwB1AHIAcgBlAG4AYwB5ACAAUwBhAHYAZQBkAA=="))
-                    SetLabelText(GetTaskSavedLabel(GetCurrentItem(GetAppResources())), StringDecoder.DecodeText("QwB1AHIAcgBlAG4AYwB5ACAAcwBhAHYAZQBkACAAIQA="))
-                    ShowControl(GetCurrentItem(GetAppResources()))
+                    SetText(GetConfirmSavingItemForm(GetMyProjectForms()), StringDecoder.DecodeText("QwB1AHIAcgBlAG4AYwB5ACAAUwBhAHYAZQBkAA=="))
+                    SetLabelText(GetTaskSavedLabel(GetConfirmSavingItemForm(GetMyProjectForms())), StringDecoder.DecodeText("QwB1AHIAcgBlAG4AYwB5ACAAcwBhAHYAZQBkACAAIQA="))
+                    ShowControl(GetConfirmSavingItemForm(GetMyProjectForms()))
                     IsDirty = True
                     'reseting the controls
                     SetControlEnabled(GetGroupBoxEditCurrencies(Me), False)
@@ -148,15 +148,15 @@ Partial Public Class frmData
                 ElseIf Not IsDirty Then   '===== Updates the currency information =================================
                     Dim strNewName As String = CStr(GetTextBoxText(GetCurrencyNameTextBox(Me)))
                     Dim strNewSymbol As String = CStr(GetTextBoxText(GetSymbolTextBox(Me)))
-                    AddTasksTypesRecord(Me, strOldCurName, strNewName, strNewSymbol)
+                    InvokeSetCurrencyRow(Me, strOldCurName, strNewName, strNewSymbol)
                     FillCurrency(GetCurrencyTableAdapter(Me), GetCurrencyTable(GetWeldaLioDbDataSet(Me)))
                     If intFirstRow <> -1 Then
                         SetFirstVisibleRowIndex(GetDataGridViewCurrency(Me), intFirstRow)
                         RefreshControl(GetDataGridViewCurrency(Me))
                     End If
-                    SetText(GetCurrentItem(GetAppResources()), StringDecoder.DecodeText("QwB1AHIAcgBlAG4AYwB5ACAAVQBwAGQAYQB0AGUAZAA="))
-                    SetLabelText(GetTaskSavedLabel(GetCurrentItem(GetAppResources())), StringDecoder.DecodeText("QwB1AHIAcgBlAG4AYwB5ACAAdQBwAGQAYQB0AGUAZAAgACEA"))
-                    ShowControl(GetCurrentItem(GetAppResources()))
+                    SetText(GetConfirmSavingItemForm(GetMyProjectForms()), StringDecoder.DecodeText("QwB1AHIAcgBlAG4AYwB5ACAAVQBwAGQAYQB0AGUAZAA="))
+                    SetLabelText(GetTaskSavedLabel(GetConfirmSavingItemForm(GetMyProjectForms())), StringDecoder.DecodeText("QwB1AHIAcgBlAG4AYwB5ACAAdQBwAGQAYQB0AGUAZAAgACEA"))
+                    ShowControl(GetConfirmSavingItemForm(GetMyProjectForms()))
                     IsDirty = True
                     'reseting the controls
                     SetControlEnabled(GetGroupBoxEditCurrencies(Me), False)
@@ -174,28 +174,28 @@ Partial Public Class frmData
         FocusControl(GetDataGridViewCurrency(Me))
     End Sub '===== Updates an existing or adds new currency name and symbol
 
-    Private Sub HelpLinkLabelClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabelEditCurrency_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 
-        RefreshEmployeeGrid(Me)
+        InvokeValidateSelection(Me)
     End Sub
 
     Private Sub ValidateSelection()
         Dim blnSameRow As Boolean
         Try
-            blnSameRow = InvokeAreCellsFromSameRow(Me, GetSelectedCells(GetDataGridViewCurrency(Me)))
+            blnSameRow = InvokeIsSelectionContiguous(Me, GetSelectedCells(GetDataGridViewCurrency(Me)))
             If Not blnSameRow Then
                 ShowMessageBox(StringDecoder.DecodeText("UABsAGUAYQBzAGUAIABzAGUAbABlAGMAdAAgAG8AbgBsAHkAIABvAG4AZQAgAHIAbwB3AC4A"), StringDecoder.DecodeText("TQB1AGwAdABpAHAAbABlACAAUgBvAHcAcwAgAFMAZQBsAGUAYwB0AGUAZAA="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return
             End If
             IsDirty = False
-            LoadTasksTypesGrid(Me)
+            InvokeLoadCurrencyDetails(Me)
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub ExtraLinkLabelClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabelDeleteCurrency_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
 
-        LoadCurrencyGrid(Me)
+        InvokeDeleteCurrency(Me)
     End Sub
 #End Region
 

@@ -181,7 +181,7 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetDescriptionBox(form As Object) As Object
+    Friend Shared Function GetDescriptionComboBox(form As Object) As Object
         Return DirectCast(form, frmData).cBoxDescription
     End Function
 
@@ -216,12 +216,12 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetEmployeesMenuItem(form As Object) As Object
+    Friend Shared Function GetEmployeesListMenuItem(form As Object) As Object
         Return DirectCast(form, frmData).EmployeesListToolStripMenuItem
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetEmployeesMenuItemSecond(form As Object) As Object
+    Friend Shared Function GetEmployeesRatesMenuItem(form As Object) As Object
         Return DirectCast(form, frmData).EmployeesRatesToolStripMenuItem1
     End Function
 
@@ -231,12 +231,12 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetExpensesCategoryTextBox(form As Object) As Object
+    Friend Shared Function GetSupplierExpensesTextBox(form As Object) As Object
         Return DirectCast(form, frmData).txtBoxSupplierExpenses
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetExpensesCodeTextBox(form As Object) As Object
+    Friend Shared Function GetSupplierExpensesTextBox2(form As Object) As Object
         Return DirectCast(form, frmData).txtBoxSupplierExpenses
     End Function
 
@@ -261,7 +261,7 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetFilterCheckedListBox(form As Object) As Object
+    Friend Shared Function GetAssignEmployeesCheckedListBox2(form As Object) As Object
         Return DirectCast(form, frmData).CheckedListBoxAssignEmployees
     End Function
 
@@ -471,7 +471,7 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetProjectsComboBox(form As Object) As Object
+    Friend Shared Function GetRatesTasksComboBox2(form As Object) As Object
         Return DirectCast(form, frmData).ComboBoxRatesTasks
     End Function
 
@@ -531,7 +531,7 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetSaveButton(form As Object) As Object
+    Friend Shared Function GetSaveAutoRemarkButton(form As Object) As Object
         Return DirectCast(form, frmData).btnSaveAutoRemark
     End Function
 
@@ -1481,12 +1481,12 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetAppResources() As Object
+    Friend Shared Function GetMyProjectForms() As Object
         Return My.MyProject.Forms
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetSecondaryResources() As Object
+    Friend Shared Function GetMyComputer() As Object
         Return My.MyProject.Computer
     End Function
 
@@ -1506,32 +1506,32 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetBoundDataSource(forms As Object) As Object
+    Friend Shared Function GetMainForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetResourceEntryValue(forms As Object) As Object
+    Friend Shared Function GetWeldaLioMainForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmWeldaLioMain
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetProviderCurrent(forms As Object) As Object
+    Friend Shared Function GetBigPopUpForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmBigPopUp
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetProviderItems(forms As Object) As Object
+    Friend Shared Function GetLoadingDataForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmLoadingData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function GetProviderSelection(forms As Object) As Object
+    Friend Shared Function GetPreparingReportForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmPreparingReport
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function ReadHelperValue(forms As Object) As Object
+    Friend Shared Function GetApplicationSettingsForm(forms As Object) As Object
         Return DirectCast(forms, My.MyProject.MyForms).frmApplicationSettings
     End Function
 
@@ -1546,7 +1546,7 @@ Partial Public Class frmData
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshBigPopUpProjects(form As Object)
+    Friend Shared Sub LoadBigPopUpTasks(form As Object)
         DirectCast(form, frmBigPopUp).LoadProjectTabTaskTypes()
     End Sub
 
@@ -1601,42 +1601,42 @@ Partial Public Class frmData
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Function InvokeAreCellsFromSameRow(form As Object, cells As Object) As Boolean
+    Friend Shared Function InvokeIsSelectionContiguous(form As Object, cells As Object) As Boolean
         Return DirectCast(form, frmData).IsSelectionContiguous(DirectCast(cells, DataGridViewSelectedCellCollection))
     End Function
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeSetStatusText(form As Object, tag As Object)
+    Friend Shared Sub InvokeShowPanel(form As Object, tag As Object)
         DirectCast(form, frmData).ShowPanel(CStr(tag))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeHandleTimerTick(form As Object)
+    Friend Shared Sub InvokeRefreshDetailsData(form As Object)
         DirectCast(form, frmData).RefreshDetailsData()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeResetWatcher(form As Object)
+    Friend Shared Sub InvokeEditSelectedRow(form As Object)
         DirectCast(form, frmData).EditSelectedRow()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeToggleEditMode(form As Object)
+    Friend Shared Sub InvokeDeleteTaskType(form As Object)
         DirectCast(form, frmData).DeleteTaskType()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeShowCurrentRecord(form As Object)
-        DirectCast(form, frmData).ClearFormFields()
+    Friend Shared Sub InvokeClearPrivateTaskTypeFields(form As Object)
+        DirectCast(form, frmData).ClearPrivateTaskTypeFields()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeUpdateStatusBar(form As Object)
-        DirectCast(form, frmData).LoadRecordFields()
+    Friend Shared Sub InvokeReloadBigPopUpLists(form As Object)
+        DirectCast(form, frmData).ReloadBigPopUpLists()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeValidateInput(form As Object)
+    Friend Shared Sub InvokePlaceholder(form As Object)
         DirectCast(form, frmData).Placeholder()
     End Sub
 
@@ -1646,33 +1646,33 @@ Partial Public Class frmData
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeRefreshProjectList(form As Object)
+    Friend Shared Sub InvokeLoadProjectNames(form As Object)
         DirectCast(form, frmData).LoadProjectNames()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeFillComboBoxes(form As Object)
+    Friend Shared Sub InvokeLoadRateGrid(form As Object)
         DirectCast(form, frmData).LoadRateGrid()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeRefreshComboItems(form As Object)
+    Friend Shared Sub InvokeValidateGridRows(form As Object)
         DirectCast(form, frmData).ValidateGridRows()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeApplyDisplayFormat(form As Object)
+    Friend Shared Sub InvokeValidateGridRows2(form As Object)
         DirectCast(form, frmData).ValidateGridRows()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeRefreshGrid(form As Object)
-        DirectCast(form, frmData).ProcessDataRows()
+    Friend Shared Sub InvokeLoadRateCurrencies(form As Object)
+        DirectCast(form, frmData).LoadRateCurrencies()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeResetLayout(form As Object)
-        DirectCast(form, frmData).LoadProjects()
+    Friend Shared Sub InvokeLoadRateProjects(form As Object)
+        DirectCast(form, frmData).LoadRateProjects()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
@@ -1681,7 +1681,7 @@ Partial Public Class frmData
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeResetInputFields(form As Object)
+    Friend Shared Sub InvokeValidateBeforeSave(form As Object)
         DirectCast(form, frmData).ValidateBeforeSave()
     End Sub
 
@@ -1696,132 +1696,132 @@ Partial Public Class frmData
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeReloadTasks(form As Object)
+    Friend Shared Sub InvokeLoadAssignProjects(form As Object)
         DirectCast(form, frmData).LoadAssignProjects()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ReloadProjectList(form As Object)
+    Friend Shared Sub InvokeMarkObsoleteAssignments(form As Object)
         DirectCast(form, frmData).MarkObsoleteAssignments()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeUpdateTotals(form As Object)
-        DirectCast(form, frmData).WriteStringRows()
+    Friend Shared Sub InvokeLoadSubReportProjects(form As Object)
+        DirectCast(form, frmData).LoadSubReportProjects()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeLoadExpenseTypes(form As Object)
-        DirectCast(form, frmData).WriteCharacterRows()
+    Friend Shared Sub InvokeLoadSubReportEmployees(form As Object)
+        DirectCast(form, frmData).LoadSubReportEmployees()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeLoadCurrencies(form As Object)
-        DirectCast(form, frmData).ReadSettingsFile()
+    Friend Shared Sub InvokeLoadSubReportTasks(form As Object)
+        DirectCast(form, frmData).LoadSubReportTasks()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeLoadProjects(form As Object)
-        DirectCast(form, frmData).WriteLogEntries()
+    Friend Shared Sub InvokeLoadSubReportSubTasks(form As Object)
+        DirectCast(form, frmData).LoadSubReportSubTasks()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeLoadTasksTypes(form As Object)
-        DirectCast(form, frmData).WriteExpenseRows()
+    Friend Shared Sub InvokeLoadSubReportExpenses(form As Object)
+        DirectCast(form, frmData).LoadSubReportExpenses()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeLoadAutoNotes(form As Object)
-        DirectCast(form, frmData).ProcessRows()
+    Friend Shared Sub InvokeListSubReportProjects(form As Object)
+        DirectCast(form, frmData).ListSubReportProjects()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeLoadTasks(form As Object)
-        DirectCast(form, frmData).ScanRecordsForUpdate()
+    Friend Shared Sub InvokeListSubReportEmployees(form As Object)
+        DirectCast(form, frmData).ListSubReportEmployees()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeFillEmployeeList(form As Object)
-        DirectCast(form, frmData).ScanRecords()
+    Friend Shared Sub InvokeListSubReportTasks(form As Object)
+        DirectCast(form, frmData).ListSubReportTasks()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeSortTasksGrid(form As Object)
-        DirectCast(form, frmData).BuildSummary()
+    Friend Shared Sub InvokeListSubReportSubTasks(form As Object)
+        DirectCast(form, frmData).ListSubReportSubTasks()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeApplyTaskFilter(form As Object)
-        DirectCast(form, frmData).ProcessBatch()
+    Friend Shared Sub InvokeListSubReportExpenses(form As Object)
+        DirectCast(form, frmData).ListSubReportExpenses()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeRefreshView(form As Object)
-        DirectCast(form, frmData).FillTimeSheet()
+    Friend Shared Sub InvokeArrangeSubReportLists(form As Object)
+        DirectCast(form, frmData).ArrangeSubReportLists()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub InvokeHideDetails(form As Object)
-        DirectCast(form, frmData).ApplyTimeLimits()
+    Friend Shared Sub InvokeShowSelectedSubReportList(form As Object)
+        DirectCast(form, frmData).ShowSelectedSubReportList()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Sub CompleteLayout(form As Object)
-        DirectCast(form, frmData).FillTimeSheet()
+        DirectCast(form, frmData).ArrangeSubReportLists()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ToggleSidePanel(form As Object)
+    Friend Shared Sub InvokeResetSubReportButtonColors(form As Object)
         DirectCast(form, frmData).ResetSubReportButtonColors()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub HandleSecondLink(form As Object)
+    Friend Shared Sub InvokeInitializeControls2(form As Object)
         DirectCast(form, frmData).InitializeControls()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ReloadEmployeesRatesData(form As Object)
+    Friend Shared Sub InvokeInitializeControls3(form As Object)
         DirectCast(form, frmData).InitializeControls()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub SaveAllChanges(form As Object)
+    Friend Shared Sub InvokeConfirmAndDeleteRow(form As Object)
         DirectCast(form, frmData).ConfirmAndDeleteRow()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ReloadEmployeesToProjectsData(form As Object)
+    Friend Shared Sub InvokeEnableDataControls(form As Object)
         DirectCast(form, frmData).EnableDataControls()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ReloadEmployeeList(form As Object)
+    Friend Shared Sub InvokeSaveEmployeeAssignments(form As Object)
         DirectCast(form, frmData).SaveEmployeeAssignments()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ReloadAssignments(form As Object)
+    Friend Shared Sub InvokeSaveSelectedRow(form As Object)
         DirectCast(form, frmData).SaveSelectedRow()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ResetClientState(form As Object)
+    Friend Shared Sub LoadAssignEmployeesToProjects(form As Object)
         FillAssignEmployeesToProjects(DirectCast(form, frmData).AssignEmployeesToProjectsTableAdapter, DirectCast(form, frmData).WeldaLioDbDataSet.AssignEmployeesToProjects)
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub AddAssignment(form As Object, assignId As Object, employeeId As Object, projectId As Object)
+    Friend Shared Sub InvokeUpdateAssignmentRow(form As Object, assignId As Object, employeeId As Object, projectId As Object)
         DirectCast(form, frmData).UpdateAssignmentRow(CStr(assignId), CStr(employeeId), CStr(projectId))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub AddAutoNoteEntry(form As Object, rateId As Object, employeeId As Object, projectId As Object, taskTypeId As Object, currency As Object, remark As Object, entryDate As Date, hourPrice As Double)
+    Friend Shared Sub InvokeFillRateRow(form As Object, rateId As Object, employeeId As Object, projectId As Object, taskTypeId As Object, currency As Object, remark As Object, entryDate As Date, hourPrice As Double)
         DirectCast(form, frmData).FillRateRow(CStr(rateId), CStr(employeeId), CStr(projectId), CStr(taskTypeId), CStr(currency), CStr(remark), entryDate, hourPrice)
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub AddEmployeeRateEntry(form As Object, rateId As Object, employeeId As Object, projectId As Object, taskTypeId As Object, currency As Object, remark As Object, entryDate As Date, hourPrice As Double)
+    Friend Shared Sub InvokeFillEmployeeRateRow(form As Object, rateId As Object, employeeId As Object, projectId As Object, taskTypeId As Object, currency As Object, remark As Object, entryDate As Date, hourPrice As Double)
         DirectCast(form, frmData).FillEmployeeRateRow(CStr(rateId), CStr(employeeId), CStr(projectId), CStr(taskTypeId), CStr(currency), CStr(remark), entryDate, hourPrice)
     End Sub
 
@@ -1831,37 +1831,37 @@ Partial Public Class frmData
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ReloadCurrencyPanelData(form As Object)
-        DirectCast(form, frmData).EnterEditMode()
+    Friend Shared Sub InvokeBeginNewCurrency2(form As Object)
+        DirectCast(form, frmData).BeginNewCurrency()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub CollapsePanels(form As Object)
+    Friend Shared Sub InvokeLoadClientData(form As Object)
         DirectCast(form, frmData).LoadClientData()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ApplyLayoutChanges(form As Object)
+    Friend Shared Sub InvokeClearClientFields(form As Object)
         DirectCast(form, frmData).ClearClientFields()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub UpdateStatusBar(form As Object)
+    Friend Shared Sub InvokeFindClientRow(form As Object)
         DirectCast(form, frmData).FindClientRow()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RefreshSearchResults(form As Object)
+    Friend Shared Sub InvokeSetDirtyState(form As Object)
         DirectCast(form, frmData).SetDirtyState()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ProcessPendingItems(form As Object)
+    Friend Shared Sub InvokeProcessSelection(form As Object)
         DirectCast(form, frmData).ProcessSelection()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ReloadTasks(form As Object)
+    Friend Shared Sub InvokeRefreshRows(form As Object)
         DirectCast(form, frmData).RefreshRows()
     End Sub
 
@@ -1871,43 +1871,43 @@ Partial Public Class frmData
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ResetTimerWatcher(form As Object)
+    Friend Shared Sub StopTimerSystemWatcher(form As Object)
         DirectCast(form, frmData).TimerSystemWatcher.Stop()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub SaveSettings(form As Object)
+    Friend Shared Sub InvokeValidate(form As Object)
         DirectCast(form, frmData).Validate()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ApplyAppearance(form As Object)
+    Friend Shared Sub RefreshForm(form As Object)
         DirectCast(form, frmData).Refresh()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ConfigureTimers(form As Object)
+    Friend Shared Sub StopTimerSystemWatcher2(form As Object)
         DirectCast(form, frmData).TimerSystemWatcher.Stop()
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ShowSettingsPanel(form As Object)
+    Friend Shared Sub ShowActivePanel(form As Object)
         DirectCast(form, frmData).ShowPanel(CStr(DirectCast(form, frmData).ActivePanel))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ShowDetailPanel(form As Object)
+    Friend Shared Sub ShowActivePanel2(form As Object)
         DirectCast(form, frmData).ShowPanel(CStr(DirectCast(form, frmData).ActivePanel))
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub RunImport(form As Object)
-        DirectCast(form, frmData).OnApplyClick(form, EventArgs.Empty)
+    Friend Shared Sub InvokeTimerSystemWatcherTick(form As Object)
+        DirectCast(form, frmData).TimerSystemWatcher_Tick(form, EventArgs.Empty)
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>
-    Friend Shared Sub ResetGrids(form As Object)
-        DirectCast(form, frmData).OnApplyClick(form, EventArgs.Empty)
+    Friend Shared Sub InvokeTimerSystemWatcherTick2(form As Object)
+        DirectCast(form, frmData).TimerSystemWatcher_Tick(form, EventArgs.Empty)
     End Sub
 
     <MethodImpl(MethodImplOptions.NoInlining)>

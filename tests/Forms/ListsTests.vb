@@ -23,7 +23,7 @@ Public Class ListsTests
         AddHandler _closer.Tick, AddressOf AnswerMessageBox
         _closer.Start()
         ' The panels' role checks want an administrator.
-        _main = Run(GetType(frmData), "GetBoundDataSource", Run(GetType(frmData), "GetAppResources"))
+        _main = Run(GetType(frmData), "GetMainForm", Run(GetType(frmData), "GetMyProjectForms"))
         _role = _main.GetType().GetField("ObjectValue3", Flags).GetValue(_main)
         _main.GetType().GetField("ObjectValue3", Flags).SetValue(_main, StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="))
     End Sub
@@ -32,7 +32,7 @@ Public Class ListsTests
         _closer.Stop()
         If _form IsNot Nothing Then _form.Dispose()
         ' The saves refresh the pop-up (and start its reload timer) with this test's data; the next test gets a new one.
-        DirectCast(Run(GetType(frmData), "GetProviderCurrent", Run(GetType(frmData), "GetAppResources")), Form).Dispose()
+        DirectCast(Run(GetType(frmData), "GetBigPopUpForm", Run(GetType(frmData), "GetMyProjectForms")), Form).Dispose()
         _main.GetType().GetField("ObjectValue3", Flags).SetValue(_main, _role)
     End Sub
 
@@ -118,12 +118,12 @@ Public Class ListsTests
         Seed(New ExpensesTypesTableAdapter(), New WeldaLioDbDataSet().ExpensesTypes, {"1", "Fuel", "", ""})
         Open(ExpensesPanel)
         For Each description As String In {"Taxi", "Hotel"}
-            Click("OnLinkClicked2")
+            Click("LinkNewExpenseType_LinkClicked")
             Field(Of TextBox)("txtBoxDescriptionExpenses").Text = description
             Click("SaveExpenseDescription")
         Next
         SelectRow("DataGridViewExpenses", 0)
-        Click("OnCancelClick")
+        Click("LinkLabelEditExpense_LinkClicked")
         Field(Of TextBox)("txtBoxDescriptionExpenses").Text = "Fuel and oil"
         Click("SaveExpenseDescription")
         SelectRow("DataGridViewExpenses", 2)
@@ -138,7 +138,7 @@ Public Class ListsTests
         Seed(New ExpensesTypesTableAdapter(), New WeldaLioDbDataSet().ExpensesTypes, {"1", "Fuel", "", ""})
         Open(ExpensesPanel)
         For Each description As String In {"Fuel", ""}
-            Click("OnLinkClicked2")
+            Click("LinkNewExpenseType_LinkClicked")
             Field(Of TextBox)("txtBoxDescriptionExpenses").Text = description
             Click("SaveExpenseDescription")
         Next
@@ -176,7 +176,7 @@ Public Class ListsTests
         Open(StringDecoder.DecodeText("UABhAG4AZQBsAEMAdQByAHIAZQBuAGMAeQA="))
         For Each index As Integer In {0, 1}
             SelectRow("DataGridViewCurrency", index)
-            Click("ExtraLinkLabelClicked")
+            Click("LinkLabelDeleteCurrency_LinkClicked")
         Next
         Dim saved = FromDb(New CurrencyTableAdapter(), Function(d) d.Currency)
         Assert.Equal("EUR", saved.Rows.Cast(Of DataRow)().Single()(0))
@@ -187,18 +187,18 @@ Public Class ListsTests
     Public Sub AutoRemarksAreAddedEditedAndDeleted()
         Open(StringDecoder.DecodeText("UABhAG4AZQBsAEEAdQB0AG8AUgBlAG0AYQByAGsAcwA="))
         For Each text As String In {"Called client", "Travel"}
-            Click("OnHelpLinkClicked2")
+            Click("lblNewAutoRemark_LinkClicked")
             Field(Of TextBox)("txtBoxAutoRemark").Text = text
             Click("HandleSaveAutoRemarkClick")
         Next
         Dim grid As DataGridView = Field(Of DataGridView)("DataGridViewAutoRemarks")
         SelectRow("DataGridViewAutoRemarks", grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Remarks").Value) = "Travel").Index)
-        Click("OnProcessLinkClicked")
+        Click("lnkEditAutoRemark_LinkClicked")
         Assert.Equal("Travel", Field(Of TextBox)("txtBoxAutoRemark").Text)
         Field(Of TextBox)("txtBoxAutoRemark").Text = "Travel by train"
         Click("HandleSaveAutoRemarkClick")
         SelectRow("DataGridViewAutoRemarks", grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Remarks").Value) = "Called client").Index)
-        Click("OnSettingsLinkClicked")
+        Click("lnkDeleteAutoRemark_LinkClicked")
         Dim saved = FromDb(New AutoNoteTableAdapter(), Function(d) d.AutoNote)
         Assert.Equal("Travel by train", saved.Rows.Cast(Of DataRow)().Single()(1))
     End Sub
@@ -270,13 +270,13 @@ Public Class ListsTests
         Open(StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFIAYQB0AGUAcwA="))
         Dim employees As CheckedListBox = Field(Of CheckedListBox)("CheckedListBoxEmployees")
         Assert.Equal(2, employees.Items.Count) ' Boss and the administrator a new database holds
-        Click("OnSecondLinkClicked")
+        Click("lnkNewRate_LinkClicked")
         employees.SetItemChecked(0, True)
         Field(Of TextBox)("txtBoxRateHourPrice").Text = "50"
         Click("HandleSaveRateClick")
         Assert.Equal(1, FromDb(New EmployeesRatesTableAdapter(), Function(d) d.EmployeesRates).Rows.Count)
         SelectRow("DataGridViewRates", 0)
-        Click("HandleLinkClicked2")
+        Click("lnkDeleteRate_LinkClicked")
         Assert.Equal(0, FromDb(New EmployeesRatesTableAdapter(), Function(d) d.EmployeesRates).Rows.Count)
     End Sub
 
@@ -284,14 +284,14 @@ Public Class ListsTests
     Public Sub EmployeeIsAssignedToAProjectAndUnassigned()
         SeedEmployeeAndProject()
         Open(StringDecoder.DecodeText("UABhAG4AZQBsAEUAbQBwAGwAbwB5AGUAZQBzAFQAbwBQAHIAbwBqAGUAYwB0AHMA"))
-        Click("HandleSecondLinkClicked")
+        Click("LinkLabelNewAssign_LinkClicked")
         Field(Of CheckedListBox)("CheckedListBoxAssignEmployees").SetItemChecked(0, True)
         Field(Of CheckedListBox)("CheckedListBoxAssignProjects").SetItemChecked(0, True)
-        Click("HandleButtonClick")
+        Click("btnSaveEmployeesAassignments_Click")
         Dim saved = FromDb(New AssignEmployeesToProjectsTableAdapter(), Function(d) d.AssignEmployeesToProjects)
         Assert.Equal("P1", saved.Rows.Cast(Of DataRow)().Single()(2))
         SelectRow("DataGridViewEmployeesToProjects", 0)
-        Click("HandleLinkClicked")
+        Click("LinkLabelDeleteAssign_LinkClicked")
         Assert.Equal(0, FromDb(New AssignEmployeesToProjectsTableAdapter(), Function(d) d.AssignEmployeesToProjects).Rows.Count)
     End Sub
 
