@@ -16,7 +16,7 @@ Namespace WeldaLioDbDataSetTableAdapters
         End Sub
 
         ' The data folder frmMain stores in AppDomain data, joined with the database-file token (as
-        ' frmApplicationSettings.3 joins them to look for the file).
+        ' frmApplicationSettings.LoadAndClose joins them to look for the file).
         Public Shared Function DatabasePath() As String
             Return CStr(AppDomain.CurrentDomain.GetData(StringDecoder.DecodeText("RABhAHQAYQBEAGkAcgBlAGMAdABvAHIAeQA="))) & StringDecoder.s("XABUAGkAbQBlAEcAdQBhAHIAZABEAGIAMgAuAG0AZABiAA==")
         End Function
@@ -51,7 +51,7 @@ Namespace WeldaLioDbDataSetTableAdapters
                 End If
                 command.CommandText = schema
                 command.ExecuteNonQuery()
-                ' A new database gets the one employee the code keeps from deletion (frmData.12): the
+                ' A new database gets the one employee the code keeps from deletion (frmData.Employees): the
                 ' administrator, as whom a new user logs in on the pop-up with the default password 123456. Its
                 ' password note is built the way frmData.GeneratePassword builds one (the password's characters
                 ' 1, 3 and 5 at places 6, 14 and 17, the digits of 97 minus its length at places 19 and 2), with
@@ -291,7 +291,7 @@ Namespace WeldaLioDbDataSetTableAdapters
             Return Me.FillWhere(dataTable, "Task = @p0 AND ProjectID = @p1", Task, ProjectID)
         End Function
 
-        ' The task types for every project: their ProjectID is the general mark -1 (LQAxAA==) that frmData.7 stores.
+        ' The task types for every project: their ProjectID is the general mark -1 (LQAxAA==) that frmData.SaveTaskType stores.
         Public Overridable Function FillByGeneralTaskTypeIndication(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.TasksTypesDataTable) As Integer
             Return Me.FillWhere(dataTable, "ProjectID = @p0", StringDecoder.DecodeText("LQAxAA=="))
         End Function
@@ -344,7 +344,7 @@ Namespace WeldaLioDbDataSetTableAdapters
             Return Me.FillWhere(dataTable, "EmployeeName = @p0", EmployeeName)
         End Function
 
-        ' The employees who may manage a project: the roles frmProject.6 accepts for the project manager list.
+        ' The employees who may manage a project: the roles frmProject.ProjectRows accepts for the project manager list.
         Public Overridable Function FillByManagerStatus(ByVal dataTable As Global.MilaTra.WeldaLioDbDataSet.EmployeesDataTable) As Integer
             Return Me.FillWhere(dataTable, "JobDescription = @p0 OR JobDescription = @p1", NativeLoader.DecodeText("UAByAG8AagBlAGMAdAAgAE0AYQBuAGEAZwBlAHIA"), NativeLoader.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA="))
         End Function
@@ -522,7 +522,7 @@ Namespace WeldaLioDbDataSetTableAdapters
         End Sub
     End Class
 
-    ' No query of it is called; frmWeldaLioMain.5 only closes its connection.
+    ' No query of it is called; frmWeldaLioMain.LoadAndClose only closes its connection.
     Public Class TasksListBetweenDatesTableAdapter
         Inherits WeldaLioDbTableAdapter
 

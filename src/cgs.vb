@@ -1,4 +1,4 @@
-' The module of hidden strings that WeldaLioDbDataSet.7.Designer.vb (EmployeesRatesDataTable.GetTypedTableSchema)
+' The module of hidden strings that WeldaLioDbDataSet.EmployeesRates.Designer.vb (EmployeesRatesDataTable.GetTypedTableSchema)
 ' passes through NativeLoader.DecodeText. Its encoded values are lost, like the code's other empty tokens.
 Friend Module cgs
 

@@ -3,7 +3,7 @@ Imports System.Runtime.CompilerServices
 Partial Public Class frmData
     Inherits System.Windows.Forms.Form
 
-    ' Wrappers the form's code calls and no file held, in the style of frmData.25.vb.
+    ' Wrappers the form's code calls and no file held, in the style of frmData.Helpers.vb.
 
     <MethodImpl(MethodImplOptions.NoInlining)>
     Friend Shared Function GetAddressClientTextBox(form As Object) As Object

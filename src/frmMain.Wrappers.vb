@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports System.Runtime.CompilerServices
 
-' frmMain's missing wrappers (see frmMain.6.vb): one statement each, over the form's controls, the forms
+' frmMain's missing wrappers (see frmMain.TrayMenus.vb): one statement each, over the form's controls, the forms
 ' (My.Forms), WeldaLio.IOfunctions and the licence check.
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form

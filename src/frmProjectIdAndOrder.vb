@@ -1,5 +1,5 @@
 ' The small dialog that frmProject's LinkLabelSetProjectIdAndOrder shows and that frmProject closes when it
-' closes or saves (GetServiceValue in frmProject.10.vb). No file of the project holds it; it edits the two
+' closes or saves (GetServiceValue in frmProject.Wrappers.vb). No file of the project holds it; it edits the two
 ' Friend fields of frmProject that nothing else writes: RecordId (the ID a new project is saved under; empty
 ' gives a random one) and OrderReference (the project's order number).
 Public Class frmProjectIdAndOrder

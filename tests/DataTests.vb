@@ -107,7 +107,7 @@ Public Class DataTests
 
     <Fact>
     Public Sub EmployeeAddedWithoutIdGetsOne()
-        ' frmData.12 AddEmployee: a new row without an ID, then Update.
+        ' frmData.Employees AddEmployee: a new row without an ID, then Update.
         Dim ds As New WeldaLioDbDataSet()
         Dim adapter As New EmployeesTableAdapter()
         adapter.Fill(ds.Employees)

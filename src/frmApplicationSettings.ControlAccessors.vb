@@ -1,6 +1,6 @@
 Imports System.Runtime.CompilerServices
 
-' Wrappers the settings code calls and no file held, in the style of .10/.11.
+' Wrappers the settings code calls and no file held, in the style of .Wrappers/.MoreWrappers.
 Partial Class frmApplicationSettings
     Inherits System.Windows.Forms.Form
 

@@ -226,7 +226,7 @@ Partial Public Class frmProject
         Me.RichTextBoxRemarks.Height = 50
         PlaceControl(Me, Me.btnSave, 475, 595, 100, "Save")
 
-        ' Context menu, in the order of the field setters of frmProject.8.vb.
+        ' Context menu, in the order of the field setters of frmProject.Setters.vb.
         Me.ToolStripMenuItemRealTime.Text = "Real time"
         Me.ToolStripMenuItemActivityReport.Text = "Activity report"
         Me.ToolStripMenuItemExpensesReport.Text = "Expenses report"
@@ -273,7 +273,7 @@ Partial Public Class frmProject
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
-        ' Handlers (frmProject.2-.8).
+        ' Handlers (frmProject.BillingFields-.8).
         AddHandler Me.Load, AddressOf OnFormLoad2
         AddHandler Me.Load, AddressOf OnFormLoad
         AddHandler Me.FormClosing, AddressOf frmProject_FormClosing

@@ -198,7 +198,7 @@ Partial Public Class frmSwitchTask
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
-        ' Handlers (frmSwitchTask.2-.6 and below). OnFormLoad creates the lists that HandleFormLoad fills.
+        ' Handlers (frmSwitchTask.LoadAndClose, .SwitchSequence, .StartStop, .MenuHandlers, .RemarksAndRates and below). OnFormLoad creates the lists that HandleFormLoad fills.
         AddHandler Me.Load, AddressOf OnFormLoad
         AddHandler Me.Load, AddressOf HandleFormLoad
         AddHandler Me.FormClosing, AddressOf HandleFormClosing

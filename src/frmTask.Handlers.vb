@@ -1,4 +1,4 @@
-' The task details dialog that the main window's EditTask shows (frmWeldaLioMain.24.vb): it sets BindingSource to
+' The task details dialog that the main window's EditTask shows (frmWeldaLioMain.EditAndDelete.vb): it sets BindingSource to
 ' the TaskID and makes the form visible; after a grid reload the main window sets _isLoaded = False. The form
 ' shows that TasksList row and saves the edited values back to it.
 Partial Public Class frmTask

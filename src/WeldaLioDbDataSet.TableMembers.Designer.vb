@@ -7,7 +7,7 @@ Option Explicit On
 Partial Public Class WeldaLioDbDataSet
     Inherits Global.System.Data.DataSet
 
-    ' Clients (.5.Designer): constructors, the ClientName column, the events its OnRow* raise, FindByClientID.
+    ' Clients (.Clients.Designer): constructors, the ClientName column, the events its OnRow* raise, FindByClientID.
     Partial Public Class ClientsDataTable
         Inherits Global.System.Data.DataTable
 
@@ -47,7 +47,7 @@ Partial Public Class WeldaLioDbDataSet
         End Function
     End Class
 
-    ' Currency (.6.Designer holds the row only): the columns CurrencyRow reads, keyed on Currency.
+    ' Currency (.CurrencyEmployees.Designer holds the row only): the columns CurrencyRow reads, keyed on Currency.
     Partial Public Class CurrencyDataTable
         Inherits Global.System.Data.DataTable
 
@@ -108,8 +108,8 @@ Partial Public Class WeldaLioDbDataSet
         End Function
     End Class
 
-    ' TodayTasksDisplay (.12.Designer): constructors and the column properties TodayTasksDisplayRow (.13) reads.
-    ' Its table-name token is blank; frmWeldaLioMain.24 looks the table up as "TodayTasksDisplay".
+    ' TodayTasksDisplay (.TodayTasksDisplay.Designer): constructors and the column properties TodayTasksDisplayRow (.ToDo.Designer) reads.
+    ' Its table-name token is blank; frmWeldaLioMain.EditAndDelete looks the table up as "TodayTasksDisplay".
     Partial Public Class TodayTasksDisplayDataTable
         Inherits Global.System.Data.DataTable
 
@@ -227,7 +227,7 @@ Partial Public Class WeldaLioDbDataSet
         End Property
     End Class
 
-    ' TasksTypesDisplay (.11.Designer: InitializeColumns creates the columns): constructors, InitVars, the events OnRow* raise.
+    ' TasksTypesDisplay (.TasksTypesDisplay.Designer: InitializeColumns creates the columns): constructors, InitVars, the events OnRow* raise.
     Partial Public Class TasksTypesDisplayDataTable
         Inherits Global.System.Data.DataTable
 
@@ -267,8 +267,8 @@ Partial Public Class WeldaLioDbDataSet
         Public Event TasksTypesDisplayRowDeleted As TasksTypesDisplayRowChangeEventHandler
     End Class
 
-    ' TasksList (.10.Designer holds an empty stub): the columns the callers read and write (frmBigPopUp.13, frmSwitchTask.4,
-    ' frmData.7), keyed on TaskID; AddTasksListRow takes the values in the order frmBigPopUp.AddTaskRow receives them.
+    ' TasksList (.TasksList.Designer holds an empty stub): the columns the callers read and write (frmBigPopUp.StopTask, frmSwitchTask.StartStop,
+    ' frmData.SaveTaskType), keyed on TaskID; AddTasksListRow takes the values in the order frmBigPopUp.AddTaskRow receives them.
     Partial Public Class TasksListDataTable
         Inherits Global.System.Data.DataTable
 
@@ -364,7 +364,7 @@ Partial Public Class WeldaLioDbDataSet
         End Function
     End Class
 
-    ' TasksListDisplay (.10.Designer: CreateColumns creates the columns): constructors.
+    ' TasksListDisplay (.TasksList.Designer: CreateColumns creates the columns): constructors.
     Partial Public Class TasksListDisplayDataTable
         Inherits Global.System.Data.DataTable
 
@@ -384,7 +384,7 @@ Partial Public Class WeldaLioDbDataSet
         End Sub
     End Class
 
-    ' ProjectsExpenses (.9.Designer: InitColumns looks the columns up): constructors, InitClass with the same names, keyed on ExpenseID.
+    ' ProjectsExpenses (.ProjectsExpenses.Designer: InitColumns looks the columns up): constructors, InitClass with the same names, keyed on ExpenseID.
     Partial Public Class ProjectsExpensesDataTable
         Inherits Global.System.Data.DataTable
 
@@ -431,7 +431,7 @@ Partial Public Class WeldaLioDbDataSet
     End Class
 
     ' ProjectExpensesDisplay (no table fragment; the row is in WeldaLioDbDataSet.vb): an expense with its project, employee and client.
-    ' frmWeldaLioMain.12 reads its project column as "ProjectCode".
+    ' frmWeldaLioMain.EmployeesExpensesGrid reads its project column as "ProjectCode".
     Partial Public Class ProjectExpensesDisplayDataTable
         Inherits Global.System.Data.DataTable
 
@@ -596,7 +596,7 @@ Partial Public Class WeldaLioDbDataSet
         End Function
     End Class
 
-    ' ExpensesTypes (no fragment): the columns frmData.11 writes, keyed on ExpenseTypeID.
+    ' ExpensesTypes (no fragment): the columns frmData.ExpenseTypes writes, keyed on ExpenseTypeID.
     Partial Public Class ExpensesTypesDataTable
         Inherits Global.System.Data.DataTable
 
@@ -658,8 +658,8 @@ Partial Public Class WeldaLioDbDataSet
         End Property
     End Class
 
-    ' Employees (.6.Designer): constructors, InitColumns, InitClass, FindByEmployeeID. frmData.12 adds employees without an ID,
-    ' so EmployeeID counts up by itself; frmData.13 reads the name column as "Surname".
+    ' Employees (.CurrencyEmployees.Designer): constructors, InitColumns, InitClass, FindByEmployeeID. frmData.Employees adds employees without an ID,
+    ' so EmployeeID counts up by itself; frmData.RatesGrid reads the name column as "Surname".
     Partial Public Class EmployeesDataTable
         Inherits Global.System.Data.DataTable
 
@@ -713,7 +713,7 @@ Partial Public Class WeldaLioDbDataSet
         End Function
     End Class
 
-    ' AssignEmployeesToProjects (.3.Designer): constructors, InitColumns, InitClass keyed on AssignID (frmData.16 writes AssignID).
+    ' AssignEmployeesToProjects (.AssignEmployeesToProjects.Designer): constructors, InitColumns, InitClass keyed on AssignID (frmData.Assignments writes AssignID).
     Partial Public Class AssignEmployeesToProjectsDataTable
         Inherits Global.System.Data.DataTable
 
@@ -758,7 +758,7 @@ Partial Public Class WeldaLioDbDataSet
         End Function
     End Class
 
-    ' AutoNote (.4.Designer: BuildColumnsAndConstraints creates the columns): constructors and Count.
+    ' AutoNote (.AutoNote.Designer: BuildColumnsAndConstraints creates the columns): constructors and Count.
     Partial Public Class AutoNoteDataTable
         Inherits Global.System.Data.DataTable
 
@@ -785,7 +785,7 @@ Partial Public Class WeldaLioDbDataSet
         End Property
     End Class
 
-    ' ToDo (.13.Designer): constructors, InitVars, InitClass keyed on ID (FindByID), CreateInstance for Clone.
+    ' ToDo (.ToDo.Designer): constructors, InitVars, InitClass keyed on ID (FindByID), CreateInstance for Clone.
     Partial Public Class ToDoDataTable
         Inherits Global.System.Data.DataTable
 
@@ -849,7 +849,7 @@ Partial Public Class WeldaLioDbDataSet
         End Function
     End Class
 
-    ' Projects (WeldaLioDbDataSet.vb): constructors, InitVars, InitClass keyed on ProjectID, with the names frmProject.6 writes.
+    ' Projects (WeldaLioDbDataSet.vb): constructors, InitVars, InitClass keyed on ProjectID, with the names frmProject.ProjectRows writes.
     Partial Public Class ProjectsDataTable
         Inherits Global.System.Data.DataTable
 
@@ -924,7 +924,7 @@ Partial Public Class WeldaLioDbDataSet
         End Function
     End Class
 
-    ' EmployeesRates (.7.Designer: InitializeColumns creates the columns): constructors, InitVars, the events OnRow* raise.
+    ' EmployeesRates (.EmployeesRates.Designer: InitializeColumns creates the columns): constructors, InitVars, the events OnRow* raise.
     Partial Public Class EmployeesRatesDataTable
         Inherits Global.System.Data.DataTable
 
@@ -965,7 +965,7 @@ Partial Public Class WeldaLioDbDataSet
         Public Event EmployeesRatesRowDeleted As EmployeesRatesRowChangeEventHandler
     End Class
 
-    ' ProjectsDisplay (.8.Designer): constructors.
+    ' ProjectsDisplay (.ProjectsDisplay.Designer): constructors.
     Partial Public Class ProjectsDisplayDataTable
         Inherits Global.System.Data.DataTable
 
@@ -1031,7 +1031,7 @@ Partial Public Class WeldaLioDbDataSet
         End Function
     End Class
 
-    ' TasksListBetweenDates (no fragment): never filled; frmWeldaLioMain.5 only closes its adapter's connection.
+    ' TasksListBetweenDates (no fragment): never filled; frmWeldaLioMain.LoadAndClose only closes its adapter's connection.
     Partial Public Class TasksListBetweenDatesDataTable
         Inherits Global.System.Data.DataTable
 
@@ -1069,7 +1069,7 @@ Partial Public Class WeldaLioDbDataSet
         End Function
     End Class
 
-    ' TasksTypes (no fragment): the columns frmData.8 writes, keyed on TaskTypeID.
+    ' TasksTypes (no fragment): the columns frmData.PrivateTaskTypesPanel writes, keyed on TaskTypeID.
     Partial Public Class TasksTypesDataTable
         Inherits Global.System.Data.DataTable
 

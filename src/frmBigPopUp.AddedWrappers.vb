@@ -3,7 +3,7 @@ Option Explicit On
 
 Imports System.Runtime.CompilerServices
 
-' The pop-up's missing Friend Shared wrappers (beside the block in frmBigPopUp.21.vb).
+' The pop-up's missing Friend Shared wrappers (beside the block in frmBigPopUp.Wrappers.vb).
 Partial Class frmBigPopUp
     Inherits System.Windows.Forms.Form
 

@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 ' The DataSet members that no fragment holds: constructor, InitClass/InitVars (their bodies are CreateTables and
-' LoadTables in .2.Designer), the per-table Init...Table calls, the row-change delegates, event-argument and row
+' LoadTables in .InitTables.Designer), the per-table Init...Table calls, the row-change delegates, event-argument and row
 ' classes, and GetEnumerator where a table declares IEnumerable without it.
 Partial Public Class WeldaLioDbDataSet
     Inherits Global.System.Data.DataSet

@@ -1,7 +1,7 @@
 Partial Public Class frmData
     Inherits System.Windows.Forms.Form
 
-    ' Fields the private task-type save (frmData.7.vb) uses and no file declared.
+    ' Fields the private task-type save (frmData.SaveTaskType.vb) uses and no file declared.
     Private _projectId As Object
     Private _entryId As Object
     Private _subTaskText As Object
@@ -25,12 +25,12 @@ Partial Public Class frmData
         _subReportTasks = New ArrayList
         _subReportSubTasks = New ArrayList
         _subReportExpenses = New ArrayList
-        ' Load (frmData.3.vb) runs only once this is set.
+        ' Load (frmData.Load.vb) runs only once this is set.
         _isInitialized = True
         InitializeComponent()
     End Sub
 
-    ' Fills the assignment panel's employee list (frmData.15.vb calls it under this name).
+    ' Fills the assignment panel's employee list (frmData.RatesAndAssignments.vb calls it under this name).
     Private Sub SetStatusText(ByVal selectedValue As String)
         SelectMatchingFilterRow(selectedValue)
     End Sub
