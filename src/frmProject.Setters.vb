@@ -66,8 +66,8 @@ Partial Public Class frmProject
     End Sub
 
     ''' <summary>
-    ''' Uses the same capture, reload and restore order for the project selection list, with step
-    ''' one of the startup sequence instead of step three.
+    ''' Uses the same capture, reload and restore order for the project selection list, with
+    ''' InvokeLoadProjectFields instead of InvokeUpdateProjectRows.
     ''' </summary>
     Private Sub cBoxProjectsSelection_DropDown(ByVal a As Object, ByVal e As EventArgs)
         Dim tmp As String
