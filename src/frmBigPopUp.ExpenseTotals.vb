@@ -86,6 +86,7 @@ Partial Public Class frmBigPopUp
 					SetTextBoxText(GetTotalExpenseTextBox(Me), CStr(dblTotal))
 				End If
 			End If
+			If GetTextBoxText(GetPriceExpenseTextBox(Me)) = "" Then SetTextBoxText(GetTotalExpenseTextBox(Me), "")
 		Catch ex As Exception
 			Dim Message As String
 			Dim icon As MsgBoxStyle

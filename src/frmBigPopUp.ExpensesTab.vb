@@ -285,6 +285,8 @@ Partial Public Class frmBigPopUp
             SetWatcherEnableRaisingEvents(GetMdbFileSystemWatcher(Me), True)
             SetWatcherIncludeSubdirectories(GetMdbFileSystemWatcher(Me), False)
             MessageBox.Show(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOQAwADYAMQApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            SetWatcherEnableRaisingEvents(GetMdbFileSystemWatcher(Me), True)
         End Try
     End Sub
 

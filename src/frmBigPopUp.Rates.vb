@@ -102,7 +102,7 @@ Partial Public Class frmBigPopUp
                     drow = GetRowAt(GetRows(GetEmployeesRates(GetWeldaLioDbDataSet1(Me))), i)
 
 
-                    If CompareStrings(employee, ConvertToString(drow.Item(1)), False) = 0 And CompareStrings(costCode, ConvertToString(drow.Item(2)), False) = 0 And CompareStrings(ConvertToString(drow.Item(3)), StringDecoder.DecodeText("LQAxAA=="), False) = 0 Then
+                    If CompareStrings(employee, ConvertToString(drow.Item(1)), False) = 0 And CompareStrings(costCode, ConvertToString(drow.Item(2)), False) = 0 And CompareStrings(taskType, ConvertToString(drow.Item(4)), False) = 0 And CompareStrings(ConvertToString(drow.Item(3)), StringDecoder.DecodeText("LQAxAA=="), False) = 0 Then
                         RatePerHour = ConvertToSingle(drow.Item(7))
 
                         Exit For

@@ -276,11 +276,11 @@ Partial Public Class frmBigPopUp
             'count the elapsed time
             _pauseCounter = _pauseCounter + CInt(RoundValue(GetTimerInterval(GetTaskAndNotifyIconTimer(Me)) / 1000))
 
-            If _pauseCounter = 60 Then
+            If _pauseCounter >= 60 Then
 
                 _minutesElapsed = _minutesElapsed + 1
 
-                _pauseCounter = 0
+                _pauseCounter = _pauseCounter - 60
 
                 If _minutesElapsed = 60 Then
 

@@ -259,6 +259,10 @@ Partial Public Class frmBigPopUp
 
             SetWatcherIncludeSubdirectories(GetMdbFileSystemWatcher(Me), False)
 
+        Finally
+
+            SetWatcherEnabled(GetMdbFileSystemWatcher(Me), True)
+
         End Try
 
     End Sub

@@ -307,6 +307,10 @@ Partial Public Class frmBigPopUp
             SetWatcherEnableRaisingEvents(GetMdbFileSystemWatcher(Me), True)
             SetWatcherIncludeSubdirectories(GetMdbFileSystemWatcher(Me), False)
             MessageBox.Show(StringDecoder.DecodeText("RQByAHIAbwByACAAKAAyADMAOAA5ADgAOQApAA=="), StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Hand)
+            InitializeForm(False)
+        Finally
+            SetWatcherEnableRaisingEvents(GetMdbFileSystemWatcher(Me), True)
+            SetFormTopMost(Me, False)
         End Try
     End Sub
 

@@ -53,6 +53,7 @@ Partial Public Class frmBigPopUp
             SetComboText(GetMinutesTaskStartProjectComboBox(Me), "")
             SetControlEnabled(GetMinutesTaskStartProjectComboBox(Me), False)
             SetComboText(GetHoursTaskStartProjectComboBox(Me), "")
+            SetControlEnabled(GetStartButton(Me), False)
         End Try
     End Sub
 

@@ -112,6 +112,11 @@ Public Class PopUpTests
         Pick(_popUp.cBoxTasksTypesProjectTab, 0)
         _popUp.cBoxTaskStartAgo.SelectedItem = "10"
         _popUp.btnStart.PerformClick()
+        ' A tick of five seconds (the interval after a tick error) that passes the minute still counts it.
+        GetType(frmBigPopUp).GetField("_pauseCounter", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(_popUp, 57)
+        _popUp.TimerTaskAndNotifyIcon.Interval = 5000
+        GetType(frmBigPopUp).GetMethod("OnTimerTick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(_popUp, New Object() {Nothing, EventArgs.Empty})
+        Assert.Equal("11", _popUp.lblMinutes.Text)
         _popUp.btnStop.PerformClick()
 
         Dim rows As WeldaLioDbDataSet.TasksListDataTable = TasksList()
@@ -218,7 +223,7 @@ Public Class PopUpTests
     End Sub
 
     <Fact>
-    Public Sub ProjectWithoutStatusTakesNoTask()
+    Public Sub ProjectWithoutStatusOrPriceWithoutNumberTakesNoTask()
         LogIn("123456")
         Pick(_popUp.cBoxProjectListProjectTab, 1)
         Pick(_popUp.cBoxTasksTypesProjectTab, 0)
@@ -226,6 +231,21 @@ Public Class PopUpTests
         WaitForMessage()
         Assert.Equal(0, TasksList().Rows.Count)
         Assert.NotEmpty(_messages)
+        Assert.True(_popUp.FileSystemWatcherMdb.EnableRaisingEvents)
+        Assert.False(_popUp.TopMost)
+
+        ' A price that is no number: the pop-up is back where a task can be chosen, no timer runs.
+        _messages.Clear()
+        Pick(_popUp.cBoxProjectListProjectTab, 0)
+        Pick(_popUp.cBoxTasksTypesProjectTab, 0)
+        Enter(_popUp.txtBoxPriceProject, "forty")
+        _popUp.btnStart.PerformClick()
+        WaitForMessage()
+        Assert.NotEmpty(_messages)
+        Assert.True(_popUp.btnStart.Visible)
+        Assert.False(_popUp.btnStop.Visible)
+        Assert.False(_popUp.TimerTaskAndNotifyIcon.Enabled)
+        Assert.Equal(0, TasksList().Rows.Count)
     End Sub
 
     Private Sub FillAwayTask(ByVal fromHour As String, ByVal toHour As String)
@@ -263,6 +283,7 @@ Public Class PopUpTests
         WaitForMessage()
         Assert.Equal(0, TasksList().Rows.Count)
         Assert.NotEmpty(_messages)
+        Assert.True(_popUp.FileSystemWatcherMdb.EnableRaisingEvents)
     End Sub
 
     Private Sub FillExpense()
@@ -285,6 +306,9 @@ Public Class PopUpTests
     Public Sub ExpenseTotalIsUnitsTimesPrice()
         FillExpense()
         Assert.Equal("10", _popUp.txtBoxTotalExpense.Text)
+        _popUp.txtBoxPriceExpense.Text = ""
+        Assert.Equal("", _popUp.txtBoxTotalExpense.Text)
+        _popUp.txtBoxPriceExpense.Text = "2.5"
         _popUp.btnSaveExpenses.PerformClick()
 
         Dim expenses As WeldaLioDbDataSet.ProjectsExpensesDataTable = ProjectsExpenses()
@@ -304,6 +328,7 @@ Public Class PopUpTests
         WaitForMessage()
         Assert.NotEmpty(_messages)
         Assert.Equal(0, ProjectsExpenses().Rows.Count)
+        Assert.True(_popUp.FileSystemWatcherMdb.EnableRaisingEvents)
     End Sub
 
 End Class
