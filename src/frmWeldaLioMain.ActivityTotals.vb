@@ -173,7 +173,7 @@ Partial Public Class frmWeldaLioMain
 
         If rowCount > 0 Then
 
-            SetTextBoxText(GetSumActivityTextBox(Me), DoubleToText(RoundValue(sumActivity, 2)))
+            If sameKey Then SetTextBoxText(GetSumActivityTextBox(Me), DoubleToText(RoundValue(sumActivity, 2)))
             SetTextBoxText(GetNumberOfTasksTextBox(Me), IntToText(rowCount))
             SetControlText(GetReducedTimeLabel(Me), DoubleToText(RoundValue(totalReducedMinutes / 60, 2)))
             SetTextBoxText(GetTasksTimeSumTextBox(Me), DoubleToText(RoundValue(tasksTimeSum, 3)))

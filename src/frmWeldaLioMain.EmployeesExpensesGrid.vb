@@ -197,7 +197,7 @@ Partial Public Class frmWeldaLioMain
                     ttt = CStr(aList.Item(i))
                     cRowProjectExpenses = CType(FindEmployeeById(GetEmployeesTable(GetWeldaLioDbDataSet(Me)), ttt), DataRow)
 
-                    alOrdinaryCarNumbers.Add(cRowProjectExpenses("OrdinaryCarNumber"))
+                    alOrdinaryCarNumbers.Add(ttt)
                     alOrdinaryCarNumbers.Add(cRowProjectExpenses("OrdinaryCarNumber"))
                     alPSAVCarNumbers.Add(cRowProjectExpenses("PSAVCarNumber"))
                 Next i

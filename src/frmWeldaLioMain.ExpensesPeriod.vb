@@ -77,7 +77,7 @@ Partial Public Class frmWeldaLioMain
                     If thisWeekWeekday >= 2 And thisWeekWeekday <= 7 Then
                         thisWeekOffset = thisWeekWeekday - weekStartDay
                     ElseIf thisWeekWeekday = 1 Then
-                        thisWeekOffset = 7
+                        thisWeekOffset = 6
                     End If
                 End If
 
@@ -102,7 +102,7 @@ Partial Public Class frmWeldaLioMain
                     If lastWeekWeekday >= 2 And lastWeekWeekday <= 7 Then
                         lastWeekOffset = lastWeekWeekday - weekStartDay
                     ElseIf lastWeekWeekday = 1 Then
-                        lastWeekOffset = 7
+                        lastWeekOffset = 6
                     End If
                 End If
 

@@ -81,7 +81,7 @@ Partial Public Class frmWeldaLioMain
 
                 Dim intLooper As Integer = 0
                 Dim intCount As Integer = CountGridRows(GetGridRows(GetDataGridViewExpenses(Me)))
-                Dim dblTotalExpensesForAllCurrencies As Single = 0
+                Dim dblTotalExpensesForAllCurrencies As Double = 0
 
                 For intLooper = 0 To intCount - 1
 

@@ -1732,7 +1732,7 @@ Partial Public Class frmWeldaLioMain
         Me.lblPlus.Size = New System.Drawing.Size(110, 20)
         Me.lblReducedTime.Location = New System.Drawing.Point(8, 58)
         Me.lblReducedTime.Size = New System.Drawing.Size(110, 20)
-        Me.PanelTotalActivity.Controls.Add(Me.LabelNoTotalActivity)
+        Me.PanelOptionsTasksList.Controls.Add(Me.LabelNoTotalActivity)
         Me.LabelNoTotalActivity.Location = New System.Drawing.Point(8, 6)
         Me.LabelNoTotalActivity.Size = New System.Drawing.Size(110, 20)
         Me.GroupBoxByRemarkActivity.Controls.Add(Me.TextBoxRemarkActivity)

@@ -83,6 +83,16 @@ Public Class MainWindowTests
         Assert.Equal(3, _form.DataGridViewActivity.Rows.Count)
         Assert.Equal("4.5", _form.txtBoxTasksTimeSum.Text)
         Assert.Equal("3", _form.txtBoxNumberOfTasks.Text)
+
+        ' Tasks in two currencies have no total: the sum box says so and the notice shows.
+        Dim ds As New WeldaLioDbDataSet()
+        Call New ProjectsTableAdapter().Fill(ds.Projects)
+        ds.Projects.Rows.Find("P2")(ds.Projects.CurrencyColumn) = "USD"
+        Call New ProjectsTableAdapter().Update(ds.Projects)
+        Global.MilaTra.My.MyProject.Forms.frmBigPopUp.UserRole = StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA=")
+        ShowActivityFor(_weekStart, _weekStart.AddDays(6))
+        Assert.Equal(StringDecoder.DecodeText("TgBPACAAVABPAFQAQQBMACAAIAAgACgAcwBlAGwAZQBjAHQAIABhACAAYwB1AHIAcgBlAG4AYwB5ACkA"), _form.txtBoxSumActivity.Text)
+        Assert.True(_form.LabelNoTotalActivity.Visible)
     End Sub
 
     <Fact>
@@ -119,6 +129,14 @@ Public Class MainWindowTests
         Assert.Equal("2", _form.txtBoxNumberOfExpenses.Text)
         Dim fuel As DataGridViewRow = _form.DataGridViewExpenses.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(_form.ExpenseIDExpenses2.Index).Value) = "E1")
         Assert.Equal({"Shell", "Full tank"}, {CStr(fuel.Cells(_form.SupplierExpenses.Index).Value), CStr(fuel.Cells(_form.RemarksExpenses.Index).Value)})
+
+        ' A total of some hundred thousands keeps its cents.
+        Dim ds As New WeldaLioDbDataSet()
+        ds.ProjectsExpenses.AddProjectsExpensesRow("Crane", _weekStart, "", "", 1, "P1", "E3", "1", "X1", 300000, "EUR")
+        ds.ProjectsExpenses.AddProjectsExpensesRow("Stamp", _weekStart, "", "", 1, "P1", "E4", "1", "X1", 0.01F, "EUR")
+        Call New ProjectsExpensesTableAdapter().Update(ds.ProjectsExpenses)
+        frmWeldaLioMain.ShowExpensesList(_form)
+        Assert.Equal("300055.51", _form.txtBoxTotalExpenses.Text)
     End Sub
 
     <Fact>
