@@ -393,10 +393,11 @@ Partial Public Class Monthly31DaysReport
         ElseIf GetControlVisible(GetPanelExpenses(GetActivityValue(GetSharedActivity()))) Then
             SetLabelText(GetReportTypeLabel(Me), GetComboBoxText(GetComboBoxReportTypeExpenses(GetActivityValue(GetSharedActivity()))))
         End If
-        If CompareText(GetComboBoxText(GetComboBoxPeriodActivity(GetActivityValue(GetSharedActivity()))), StringDecoder.DecodeText(""), False) = 0 Then
+        Dim expensesShown As Boolean = GetControlVisible(GetPanelExpenses(GetActivityValue(GetSharedActivity())))
+        If CompareText(GetComboBoxText(If(expensesShown, GetComboBoxPeriodExpenses(GetActivityValue(GetSharedActivity())), GetComboBoxPeriodActivity(GetActivityValue(GetSharedActivity())))), StringDecoder.DecodeText(""), False) = 0 Then
             SetLabelText(GetDatesLabel(Me), StringDecoder.DecodeText(""))
         Else
-            SetLabelText(GetDatesLabel(Me), ConcatThreeStrings(ConvertDateToText(GetDateTimePickerValue(GetDateTimePickerActivityTasksFrom(GetActivityValue(GetSharedActivity()))).Date), StringDecoder.DecodeText("IAB0AG8AIAA="), ConvertDateToText(GetDateTimePickerValue(GetDateTimePickerActivityTasksTo(GetActivityValue(GetSharedActivity()))).Date)))
+            SetLabelText(GetDatesLabel(Me), ConcatThreeStrings(ConvertDateToText(GetDateTimePickerValue(If(expensesShown, GetDateTimePickerExpensesFrom(GetActivityValue(GetSharedActivity())), GetDateTimePickerActivityTasksFrom(GetActivityValue(GetSharedActivity())))).Date), StringDecoder.DecodeText("IAB0AG8AIAA="), ConvertDateToText(GetDateTimePickerValue(If(expensesShown, GetDateTimePickerExpensesTo(GetActivityValue(GetSharedActivity())), GetDateTimePickerActivityTasksTo(GetActivityValue(GetSharedActivity())))).Date)))
         End If
 
         ' the printing details

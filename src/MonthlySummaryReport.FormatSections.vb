@@ -403,10 +403,11 @@ Partial Public Class MonthlySummaryReport
         ElseIf IsControlVisible(GetPanelExpenses(GetInnerItem(GetSharedHost()))) Then
             SetLabelText(GetReportTypeLabel(Me), GetComboBoxText(GetComboBoxReportTypeExpenses(GetInnerItem(GetSharedHost()))))
         End If
-        If GetComboBoxText(GetComboBoxPeriodActivity(GetInnerItem(GetSharedHost()))) = StringDecoder.DecodeText("") Then
+        Dim expensesShown As Boolean = IsControlVisible(GetPanelExpenses(GetInnerItem(GetSharedHost())))
+        If GetComboBoxText(If(expensesShown, GetComboBoxPeriodExpenses(GetInnerItem(GetSharedHost())), GetComboBoxPeriodActivity(GetInnerItem(GetSharedHost())))) = StringDecoder.DecodeText("") Then
             SetLabelText(GetDatesLabel(Me), StringDecoder.DecodeText(""))
         Else
-            SetLabelText(GetDatesLabel(Me), ToDateString(GetDateTimePickerValue(GetDateTimePickerActivityTasksFrom(GetInnerItem(GetSharedHost()))).Date) & StringDecoder.DecodeText("IAB0AG8AIAA=") & ToDateString(GetDateTimePickerValue(GetDateTimePickerActivityTasksTo(GetInnerItem(GetSharedHost()))).Date))
+            SetLabelText(GetDatesLabel(Me), ToDateString(GetDateTimePickerValue(If(expensesShown, GetDateTimePickerExpensesFrom(GetInnerItem(GetSharedHost())), GetDateTimePickerActivityTasksFrom(GetInnerItem(GetSharedHost())))).Date) & StringDecoder.DecodeText("IAB0AG8AIAA=") & ToDateString(GetDateTimePickerValue(If(expensesShown, GetDateTimePickerExpensesTo(GetInnerItem(GetSharedHost())), GetDateTimePickerActivityTasksTo(GetInnerItem(GetSharedHost())))).Date))
         End If
 
         'Printed line

@@ -49,7 +49,7 @@ Partial Public Class frmApplicationSettings
         Dim style As MsgBoxStyle
         Dim title As String
 
-        If CompareStrings(RemoveStringRange(ReadTextBoxText(GetBackupsDirectoryTextBox(Me)), GetStringLength(ReadTextBoxText(GetBackupsDirectoryTextBox(Me))) - 10, 10), ReadTextBoxText(GetDataBasePathTextBox(Me)), False) <> 0 Then
+        If GetStringLength(ReadTextBoxText(GetBackupsDirectoryTextBox(Me))) < 10 OrElse CompareStrings(RemoveStringRange(ReadTextBoxText(GetBackupsDirectoryTextBox(Me)), GetStringLength(ReadTextBoxText(GetBackupsDirectoryTextBox(Me))) - 10, 10), ReadTextBoxText(GetDataBasePathTextBox(Me)), False) <> 0 Then
             message = NativeLoader.DecodeText("SQB0ACAAaQBzACAAaABpAGcAaABsAHkAIAByAGUAYwBvAG0AbQBlAG4AZABlAGQAIAB0AG8AIABsAG8AYwBhAHQAZQAgAHQAaABlACAAYgBhAGMAawB1AHAAcwAgAGQAaQByAGUAYwB0AG8AcgB5ACAAaQBuAHMAaQBkAGUAIAB0AGgAZQAgAGQAYQB0AGEAYgBhAHMAZQAgAGQAaQByAGUAYwB0AG8AcgB5ACwADQAKAEUAUwBQAEUAQwBJAEEATABMAFkAIABpAGYAIABUAGkAbQBlAEcAdQBhAHIAZAAgAGkAcwAgAHUAcwBlAGQAIABvAG4AIABhACAAbgBlAHQAdwBvAHIAawAuAA0ACgANAAoARABvACAAeQBvAHUAIAB3AGEAbgB0ACAAVABpAG0AZQBHAHUAYQByAGQAIAB0AG8AIABzAGUAdAAgAHQAaABlACAAcgBlAGMAbwBtAG0AZQBuAGQAZQBkACAAcABhAHQAaAAgAG4AbwB3AD8A")
             style = MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question
             title = NativeLoader.DecodeText("QgBhAGMAawB1AHAAcwAgAEQAaQByAGUAYwB0AG8AcgB5ACAAUABhAHQAaAAgAFIAZQBjAG8AbQBtAGUAbgBkAGEAdABpAG8AbgA=")

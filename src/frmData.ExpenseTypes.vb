@@ -36,6 +36,8 @@ Partial Public Class frmData
                         Return
                     End If
                 Catch ex As Exception
+                    ShowMessageBox(ex.Message, StringDecoder.DecodeText("RQByAHIAbwByAA=="), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    Return
                 End Try
                 Dim question As String
                 Dim questionStyle As MsgBoxStyle

@@ -192,6 +192,7 @@ Partial Public Class frmSwitchTask
                     rateRow = WeldaLioDbDataSet1.EmployeesRates.Rows(rowIndex)
                     If projectKey = CStr(rateRow(1)) And _
                        taskTypeKey = CStr(rateRow(2)) And _
+                       rateKey = CStr(rateRow(4)) And _
                        CStr(rateRow(3)) = StringDecoder.DecodeText("LQAxAA==") Then
                         rate = CSng(rateRow(7))
                         Exit For

@@ -168,6 +168,8 @@ Partial Public Class frmSwitchTask
             SetControlVisible(GetBtnStart(Me), False)
             SetControlVisible(GetBtnStop(Me), True)
         Catch ex As Exception
+            ShowMessageBox(ex.Message, MsgBoxStyle.Exclamation, StringDecoder.DecodeText("RQByAHIAbwByAA=="))
+            SetFileWatcherEnabled(GetPopUpFileWatcher(GetBigPopUpForm(GetForms())), True)
         End Try
     End Sub
 

@@ -161,6 +161,15 @@ Public Class ListsTests
         Click("HandleDeleteExpenseClicked")
         Assert.Equal(1, FromDb(New ExpensesTypesTableAdapter(), Function(d) d.ExpensesTypes).Rows.Count)
         Assert.StartsWith("VABoAGkAcwAgAGUAeABwAGUAbgBzAGUAIAB0AHkAcABlACAAaQBzACAAdQBzAGUAZAAgAGIAeQAgAA==", _messages.Single())
+
+        ' When the check of its use fails, the type is not offered for deletion either.
+        Using connection As Mono.Data.Sqlite.SqliteConnection = WeldaLioDb.CreateConnection()
+            connection.Open()
+            Call New Mono.Data.Sqlite.SqliteCommand("ALTER TABLE ProjectsExpenses RENAME COLUMN ExpenseTypeID TO TypeOfExpense", connection).ExecuteNonQuery()
+        End Using
+        SelectRow("DataGridViewExpenses", 0)
+        Click("HandleDeleteExpenseClicked")
+        Assert.Equal(1, FromDb(New ExpensesTypesTableAdapter(), Function(d) d.ExpensesTypes).Rows.Count)
     End Sub
 
     <Fact>

@@ -170,6 +170,21 @@ Public Class ProjectTests
         Assert.Equal(50.0F, task(2))
         Assert.False(task.IsNull(7))
         Assert.Empty(Shown)
+
+        ' A start whose row can't be saved says so, and the pop-up watches the database again.
+        Using connection As Mono.Data.Sqlite.SqliteConnection = WeldaLioDb.CreateConnection()
+            connection.Open()
+            Call New Mono.Data.Sqlite.SqliteCommand("CREATE TRIGGER NoNewTask BEFORE INSERT ON TasksList BEGIN SELECT RAISE(ABORT, 'full'); END", connection).ExecuteNonQuery()
+        End Using
+        Dim failing As New frmSwitchTask()
+        failing.Show()
+        Application.DoEvents()
+        failing.cBoxProjectList.SelectedIndex = 0
+        failing.cBoxTasksTypes.SelectedIndex = 0
+        failing.btnStart.PerformClick()
+        Assert.NotEmpty(Shown)
+        Assert.True(Global.MilaTra.My.MyProject.Forms.frmBigPopUp.FileSystemWatcherMdb.EnableRaisingEvents)
+        failing.Dispose()
     End Sub
 
     <Fact>

@@ -81,6 +81,9 @@ Public Class SettingsTests
         Dim form As New frmApplicationSettings()
         form.Show()
         Dim path As TextBox = Friendly(form, "txtBoxDataBasePath")
+        ' A backups folder shorter than the backups suffix is not the database's: moving it there is asked.
+        CType(Friendly(form, "txtBoxBackupsDirectory"), TextBox).Text = "b"
+        Assert.NotEmpty(AnswerMessageBoxes(Sub() Friendly(form, "ConfirmBackupRelocation")))
         path.Text = IO.Directory.CreateDirectory(folder & "empty").FullName
         Dim captions As List(Of String) = AnswerMessageBoxes(AddressOf CType(Friendly(form, "btnClose"), Button).PerformClick)
 
