@@ -89,10 +89,16 @@ Public Class MainWindowTests
         Call New ProjectsTableAdapter().Fill(ds.Projects)
         ds.Projects.Rows.Find("P2")(ds.Projects.CurrencyColumn) = "USD"
         Call New ProjectsTableAdapter().Update(ds.Projects)
+        ' The pop-up is the program's shared instance: its role goes back afterwards, for the tests that follow.
+        Dim role As Object = Global.MilaTra.My.MyProject.Forms.frmBigPopUp.UserRole
         Global.MilaTra.My.MyProject.Forms.frmBigPopUp.UserRole = StringDecoder.DecodeText("QQBkAG0AaQBuAGkAcwB0AHIAYQB0AG8AcgA=")
-        ShowActivityFor(_weekStart, _weekStart.AddDays(6))
-        Assert.Equal(StringDecoder.DecodeText("TgBPACAAVABPAFQAQQBMACAAIAAgACgAcwBlAGwAZQBjAHQAIABhACAAYwB1AHIAcgBlAG4AYwB5ACkA"), _form.txtBoxSumActivity.Text)
-        Assert.True(_form.LabelNoTotalActivity.Visible)
+        Try
+            ShowActivityFor(_weekStart, _weekStart.AddDays(6))
+            Assert.Equal(StringDecoder.DecodeText("TgBPACAAVABPAFQAQQBMACAAIAAgACgAcwBlAGwAZQBjAHQAIABhACAAYwB1AHIAcgBlAG4AYwB5ACkA"), _form.txtBoxSumActivity.Text)
+            Assert.True(_form.LabelNoTotalActivity.Visible)
+        Finally
+            Global.MilaTra.My.MyProject.Forms.frmBigPopUp.UserRole = role
+        End Try
     End Sub
 
     <Fact>
