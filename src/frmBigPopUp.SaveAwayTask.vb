@@ -28,7 +28,7 @@ Partial Public Class frmBigPopUp
 
             SeedRandom()
 
-            Dim newTaskId As String = CStr(LongToText(CLng(RoundValue(TruncateSingle(1.0E+13F * NextRandom()) + 1.0F))))
+            Dim newTaskId As String = CStr(LongToText(NextTaskId()))
 
             Dim projectKey As String = CStr(CurrentKey)
 

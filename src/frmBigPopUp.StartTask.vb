@@ -44,7 +44,7 @@ Partial Public Class frmBigPopUp
             Dim projectKey As String = CStr(ComputationSource)
             Randomize()
 
-            _inputValue = CStr(CLng(Int(1.0E+13F * Rnd()) + 1.0F))
+            _inputValue = CStr(NextTaskId())
             Dim projectRow As DataRow = CType(FindDataRow(GetRows(GetProjects(GetWeldaLioDbDataSet1(Me))), ComputationSource), DataRow)
             Dim projectStatus As String = CStr(GetRowValue(projectRow, StringDecoder.DecodeText("UwB0AGEAdAB1AHMA")))
 

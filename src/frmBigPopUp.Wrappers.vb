@@ -165,6 +165,18 @@ Partial Class frmBigPopUp
         Return Rnd()
     End Function
 
+    Private Shared ReadOnly TaskIdGenerator As System.Security.Cryptography.RandomNumberGenerator = System.Security.Cryptography.RandomNumberGenerator.Create()
+
+    ''' <summary>
+    ''' A new task key from 1 to 10^13, drawn from 64 random bits. Rnd gives a Single, which has only 2^24 values,
+    ''' so keys drawn from it repeat once a few thousand tasks are saved.
+    ''' </summary>
+    Friend Shared Function NextTaskId() As Long
+        Dim bytes(7) As Byte
+        TaskIdGenerator.GetBytes(bytes)
+        Return (BitConverter.ToInt64(bytes, 0) And Long.MaxValue) Mod 10000000000000L + 1
+    End Function
+
     ''' <summary>
     ''' Int rounds toward negative infinity, so Int(-2.5) gives -3 where Fix would give -2.
     ''' </summary>

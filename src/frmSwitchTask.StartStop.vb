@@ -79,7 +79,7 @@ Partial Public Class frmSwitchTask
             CType(GetBigPopUpForm(GetForms()), frmBigPopUp).ProgressValue = 0
             taskName = CStr(_currentTask)
             RandomizeSeed()
-            CurrentTaskId = ConvertLongToString(CLng(TruncateToInteger(1.0E+13F * GetRandomValue()) + 1.0F))
+            CurrentTaskId = ConvertLongToString(frmBigPopUp.NextTaskId())
             projectRow = CType(FindDataRow(GetTableRows(GetProjectsTable(GetWeldaLioDbDataSet1(Me))), _currentTask), DataRow)
             taskNote = ""
             expectedKey = CStr(CType(GetBigPopUpForm(GetForms()), frmBigPopUp).ExpectedKey)

@@ -123,6 +123,8 @@ Public Class PopUpTests
         Assert.Empty(_messages)
         Assert.Equal(1, rows.Rows.Count)
         Dim task As DataRow = rows.Rows(0)
+        ' A key drawn from a Single, which has 2^24 values, ends in 13 zero bits at this size; these keys come from far more values.
+        Assert.NotEqual(0L, CLng(task(0)) Mod 8192)
         Assert.Equal("P1", task(StringDecoder.DecodeText("UAByAG8AagBlAGMAdABJAEQA")))
         Assert.Equal("Design", task(StringDecoder.DecodeText("VABhAHMAawA=")))
         Assert.Equal("7", task(NativeLoader.DecodeText("TenantID")))
@@ -270,6 +272,8 @@ Public Class PopUpTests
 
         Dim rows As DataRow() = TasksList().Select("", StringDecoder.DecodeText("UwB0AGEAcgB0AFQAaQBtAGUA"))
         Assert.Equal(2, rows.Length)
+        ' A key drawn from a Single, which has 2^24 values, ends in 13 zero bits at this size; these keys come from far more values.
+        Assert.Contains(rows, Function(row) CLng(row(0)) Mod 8192 <> 0)
         Assert.Equal(Today.AddDays(-1).AddHours(9), rows(0)(StringDecoder.DecodeText("UwB0AGEAcgB0AFQAaQBtAGUA")))
         Assert.Equal(Today.AddDays(-1).AddHours(10).AddMinutes(30), rows(0)(StringDecoder.DecodeText("RQBuAGQAVABpAG0AZQA=")))
         Assert.Equal("7", rows(0)(NativeLoader.DecodeText("TenantID")))

@@ -165,6 +165,8 @@ Public Class ProjectTests
 
         Call New TasksListTableAdapter().Fill(ds.TasksList)
         Dim task As DataRow = ds.TasksList.Rows.Cast(Of DataRow)().Single()
+        ' A key drawn from a Single, which has 2^24 values, ends in 13 zero bits at this size; these keys come from far more values.
+        Assert.NotEqual(0L, CLng(task(0)) Mod 8192)
         Assert.Equal("P1", task(3))
         Assert.Equal("Design", task(1))
         Assert.Equal(50.0F, task(2))
